@@ -1,0 +1,54 @@
+Partial Class BRIRARIX_Waermepumpe_Details
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _tableLayoutPanel1 As TableLayoutPanel
+    Friend WithEvents _okButton As Button
+    Friend WithEvents _cancelButton As Button
+    Friend WithEvents _button1 As Button
+    Friend WithEvents _groupBox1 As GroupBox
+    Friend WithEvents _groupBox2 As GroupBox
+    Friend WithEvents _textBox1002 As TextBox
+    Friend WithEvents _label1 As Label
+    Friend WithEvents _label2 As Label
+    Friend WithEvents _textBox2002 As TextBox
+    Friend WithEvents _label4 As Label
+    Friend WithEvents _groupBox14 As GroupBox
+    Friend WithEvents _textBox2031 As TextBox
+    Friend WithEvents _label40 As Label
+    Friend WithEvents _textBox1031 As TextBox
+    Friend WithEvents _label41 As Label
+    Friend WithEvents _label42 As Label
+    Friend WithEvents _groupBox15 As GroupBox
+    Friend WithEvents _textBox2030 As TextBox
+    Friend WithEvents _label43 As Label
+    Friend WithEvents _textBox1030 As TextBox
+    Friend WithEvents _label44 As Label
+    Friend WithEvents _label45 As Label
+    Friend WithEvents _groupBox16 As GroupBox
+    Friend WithEvents _textBox2029 As TextBox
+    Friend WithEvents _label46 As Label
+    Friend WithEvents _textBox1029 As TextBox
+    Friend WithEvents _label47 As Label
+    Friend WithEvents _label48 As Label
+    Friend WithEvents _groupBox17 As GroupBox
+    Friend WithEvents _textBox2028 As TextBox
+    Friend WithEvents _label49 As Label
+    Friend WithEvents _textBox1028 As TextBox
+    Friend WithEvents _label50 As Label
+    Friend WithEvents _label51 As Label
+    Friend WithEvents _groupBox18 As GroupBox
+    Friend WithEvents _textBox2026 As TextBox
+    Friend WithEvents _label52 As Label
+    Friend WithEvents _textBox1026 As TextBox
+    Friend WithEvents _label53 As Label
+    Friend WithEvents _label54 As Label
+    Friend WithEvents _groupBox19 As GroupBox
+    Friend WithEvents _textBox2024 As TextBox
+    Friend WithEvents _label55 As Label
+    Friend WithEvents _textBox1024 As TextBox
+    Friend WithEvents _label56 As Label
+    Friend WithEvents _label57 As Label
+    Friend WithEvents _groupBox8 As GroupBox
+    Friend WithEvents _textBox2020 As TextBox
+    Friend WithEvents _label20 As Label
+End Class

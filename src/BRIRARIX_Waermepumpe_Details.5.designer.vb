@@ -1,0 +1,54 @@
+Partial Class BRIRARIX_Waermepumpe_Details
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents PumpTextBox00 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel01 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel02 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox01 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox01 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel03 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox02 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel04 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel05 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox02 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox03 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel06 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox04 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel07 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel08 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox03 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox05 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel09 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox06 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel10 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel11 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox04 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox07 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel12 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox08 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel13 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel14 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox05 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox09 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel15 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel16 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel17 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox06 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox11 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel18 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox12 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel19 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel20 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox07 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox13 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel21 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox14 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel22 As System.Windows.Forms.Label
+    Friend WithEvents PumpLabel23 As System.Windows.Forms.Label
+    Friend WithEvents PumpGroupBox08 As System.Windows.Forms.GroupBox
+    Friend WithEvents PumpTextBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel24 As System.Windows.Forms.Label
+    Friend WithEvents PumpTextBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents PumpLabel25 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class BRIRARIX_Waermepumpe_Details
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _label120 As System.Windows.Forms.Label
+    Friend WithEvents _label121 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox43 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2044 As System.Windows.Forms.TextBox
+    Friend WithEvents _label122 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1044 As System.Windows.Forms.TextBox
+    Friend WithEvents _label123 As System.Windows.Forms.Label
+    Friend WithEvents _label124 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox44 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2060 As System.Windows.Forms.TextBox
+    Friend WithEvents _label125 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1060 As System.Windows.Forms.TextBox
+    Friend WithEvents _label126 As System.Windows.Forms.Label
+    Friend WithEvents _label127 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox45 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2049 As System.Windows.Forms.TextBox
+    Friend WithEvents _label128 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1049 As System.Windows.Forms.TextBox
+    Friend WithEvents _label129 As System.Windows.Forms.Label
+    Friend WithEvents _label130 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox46 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2038 As System.Windows.Forms.TextBox
+    Friend WithEvents _label131 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1038 As System.Windows.Forms.TextBox
+    Friend WithEvents _label132 As System.Windows.Forms.Label
+    Friend WithEvents _label133 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox47 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2058 As System.Windows.Forms.TextBox
+    Friend WithEvents _label134 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1058 As System.Windows.Forms.TextBox
+    Friend WithEvents _label135 As System.Windows.Forms.Label
+    Friend WithEvents _label136 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox48 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2047 As System.Windows.Forms.TextBox
+    Friend WithEvents _label137 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1047 As System.Windows.Forms.TextBox
+    Friend WithEvents _label138 As System.Windows.Forms.Label
+    Friend WithEvents _label139 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox49 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2036 As System.Windows.Forms.TextBox
+    Friend WithEvents _label140 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1036 As System.Windows.Forms.TextBox
+    Friend WithEvents _label141 As System.Windows.Forms.Label
+    Friend WithEvents _label142 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox50 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2056 As System.Windows.Forms.TextBox
+    Friend WithEvents _label143 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1056 As System.Windows.Forms.TextBox
+    Friend WithEvents _label144 As System.Windows.Forms.Label
+    Friend WithEvents _label145 As System.Windows.Forms.Label
+End Class

@@ -1,0 +1,54 @@
+Partial Class BRIRARIX_Waermepumpe_Details
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents _textBox2053 As System.Windows.Forms.TextBox
+    Friend WithEvents _label170 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1053 As System.Windows.Forms.TextBox
+    Friend WithEvents _label171 As System.Windows.Forms.Label
+    Friend WithEvents _label172 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox60 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2052 As System.Windows.Forms.TextBox
+    Friend WithEvents _label173 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1052 As System.Windows.Forms.TextBox
+    Friend WithEvents _label174 As System.Windows.Forms.Label
+    Friend WithEvents _label175 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox61 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2051 As System.Windows.Forms.TextBox
+    Friend WithEvents _label176 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1051 As System.Windows.Forms.TextBox
+    Friend WithEvents _label177 As System.Windows.Forms.Label
+    Friend WithEvents _label178 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox62 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2050 As System.Windows.Forms.TextBox
+    Friend WithEvents _label179 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1050 As System.Windows.Forms.TextBox
+    Friend WithEvents _label180 As System.Windows.Forms.Label
+    Friend WithEvents _label181 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox63 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2048 As System.Windows.Forms.TextBox
+    Friend WithEvents _label182 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1048 As System.Windows.Forms.TextBox
+    Friend WithEvents _label183 As System.Windows.Forms.Label
+    Friend WithEvents _label184 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox64 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2046 As System.Windows.Forms.TextBox
+    Friend WithEvents _label185 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1046 As System.Windows.Forms.TextBox
+    Friend WithEvents _label186 As System.Windows.Forms.Label
+    Friend WithEvents _label187 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox65 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2042 As System.Windows.Forms.TextBox
+    Friend WithEvents _label188 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1042 As System.Windows.Forms.TextBox
+    Friend WithEvents _label189 As System.Windows.Forms.Label
+    Friend WithEvents _label190 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox66 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2041 As System.Windows.Forms.TextBox
+    Friend WithEvents _label191 As System.Windows.Forms.Label
+    Friend WithEvents _textBox1041 As System.Windows.Forms.TextBox
+    Friend WithEvents _label192 As System.Windows.Forms.Label
+    Friend WithEvents _label193 As System.Windows.Forms.Label
+    Friend WithEvents _groupBox67 As System.Windows.Forms.GroupBox
+    Friend WithEvents _textBox2040 As System.Windows.Forms.TextBox
+    Friend WithEvents _label194 As System.Windows.Forms.Label
+End Class

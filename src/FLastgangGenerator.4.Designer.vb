@@ -1,0 +1,4 @@
+Partial Class FLastgangGenerator
+    Inherits System.Windows.Forms.Form
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class FLastgangGeneratorDetails
+    Inherits System.Windows.Forms.Form
+
+End Class

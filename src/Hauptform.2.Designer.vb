@@ -1,0 +1,50 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents checkBox4 As System.Windows.Forms.CheckBox
+    Friend WithEvents listView5 As System.Windows.Forms.ListView
+    Friend WithEvents listView6 As System.Windows.Forms.ListView
+    Friend WithEvents groupBox9 As System.Windows.Forms.GroupBox
+    Friend WithEvents button10 As System.Windows.Forms.Button
+    Friend WithEvents listView2 As System.Windows.Forms.ListView
+    Friend WithEvents label23 As System.Windows.Forms.Label
+    Friend WithEvents textBox10 As System.Windows.Forms.TextBox
+    Friend WithEvents label24 As System.Windows.Forms.Label
+    Friend WithEvents label22 As System.Windows.Forms.Label
+    Friend WithEvents textBox9 As System.Windows.Forms.TextBox
+    Friend WithEvents label18 As System.Windows.Forms.Label
+    Friend WithEvents pictureBox14 As System.Windows.Forms.PictureBox
+    Friend WithEvents tabMeineBHKW As System.Windows.Forms.TabPage
+    Friend WithEvents tabBHKWDaten As System.Windows.Forms.TabPage
+    Friend WithEvents listView7 As System.Windows.Forms.ListView
+    Friend WithEvents button13 As System.Windows.Forms.Button
+    Friend WithEvents button14 As System.Windows.Forms.Button
+    Friend WithEvents button15 As System.Windows.Forms.Button
+    Friend WithEvents groupBox12 As System.Windows.Forms.GroupBox
+    Friend WithEvents label51 As System.Windows.Forms.Label
+    Friend WithEvents label41 As System.Windows.Forms.Label
+    Friend WithEvents label33 As System.Windows.Forms.Label
+    Friend WithEvents label34 As System.Windows.Forms.Label
+    Friend WithEvents label35 As System.Windows.Forms.Label
+    Friend WithEvents label36 As System.Windows.Forms.Label
+    Friend WithEvents label37 As System.Windows.Forms.Label
+    Friend WithEvents label38 As System.Windows.Forms.Label
+    Friend WithEvents textBox15 As System.Windows.Forms.TextBox
+    Friend WithEvents textBox16 As System.Windows.Forms.TextBox
+    Friend WithEvents textBox19 As System.Windows.Forms.TextBox
+    Friend WithEvents textBox20 As System.Windows.Forms.TextBox
+    Friend WithEvents button16 As System.Windows.Forms.Button
+    Friend WithEvents label39 As System.Windows.Forms.Label
+    Friend WithEvents button17 As System.Windows.Forms.Button
+    Friend WithEvents label40 As System.Windows.Forms.Label
+    Friend WithEvents comboBox7 As System.Windows.Forms.ComboBox
+    Friend WithEvents textBox22 As System.Windows.Forms.TextBox
+    Friend WithEvents groupBox13 As System.Windows.Forms.GroupBox
+    Friend WithEvents label44 As System.Windows.Forms.Label
+    Friend WithEvents textBox25 As System.Windows.Forms.TextBox
+    Friend WithEvents radioButton10 As System.Windows.Forms.RadioButton
+    Friend WithEvents label43 As System.Windows.Forms.Label
+    Friend WithEvents textBox24 As System.Windows.Forms.TextBox
+    Friend WithEvents radioButton9 As System.Windows.Forms.RadioButton
+    Friend WithEvents label45 As System.Windows.Forms.Label
+End Class

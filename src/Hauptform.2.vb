@@ -1,0 +1,545 @@
+Partial Public Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DataGridViewCheckBoxColumn8 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DataGridViewCheckBoxColumn9 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents DataGridViewCheckBoxColumn2 As System.Windows.Forms.DataGridViewCheckBoxColumn
+
+    Private Sub HandleNoOpEvent1(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    'Hauptform wird geschlossen
+    Private Sub SaveWindowStateOnClose(sender As Object, e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+
+        'Schliessen verhindern, User fragen!
+        If Not MySqlHelper.IsConnected Then
+            ' The prompt appears only when there is no MySQL connection. With a connection, the
+            ' form closes without asking.
+            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.MessageText & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
+                Case MsgBoxResult.Yes
+                    ' A ProjectId of 0 means nothing is written, yet Yes still lets the form
+                    ' close.
+                    If FormDataStore.State.ProjectId <> 0 Then FormDataStore.SaveInputsToDatabase(FormDataStore.State.ProjectId, False)
+                    e.Cancel = False
+                Case MsgBoxResult.No
+                    e.Cancel = False
+                Case MsgBoxResult.Cancel
+                    e.Cancel = True
+            End Select
+        End If
+
+        ' The steps from here run whether or not the close was cancelled above. Settings, the
+        ' profile state, the window layout and the hint counts are written on every close attempt.
+        DatabaseSettings.SaveSettings()
+
+        ProfileStore.SetActiveState(FormDataStore.State.ProjectId, True)
+
+        'Werte speichern (Position und Grösse) und Datei abspeichern 
+        ConfigManager.Config.WindowLeft(1) = Me.Location.X
+        ConfigManager.Config.WindowTop(1) = Me.Location.Y
+        ' The window state is stored as its enum value, and the load code compares it against 1.
+        ConfigManager.Config.WindowMode(1) = Me.WindowState
+        ConfigManager.Config.WindowWidth(1) = Me.Size.Width
+        ConfigManager.Config.WindowHeight(1) = Me.Size.Height
+        ConfigManager.SaveConfig()
+
+        HintStore.UpdateHintViewCounts()
+
+    End Sub
+
+    'Hauptform wird geladen
+    Private Sub LoadWindowStateOnShow(sender As Object, e As System.EventArgs) Handles MyBase.Load
+
+        'Splash zeigen
+        Me.Hide()
+        ApplicationHost.GetForms().SplashForm.SplashLabel.Text = StringTable2.GetString(643501414)
+        ApplicationHost.GetForms().SplashForm.Show()
+        ' DoEvents lets the splash paint before the startup sequence blocks the UI thread.
+        System.Windows.Forms.Application.DoEvents()
+
+        StartupModule.RunStartupSequence()
+
+        'Splash schliessen
+        ApplicationHost.GetForms().SplashForm.Close()
+
+        'Fensterposition und -grösse Hauptform aus Dateieinstellungen lesen
+        Dim windowPosition As Point
+        Dim windowSize As Size
+        Try
+            windowPosition.X = ConfigManager.Config.WindowLeft(1)
+            windowPosition.Y = ConfigManager.Config.WindowTop(1)
+            Me.Location = windowPosition
+            ' A stored width or height of 0 counts as no saved size and falls back to maximized. A
+            ' stored mode of 1 also maximizes, and the origin is forced to 0,0.
+            If ConfigManager.Config.WindowWidth(1) = 0 Or ConfigManager.Config.WindowHeight(1) = 0 Or ConfigManager.Config.WindowMode(1) = 1 Then
+                Me.WindowState = FormWindowState.Maximized
+                If ConfigManager.Config.WindowMode(1) = 1 Then
+                    windowPosition.X = 0
+                    windowPosition.Y = 0
+                    Me.Location = windowPosition
+                End If
+            Else
+                ' The saved size never shrinks the form below its current size. For example, a
+                ' saved width of 800 with a current width of 1024 gives 1024.
+                windowSize.Width = Math.Max(ConfigManager.Config.WindowWidth(1), Me.Width)
+                windowSize.Height = Math.Max(ConfigManager.Config.WindowHeight(1), Me.Height)
+                Me.Size = windowSize
+                Me.WindowState = ConfigManager.Config.WindowMode(1)
+            End If
+            'Falls keiner Bildschirm
+            If windowPosition.X > (ApplicationHost.GetProject().Screen.WorkingArea.Width - 100) Or windowPosition.X < 0 Then windowPosition.X = 0
+            If windowPosition.Y > (ApplicationHost.GetProject().Screen.WorkingArea.Height - 100) Or windowPosition.Y < 0 Then windowPosition.Y = 0
+            Me.Location = windowPosition
+        Catch ex As Exception
+            ' Any failure while restoring the layout is only reported. The form is still shown
+            ' below.
+            MsgBox(ex.Message)
+        End Try
+        Me.Show()
+
+    End Sub
+
+    Private Sub HandleNoOpKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+
+    End Sub
+
+    Private Sub OnMouseClickAction(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+        PriceTable.ShowEditDialog()
+    End Sub
+
+    Private Sub ApplyFilterChecks(sender As Object, e As System.EventArgs)
+        ' The first chart argument is the negation of the invert box. The chart redraws only while
+        ' that box is enabled.
+        If GetInvertCheckBox.Enabled Then ChartRenderer.ConfigureLineChart(Not GetInvertCheckBox.Checked, GetOptionCheckBox.Checked, GetCheckBox4.Checked, GetFirstCheckBox.Checked, GetChart)
+    End Sub
+
+    Private Sub UpdateToggleText(sender As Object, e As System.EventArgs)
+        If GetRadioButton1.Checked Then
+            GetRadioButton1.Text = StringResources.StringTable069(FormTextLoader.StepCounter)
+        Else
+            GetRadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The buttons and calculation control stay disabled while RunCalculation runs. The radio
+    ''' button is shown only during that time and is reset to the unchecked text used by
+    ''' UpdateToggleText.
+    ''' </summary>
+    Private Sub RefreshWithControlsLocked(sender As Object, e As System.EventArgs)
+        GetButton32.Enabled = False
+        GetButton22.Enabled = False
+        GetRadioButton1.Visible = True
+        GetRadioButton1.Checked = False
+        GetCalculationControl.Enabled = False
+        GetRadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
+        ' This handler differs from RefreshWithoutFlag only in the first argument, True.
+        PlantAnalysis.RunCalculation(True, False)
+        GetButton32.Enabled = True
+        GetButton22.Enabled = True
+        GetRadioButton1.Visible = False
+        GetCalculationControl.Enabled = True
+    End Sub
+
+    Private Sub RefreshWithoutFlag(sender As Object, e As System.EventArgs)
+        GetButton32.Enabled = False
+        GetButton22.Enabled = False
+        GetRadioButton1.Visible = True
+        GetRadioButton1.Checked = False
+        GetCalculationControl.Enabled = False
+        GetRadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
+        PlantAnalysis.RunCalculation(False, False)
+        GetButton32.Enabled = True
+        GetButton22.Enabled = True
+        GetRadioButton1.Visible = False
+        GetCalculationControl.Enabled = True
+    End Sub
+
+#Region "Haupttaskleiste"
+
+    Private Sub SortListByColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
+        ' Sorting is skipped for an empty list.
+        If GetSelectionListView.Items.Count > 0 Then PlantAnalysis.SortByColumn(e.Column, False)
+    End Sub
+
+    Private Sub OpenSelectedItemDialog(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+        ' The first column's text is the index into HeatPumps, and CInt fails if it is not an
+        ' integer. Unlike OpenSelectedItemDialogIfAny, this handler has no selection check.
+        PlantAnalysis._savedCount = CInt(GetSelectionListView.SelectedItems(0).SubItems(0).Text)
+        ' The annual balance is simulated before the details are filled. The dialog then opens
+        ' modally.
+        PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not GetInvertCheckBox.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
+        BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
+        ApplicationHost.GetForms().PlantDetailsDialog.ShowDialog()
+    End Sub
+
+    Private Sub OpenHelpLink(sender As Object, e As System.EventArgs)
+        System.Diagnostics.Process.Start(StringTable2.GetString(643501397))
+    End Sub
+
+    Private Sub SelectPreviousPage(sender As Object, e As System.EventArgs)
+        ' Navigation is relative to ModeCode, not to the tab control's current index. Setting
+        ' SelectedIndex raises Selecting, so ValidateTabSelection can still refuse the change.
+        GetMainTabControl.SelectedIndex = Utilities2.ModeCode - 1
+    End Sub
+
+    Private Sub SelectNextPage(sender As Object, e As System.EventArgs)
+        GetMainTabControl.SelectedIndex = Utilities2.ModeCode + 1
+    End Sub
+
+    Private Sub FilterNumericInput(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        ' Validation sees the text before this keystroke. Replacing the key with Chr(0) drops it.
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), ChangedTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub RestoreDefaultTextIfEmpty1(sender As Object, e As System.EventArgs)
+        ' Clearing the field restores the default text, so the field is never left empty.
+        If ChangedTextBox.Text = String.Empty Then ChangedTextBox.Text = StringTable2.GetString(643547201)
+    End Sub
+
+    Private Sub FilterTextInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), ThirdTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub RestoreDefaultTextIfEmpty2(sender As Object, e As System.EventArgs)
+        If ThirdTextBox.Text = String.Empty Then ThirdTextBox.Text = StringTable2.GetString(643547201)
+    End Sub
+
+    Private Sub HandleNoOpEvent2(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub HandleNoOpEvent3(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub HandleNoOpEvent4(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub HandleNoOpEvent5(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub HandleNoOpEvent6(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub HandleNoOpEvent7(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub ValidateTabSelection(sender As Object, e As System.Windows.Forms.TabControlCancelEventArgs)
+        Cursor.Current = Cursors.WaitCursor
+        ' VB's Or does not short-circuit, so ChangeStep runs for the target tab even when
+        ' ControlBox is hidden. The tab change is cancelled if either check fails.
+        If Not Me.ControlBox Or Not ViewStateManager.ChangeStep(GetMainTabControl.SelectedIndex) Then e.Cancel = True
+        Cursor.Current = Cursors.Arrow
+    End Sub
+
+    Private Sub ToggleFirstSectionFields(sender As Object, e As System.EventArgs)
+        ' While the box is checked, both combos are forced to their first entry and locked.
+        ' Unchecking re-enables them but keeps that entry.
+        If GetCheckBox32.Checked Then
+            SecondComboBox.SelectedIndex = 0
+            SecondComboBox.Enabled = False
+            FirstComboBox.SelectedIndex = 0
+            FirstComboBox.Enabled = False
+        Else
+            SecondComboBox.Enabled = True
+            FirstComboBox.Enabled = True
+        End If
+    End Sub
+
+    Private Sub ToggleSecondSectionFields(sender As Object, e As System.EventArgs)
+        If GetCheckBox2.Checked Then
+            FifthComboBox.SelectedIndex = 0
+            FifthComboBox.Enabled = False
+            SixthComboBox.SelectedIndex = 0
+            SixthComboBox.Enabled = False
+        Else
+            FifthComboBox.Enabled = True
+            SixthComboBox.Enabled = True
+        End If
+    End Sub
+
+    Private Sub ToggleThirdSectionFields(sender As Object, e As System.EventArgs)
+        If GetCheckBox1.Checked Then
+            ThirdComboBox.SelectedIndex = 0
+            ThirdComboBox.Enabled = False
+            FourthComboBox.SelectedIndex = 0
+            FourthComboBox.Enabled = False
+        Else
+            ThirdComboBox.Enabled = True
+            FourthComboBox.Enabled = True
+        End If
+    End Sub
+
+    Private Sub FocusSelectedListItems(sender As Object, e As System.EventArgs)
+        ResultsList.FullRowSelect = True
+        ' HideSelection False keeps the selection highlighted after the list loses focus.
+        ResultsList.HideSelection = False
+        If ResultsList.SelectedIndices.Count > 0 Then
+            For Each it As System.Windows.Forms.ListViewItem In ResultsList.SelectedItems
+                it.Focused = True
+            Next it
+            ' The button is enabled only while at least one row is selected.
+            GetButton7.Enabled = True
+        Else
+            GetButton7.Enabled = False
+        End If
+    End Sub
+
+    Private Sub OnListSelectionChanged(sender As Object, e As System.EventArgs)
+        ' Every selection change that leaves a row selected opens the edit dialog.
+        If ResultsList.SelectedItems.Count > 0 Then PriceTable.ShowEditDialog()
+    End Sub
+
+    Private Sub HandleNoOpEvent8(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub FilterTextInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetTextBox5.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInputWithSelection(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        ' CByte throws OverflowException once the caret is past position 255, so this field must
+        ' stay within that length.
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetTextBox6.Text, CByte(GetTextBox6.SelectionStart)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub ResetEmptyTextBox1(sender As Object, e As System.EventArgs)
+        If GetTextBox6.Text = String.Empty Then GetTextBox6.Text = StringTable2.GetString(643547201)
+    End Sub
+
+    Private Sub ResetEmptyTextBox2(sender As Object, e As System.EventArgs)
+        If GetTextBox5.Text = String.Empty Then GetTextBox5.Text = StringTable2.GetString(643547201)
+    End Sub
+
+    Private Sub FocusSelectedListItemsAndEnable(sender As Object, e As System.EventArgs)
+        GetSelectionListView.FullRowSelect = True
+        GetSelectionListView.HideSelection = False
+        If GetSelectionListView.SelectedIndices.Count > 0 Then
+            For Each it As System.Windows.Forms.ListViewItem In GetSelectionListView.SelectedItems
+                it.Focused = True
+            Next it
+            GetConfirmButton.Enabled = True
+            HelpButton.Enabled = True
+        Else
+            GetConfirmButton.Enabled = False
+            HelpButton.Enabled = False
+        End If
+    End Sub
+
+    Private Sub OpenSelectedItemDialogIfAny(sender As Object, e As System.EventArgs)
+        If GetSelectionListView.SelectedItems.Count > 0 Then
+            PlantAnalysis._savedCount = CInt(GetSelectionListView.SelectedItems(0).SubItems(0).Text)
+            PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not GetInvertCheckBox.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
+            BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
+            ApplicationHost.GetForms().PlantDetailsDialog.ShowDialog()
+        End If
+    End Sub
+
+    Private Sub ShowInfoMessage(sender As Object, e As System.EventArgs)
+        MsgBox(StringResources.StringTable071(FormTextLoader.StepCounter) & StringTable2.GetString(643501361), MsgBoxStyle.Information, Text)
+    End Sub
+
+    Private Sub HandleNoOpEvent9(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub ResetDataOnRequest(sender As Object, e As System.EventArgs)
+        FormDataStore.LoadFormFields()
+    End Sub
+#End Region
+
+#Region "Controltaskleiste"
+
+    Private Sub RefreshOnItemChecked(sender As Object, e As ItemCheckedEventArgs)
+        ' Check changes made while the list is disabled do not trigger a recalculation.
+        If GetListView2.Enabled Then
+            PlantAnalysis.ReadCheckedItems()
+            PlantAnalysis.RunCalculation(False, True)
+            AnlagenView.RefreshUnberechnetColumn()
+        End If
+    End Sub
+
+    Private Sub UpdateVisibilityOnCheck1(sender As Object, e As System.EventArgs)
+        If GetOptionCheckBox.Enabled Then
+            ' The invert box is hidden when none of the three series boxes is checked. The chart
+            ' still redraws with the current values.
+            If Not GetOptionCheckBox.Checked And Not GetCheckBox4.Checked And Not GetFirstCheckBox.Checked Then
+                GetInvertCheckBox.Visible = False
+            Else
+                GetInvertCheckBox.Visible = True
+            End If
+            ChartRenderer.ConfigureLineChart(Not GetInvertCheckBox.Checked, GetOptionCheckBox.Checked, GetCheckBox4.Checked, GetFirstCheckBox.Checked, GetChart)
+        End If
+    End Sub
+
+    Private Sub UpdateVisibilityOnCheck2(sender As Object, e As System.EventArgs)
+        If GetCheckBox4.Enabled Then
+            If Not GetOptionCheckBox.Checked And Not GetCheckBox4.Checked And Not GetFirstCheckBox.Checked Then
+                GetInvertCheckBox.Visible = False
+            Else
+                GetInvertCheckBox.Visible = True
+            End If
+            ChartRenderer.ConfigureLineChart(Not GetInvertCheckBox.Checked, GetOptionCheckBox.Checked, GetCheckBox4.Checked, GetFirstCheckBox.Checked, GetChart)
+        End If
+    End Sub
+
+    Private Sub HandleNoOpEvent10(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub FilterTextInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        ' The same 255-character caret limit applies here because of CByte.
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetDescriptionTextBox.Text, CByte(GetDescriptionTextBox.SelectionStart)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        ' The same 255-character caret limit applies here because of CByte.
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetNameTextBox2.Text, CByte(GetNameTextBox2.SelectionStart)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub SortListByDefaultColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
+        ManufacturerList.SortListByColumn(0, False)
+    End Sub
+
+    Private Sub RefreshOnItemChecked2(sender As Object, e As ItemCheckedEventArgs)
+        ' Check changes made while the list is disabled do not trigger a recalculation.
+        If GetListView1.Enabled Then
+            ManufacturerList.StoreCheckedItems()
+            PlantAnalysis.RunCalculation(False, True)
+            AnlagenView.RefreshUnberechnetColumn()
+        End If
+    End Sub
+
+    Private Sub HandleNoOpEvent11(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub HandleNoOpEvent12(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub BeginSelectionEdit(sender As Object, e As System.EventArgs)
+        Utilities2.SetFormStatus(True, False, String.Empty)
+        ' Without a selection, CurrentId keeps its previous value.
+        If GetDetailListView.SelectedItems.Count > 0 Then PlantRecordStore.CurrentId = CLng(GetDetailListView.SelectedItems(0).Text)
+        PlantRecordStore.RowCount = 3
+        ' One selected entry is deleted directly. Several go through the confirmation in
+        ' MaintenanceSheet. With none selected, nothing is deleted, but the list is still
+        ' reloaded.
+        If GetDetailListView.SelectedIndices.Count = 1 Then
+            PlantRecordStore.DeleteEntry(CInt(PlantRecordStore.CurrentId), True)
+        ElseIf GetDetailListView.SelectedIndices.Count > 1 Then
+            MaintenanceSheet.ConfirmAndProcessSelected()
+        End If
+        PlantRecordStore.LoadEntries(GetEntryComboBox.SelectedIndex)
+        PlantRecordStore.RefreshListView()
+        Utilities2.ResetMainForm()
+    End Sub
+
+    Private Sub EndEditIfValid(sender As Object, e As System.EventArgs)
+        ' The Add button and combo box are re-enabled only after a successful save. A failed
+        ' validation leaves the edit state in place.
+        If PlantRecordStore.ValidateAndSave(PlantRecordStore.RowCount) Then
+            Utilities2.ResetMainForm()
+            GetAddButton.Enabled = True
+            GetEntryComboBox.Enabled = True
+        End If
+    End Sub
+
+    Private Sub CompleteSelectionEdit(sender As Object, e As System.EventArgs)
+        ' With RowCount 1, the current entry is deleted before the form is cleared.
+        ' BeginSelectionEdit sets RowCount to 3, so that path skips the deletion.
+        If PlantRecordStore.RowCount = 1 Then PlantRecordStore.DeleteEntry(CInt(PlantRecordStore.CurrentId), False)
+        PlantRecordStore.ClearForm()
+        PlantRecordStore.ShowListPanel()
+        Utilities2.ResetMainForm()
+        GetAddButton.Enabled = True
+        GetEntryComboBox.Enabled = True
+    End Sub
+
+    Private Sub FilterTextInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetHostTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInput7(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetPortTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInput8(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetFilterTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInput9(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetSearchTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterAsciiInput1(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterAsciiInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterAsciiInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterAsciiInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterAsciiInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInput10(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetNotesTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub HandleNoOpEvent13(sender As Object, e As System.EventArgs)
+
+    End Sub
+
+    Private Sub SyncEnabledWithCheckbox(sender As Object, e As System.EventArgs)
+        GetPanel2.Enabled = GetFirstRadioButton.Checked
+    End Sub
+
+    Private Sub FilterAsciiInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub FilterTextInput11(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), SearchTextBox.Text) Then e.KeyChar = Nothing
+    End Sub
+
+    Private Sub ApplyActionOne(sender As Object, e As System.EventArgs)
+        ManufacturerList.CheckAllItems()
+    End Sub
+
+    Private Sub ApplyActionTwo(sender As Object, e As System.EventArgs)
+        ManufacturerList.UncheckAllItems()
+    End Sub
+
+    Private Sub ApplyActionThree(sender As Object, e As System.EventArgs)
+        ManufacturerList.CheckItemsWith37()
+    End Sub
+
+    Private Sub ApplyActionFour(sender As Object, e As System.EventArgs)
+        AnlagenView.CheckAllItems()
+    End Sub
+
+    Private Sub ApplyActionFive(sender As Object, e As System.EventArgs)
+        AnlagenView.UncheckAllItems()
+    End Sub
+
+#End Region
+
+End Class

@@ -1,0 +1,735 @@
+Partial Public Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Private Sub SelectModeOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' These six menu items work as one exclusive group: selecting one clears the other five. A
+        ' new item in the group has to be added to every SelectMode handler of this group. The
+        ' guard leaves an already checked item alone, so clicking it again never leaves the group
+        ' with nothing checked.
+        If Not GetMenuItem08().Checked Then
+            GetMenuItem03().Checked = False
+            GetMenuItem04().Checked = False
+            GetMenuItem05().Checked = False
+            GetMenuItem08().Checked = True
+            GetMenuItem09().Checked = False
+            GetStatusMenuItem().Checked = False
+        End If
+    End Sub
+
+    Private Sub EnableImageModeA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' This only acts when the item ends up checked, so clearing MenuItem01 changes nothing
+        ' here. DisableImageModeA then writes the picture and UseFirstImage for MenuItem02.
+        If GetMenuItem01().Checked Then
+            GetPictureBox1().Image = AppResources.GetBitmap02()
+            DatabaseSettings.Settings.UseFirstImage = True
+        End If
+    End Sub
+
+    Private Sub SelectModeTwo(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' MenuItem01 and MenuItem02 form a two-item exclusive pair. Checking one always clears the
+        ' other.
+        If Not GetMenuItem01().Checked Then
+            GetMenuItem02().Checked = False
+            GetMenuItem01().Checked = True
+        End If
+    End Sub
+
+    Private Sub DisableImageModeA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetMenuItem02().Checked Then
+            GetPictureBox1().Image = AppResources.GetBitmap33()
+            DatabaseSettings.Settings.UseFirstImage = False
+        End If
+    End Sub
+
+    Private Sub SelectModeThree(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not GetMenuItem02().Checked Then
+            GetMenuItem01().Checked = False
+            GetMenuItem02().Checked = True
+        End If
+    End Sub
+
+    Private Sub SyncGroupEnabledA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Both states are recomputed from the radios' current values, so the result does not
+        ' depend on which radio raised the event. SyncGroupEnabledB and SyncGroupEnabledC repeat
+        ' the same two lines.
+        GetTextBox012().Enabled = GetRadioButton03().Checked
+        GetLinkLabel01().Enabled = GetRadioButton02().Checked
+    End Sub
+
+    Private Sub SyncGroupEnabledB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        GetTextBox012().Enabled = GetRadioButton03().Checked
+        GetLinkLabel01().Enabled = GetRadioButton02().Checked
+    End Sub
+
+    Private Sub SyncGroupEnabledC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        GetTextBox012().Enabled = GetRadioButton03().Checked
+        GetLinkLabel01().Enabled = GetRadioButton02().Checked
+    End Sub
+
+    Private Sub HandleLinkLabelNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    End Sub
+
+    Private Sub RunToolAction(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        PriceConfigurator.ShowConfigDialog()
+    End Sub
+
+    Private Sub ShowSummaryMessage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim message As String
+        ' Each part is taken from the FormTextLoader.StepCounter entry of its table, and so is the
+        ' title. The StringTable2 pieces between them use constant ids and do not vary with
+        ' StepCounter.
+        message = StringResources.StringTable087(FormTextLoader.StepCounter) & _
+                  StringResources.StringTable088(FormTextLoader.StepCounter) & _
+                  StringResources.StringTable089(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable090(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable091(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable092(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable093(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable094(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable095(FormTextLoader.StepCounter) & StringTable2.GetString(643501561) & _
+                  StringResources.StringTable096(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable097(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable098(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable099(FormTextLoader.StepCounter)
+        MsgBox(message, MsgBoxStyle.Information, StringResources.StringTable100(FormTextLoader.StepCounter))
+    End Sub
+
+    Private Sub NoOpHandlerA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub SyncBoxEnabledFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        GetLinkLabel03().Enabled = GetCheckBox022().Checked
+    End Sub
+
+    Private Sub NoOpHandlerB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub NoOpHandlerC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub NoOpHandlerD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub RunUpdateService(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        PriceHelper.ShowPriceDialog()
+    End Sub
+
+    Private Sub ToggleReportOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ProxySettings.ShowProxyDialog(False)
+    End Sub
+
+    Private Sub RunExportA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DatabaseExport.CreateNewDatabaseFile()
+    End Sub
+
+    Private Sub RunExportB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DatabaseExport.RestoreFromDumpFile()
+    End Sub
+
+    Private Sub ShowTextInfoMessage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The title is the form's own Text. The appended value is read from the database each time
+        ' the message is shown.
+        MsgBox(StringResources.StringTable101(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & AppDatabase.ReadSqliteStringValue(StringTable2.GetString(643501548), False), MsgBoxStyle.Information, Text)
+    End Sub
+
+    Private Sub ToggleDisplayOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ProfileStore.RefreshList(False)
+    End Sub
+
+    Private Sub ShowDetailMessage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim message As String
+        ' The parts are built the same way as in ShowSummaryMessage, with the title taken from
+        ' StringTable109 at the same entry.
+        message = StringResources.StringTable102(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable103(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable104(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable105(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable106(FormTextLoader.StepCounter) & StringTable2.GetString(643553676) & _
+                  StringResources.StringTable107(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & _
+                  StringResources.StringTable108(FormTextLoader.StepCounter)
+        MsgBox(message, MsgBoxStyle.Information, StringResources.StringTable109(FormTextLoader.StepCounter))
+    End Sub
+
+    Private Sub EnableImageModeFour(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' ImageStyle 4 belongs to MenuItem09 and 5 to StatusMenuItem. Each handler writes its
+        ' number only while its own item is checked.
+        If GetMenuItem09().Checked Then
+            GetPictureBox2().Image = AppResources.GetBitmap43()
+            DatabaseSettings.Settings.ImageStyle = 4
+        End If
+    End Sub
+
+    Private Sub SelectModeFour(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not GetMenuItem09().Checked Then
+            GetMenuItem03().Checked = False
+            GetMenuItem04().Checked = False
+            GetMenuItem05().Checked = False
+            GetMenuItem08().Checked = False
+            GetMenuItem09().Checked = True
+            GetStatusMenuItem().Checked = False
+        End If
+    End Sub
+
+    Private Sub RunToolActionB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PriceConfigurator.ShowConfigDialog()
+    End Sub
+
+    Private Sub RunCleanup(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        TariffZoneLoader.ShowTariffZoneDialog()
+    End Sub
+
+    Private Sub FilterKeyByValidatorA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        ' KeyPress fires before the character is inserted, so the validator sees the text as it
+        ' was and the new key separately.
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetTextBox04().Text) Then
+            ' Character 0 is not inserted by the text box, so a rejected key is dropped. The same
+            ' two steps guard the other comma and signed fields below.
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub DefaultTextIfEmptyA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' An emptied box gets the shared default text back instead of staying blank. Every numeric
+        ' box in this part uses the same default.
+        If GetTextBox04().Text = "" Then
+            GetTextBox04().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub FilterKeyByValidatorB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetTextBox03().Text) Then
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub DefaultTextIfEmptyB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetTextBox03().Text = "" Then
+            GetTextBox03().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub ShowMessageFromGd(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim message As String = StringResources.StringTable110(FormTextLoader.StepCounter)
+        MsgBox(message, MsgBoxStyle.Information, StringResources.StringTable111(FormTextLoader.StepCounter))
+    End Sub
+
+    Private Sub NavigateA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' NavigateA, B, C, N and O use one key and pass a fixed final number (1, 2, 4, 3 and 5).
+        ' The other Navigate handlers pass FormTextLoader.StepCounter instead.
+        ConfigManager.SaveSetting(StringTable2.GetString(643501535), StringTable2.GetString(643501516), True, 1)
+    End Sub
+
+    Private Sub NavigateB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501535), StringTable2.GetString(643501511), True, 2)
+    End Sub
+
+    Private Sub NavigateC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501535), StringTable2.GetString(643501502), True, 4)
+    End Sub
+
+    Private Sub NavigateD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501516), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NavigateE(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501502), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub DefaultTextIfEmptyC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetNotesTextBox().Text = "" Then
+            GetNotesTextBox().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub ShowWindowKxi(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        ApplicationHost.GetForms().GetToolWindow().Show()
+    End Sub
+
+    Private Sub RunModuleCki(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DefaultTexts.ShowEditDialog()
+    End Sub
+
+    Private Sub NavigateF(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501477), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NoOpHandlerE(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub NavigateG(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501468), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub FilterKeyByValidatorC(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetSearchTextBox2().Text) Then
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub DefaultTextIfEmptyD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetSearchTextBox2().Text = "" Then
+            GetSearchTextBox2().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub FilterKeyByValidatorD(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetZipTextBox().Text) Then
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub DefaultTextIfEmptyE(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetZipTextBox().Text = "" Then
+            GetZipTextBox().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub RunConfigCjt(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ExtraOptions.LoadOptions()
+    End Sub
+
+    Private Sub NoOpHandlerF(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    End Sub
+
+    Private Sub NoOpHandlerG(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub NoOpHandlerH(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    End Sub
+
+    Private Sub SetAokFlagFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The flag mirrors the menu check every time this runs, so both True and False are
+        ' written.
+        ConfigManager.Config.ExportEnabled = GetExportMenuItem().Checked
+    End Sub
+
+    Private Sub LoadConfigWithFlags(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HintStore.ShowHint(True, True)
+    End Sub
+
+    Private Sub LoadConfigAndShowMessage(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The statistics are reset first, so the confirmation appears only after the reset call
+        ' has returned.
+        HintStore.ResetHintStatistics()
+        MsgBox(StringResources.StringTable113(FormTextLoader.StepCounter), MsgBoxStyle.Information, Text)
+    End Sub
+
+    Private Sub NavigateH(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501463), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NoOpHandlerI(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub ToggleFlagOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        PriceEditor.EditPriceIfChanged(False)
+    End Sub
+
+    Private Sub NavigateI(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501454), StringTable2.GetString(643503701), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NavigateJ(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501454), StringTable2.GetString(643503664), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NavigateK(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501454), StringTable2.GetString(643503631), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NavigateL(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501454), StringTable2.GetString(643503850), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NavigateM(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501454), StringTable2.GetString(643501183), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub NavigateN(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501535), StringTable2.GetString(643501169), True, 3)
+    End Sub
+
+    Private Sub NavigateO(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501535), StringTable2.GetString(643501463), True, 5)
+    End Sub
+
+    Private Sub NavigateP(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501463), True, FormTextLoader.StepCounter)
+    End Sub
+
+    Private Sub EnableImageModeFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetStatusMenuItem().Checked Then
+            GetPictureBox2().Image = AppResources.GetBitmap72()
+            DatabaseSettings.Settings.ImageStyle = 5
+        End If
+    End Sub
+
+    Private Sub SelectModeFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not GetStatusMenuItem().Checked Then
+            GetMenuItem03().Checked = False
+            GetMenuItem04().Checked = False
+            GetMenuItem05().Checked = False
+            GetMenuItem08().Checked = False
+            GetMenuItem09().Checked = False
+            GetStatusMenuItem().Checked = True
+        End If
+    End Sub
+
+    Private Sub OpenProcessLink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        ' The link is marked visited only after Process.Start returns. If the start throws, the
+        ' link stays unvisited.
+        Process.Start(StringTable2.GetString(643501160))
+        GetSupportLinkLabel().LinkVisited = True
+    End Sub
+
+    Private Sub FilterKeyByValidatorE(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        ' The caret position must stay between 0 and 255. Further right, CByte throws an
+        ' OverflowException before the validator runs.
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetTextBox1().Text, CByte(GetTextBox1().SelectionStart)) Then
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub DefaultTextIfEmptyF(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetTextBox1().Text = "" Then
+            GetTextBox1().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub FilterKeyByValidatorF(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetTextBox2().Text, CByte(GetTextBox2().SelectionStart)) Then
+            e.KeyChar = ChrW(0)
+        End If
+    End Sub
+
+    Private Sub DefaultTextIfEmptyG(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetTextBox2().Text = "" Then
+            GetTextBox2().Text = StringTable2.GetString(643547201)
+        End If
+    End Sub
+
+    Private Sub NoOpHandlerJ(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub SelectNextRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Every storage call here adds 1 to the zero-based list position, and RowActionB passes 0
+        ' on its own, so storage numbers are one-based. SelectedIndices(0) throws when no row is
+        ' selected.
+        Dim index As Integer = GetListView12().SelectedIndices(0) + 1
+        HeatStorageService.SwapStorageUnits(index, True)
+        ' The row is reselected only after the refresh, so the selection is set on the list as it
+        ' stands after the swap.
+        HeatStorageService.RefreshStorageListView(True)
+        GetListView12().Select()
+        ' Items(index - 2) is the row just above the original selection, because index is
+        ' one-based. For example, zero-based row 3 gives index 4 and reselects row 2. With row 0
+        ' selected, the position would be -1 and throw. UpdateRowButtonStates disables Button52 in
+        ' exactly that case.
+        GetListView12().Items(index - 2).Selected = True
+    End Sub
+
+    Private Sub SelectPreviousRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim index As Integer = GetListView12().SelectedIndices(0) + 1
+        HeatStorageService.SwapStorageUnits(index, False)
+        HeatStorageService.RefreshStorageListView(True)
+        GetListView12().Select()
+        ' Items(index) is the row just below the original selection. For example, zero-based row 3
+        ' gives index 4 and reselects row 4. On the last row this position is past the end and
+        ' throws. UpdateRowButtonStates disables Button42 in exactly that case.
+        GetListView12().Items(index).Selected = True
+    End Sub
+
+    Private Sub HandleRowMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        ' A mouse down with no selected row makes SelectedIndices(0) throw.
+        HeatStorageService.ShowStorageEditor(GetListView12().SelectedIndices(0) + 1)
+    End Sub
+
+    Private Sub UpdateRowButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetListView12().SelectedItems.Count > 0 Then
+            GetButton2().Enabled = True
+            GetButton1().Enabled = True
+            ' Button52 is enabled for any row after the first, and Button42 for any row before the
+            ' last. For example, with 4 items and row 3 selected, 3 + 1 < 4 is False, so Button42
+            ' is disabled.
+            If GetListView12().SelectedIndices(0) > 0 Then
+                GetButton52().Enabled = True
+            Else
+                GetButton52().Enabled = False
+            End If
+            If GetListView12().SelectedIndices(0) + 1 < GetListView12().Items.Count Then
+                GetButton42().Enabled = True
+            Else
+                GetButton42().Enabled = False
+            End If
+        Else
+            ' With nothing selected, all four buttons are disabled together.
+            GetButton2().Enabled = False
+            GetButton1().Enabled = False
+            GetButton52().Enabled = False
+            GetButton42().Enabled = False
+        End If
+    End Sub
+
+    Private Sub RemoveSelectedRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' SelectedIndices(0) throws when no row is selected, so this needs a selection.
+        HeatStorageService.RemoveStorageUnit(GetListView12().SelectedIndices(0) + 1)
+        GetListView12().Select()
+        ' Button2 and Button1 are disabled only once no storage units remain. Otherwise they keep
+        ' their current state.
+        If FormDataStore.Parameters(0).StorageCount = 0 Then
+            GetButton2().Enabled = False
+            GetButton1().Enabled = False
+        End If
+    End Sub
+
+    Private Sub RowActionA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatStorageService.ShowStorageEditor(GetListView12().SelectedIndices(0) + 1)
+    End Sub
+
+    Private Sub RowActionB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' This passes 0 instead of a selected row's number, so it works without any selection.
+        HeatStorageService.ShowStorageEditor(0)
+    End Sub
+
+    Private Sub ApplyScheduleIfIndex5(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The calculation runs only while entry 5 is selected. Any other index leaves the results
+        ' as they are.
+        If GetSelectionControl().SelectedIndex = 5 Then
+            PlantAnalysis.RunCalculation(False, True)
+        End If
+    End Sub
+
+    Private Sub SinkSelectRowA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetProfileGrid().SelectedRows.Count > 0 Then
+            ' The profile id comes from the first cell. There is no IsNumeric check here as in the
+            ' plant grid, so that cell must hold a number.
+            MSenken.DeleteProfile(CInt(GetProfileGrid().SelectedRows(0).Cells(0).Value))
+        End If
+    End Sub
+
+    Private Sub SinkSelectRowB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetProfileGrid().SelectedRows.Count > 0 Then
+            MSenken.AddProfileCopy(CInt(GetProfileGrid().SelectedRows(0).Cells(0).Value))
+        End If
+    End Sub
+
+    Private Sub SinkCellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If GetProfileGrid().SelectedRows.Count > 0 Then
+            ' This opens the clicked row from e.RowIndex rather than SelectedRows(0). The count
+            ' check only requires that some row is selected.
+            MSenken.ShowProfileDialog(CInt(GetProfileGrid().Rows(e.RowIndex).Cells(0).Value))
+        End If
+    End Sub
+
+    Private Sub SinkSelectRowC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetProfileGrid().SelectedRows.Count > 0 Then
+            MSenken.ShowProfileDialog(CInt(GetProfileGrid().SelectedRows(0).Cells(0).Value))
+        End If
+    End Sub
+
+    Private Sub SinkSelectRowZero(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        MSenken.ShowProfileDialog(0)
+    End Sub
+
+    Private Sub RunStartupTasks(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        DialogLauncher.OpenDialog()
+    End Sub
+
+    Private Sub UpdateVisibilityFromChecks(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Nothing is updated while FirstCheckBox is disabled, not even the toggle's visibility.
+        If GetFirstCheckBox().Enabled Then
+            ' The toggle is shown only while at least one of the three boxes is checked. While
+            ' hidden, its Checked value is still passed to the chart below.
+            If Not GetOptionCheckBox().Checked And Not GetCheckBox4().Checked And Not GetFirstCheckBox().Checked Then
+                GetToggleCheckBox().Visible = False
+            Else
+                GetToggleCheckBox().Visible = True
+            End If
+            ' The chart receives the inverse of the toggle's check state as its first argument.
+            ChartRenderer.ConfigureLineChart(Not GetToggleCheckBox().Checked, GetOptionCheckBox().Checked, GetCheckBox4().Checked, GetFirstCheckBox().Checked, GetChart1())
+        End If
+    End Sub
+
+    Private Sub ApplyLinkModeSwitch(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+        ' Any nonzero _loadIndex opens the dialog with 1. Only 0 passes 0.
+        If MLastgangimport._loadIndex = 0 Then
+            MSenken.ShowProfileDialog(0)
+        Else
+            MSenken.ShowProfileDialog(1)
+        End If
+    End Sub
+
+    Private Sub NoOpHandlerK(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub ApplyScheduleIfIndex5B(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetSelectionControl().SelectedIndex = 5 Then
+            PlantAnalysis.RunCalculation(False, True)
+        End If
+    End Sub
+
+    Private Sub ShowLoadProfileA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetDataGridView3().SelectedRows.Count > 0 Then
+            ' IsNumeric is False for an empty cell (Nothing or DBNull) and for non-numeric text.
+            ' CInt below is therefore only reached with a convertible value.
+            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.RemovePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value), True)
+            End If
+        End If
+    End Sub
+
+    Private Sub ShowLoadProfileB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetDataGridView3().SelectedRows.Count > 0 Then
+            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.RecalculatePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value))
+            End If
+        End If
+    End Sub
+
+    Private Sub ShowLoadProfileC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetDataGridView3().SelectedRows.Count > 0 Then
+            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.DuplicatePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value))
+            End If
+        End If
+    End Sub
+
+    Private Sub NoOpHandlerL(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    End Sub
+
+    Private Sub ShowLoadProfileD(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If GetDataGridView3().SelectedRows.Count > 0 Then
+            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.RecalculatePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value))
+            End If
+        End If
+    End Sub
+
+    Private Sub ToggleRecordOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.CreateHeatPumpEntry(False)
+    End Sub
+
+    Private Sub OpenRecordA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' SelectedRows(0) throws when GetThirdGrid has no selected row.
+        ' OpenRecordOnCellDoubleClick checks for a selection first.
+        HeatPumpGridLoader.AddPlantAsHeatPump(CInt(GetThirdGrid().SelectedRows(0).Cells(0).Value), False, True)
+    End Sub
+
+    Private Sub SetRecordsFlagOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.CreateHeatPumpTemplate(False)
+    End Sub
+
+    Private Sub OpenRecordOnCellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If GetThirdGrid().SelectedRows.Count > 0 Then
+            HeatPumpGridLoader.AddPlantAsHeatPump(CInt(GetThirdGrid().SelectedRows(0).Cells(0).Value), True, True)
+        End If
+    End Sub
+
+    Private Sub NoOpHandlerM(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    End Sub
+
+    Private Sub RunHeatPumpA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If GridView().SelectedRows.Count > 0 Then
+            ' GridView and GetSecondGrid open the same editor and differ only in the last
+            ' argument: True here, False for GetSecondGrid.
+            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GridView().SelectedRows(0).Cells(0).Value), True)
+        End If
+    End Sub
+
+    Private Sub RunHeatPumpB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If GetSecondGrid().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value), False)
+        End If
+    End Sub
+
+    Private Sub RunHeatPumpAndRefreshC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetSecondGrid().SelectedRows.Count > 0 Then
+            ' ApplyFilters runs only after a row was copied. With no selection, nothing is called.
+            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value), False)
+            HeatPumpGridLoader.ApplyFilters()
+        End If
+    End Sub
+
+    Private Sub RunHeatPumpD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GridView().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(GridView().SelectedRows(0).Cells(0).Value), False)
+            HeatPumpGridLoader.ApplyFilters()
+        End If
+    End Sub
+
+    Private Sub RunHeatPumpE(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GetSecondGrid().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.RemovePump(CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value))
+            HeatPumpGridLoader.ApplyFilters()
+        End If
+    End Sub
+
+    Private Sub RunHeatPumpF(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If GridView().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.RemovePump(CInt(GridView().SelectedRows(0).Cells(0).Value))
+            HeatPumpGridLoader.ApplyFilters()
+        End If
+    End Sub
+
+    Private Sub StartHeatPumpDefault(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CALDEFEN_Waermepumpe.ShowPumpEditor(True, True, 0, False)
+    End Sub
+
+    Private Sub StartHeatPumpDefaultAlt(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        CALDEFEN_Waermepumpe.ShowPumpEditor(True, True, 0, True)
+    End Sub
+
+    Private Sub RefreshRecordsA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.ApplyFilters()
+    End Sub
+
+    Private Sub RefreshRecordsB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.ApplyFilters()
+    End Sub
+
+    Private Sub RefreshRecordsC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.ApplyFilters()
+    End Sub
+
+    Private Sub ShowRecordsA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.SetAllSelected(True)
+    End Sub
+
+    Private Sub ShowRecordsB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        HeatPumpGridLoader.SetAllSelected(False)
+    End Sub
+
+    Private Sub CommitAndRefreshOnColumnOne(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        ' Only column 1 triggers a commit and refilter. Events from other columns leave the grid
+        ' as it is.
+        If e.ColumnIndex = 1 Then
+            ' CommitEdit moves the edit still pending in the cell into its value before
+            ' ApplyFilters reads the grid. Without it, the filter would see the value from before
+            ' the click.
+            GetMainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
+            HeatPumpGridLoader.ApplyFilters()
+        End If
+    End Sub
+
+    Private Sub CommitAndRefreshOnColumnOneB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If e.ColumnIndex = 1 Then
+            GetMainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
+            HeatPumpGridLoader.ApplyFilters()
+        End If
+    End Sub
+
+    Private Sub RunHeatPumpG(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' Unlike RunHeatPumpA, this has no selection check, so SelectedRows(0) throws when no row
+        ' is selected.
+        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GridView().SelectedRows(0).Cells(0).Value), True)
+    End Sub
+
+    Private Sub NoOpHandlerN(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    End Sub
+
+    Private Sub RunHeatPumpH(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        ' The same precondition as RunHeatPumpG applies to GetSecondGrid.
+        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value), False)
+    End Sub
+
+End Class

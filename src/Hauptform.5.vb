@@ -1,0 +1,25 @@
+Partial Public Class Hauptform
+    Inherits Form
+
+    Private Sub HandleGridCellEvent(ByVal sender As Object, _
+ByVal e As DataGridViewCellEventArgs)
+    End Sub
+
+    Private Sub HandleFormEventOne(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    Private Sub HandleFormEventTwo(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+    ''' <summary>
+    ''' Sender and event data are ignored, so every event wired here triggers the same filter pass.
+    ''' </summary>
+    Private Sub HandleFormEventThree(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' Makes the heat pump table apply its current filters again.
+        HeatPumpGridLoader.ApplyFilters()
+    End Sub
+
+    Private Sub HandleFormEventFour(ByVal sender As Object, ByVal e As System.EventArgs)
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents localizationToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents deutschlandToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents frankreichToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents checkBox8 As System.Windows.Forms.CheckBox
+    Friend WithEvents button51 As System.Windows.Forms.Button
+    Friend WithEvents checkBox22 As System.Windows.Forms.CheckBox
+    Friend WithEvents panel9 As System.Windows.Forms.Panel
+    Friend WithEvents pictureBox23 As System.Windows.Forms.PictureBox
+    Friend WithEvents button52 As System.Windows.Forms.Button
+    Friend WithEvents label70 As System.Windows.Forms.Label
+    Friend WithEvents textBox34 As System.Windows.Forms.TextBox
+    Friend WithEvents label76 As System.Windows.Forms.Label
+    Friend WithEvents label77 As System.Windows.Forms.Label
+    Friend WithEvents textBox35 As System.Windows.Forms.TextBox
+    Friend WithEvents label78 As System.Windows.Forms.Label
+    Friend WithEvents belgienToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents austriaToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents comboBox13 As System.Windows.Forms.ComboBox
+    Friend WithEvents label81 As System.Windows.Forms.Label
+    Friend WithEvents textBox37 As System.Windows.Forms.TextBox
+    Friend WithEvents label82 As System.Windows.Forms.Label
+    Friend WithEvents comboBox12 As System.Windows.Forms.ComboBox
+    Friend WithEvents label79 As System.Windows.Forms.Label
+    Friend WithEvents textBox36 As System.Windows.Forms.TextBox
+    Friend WithEvents label80 As System.Windows.Forms.Label
+    Friend WithEvents button53 As System.Windows.Forms.Button
+    Friend WithEvents linkLabel6 As System.Windows.Forms.LinkLabel
+    Friend WithEvents groupBox24 As System.Windows.Forms.GroupBox
+    Friend WithEvents hinweiseBeimStartToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents aktiviertToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents jetztAnzeigenToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents resetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents button54 As System.Windows.Forms.Button
+    Friend WithEvents currencyToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents eurToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents plnToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents czkToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents usdToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents gpbToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents polnischToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tschechischToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tschechienToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tschechischToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents panel5 As System.Windows.Forms.Panel
+    Friend WithEvents linkLabel5 As System.Windows.Forms.LinkLabel
+    Friend WithEvents checkBox28 As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,52 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents checkBox29 As System.Windows.Forms.CheckBox
+    Friend WithEvents label61 As System.Windows.Forms.Label
+    Friend WithEvents checkBox23 As System.Windows.Forms.CheckBox
+    Friend WithEvents label66 As System.Windows.Forms.Label
+    Friend WithEvents label67 As System.Windows.Forms.Label
+    Friend WithEvents textBox38 As System.Windows.Forms.TextBox
+    Friend WithEvents panel10 As System.Windows.Forms.Panel
+    Friend WithEvents button55 As System.Windows.Forms.Button
+    Friend WithEvents button56 As System.Windows.Forms.Button
+    Friend WithEvents button57 As System.Windows.Forms.Button
+    Friend WithEvents listView13 As System.Windows.Forms.ListView
+    Friend WithEvents button58 As System.Windows.Forms.Button
+    Friend WithEvents button59 As System.Windows.Forms.Button
+    Friend WithEvents panel11 As System.Windows.Forms.Panel
+    Friend WithEvents checkBox24 As System.Windows.Forms.CheckBox
+    Friend WithEvents checkBox26 As System.Windows.Forms.CheckBox
+    Friend WithEvents button60 As System.Windows.Forms.Button
+    Friend WithEvents button61 As System.Windows.Forms.Button
+    Friend WithEvents groupBox36 As System.Windows.Forms.GroupBox
+    Friend WithEvents dataGridView4 As System.Windows.Forms.DataGridView
+    Friend WithEvents button87 As System.Windows.Forms.Button
+    Friend WithEvents button88 As System.Windows.Forms.Button
+    Friend WithEvents button89 As System.Windows.Forms.Button
+    Friend WithEvents button90 As System.Windows.Forms.Button
+    Friend WithEvents column5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents nutzungstyp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column2 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents column4 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents groupBox32 As System.Windows.Forms.GroupBox
+    Friend WithEvents dataGridView3 As System.Windows.Forms.DataGridView
+    Friend WithEvents dataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dataGridViewCheckBoxColumn4 As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents dataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dataGridViewTextBoxColumn12 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents button83 As System.Windows.Forms.Button
+    Friend WithEvents button84 As System.Windows.Forms.Button
+    Friend WithEvents button85 As System.Windows.Forms.Button
+    Friend WithEvents button86 As System.Windows.Forms.Button
+    Friend WithEvents groupBox27 As System.Windows.Forms.GroupBox
+    Friend WithEvents dataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents button62 As System.Windows.Forms.Button
+    Friend WithEvents button63 As System.Windows.Forms.Button
+    Friend WithEvents button64 As System.Windows.Forms.Button
+End Class

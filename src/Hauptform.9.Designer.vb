@@ -1,0 +1,53 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents ButtonOne As System.Windows.Forms.Button
+    Friend WithEvents ButtonTwo As System.Windows.Forms.Button
+    Friend WithEvents GroupBoxOne As System.Windows.Forms.GroupBox
+    Friend WithEvents GridView As System.Windows.Forms.DataGridView
+    Friend WithEvents PanelOne As System.Windows.Forms.Panel
+    Friend WithEvents ButtonThree As System.Windows.Forms.Button
+    Friend WithEvents ButtonFour As System.Windows.Forms.Button
+    Friend WithEvents ButtonFive As System.Windows.Forms.Button
+    Friend WithEvents ButtonSix As System.Windows.Forms.Button
+    Friend WithEvents ButtonSeven As System.Windows.Forms.Button
+    Friend WithEvents ButtonEight As System.Windows.Forms.Button
+    Friend WithEvents ButtonNine As System.Windows.Forms.Button
+    Friend WithEvents PanelTwo As System.Windows.Forms.Panel
+    Friend WithEvents LabelOne As System.Windows.Forms.Label
+    Friend WithEvents ComboBoxOne As System.Windows.Forms.ComboBox
+    Friend WithEvents TextColumnOne As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnThree As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnFour As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnFive As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnSix As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnSeven As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnEight As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnNine As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CheckColumnOne As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents CheckColumnTwo As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TextColumnTen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnEleven As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwelve As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnThirteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnFourteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnFifteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnSixteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnSeventeen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnEighteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnNineteen As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CheckColumnThree As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents CheckColumnFour As System.Windows.Forms.DataGridViewCheckBoxColumn
+    Friend WithEvents TextColumnTwenty As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyOne As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyTwo As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyThree As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyFour As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyFive As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentySix As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentySeven As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyEight As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnTwentyNine As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents TextColumnThirty As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

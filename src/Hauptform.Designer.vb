@@ -1,0 +1,53 @@
+Partial Class Hauptform
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents StatusBar As System.Windows.Forms.StatusStrip
+    Friend WithEvents StatusLabel As System.Windows.Forms.ToolStripStatusLabel
+    Friend WithEvents ProgressBar As System.Windows.Forms.ToolStripProgressBar
+    Friend WithEvents MainTabControl As System.Windows.Forms.TabControl
+    Friend WithEvents FirstTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents SecondTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents SettingsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SaveButton2 As System.Windows.Forms.Button
+    Friend WithEvents KeyInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents SecondInputBox As System.Windows.Forms.TextBox
+    Friend WithEvents FirstLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents ClearButton As System.Windows.Forms.Button
+    Friend WithEvents HoverTabPage As System.Windows.Forms.TabPage
+    Friend WithEvents ResultGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ChangedTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FourthLabel As System.Windows.Forms.Label
+    Friend WithEvents FifthLabel As System.Windows.Forms.Label
+    Friend WithEvents FirstComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SecondComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SixthLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventhLabel As System.Windows.Forms.Label
+    Friend WithEvents EighthLabel As System.Windows.Forms.Label
+    Friend WithEvents NinthLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents FourthComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TenthLabel As System.Windows.Forms.Label
+    Friend WithEvents EleventhLabel As System.Windows.Forms.Label
+    Friend WithEvents TwelfthLabel As System.Windows.Forms.Label
+    Friend WithEvents FifthComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents SixthComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents ThirteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents FourteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents FifteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SixteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents ResultsList As System.Windows.Forms.ListView
+    Friend WithEvents ExportButton As System.Windows.Forms.Button
+    Friend WithEvents NameColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents EnableCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SeventeenthLabel As System.Windows.Forms.Label
+    Friend WithEvents NotesTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ResultChart As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents ChartGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents EighteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthTextBox As System.Windows.Forms.TextBox
+End Class

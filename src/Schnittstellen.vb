@@ -1,0 +1,80 @@
+#Region "Schnittstellenunterroutinen"
+Partial Module BoilerPlantReport
+
+
+
+    Sub UpdateInternalRates()
+
+        Dim formatString As String = StringTable2.chy(643530951)
+        Dim fcashf_pzi_pzi() As Double
+        Dim interner_zinsfuss_neu As Double
+        Dim ks As Double
+
+        ReDim MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+
+
+        ' Rate i is the IRR over years 0 through i.
+        For i As Integer = 1 To Utilities2.StatusCode
+
+            ReDim fcashf_pzi_pzi(i)
+
+            ' Year 0 is the overall investment as an outflow.
+            fcashf_pzi_pzi(0) = CDbl(Format(-MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest_overall, formatString))
+
+
+            For k As Integer = 1 To i Step 1
+
+                If k = 1 Then
+                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).esp + FormDataStore.Parameters(0).cam
+
+                    fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fcashflow(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest_overall, formatString))
+
+                Else
+                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(k)
+
+                    fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fcashflow(k), formatString)) + ks
+                End If
+            Next
+
+
+            If i = 1 Then
+                interner_zinsfuss_neu = -0.99
+            Else
+                ' Seeds the solver with last year's rate, since one added flow usually moves the
+                ' root only slightly.
+                interner_zinsfuss_neu = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(i - 1)
+            End If
+
+            Try
+                interner_zinsfuss_neu = Financial.IRR(fcashf_pzi_pzi, interner_zinsfuss_neu)
+                MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(i) = interner_zinsfuss_neu
+            Catch
+                ' If IRR throws (no root found, or no sign change in the flows), the array is
+                ' reallocated, dropping all rates stored so far; later years then seed from 0.
+                ReDim MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+            End Try
+
+        Next
+
+        ' Index 0 holds a copy of the final year's rate.
+        MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(0) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+
+    End Sub
+
+End Module
+
+
+Public NotInheritable Class PageNumberStamper
+    Inherits iTextSharp.text.pdf.PdfPageEventHelper
+    Public Overrides Sub OnStartPage(ByVal writer As iTextSharp.text.pdf.PdfWriter, ByVal document As iTextSharp.text.Document)
+        Dim cb As iTextSharp.text.pdf.PdfContentByte
+        cb = writer.DirectContent
+        cb.BeginText()
+        cb.SetTextMatrix(400, 400)
+        cb.ShowText(CStr(writer.PageNumber))
+        cb.EndText()
+        document.Add(CType(cb, iTextSharp.text.IElement))
+    End Sub
+
+End Class
+#End Region
