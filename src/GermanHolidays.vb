@@ -42,6 +42,25 @@ Partial Module GermanHolidays
         ftPfingstSamstag = 35
     End Enum
 
+    Public Enum Region
+        BadenWuerttemberg = 1
+        Bayern = 2
+        Berlin = 3
+        Brandenburg = 4
+        Bremen = 5
+        Hamburg = 6
+        Hessen = 7
+        MecklenburgVorpommern = 8
+        Niedersachsen = 9
+        NordrheinWestfalen = 10
+        RheinlandPfalz = 11
+        Saarland = 12
+        Sachsen = 13
+        SachsenAnhalt = 14
+        SchleswigHolstein = 15
+        Thueringen = 16
+    End Enum
+
     ''' <summary>
     ''' Gauss's Easter formula for the Gregorian calendar; the result lies between 22 March and 25
     ''' April. Example 2024: a = 10, b = 20, c = 4, d = 13, m = 4, n = 5, so the day is 4 + 5 + 22 =

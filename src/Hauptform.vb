@@ -185,9 +185,9 @@ Partial Public Class Hauptform
     ''' The declared type must match the instance assigned to this field. A plain ListView cannot be
     ''' stored here.
     ''' </summary>
-    Friend WithEvents ListView10 As WindowsApplication1.ItemListView
+    Friend WithEvents ListView10 As WindowsApplication1.CheckSuppressingListView
     Friend WithEvents GroupBox18 As System.Windows.Forms.GroupBox
-    Friend WithEvents ListView9 As WindowsApplication1.ItemListView
+    Friend WithEvents ListView9 As WindowsApplication1.CheckSuppressingListView
     Friend WithEvents Button43 As System.Windows.Forms.Button
     Friend WithEvents Button44 As System.Windows.Forms.Button
     Friend WithEvents Button45 As System.Windows.Forms.Button
@@ -226,7 +226,7 @@ Partial Public Class Hauptform
     ''' VB names are case-insensitive, so this Listview8 and a field spelled ListView8 would be the
     ''' same identifier. A new field with that name cannot be declared next to this one.
     ''' </summary>
-    Friend WithEvents Listview8 As WindowsApplication1.ItemListView
+    Friend WithEvents Listview8 As WindowsApplication1.CheckSuppressingListView
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents CheckBox27 As System.Windows.Forms.CheckBox
     Friend WithEvents UpdateToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem

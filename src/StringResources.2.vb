@@ -1,15 +1,4 @@
 Partial Friend Module StringResources
-    ''' <summary>
-    ''' Every table is declared without a size, so each one is Nothing until other code allocates
-    ''' it. The fill subs write slots 1 through 5 and nothing else, so each array needs an upper
-    ''' bound of at least 5 (for example New String(5) {}) before its fill sub runs. A missing array
-    ''' raises NullReferenceException at its first assignment, and an array that is too short raises
-    ''' IndexOutOfRangeException at the first slot past its end. Slot 0 is never written by these
-    ''' subs and stays Nothing after a fresh allocation, so readers should use indexes 1 to 5. The
-    ''' fields are public module members: any screen can read them, and any code can replace a whole
-    ''' array or a single entry between fills.
-    ''' </summary>
-    Public MessageTable001, MessageTable002, MessageTable003, MessageTable004, MessageTable005, MessageTable006, MessageTable007, MessageTable008, MessageTable009, MessageTable010, MessageTable011, MessageTable012, MessageTable013, MessageTable014, MessageTable015, MessageTable016, MessageTable017, MessageTable018, MessageTable019, MessageTable020, MessageTable021, MessageTable022, MessageTable023, MessageTable024, MessageTable025, MessageTable026, MessageTable027, MessageTable028, MessageTable029, MessageTable030, MessageTable031, MessageTable032, MessageTable033, MessageTable034, MessageTable035, MessageTable036, MessageTable037, MessageTable038, MessageTable039, MessageTable040, MessageTable041, MessageTable042, MessageTable043, MessageTable044, MessageTable045, MessageTable046, MessageTable047, MessageTable048, MessageTable049, MessageTable050, MessageTable051, MessageTable052, MessageTable053, MessageTable054, MessageTable055, MessageTable056, MessageTable057, MessageTable058, MessageTable059, MessageTable060, MessageTable061, MessageTable062, MessageTable063, MessageTable064, MessageTable065, MessageTable066, MessageTable067, MessageTable068, MessageTable069, MessageTable070, MessageTable071, MessageTable072, MessageTable073, MessageTable074, MessageTable075, MessageTable076, MessageTable077, MessageTable078, MessageTable079, MessageTable080, MessageTable081, MessageTable082, MessageTable083, MessageTable084, MessageTable085, MessageTable086, MessageTable087, MessageTable088, MessageTable089, MessageTable090, MessageTable091, MessageTable092, MessageTable093, MessageTable094, MessageTable095, MessageTable096, MessageTable097, MessageTable098, MessageTable099, MessageTable100, MessageTable101, MessageTable102, MessageTable103, MessageTable104, MessageTable105, MessageTable106, MessageTable107, MessageTable108, MessageTable109, MessageTable110, MessageTable111, MessageTable112, MessageTable113, MessageTable114, MessageTable115, MessageTable116, MessageTable117, MessageTable118, MessageTable119 As String()
 
     ''' <summary>
     ''' Fills MessageTable001 through MessageTable051, five slots each, for 51 × 5 = 255 lookups.

@@ -1,25 +1,5 @@
 Partial Module StringResources
 
-    Public LabelSet1 As String()
-    Public LabelSet2 As String()
-    Public LabelSet3 As String()
-    Public LabelSet4 As String()
-    Public LabelSet5 As String()
-    Public LabelSet6 As String()
-    Public LabelSet7 As String()
-    Public LabelSet8 As String()
-    Public LabelSet9 As String()
-    Public LabelSet10 As String()
-    Public LabelSet11 As String()
-    Public LabelSet12 As String()
-    Public LabelSet13 As String()
-    Public LabelSet14 As String()
-    Public LabelSet15 As String()
-    Public LabelSet16 As String()
-    Public LabelSet17 As String()
-    Public LabelSet18 As String()
-    Public LabelSet19 As String()
-    Public LabelSet20 As String()
 
     Public Sub LoadLabelsOne()
 
