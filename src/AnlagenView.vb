@@ -6,7 +6,7 @@ Module AnlagenView
     ''' </summary>
     Public Sub FillAnlagenListView()
         Dim i As Integer
-        With MainForm.ListViewAnlagen
+        With Hauptform.ListViewAnlagen
             ' Clear removes the columns as well as the items, so the setup block below runs on
             ' every call.
             .Clear()
@@ -51,16 +51,16 @@ Module AnlagenView
         ManufacturerList.RecalculateUnitCounts() 'Für alle neu!!
         Dim i As Integer
         For i = 1 To MWP_Anlagen.PartTypeCount
-            MainForm.ListViewAnlagen.Items.Item(i - 1).SubItems(1).Text = MWP_Anlagen.PartTypes(i).unberechnet
+            Hauptform.ListViewAnlagen.Items.Item(i - 1).SubItems(1).Text = MWP_Anlagen.PartTypes(i).unberechnet
         Next
-        For i = 1 To MainForm.ListViewHersteller.Items.Count
+        For i = 1 To Hauptform.ListViewHersteller.Items.Count
             ' Each manufacturer row is looked up by the key held in sub-item 2.
-            MainForm.ListViewHersteller.Items(i - 1).SubItems(1).Text = ManufacturerList.Manufacturers(MainForm.ListViewHersteller.Items(i - 1).SubItems(2).Text).unberechnetebhkw
+            Hauptform.ListViewHersteller.Items(i - 1).SubItems(1).Text = ManufacturerList.Manufacturers(Hauptform.ListViewHersteller.Items(i - 1).SubItems(2).Text).unberechnetebhkw
         Next
     End Sub
 
     Public Sub CheckAllItems()
-        With MainForm.ListViewAnlagen
+        With Hauptform.ListViewAnlagen
             .Enabled = False
             Dim i As Integer
             For i = 0 To .Items.Count - 1
@@ -76,7 +76,7 @@ Module AnlagenView
     End Sub
 
     Public Sub UncheckAllItems()
-        With MainForm.ListViewAnlagen
+        With Hauptform.ListViewAnlagen
             .Enabled = False
             Dim i As Integer
             For i = 0 To .Items.Count - 1

@@ -212,7 +212,7 @@ Module AppDatabase
             My.Forms.Hauptform.GetPortTextBox.Enabled = False
             My.Forms.Hauptform.GetSearchTextBox.Enabled = False
             My.Forms.Hauptform.GetAddButton.Visible = False
-            My.Forms.SettingsForm.SaveButton.Enabled = False
+            My.Forms.Hauptform.SaveButton.Enabled = False
         End If
     End Sub
 
@@ -646,8 +646,8 @@ CheckStart:
     End Function
 
     Private Function GetLocalAddresses() As String
-        Dim hostName As String = Dns.GetHostName()
-        Dim hostEntry As System.Net.IPHostEntry = Dns.GetHostEntry(hostName)
+        Dim hostName As String = System.Net.Dns.GetHostName()
+        Dim hostEntry As System.Net.IPHostEntry = System.Net.Dns.GetHostEntry(hostName)
         Dim output As String = String.Empty
         For Each address As System.Net.IPAddress In hostEntry.AddressList
             output += (address.ToString() & StringTable2.GetText(643553676))

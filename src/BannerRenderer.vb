@@ -50,7 +50,7 @@ Module BannerRenderer
         ' afterwards leaves the banner intact.
         ausgangsbild.Save(bildStream, Imaging.ImageFormat.Bmp)
         bannerBild = New Bitmap(bildStream)
-        ApplicationHost.GetForms().GetMainForm().GetBannerPictureBox().Image = New Bitmap(bannerBild)
+        ApplicationHost.GetForms().Hauptform().GetBannerPictureBox().Image = New Bitmap(bannerBild)
 
         grafik.Dispose()
         ausgangsbild.Dispose()
@@ -69,7 +69,7 @@ Module BannerRenderer
         parameter.X = 220
         parameter.Y = 10
 
-        schrift = ApplicationHost.GetForms().GetMainForm().Font
+        schrift = ApplicationHost.GetForms().Hauptform().Font
 
         'Projektname aktualisieren
         RenderBanner(ProjectForm.Data.Name + StringResources.MessageTable095(FormTextLoader.StepCounter) + StringTable2.GetString(643529776) + ProjectForm.Data.Location, schrift, Color.White, parameter)

@@ -284,7 +284,7 @@ Module BoilerDialogHelper
         CALDEFEN_Kessel.CurrentBoiler = CType(Utilities.DeepClone(CALDEFEN_Kessel.BoilerTypes(index)), CALDEFEN_Kessel.kesseltyp)
 
         ' Both text boxes must hold integer text, or CInt throws.
-        CALDEFEN_Kessel.ShowBoilerForm(False, False, CInt(ApplicationHost.GetForms().KesselForm.ValueTextBox1.Text), CInt(ApplicationHost.GetForms().KesselForm.ValueTextBox2.Text), True)
+        CALDEFEN_Kessel.ShowBoilerForm(False, False, CInt(ApplicationHost.GetForms().BRIRARIX_Kessel.Label1.Text), CInt(ApplicationHost.GetForms().BRIRARIX_Kessel.Label3.Text), True)
 
     End Sub
 End Module

@@ -1,6 +1,6 @@
 Partial Module BoilerPlantReport
     ''' <summary>
-    ''' Fills ListView1 of form kxh for heat pump e. Column 0 holds the row labels, followed by one
+    ''' Fills ListViewThree of DetailsForm for heat pump e. Column 0 holds the row labels, followed by one
     ''' column per year 1 to StatusCode and a final total column read from index 0 of each series.
     ''' All rows are created first, then one column at a time is filled through the running row
     ''' index ku.
@@ -13,13 +13,13 @@ Partial Module BoilerPlantReport
         Dim Routine As Boolean
 
         Routine = False
-        If Month(FormDataStore.Parameters(0).bzu) = 1 And FormDataStore.Parameters(0).bzu.Day = 1 Then
+        If Month(FormDataStore.Parameters(0).StartDate) = 1 And FormDataStore.Parameters(0).StartDate.Day = 1 Then
             k = Utilities2.StatusCode
         Else
             k = Utilities2.StatusCode - 1
         End If
         For jj = 1 To Utilities2.StatusCode
-            If (WindowsApplication1.CALDEFEN_Anlagen.PreviousPortfolio.et(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0) - WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0)) / 1000 > 10 Then
+            If (WindowsApplication1.CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0) - WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0)) / 1000 > 10 Then
                 Routine = True
                 Exit For
             End If
@@ -28,21 +28,21 @@ Partial Module BoilerPlantReport
         leistung = String.Empty
         gesamtjahresnuzungsgradtext = String.Empty
 
-        If FormDataStore.Parameters(0).cay Then
+        If FormDataStore.Parameters(0).EnableAux2 Then
             leistung = StringTable.TextTable010(StringTable.TableVersion) & Chr(35)
             gesamtjahresnuzungsgradtext = StringTable.TextTable011(StringTable.TableVersion) & Chr(35)
         End If
-        If FormDataStore.Parameters(0).caz Then
+        If FormDataStore.Parameters(0).EnableAux3 Then
             leistung = StringTable.TextTable208(StringTable.TableVersion) & Chr(35)
             gesamtjahresnuzungsgradtext = StringTable.TextTable209(StringTable.TableVersion) & Chr(35)
         End If
-        If FormDataStore.Parameters(0).cay And FormDataStore.Parameters(0).caz Then
+        If FormDataStore.Parameters(0).EnableAux2 And FormDataStore.Parameters(0).EnableAux3 Then
             leistung = StringTable.TextTable012(StringTable.TableVersion) & Chr(35)
             gesamtjahresnuzungsgradtext = StringTable.TextTable013(StringTable.TableVersion) & Chr(35)
         End If
 
 
-        With ApplicationHost.GetForms().kxh.ListView1
+        With ApplicationHost.GetForms().DetailsForm.ListViewThree
             ' Clearing first lets the method run again on the same form without stacking rows or
             ' columns.
             .Clear()
@@ -166,15 +166,15 @@ Partial Module BoilerPlantReport
             .Items.Add(StringTable.TextTable394(StringTable.TableVersion) & Chr(35))
             .Items.Add(String.Empty)
             .Items.Add(StringTable.TextTable404(StringTable.TableVersion) & Chr(35))
-            If FormDataStore.Parameters(0).cdj(0) > 0 Or FormDataStore.Parameters(0).cdn(0) > 0 Then
+            If FormDataStore.Parameters(0).ZoneTemperaturesB(0) > 0 Or FormDataStore.Parameters(0).ZoneSetpointsB(0) > 0 Then
                 .Items.Add(StringTable.TextTable143(StringTable.TableVersion) & Chr(34) & " " & StringTable.TextTable405(StringTable.TableVersion) & Chr(34) & " " & StringTable.TextTable381(StringTable.TableVersion) & Chr(41))
             End If
             Index = 1
-            ' One consumption row per price record with bdf set, in record order. Both fill blocks
+            ' One consumption row per price record with IsVisible set, in record order. Both fill blocks
             ' walk the records the same way.
             For jjj = 1 To PriceTable.RecordCount
-                If PriceTable.Records(Index).bdf Then
-                    .Items.Add(StringTable.TextTable432(StringTable.TableVersion) & Chr(34) & " " & PriceTable.Records(Index).bbq(StringTable.TableVersion) & Chr(36) & " " & PriceTable.Records(Index).bbr & Chr(16))
+                If PriceTable.Records(Index).IsVisible Then
+                    .Items.Add(StringTable.TextTable432(StringTable.TableVersion) & Chr(34) & " " & PriceTable.Records(Index).Names(StringTable.TableVersion) & Chr(36) & " " & PriceTable.Records(Index).Code & Chr(16))
                 End If
                 Index += 1
             Next
@@ -263,7 +263,7 @@ Partial Module BoilerPlantReport
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, jj), "General Number"))
                 ku = ku + 1
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Fernwaerme).erzeugung(jj, 0), "General Number"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Fernwaerme).erzeugung(jj, 0), "General Number"))
                 ku = ku + 1
                 ' The coverage share is stored as a fraction. For example, 0.8734 shows as
                 ' "87.34".
@@ -272,7 +272,7 @@ Partial Module BoilerPlantReport
                 If WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertheizungsumme > 0 Then
                     ' District-heat output as a percentage of demand. For example, 1200 / 15000 *
                     ' 100 shows as "8.00".
-                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Fernwaerme).erzeugung(jj, 0) / (WindowsApplication1.MWaerme.YearlyNormalizedValues(0, jj).wertheizungsumme) * 100, "0.00"))
+                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Fernwaerme).erzeugung(jj, 0) / (WindowsApplication1.MWaerme.YearlyNormalizedValues(0, jj).wertheizungsumme) * 100, "0.00"))
                     ku = ku + 1
                 End If
 
@@ -285,12 +285,12 @@ Partial Module BoilerPlantReport
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, jj), "General Number"))
                 ku = ku + 1
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Warmwasser).erzeugung(jj, 0), "General Number"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Warmwasser).erzeugung(jj, 0), "General Number"))
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).deckungsanteilww(jj) * 100, "0.00"))
                 ku = ku + 1
                 If WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertww > 0 Then
-                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Warmwasser).erzeugung(jj, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, jj).wertww * 100, "0.00"))
+                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Warmwasser).erzeugung(jj, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, jj).wertww * 100, "0.00"))
                     ku = ku + 1
                 End If
 
@@ -303,12 +303,12 @@ Partial Module BoilerPlantReport
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).kaelteerzeugung(0, jj), "General Number"))
                 ku = ku + 1
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(jj, 0), "General Number"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(jj, 0), "General Number"))
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).deckungsanteilkaelte(jj) * 100, "0.00"))
                 ku = ku + 1
                 If WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertkaelte > 0 Then
-                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(jj, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, jj).wertkaelte * 100, "0.00"))
+                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(jj, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, jj).wertkaelte * 100, "0.00"))
                     ku = ku + 1
                 End If
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).summekaelteungedeckt(jj), "General Number"))
@@ -327,7 +327,7 @@ Partial Module BoilerPlantReport
                 ku = ku + 1
 
 
-                If FormDataStore.Parameters(0).cdj(0) > 0 Or FormDataStore.Parameters(0).cdn(0) > 0 Then
+                If FormDataStore.Parameters(0).ZoneTemperaturesB(0) > 0 Or FormDataStore.Parameters(0).ZoneSetpointsB(0) > 0 Then
                     ' "0.00000##" shows five to seven decimals. For example, 0.123456789 shows as
                     ' "0.1234568".
                     .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).strom_jahrespitze_real(jj), "0.00000##"))
@@ -335,10 +335,10 @@ Partial Module BoilerPlantReport
                 End If
                 Index = 1
                 ' Index and jjj advance together, so et(jjj) and Records(Index) address the same
-                ' position. The bdf filter must match the one used when these rows were added.
+                ' position. The IsVisible filter must match the one used when these rows were added.
                 For jjj = 1 To PriceTable.RecordCount
-                    If PriceTable.Records(Index).bdf Then
-                        .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(jjj).verbrauch(jj, 0) / PriceTable.Records(Index).bbs, "General Number"))
+                    If PriceTable.Records(Index).IsVisible Then
+                        .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(jjj).verbrauch(jj, 0) / PriceTable.Records(Index).Factor, "General Number"))
                         ku = ku + 1
                     End If
                     Index += 1
@@ -351,7 +351,7 @@ Partial Module BoilerPlantReport
                 ku = ku + 1
                 ' Previous portfolio minus current portfolio for v_Waermeverteilung. For example,
                 ' 50000 - 48000 shows as "2000".
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.PreviousPortfolio.et(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0) - WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0), "General Number"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0) - WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(jj, 0), "General Number"))
             Next
 
             ' Total column. It uses the same row walk as the year loop, reading index 0 of each
@@ -426,12 +426,12 @@ Partial Module BoilerPlantReport
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, 0), "General Number"))
             ku = ku + 1
 
-            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Fernwaerme).erzeugung(0, 0), "General Number"))
+            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Fernwaerme).erzeugung(0, 0), "General Number"))
             ku = ku + 1
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).deckungsanteilheizung(0) * 100, "0.00"))
             ku = ku + 1
             If WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertheizungsumme > 0 Then
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Fernwaerme).erzeugung(0, 0) / (WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertheizungsumme) * 100, "0.00"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Fernwaerme).erzeugung(0, 0) / (WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertheizungsumme) * 100, "0.00"))
                 ku = ku + 1
             End If
 
@@ -444,12 +444,12 @@ Partial Module BoilerPlantReport
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, 0), "General Number"))
             ku = ku + 1
 
-            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Warmwasser).erzeugung(0, 0), "General Number"))
+            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Warmwasser).erzeugung(0, 0), "General Number"))
             ku = ku + 1
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).deckungsanteilww(0) * 100, "0.00"))
             ku = ku + 1
             If WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertww > 0 Then
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Warmwasser).erzeugung(0, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertww * 100, "0.00"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Warmwasser).erzeugung(0, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertww * 100, "0.00"))
                 ku = ku + 1
             End If
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).summewwungedeckt(0), "General Number"))
@@ -460,12 +460,12 @@ Partial Module BoilerPlantReport
             ku = ku + 1
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).kaelteerzeugung(0, 0), "General Number"))
             ku = ku + 1
-            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(0, 0), "General Number"))
+            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(0, 0), "General Number"))
             ku = ku + 1
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).deckungsanteilkaelte(0) * 100, "0.00"))
             ku = ku + 1
             If WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertkaelte > 0 Then
-                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(0, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertkaelte * 100, "0.00"))
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Kaeltebereitstellung).erzeugung(0, 0) / WindowsApplication1.MWaerme.YearlyNormalizedValues(0, 0).wertkaelte * 100, "0.00"))
                 ku = ku + 1
             End If
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).summekaelteungedeckt(0), "General Number"))
@@ -480,14 +480,14 @@ Partial Module BoilerPlantReport
             ku = ku + 1
             .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).stromfremdeinsatz(0, 0), "General Number"))
             ku = ku + 1
-            If FormDataStore.Parameters(0).cdj(0) > 0 Or FormDataStore.Parameters(0).cdn(0) > 0 Then
+            If FormDataStore.Parameters(0).ZoneTemperaturesB(0) > 0 Or FormDataStore.Parameters(0).ZoneSetpointsB(0) > 0 Then
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).strom_jahrespitze_real(0), "0.00000##"))
                 ku = ku + 1
             End If
             Index = 1
             For jjj = 1 To PriceTable.RecordCount
-                If PriceTable.Records(Index).bdf Then
-                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(jjj).verbrauch(0, 0) / PriceTable.Records(Index).bbs, "General Number"))
+                If PriceTable.Records(Index).IsVisible Then
+                    .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(jjj).verbrauch(0, 0) / PriceTable.Records(Index).Factor, "General Number"))
                     ku = ku + 1
                 End If
                 Index += 1
@@ -497,7 +497,7 @@ Partial Module BoilerPlantReport
                 ku = ku + 1
             End If
             ku = ku + 1
-            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.PreviousPortfolio.et(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(0, 0) - WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.et(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(0, 0), "General Number"))
+            .Items(ku).SubItems.Add(Format(WindowsApplication1.CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(0, 0) - WindowsApplication1.CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(0, 0), "General Number"))
 
             Index = 0
             Do While Index < .Items.Count

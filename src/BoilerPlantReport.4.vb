@@ -46,14 +46,14 @@ Partial Module BoilerPlantReport
             For position = 1 To CashflowLoader.ScheduleLength
                 ' Entries start at index 1 here. Entry 0 only supplies the row name in the summary
                 ' list.
-                For entryIndex = 1 To HeatPumps(e).zuschlag(position, moduleIndex).EntryCount
-                    If HeatPumps(e).zuschlag(position, moduleIndex).Entries(entryIndex).Amounts(0) <> 0 Then
+                For entryIndex = 1 To HeatPumps(e).zuschlag(position, moduleIndex).Count
+                    If HeatPumps(e).zuschlag(position, moduleIndex).Items(entryIndex).Amounts(0) <> 0 Then
                         rowCount += 1
                         lvi_Zuschläge.Items.Add(CStr(position))
-                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Entries(entryIndex).Names(StringTable.TableVersion))
-                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(Format(HeatPumps(e).zuschlag(position, moduleIndex).Entries(entryIndex).Amounts(0), (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).NumberFormat)))
-                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Entries(entryIndex).Units(StringTable.TableVersion))
-                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Entries(entryIndex).Notes(StringTable.TableVersion))
+                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Items(entryIndex).Texts(StringTable.TableVersion))
+                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(Format(HeatPumps(e).zuschlag(position, moduleIndex).Items(entryIndex).Amounts(0), (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)))
+                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Items(entryIndex).TextsB(StringTable.TableVersion))
+                        lvi_Zuschläge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Items(entryIndex).TextsC(StringTable.TableVersion))
 
                     End If
                 Next
@@ -121,21 +121,21 @@ Partial Module BoilerPlantReport
         For moduleIndex = startModule To endModule
             For position = 1 To CashflowLoader.ScheduleLength
                 For yearIndex = 1 To Utilities2.StatusCode
-                    If HeatPumps(e).zuschlag(position, moduleIndex).YearActive(yearIndex) = True And HeatPumps(e).zuschlag(position, moduleIndex).YearAmounts(yearIndex) <> 0 Then
+                    If HeatPumps(e).zuschlag(position, moduleIndex).EnabledFlags(yearIndex) = True And HeatPumps(e).zuschlag(position, moduleIndex).Values(yearIndex) <> 0 Then
                         rowCount += 1
                         lvi_Abzüge.Items.Add(CStr(position))
-                        lvi_Abzüge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Entries(0).Names(StringTable.TableVersion))
+                        lvi_Abzüge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Items(0).Texts(StringTable.TableVersion))
 
-                        If HeatPumps(e).zuschlag(position, moduleIndex).YearAmounts(yearIndex) > 0 Then
-                            gesamt_invertering += HeatPumps(e).zuschlag(position, moduleIndex).YearAmounts(yearIndex)
+                        If HeatPumps(e).zuschlag(position, moduleIndex).Values(yearIndex) > 0 Then
+                            gesamt_invertering += HeatPumps(e).zuschlag(position, moduleIndex).Values(yearIndex)
                         Else
-                            gesamt_mpp += HeatPumps(e).zuschlag(position, moduleIndex).YearAmounts(yearIndex)
+                            gesamt_mpp += HeatPumps(e).zuschlag(position, moduleIndex).Values(yearIndex)
                         End If
-                        lvi_Abzüge.Items(rowCount - 1).SubItems.Add(Format(Math.Abs(HeatPumps(e).zuschlag(position, moduleIndex).YearAmounts(yearIndex)), (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).NumberFormat)))
+                        lvi_Abzüge.Items(rowCount - 1).SubItems.Add(Format(Math.Abs(HeatPumps(e).zuschlag(position, moduleIndex).Values(yearIndex)), (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)))
                         ' yearIndex 1 maps to SelectedYear itself, and yearIndex 3 maps to
                         ' SelectedYear + 2.
                         lvi_Abzüge.Items(rowCount - 1).SubItems.Add(CStr(FormDataStore.SelectedYear + yearIndex - 1))
-                        lvi_Abzüge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).YearNames(StringTable.TableVersion, yearIndex))
+                        lvi_Abzüge.Items(rowCount - 1).SubItems.Add(HeatPumps(e).zuschlag(position, moduleIndex).Labels(StringTable.TableVersion, yearIndex))
                     End If
                 Next
             Next
@@ -151,14 +151,14 @@ Partial Module BoilerPlantReport
         If gesamt_invertering > 0 Then
             lvi_Abzüge.Visible = True
             lvi_Abzüge.Items(0).Selected = True
-            message = StringTable.TextTable040(StringTable.TableVersion) & StringTable2.GetText(643529776) & Format(gesamt_invertering, (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).NumberFormat)) & StringTable2.GetText(643529776) & StringTable.TextTable041(StringTable.TableVersion)
+            message = StringTable.TextTable040(StringTable.TableVersion) & StringTable2.GetText(643529776) & Format(gesamt_invertering, (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) & StringTable2.GetText(643529776) & StringTable.TextTable041(StringTable.TableVersion)
         End If
 
         ' This text is appended, so when both totals are nonzero the notice holds both parts.
         If gesamt_mpp < 0 Then
             lvi_Abzüge.Visible = True
             lvi_Abzüge.Items(0).Selected = True
-            message = message & StringTable.TextTable042(StringTable.TableVersion) & StringTable2.GetText(643529776) & Format(Math.Abs(gesamt_mpp), (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).NumberFormat)) & StringTable2.GetText(643532695)
+            message = message & StringTable.TextTable042(StringTable.TableVersion) & StringTable2.GetText(643529776) & Format(Math.Abs(gesamt_mpp), (StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) & StringTable2.GetText(643532695)
         End If
         ' Every listed amount goes into exactly one of the two sums, and positive and negative
         ' amounts never cancel. Both sums are therefore zero only when no row was added, and then

@@ -2,7 +2,7 @@ Partial Module BoilerPlantReport
 
 
     ''' <summary>
-    ''' Fills ListView21 on the result form for heat pump e. Column 0 holds the row labels, then
+    ''' Fills ListViewTwo on DetailsForm for heat pump e. Column 0 holds the row labels, then
     ''' there is one column per year and a last column with totals. All label rows are added first,
     ''' then the values are appended column by column.
     ''' </summary>
@@ -27,7 +27,7 @@ Partial Module BoilerPlantReport
             e1 = 1
             e2 = MWP_Anlagen.HeatPumps(e).anzahleinzelmodule
         End If
-        costList = ApplicationHost.GetForms().ResultForm.ListView21
+        costList = ApplicationHost.GetForms().DetailsForm.ListViewTwo
         costList.Clear()
         costList.Columns.Clear()
         costList.CheckBoxes = False
@@ -92,7 +92,7 @@ Partial Module BoilerPlantReport
             costList.Items.Add(StringTable.TextTable023(StringTable.TableVersion) + StringTable2.GetString(643529776) + StringTable.TextTable379(StringTable.TableVersion))
             ' Equal high and low tariffs give one energy row. Different tariffs give separate high
             ' and low rows, and the value pass below applies the same test.
-            If FormDataStore.Parameters(0).HighTariff = FormDataStore.Parameters(0).LowTariff Then 'Gleiche Tarife
+            If FormDataStore.Parameters(0).FlowTemperature = FormDataStore.Parameters(0).ReturnTemperature Then 'Gleiche Tarife
                 costList.Items.Add(StringTable.TextTable023(StringTable.TableVersion) + StringTable2.GetString(643529776) + StringTable.TextTable382(StringTable.TableVersion))
             Else
                 costList.Items.Add(StringTable.TextTable023(StringTable.TableVersion) + StringTable2.GetString(643529776) + StringTable.TextTable160(StringTable.TableVersion))
@@ -137,11 +137,11 @@ Partial Module BoilerPlantReport
 
         For l = e1 To e2
             For j = 1 To CashflowLoader.ScheduleLength
-                For m = 1 To MWP_Anlagen.HeatPumps(e).zuschlag(j, l).ItemCount
+                For m = 1 To MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Count
                     ' A surcharge row is listed only when its total (Values(0)) is non-zero. The
                     ' value loop below uses the same test, so labels and values stay aligned.
-                    If MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Values(0) <> 0 Then
-                        costList.Items.Add(MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Labels(StringTable.TableVersion))
+                    If MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Amounts(0) <> 0 Then
+                        costList.Items.Add(MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Texts(StringTable.TableVersion))
 
                     End If
 
@@ -193,9 +193,9 @@ Partial Module BoilerPlantReport
                                 ' alternate format, so the sign is carried by the format and not
                                 ' by a minus.
                                 If MWP_Anlagen.HeatPumps(e).einzelmodule(j).investdetail(k).kosten(yearIndex) < 0 Then
-                                    costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).einzelmodule(j).investdetail(k).kosten(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                                    costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).einzelmodule(j).investdetail(k).kosten(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                                 Else
-                                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einzelmodule(j).investdetail(k).kosten(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einzelmodule(j).investdetail(k).kosten(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                                 End If
                                 rowIndex = rowIndex + 1
                             Next k
@@ -203,9 +203,9 @@ Partial Module BoilerPlantReport
                         Next j
                     ElseIf FormDataStore.Parameters(0).IsPackageTransfer = True Then
                         If MWP_Anlagen.HeatPumps(e).kosteninvest(yearIndex) < 0 Then
-                            costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).kosteninvest(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                            costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).kosteninvest(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                         Else
-                            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kosteninvest(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kosteninvest(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                         End If
                         rowIndex = rowIndex + 1
                     End If
@@ -213,24 +213,24 @@ Partial Module BoilerPlantReport
                     ' Storage investment is a one-time amount: it goes into the first year and the
                     ' total, and every later year shows a formatted zero.
                     If yearIndex = 1 Or yearIndex = 0 Then
-                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(0).InvestCost, StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(0).Volume, StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
 
                     Else
-                        costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                     End If
                     rowIndex = rowIndex + 1
                 Case Else
                     ' Without a project number, the investment total and the storage investment
                     ' appear only in the first year and the total column.
                     If yearIndex = 1 Or yearIndex = 0 Then
-                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kosteninvest(0), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kosteninvest(0), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                         rowIndex = rowIndex + 1
-                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(0).InvestCost, StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(0).Volume, StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                         rowIndex = rowIndex + 1
                     Else
-                        costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                         rowIndex = rowIndex + 1
-                        costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                         rowIndex = rowIndex + 1
                     End If
             End Select
@@ -238,20 +238,20 @@ Partial Module BoilerPlantReport
             'Anpassung mit Zurechnungserträgen wenn der Rest der Fremdkosten als Paket erfasst wurde
             If yearIndex = 1 Or yearIndex = 0 Then
                 If FormDataStore.Parameters(0).RemainingExternalCost < 0 Then 'Rest ausgeben als Zeilensumme ohne Jahressummen
-                    costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(FormDataStore.Parameters(0).RemainingExternalCost), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                    costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(FormDataStore.Parameters(0).RemainingExternalCost), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
 
                 Else
-                    costList.Items(rowIndex).SubItems.Add(Format(FormDataStore.Parameters(0).RemainingExternalCost, StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                    costList.Items(rowIndex).SubItems.Add(Format(FormDataStore.Parameters(0).RemainingExternalCost, StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 End If
             Else
-                costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                costList.Items(rowIndex).SubItems.Add(Format(0, StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
             End If
 
             rowIndex = rowIndex + 1
 
             'Brennstoffkosten
             If MWP_Anlagen.HeatPumps(e).stromerzeuger_aktiv = True Then
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).stromerzeuger_brennstoffkosten(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).stromerzeuger_brennstoffkosten(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 rowIndex = rowIndex + 1
             End If
 
@@ -259,25 +259,25 @@ Partial Module BoilerPlantReport
             'Stromkosten
             'Stromkosten bei regulärem Stromfremdpreis
             If FormDataStore.Parameters(0).IsPackageTransfer = False Then
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_grundpreis(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Grundkosten
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_grundpreis(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Grundkosten
                 rowIndex = rowIndex + 1
 
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_leistungspreis(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Leistungskosten
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_leistungspreis(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Leistungskosten
                 rowIndex = rowIndex + 1
 
                 'Verbrauchskosten abhängig Hoch- oder Niedertarif
-                If FormDataStore.Parameters(0).HighTariff = FormDataStore.Parameters(0).LowTariff Then
-                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_arbeitspreis(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Arbeitskosten
+                If FormDataStore.Parameters(0).FlowTemperature = FormDataStore.Parameters(0).ReturnTemperature Then
+                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_arbeitspreis(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Arbeitskosten
                     rowIndex = rowIndex + 1
                 Else
-                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_hochtarif(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Hochtarif
+                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_hochtarif(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Hochtarif
                     rowIndex = rowIndex + 1
-                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_niedertarif(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Niedertarif
+                    costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd_niedertarif(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Niedertarif
                     rowIndex = rowIndex + 1
                 End If
                 'Übernahme der Stromfremdkosten als Monokost
             ElseIf FormDataStore.Parameters(0).IsPackageTransfer = True Then
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd(0, yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummestromfremd(0, yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 rowIndex = rowIndex + 1
             End If
 
@@ -291,9 +291,9 @@ Partial Module BoilerPlantReport
                     For l = 0 To MWP_Anlagen.HeatPumps(e).anzahleinzelmodule
                         For j = 1 To MWP_Anlagen.HeatPumps(e).einzelmodule(l).anzahlwartung
                             If MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kosten(yearIndex) < 0 Then
-                                costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                                costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                             Else
-                                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                             End If
 
                             rowIndex = rowIndex + 1
@@ -302,42 +302,42 @@ Partial Module BoilerPlantReport
 
                 ElseIf FormDataStore.Parameters(0).IsPackageTransfer = True Then
                     If MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex) < 0 Then
-                        costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
 
                     Else
-                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                        costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                     End If
                     rowIndex = rowIndex + 1
 
                 End If
 
             Else
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).kostensummeinstand(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 rowIndex = rowIndex + 1
             End If
             ' Other costs are the sum of three portfolio components for the same year.
-            costList.Items(rowIndex).SubItems.Add(Format(CALDEFEN_Anlagen.CurrentPortfolio.Components(11).aufwandkosten(yearIndex, 0) + CALDEFEN_Anlagen.CurrentPortfolio.Components(13).aufwandkosten(yearIndex, 0) + CALDEFEN_Anlagen.CurrentPortfolio.Components(17).aufwandkosten(yearIndex, 0), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+            costList.Items(rowIndex).SubItems.Add(Format(CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(11).aufwandkosten(yearIndex, 0) + CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(13).aufwandkosten(yearIndex, 0) + CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(17).aufwandkosten(yearIndex, 0), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
             rowIndex = rowIndex + 1
             If IsSecondOptionSet = True Then
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).fkosten(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Fremdkredit
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).fkosten(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Fremdkredit
                 rowIndex = rowIndex + 1
             End If
 
             ' Skips the blank spacer row that was added before the feed-in revenue label.
             rowIndex = rowIndex + 1
-            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einnahmenwaermeeinspeisung(yearIndex), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Erlöse Wärmeeinspeisung
+            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einnahmenwaermeeinspeisung(yearIndex), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Erlöse Wärmeeinspeisung
 
             rowIndex = rowIndex + 1
             For l = e1 To e2
                 For j = 1 To CashflowLoader.ScheduleLength
-                    For m = 1 To MWP_Anlagen.HeatPumps(e).zuschlag(j, l).ItemCount
-                        If MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Values(0) <> 0 Then
+                    For m = 1 To MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Count
+                        If MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Amounts(0) <> 0 Then
                             ' Positive surcharges use the revenue format and all others use the
                             ' general format. Zero entries within a listed row are still written.
-                            If MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Values(yearIndex) > 0 Then
-                                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Values(yearIndex), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                            If MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Amounts(yearIndex) > 0 Then
+                                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Amounts(yearIndex), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                             Else
-                                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Values(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).zuschlag(j, l).Items(m).Amounts(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                             End If
                             rowIndex = rowIndex + 1
                         End If
@@ -348,21 +348,21 @@ Partial Module BoilerPlantReport
 
             ' Surcharge total for the year, read from the previous portfolio and not from the heat
             ' pump.
-            costList.Items(rowIndex).SubItems.Add(Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, yearIndex, 0), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Summe der Zuschläge
+            costList.Items(rowIndex).SubItems.Add(Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, yearIndex, 0), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Summe der Zuschläge
             ' Steps over the surcharge total row and the blank spacer row after it, matching the
             ' two rows added before the cash flow labels.
             rowIndex = rowIndex + 2
-            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Cashflow
+            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Cashflow
             rowIndex = rowIndex + 1
-            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).fcashflowkumuliert(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Cashflowkumuliert
+            costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).fcashflowkumuliert(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Cashflowkumuliert
             rowIndex = rowIndex + 1
             ' The internal rate of return uses its own format without a currency symbol.
             costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).interner_zinsfuss(yearIndex), StringTable2.GetString(643506936))) 'Interner Zinsfuß
             rowIndex = rowIndex + 1
             If IsSecondOptionSet = True Then
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).ftilgung(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Tilgung
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).ftilgung(yearIndex), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Tilgung
                 rowIndex = rowIndex + 1
-                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).frestschuld(yearIndex, 12), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)) 'Frestschuld
+                costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).frestschuld(yearIndex, 12), StringTable2.GetString(643506724) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)) 'Frestschuld
             End If
         Next yearIndex
 
@@ -394,7 +394,7 @@ Partial Module BoilerPlantReport
                 For j = 1 To costList.Items(index).SubItems.Count - 1
                     ' A row stays as soon as one cell differs from all of the zero formats, so a
                     ' single non-zero year keeps the whole row.
-                    If costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507402) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol And costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507785) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol And costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507779) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol And costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507765) Then
+                    If costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507402) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name And costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507785) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name And costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507779) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name And costList.Items(index).SubItems(j).Text <> StringTable2.GetString(643507765) Then
                         keepRow = True
                         Exit For
                     End If

@@ -60,7 +60,7 @@ Partial Module BoilerPlantReport
         item.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einzelmodule(0).modulierbarbis, StringTable2.GetText(643507904)))
         item = Nothing
         item = detailList.Items.Add(StringTable.TextTable071(StringTable.TableVersion))
-        item.SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(e).fuehrungsart).Captions(StringTable.TableVersion))
+        item.SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(e).fuehrungsart).Labels(StringTable.TableVersion))
         item = Nothing
         item = detailList.Items.Add(StringTable.TextTable072(StringTable.TableVersion))
         item.SubItems.Add(Format(FormDataStore.Parameters(0).StartDate, StringTable2.GetText(643507889)))
@@ -83,7 +83,7 @@ Partial Module BoilerPlantReport
                         Select Case .gruppe
                             Case 1
                                 'getrennte Erzeugung
-                                DetailsForm.ListViewFive.Items.Item(DetailsForm.ListViewFive.Items.Count - 1).SubItems.Add(.basiskessel.bezeichnung & StringTable2.GetText(643511713) & StringTable.TextTable065(StringTable.TableVersion) & StringTable2.GetText(643507085) & PriceTable.Records(.basiskessel.brennstoff).Names(StringTable.TableVersion) & StringTable2.GetText(643498668) & StringTable.TextTable075(StringTable.TableVersion) & StringTable2.GetText(643507085) & Format(.basiskessel.leistung, StringTable2.GetText(643507716)) & StringTable2.GetText(643498668) & StringTable.TextTable182(StringTable.TableVersion) & StringTable2.GetText(643507085) & Format(.basiskessel.nutzungsgradhi, StringTable2.GetText(643506936)) & StringTable2.GetText(643498663))
+                                DetailsForm.ListViewFive.Items.Item(DetailsForm.ListViewFive.Items.Count - 1).SubItems.Add(.basiskessel.bezeichnung & StringTable2.GetText(643511713) & StringTable.TextTable065(StringTable.TableVersion) & StringTable2.GetText(643507085) & PriceTable.Records(.basiskessel.brennstoff).Names(StringTable.TableVersion) & StringTable2.GetText(643498668) & StringTable.TextTable075(StringTable.TableVersion) & StringTable2.GetText(643507085) & Format(.basiskessel.leistung, StringTable2.GetText(643507716)) & StringTable2.GetText(643498668) & StringTable.TextTable182(StringTable.TableVersion) & StringTable2.GetText(643507085) & Format(.basiskessel.EfficiencyHi, StringTable2.GetText(643506936)) & StringTable2.GetText(643498663))
                             Case 3
                                 'fernwärme
                                 DetailsForm.ListViewFive.Items.Item(DetailsForm.ListViewFive.Items.Count - 1).SubItems.Add(.basisfernwaermeanbindung.bezeichnung)
@@ -97,20 +97,20 @@ Partial Module BoilerPlantReport
         row = Nothing
         For storageIndex = 1 To MWP_Anlagen.HeatPumps(e).anzahlwaermespeicher
             row = detailList.Items.Add(StringTable.TextTable388(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable014(StringTable.TableVersion))
-            row.SubItems.Add(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Label)
+            row.SubItems.Add(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Name)
             row = Nothing
             ' A second capacity of 0 means a single volume; otherwise both volumes share one cell.
-            If MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).SecondCapacity = 0 Then
+            If MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Insulation = 0 Then
                 row = detailList.Items.Add(StringTable.TextTable076(StringTable.TableVersion))
-                row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Capacity, StringTable2.GetText(643560391)))
+                row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Diameter, StringTable2.GetText(643560391)))
                 row = Nothing
             Else
                 row = detailList.Items.Add(StringTable.TextTable076(StringTable.TableVersion))
-                row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Capacity, StringTable2.GetText(643560391)) & StringTable2.GetText(643511713) & StringTable.TextTable418(StringTable.TableVersion) & StringTable2.GetText(643507085) & Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).SecondCapacity, StringTable2.GetText(643560391)) & StringTable2.GetText(643498663))
+                row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Diameter, StringTable2.GetText(643560391)) & StringTable2.GetText(643511713) & StringTable.TextTable418(StringTable.TableVersion) & StringTable2.GetText(643507085) & Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).Insulation, StringTable2.GetText(643560391)) & StringTable2.GetText(643498663))
                 row = Nothing
             End If
             row = detailList.Items.Add(StringTable.TextTable077(StringTable.TableVersion))
-            row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).LossValue, StringTable2.GetText(643507873)))
+            row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).waermespeicher(storageIndex).HeatLoss, StringTable2.GetText(643507873)))
             row = Nothing
         Next
         row = detailList.Items.Add(String.Empty)
@@ -165,10 +165,10 @@ Partial Module BoilerPlantReport
         row.SubItems.Add(MWP_Anlagen.HeatPumps(e).einzelmodule(0).hersteller.strasse)
         row = Nothing
         row = detailList.Items.Add(StringTable.TextTable095(StringTable.TableVersion) & StringTable2.GetText(643507841) & StringTable.TextTable096(StringTable.TableVersion))
-        row.SubItems.Add(MWP_Anlagen.HeatPumps(e).einzelmodule(0).hersteller.plz & StringTable2.GetText(643529776) & MWP_Anlagen.HeatPumps(e).einzelmodule(0).hersteller.ort)
+        row.SubItems.Add(MWP_Anlagen.HeatPumps(e).einzelmodule(0).hersteller.PostalCode & StringTable2.GetText(643529776) & MWP_Anlagen.HeatPumps(e).einzelmodule(0).hersteller.City)
         row = Nothing
         row = detailList.Items.Add(StringTable.TextTable097(StringTable.TableVersion))
-        row.SubItems.Add(RecordLoader.Records(1).Texts(StringTable.TableVersion))
+        row.SubItems.Add(RecordLoader.Records(1).Values(StringTable.TableVersion))
         row = Nothing
         row = detailList.Items.Add(StringTable.TextTable098(StringTable.TableVersion))
         row.SubItems.Add(MWP_Anlagen.HeatPumps(e).einzelmodule(0).hersteller.telefon)
@@ -223,24 +223,24 @@ Partial Module BoilerPlantReport
             creditPeriod = Utilities2.StatusCode - 1
         End If
         With DetailsForm
-            If IsNumeric(.GetSeventhTextBox.Text) Then
+            If IsNumeric(.SeventhTextBox.Text) Then
                 ' The seventh box holds own funds, which CLng rounds to a whole amount. They may
                 ' not exceed investment plus extra costs.
-                If CLng(.GetSeventhTextBox.Text) <= (MWP_Anlagen.HeatPumps(e).finvestsumme + FormDataStore.Parameters(0).ExtraCosts) Then
-                    FormDataStore.Parameters(0).OwnFunds = CLng(.GetSeventhTextBox.Text)
+                If CLng(.SeventhTextBox.Text) <= (MWP_Anlagen.HeatPumps(e).finvestsumme + FormDataStore.Parameters(0).RunTimeSeconds) Then
+                    FormDataStore.Parameters(0).OwnFunds = CLng(.SeventhTextBox.Text)
                 Else
-                    MsgBox(StringResources.CreditAmountMessages(FormTextLoader.StepCounter), MsgBoxStyle.Critical, FinancingForm.Text)
+                    MsgBox(StringResources.CreditAmountMessages(FormTextLoader.StepCounter), MsgBoxStyle.Critical, DetailsForm.Text)
                     hasError = True
                 End If
             Else
                 hasError = True
             End If
-            If IsNumeric(.TextBoxZinssatz.Text) Then
-                If CDbl(.TextBoxZinssatz.Text) <= 100 Then
+            If IsNumeric(.TextBox03.Text) Then
+                If CDbl(.TextBox03.Text) <= 100 Then
                     ' The rate is entered in percent and stored as a fraction, so 6 becomes 0.06.
-                    FormDataStore.Parameters(0).InterestRate = CDbl(.TextBoxZinssatz.Text) / 100
+                    FormDataStore.Parameters(0).InterestRate = CDbl(.TextBox03.Text) / 100
                 Else
-                    MsgBox(StringResources.InterestRateMessages(FormTextLoader.StepCounter), MsgBoxStyle.Critical, FinancingForm.Text)
+                    MsgBox(StringResources.InterestRateMessages(FormTextLoader.StepCounter), MsgBoxStyle.Critical, DetailsForm.Text)
                     hasError = True
                 End If
             Else
@@ -257,7 +257,7 @@ Partial Module BoilerPlantReport
                     FormDataStore.Parameters(0).LoanTermMonths = CInt(.TextBox05.Text)
                 Else
                     hasError = True
-                    MsgBox(StringResources.LoanTermMessages(FormTextLoader.StepCounter), MsgBoxStyle.Critical, FinancingForm.Text)
+                    MsgBox(StringResources.LoanTermMessages(FormTextLoader.StepCounter), MsgBoxStyle.Critical, DetailsForm.Text)
                 End If
             Else
                 hasError = True
@@ -282,7 +282,7 @@ Partial Module BoilerPlantReport
         ReDim MWP_Anlagen.HeatPumps(e).ftilgung(Utilities2.StatusCode)
         ' Own funds were capped at investment plus extra costs above, so the credit sum is not
         ' negative.
-        MWP_Anlagen.HeatPumps(e).fkreditsumme = MWP_Anlagen.HeatPumps(e).finvestsumme + FormDataStore.Parameters(0).ExtraCosts - FormDataStore.Parameters(0).OwnFunds
+        MWP_Anlagen.HeatPumps(e).fkreditsumme = MWP_Anlagen.HeatPumps(e).finvestsumme + FormDataStore.Parameters(0).RunTimeSeconds - FormDataStore.Parameters(0).OwnFunds
         DetailsForm.TextBox04.Text = Format(MWP_Anlagen.HeatPumps(e).fkreditsumme, StringTable2.GetText(643530951))
         If FormDataStore.Parameters(0).InterestRate > 0 Then
             ' Monthly annuity A = K*i*(1+i)^n / ((1+i)^n - 1), with i = rate/12 and n the term in
@@ -304,7 +304,7 @@ Partial Module BoilerPlantReport
             End If
             MWP_Anlagen.HeatPumps(e).feinnahmen(0) = MWP_Anlagen.HeatPumps(e).feinnahmen(0) + MWP_Anlagen.HeatPumps(e).feinnahmen(yearIndex)
             'Anzahl Monate Zins-/Tilgungsberechnung
-            If Not FinancingForm.CheckBoxTilgungkumulieren.Checked Then
+            If Not DetailsForm.CheckBoxTilgungkumulieren.Checked Then
                 ' Unless the box is checked, year 1 counts the months from the start month through
                 ' December, and the last year counts the months before the start month. A March
                 ' start gives 10 and 2, and a 1 January start gives 12 and 12. With the box
@@ -395,7 +395,7 @@ Partial Module BoilerPlantReport
             MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) = MWP_Anlagen.HeatPumps(e).cashflow(yearIndex) + MWP_Anlagen.HeatPumps(e).feinnahmen(yearIndex) - MWP_Anlagen.HeatPumps(e).fkosten(yearIndex)
             If yearIndex = 1 Then
                 ' ExtraCosts reduce the cash flow of year 1 only.
-                MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) = MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) - FormDataStore.Parameters(0).ExtraCosts
+                MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) = MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) - FormDataStore.Parameters(0).RunTimeSeconds
             End If
             ' Index 0 is still zero from the ReDim and seeds year 1. It must not be overwritten
             ' before this loop ends.

@@ -15,7 +15,7 @@ Partial Friend Module BoilerPlantReport
             bilanzende = Utilities2.StatusCode - 1
         End If
 
-        With ApplicationHost.GetForms().ModuleEfficiencyForm.ModuleDetailsListView
+        With ApplicationHost.GetForms().DetailsForm.ItemsListView
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False
@@ -285,7 +285,7 @@ Partial Friend Module BoilerPlantReport
         strSpalte1 = String.Empty
         strSpalte2 = String.Empty
 
-        With ApplicationHost.GetForms().ModuleEfficiencyForm.ModuleSummaryListView
+        With ApplicationHost.GetForms().DetailsForm.DetailsListView
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False
@@ -344,7 +344,7 @@ Partial Friend Module BoilerPlantReport
     ''' other two lists.
     ''' </summary>
     Public Sub InitializeModuleListView(ByVal e As Integer)
-        With ApplicationHost.GetForms().ModuleEfficiencyForm.ModuleListView
+        With ApplicationHost.GetForms().DetailsForm.SummaryListView
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False

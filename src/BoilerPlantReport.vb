@@ -52,7 +52,7 @@ Partial Module BoilerPlantReport
                 If HeatPumps(e).zuschlag(k, 0).Enabled = True Then
                     For j = jj To ii
                         For m = 0 To Utilities2.StatusCode
-                            HeatPumps(e).zuschlag(k, 0).Items(0).awv(m) = HeatPumps(e).zuschlag(k, 0).Items(0).awv(m) + HeatPumps(e).zuschlag(k, j).Items(0).awv(m)
+                            HeatPumps(e).zuschlag(k, 0).Items(0).Amounts(m) = HeatPumps(e).zuschlag(k, 0).Items(0).Amounts(m) + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m)
                         Next
                     Next
                 End If
@@ -68,16 +68,16 @@ Partial Module BoilerPlantReport
                     ' into zuschlaggesamt below. A value of exactly zero goes to the negative
                     ' bucket, which leaves its sum unchanged.
                     For m = 1 To Utilities2.StatusCode
-                        HeatPumps(e).zuschlagsummejahr(m) = HeatPumps(e).zuschlagsummejahr(m) + HeatPumps(e).zuschlag(k, j).Items(0).awv(m)
-                        If HeatPumps(e).zuschlag(k, j).Items(0).awv(m) > 0.0# Then
-                            HeatPumps(e).zuschlagsummejahrnurpositiv(m) = HeatPumps(e).zuschlagsummejahrnurpositiv(m) + HeatPumps(e).zuschlag(k, j).Items(0).awv(m)
-                            HeatPumps(e).zuschlaggesamtnurpositiv = HeatPumps(e).zuschlaggesamtnurpositiv + HeatPumps(e).zuschlag(k, j).Items(0).awv(m)
+                        HeatPumps(e).zuschlagsummejahr(m) = HeatPumps(e).zuschlagsummejahr(m) + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m)
+                        If HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m) > 0.0# Then
+                            HeatPumps(e).zuschlagsummejahrnurpositiv(m) = HeatPumps(e).zuschlagsummejahrnurpositiv(m) + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m)
+                            HeatPumps(e).zuschlaggesamtnurpositiv = HeatPumps(e).zuschlaggesamtnurpositiv + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m)
                         Else
-                            HeatPumps(e).zuschlagsummejahrnurnegativ(m) = HeatPumps(e).zuschlagsummejahrnurnegativ(m) + HeatPumps(e).zuschlag(k, j).Items(0).awv(m)
-                            HeatPumps(e).zuschlaggesamtnurnegativ = HeatPumps(e).zuschlaggesamtnurnegativ + HeatPumps(e).zuschlag(k, j).Items(0).awv(m)
+                            HeatPumps(e).zuschlagsummejahrnurnegativ(m) = HeatPumps(e).zuschlagsummejahrnurnegativ(m) + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m)
+                            HeatPumps(e).zuschlaggesamtnurnegativ = HeatPumps(e).zuschlaggesamtnurnegativ + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(m)
                         End If
                     Next
-                    HeatPumps(e).zuschlaggesamt = HeatPumps(e).zuschlaggesamt + HeatPumps(e).zuschlag(k, j).Items(0).awv(0)
+                    HeatPumps(e).zuschlaggesamt = HeatPumps(e).zuschlaggesamt + HeatPumps(e).zuschlag(k, j).Items(0).Amounts(0)
                 End If
             Next
         Next
@@ -88,13 +88,13 @@ Partial Module BoilerPlantReport
             For j = 1 To HeatPumps(e).anzahleinzelmodule      'kosten stromfremdbezug aus solldeckung einzelmodule
                 HeatPumps(e).kostensummestromfremd(j, i) = 0.0#
                 For k = 1 To 8760
-                    ' Each hour is priced at byj when the load profile flags it with aoq and at
-                    ' byk otherwise. The yearly base and demand charges are then added on top of
+                    ' Each hour is priced at ActiveFlowTemperature when the load profile flags it with aoq and at
+                    ' ActiveReturnTemperature otherwise. The yearly base and demand charges are then added on top of
                     ' each module's energy cost.
-                    If LoadProfile.HourlyData(k, i).aoq Then
-                        HeatPumps(e).kostensummestromfremd(j, i) = HeatPumps(e).kostensummestromfremd(j, i) + HeatPumps(e).einzelmodule(j).stromfremdeinsatz(k, i) * FormDataStore.Parameters(i).byj
+                    If LoadProfile.HourlyData(k, i).IsActive Then
+                        HeatPumps(e).kostensummestromfremd(j, i) = HeatPumps(e).kostensummestromfremd(j, i) + HeatPumps(e).einzelmodule(j).stromfremdeinsatz(k, i) * FormDataStore.Parameters(i).ActiveFlowTemperature
                     Else
-                        HeatPumps(e).kostensummestromfremd(j, i) = HeatPumps(e).kostensummestromfremd(j, i) + HeatPumps(e).einzelmodule(j).stromfremdeinsatz(k, i) * FormDataStore.Parameters(i).byk
+                        HeatPumps(e).kostensummestromfremd(j, i) = HeatPumps(e).kostensummestromfremd(j, i) + HeatPumps(e).einzelmodule(j).stromfremdeinsatz(k, i) * FormDataStore.Parameters(i).ActiveReturnTemperature
                     End If
                 Next
                 HeatPumps(e).kostensummestromfremd(j, i) = HeatPumps(e).kostensummestromfremd(j, i) + HeatPumps(e).kostensummestromfremd_grundpreis(i)
@@ -122,7 +122,7 @@ Partial Module BoilerPlantReport
                 ' Double, not an exception.
                 HeatPumps(e).stromerzeuger_brennstoffeinsatz(i) = HeatPumps(e).stromerzeuger_map(0, i) / HeatPumps(e).stromerzeuger_wirk
                 HeatPumps(e).stromerzeuger_brennstoffeinsatz(0) = HeatPumps(e).stromerzeuger_brennstoffeinsatz(0) + HeatPumps(e).stromerzeuger_brennstoffeinsatz(i)
-                HeatPumps(e).stromerzeuger_brennstoffkosten(i) = HeatPumps(e).stromerzeuger_brennstoffeinsatz(i) * PriceTable.Records(HeatPumps(e).stromerzeuger_brennstoff).bbu(i)
+                HeatPumps(e).stromerzeuger_brennstoffkosten(i) = HeatPumps(e).stromerzeuger_brennstoffeinsatz(i) * PriceTable.Records(HeatPumps(e).stromerzeuger_brennstoff).Shares(i)
                 HeatPumps(e).stromerzeuger_brennstoffkosten(0) = HeatPumps(e).stromerzeuger_brennstoffkosten(0) + HeatPumps(e).stromerzeuger_brennstoffkosten(i)
             Next
         End If
@@ -136,9 +136,9 @@ Partial Module BoilerPlantReport
                 HeatPumps(e).summewaermeeinspeisung(i) = HeatPumps(e).summewaermeeinspeisung(i) + HeatPumps(e).waermeeinspeisung(j, i)
             Next
             HeatPumps(e).summewaermeeinspeisung(0) = HeatPumps(e).summewaermeeinspeisung(0) + HeatPumps(e).summewaermeeinspeisung(i)
-            ' Revenue for each year is that year's exported heat times that year's price ccv.
+            ' Revenue for each year is that year's exported heat times that year's price HeatExchangerArea.
             ' Index 0 collects both totals.
-            HeatPumps(e).einnahmenwaermeeinspeisung(i) = HeatPumps(e).summewaermeeinspeisung(i) * FormDataStore.Parameters(i).ccv
+            HeatPumps(e).einnahmenwaermeeinspeisung(i) = HeatPumps(e).summewaermeeinspeisung(i) * FormDataStore.Parameters(i).HeatExchangerArea
             HeatPumps(e).einnahmenwaermeeinspeisung(0) = HeatPumps(e).einnahmenwaermeeinspeisung(0) + HeatPumps(e).einnahmenwaermeeinspeisung(i)
         Next
 
@@ -187,19 +187,19 @@ Partial Module BoilerPlantReport
             'zuschlag hinzu
             For k = 1 To CashflowLoader.ScheduleLength
                 If HeatPumps(e).zuschlag(k, 0).Enabled = True Then    'wenn zuschlag
-                    HeatPumps(e).roi(i) = HeatPumps(e).roi(i) + HeatPumps(e).zuschlag(k, 0).Items(0).awv(i)
+                    HeatPumps(e).roi(i) = HeatPumps(e).roi(i) + HeatPumps(e).zuschlag(k, 0).Items(0).Amounts(i)
                 End If
             Next
         Next
 
         ' Net present value up to year i: investment and storage cost at the start, then each
-        ' year's saving discounted at rate bzc, given as a fraction. Example with savings of 1000,
+        ' year's saving discounted at rate BoilerLoadPercent, given as a fraction. Example with savings of 1000,
         ' rate 0.05 and outlay 1800: year 1 gives -847.62, year 2 gives 59.41.
         For i = 1 To Utilities2.StatusCode
             HeatPumps(e).kapitalwert(i) = HeatPumps(e).kapitalwert(i) - HeatPumps(e).kosteninvest(0)
-            HeatPumps(e).kapitalwert(i) = HeatPumps(e).kapitalwert(i) - HeatPumps(e).waermespeicher(0).esp
+            HeatPumps(e).kapitalwert(i) = HeatPumps(e).kapitalwert(i) - HeatPumps(e).waermespeicher(0).Volume
             For m = 1 To i
-                HeatPumps(e).kapitalwert(i) = HeatPumps(e).kapitalwert(i) + (HeatPumps(e).roi(m) / (1 + FormDataStore.Parameters(0).bzc) ^ m)
+                HeatPumps(e).kapitalwert(i) = HeatPumps(e).kapitalwert(i) + (HeatPumps(e).roi(m) / (1 + FormDataStore.Parameters(0).BoilerLoadPercent) ^ m)
             Next
         Next
 
@@ -210,20 +210,20 @@ Partial Module BoilerPlantReport
             HeatPumps(e).cashflow(i) = HeatPumps(e).roi(i)
             HeatPumps(e).cashflow(i) = HeatPumps(e).cashflow(i) - HeatPumps(e).kosteninvest(i)
         Next
-        HeatPumps(e).cashflow(1) = HeatPumps(e).cashflow(1) - HeatPumps(e).waermespeicher(0).esp
+        HeatPumps(e).cashflow(1) = HeatPumps(e).cashflow(1) - HeatPumps(e).waermespeicher(0).Volume
         ' From here roi stops being the yearly saving. Year 1 loses the investment and storage
         ' cost, and the loop below turns roi into a running total. The net present value and cash
         ' flow above read the yearly values, so they must stay before this step. Example: savings
         ' of 1000, 1000 and 1000 with investment 1800 and storage 200 give -1000, 0 and 1000.
         HeatPumps(e).roi(1) = HeatPumps(e).roi(1) - HeatPumps(e).kosteninvest(0)
-        HeatPumps(e).roi(1) = HeatPumps(e).roi(1) - HeatPumps(e).waermespeicher(0).esp
+        HeatPumps(e).roi(1) = HeatPumps(e).roi(1) - HeatPumps(e).waermespeicher(0).Volume
         For i = 2 To Utilities2.StatusCode
             HeatPumps(e).roi(i) = HeatPumps(e).roi(i) + HeatPumps(e).roi(i - 1)
         Next
 
 
         ' For the whole-period total, surcharges and export revenue reduce it. Investment,
-        ' storage, cam, generator fuel, grid power, maintenance, overhaul and the current
+        ' storage, RunTimeSeconds, generator fuel, grid power, maintenance, overhaul and the current
         ' portfolio's total raise it.
         HeatPumps(e).kostengesamt = 0.0#
 
@@ -231,8 +231,8 @@ Partial Module BoilerPlantReport
 
         HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt - HeatPumps(e).einnahmenwaermeeinspeisung(0)
         HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt + HeatPumps(e).kosteninvest(0)
-        HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt + HeatPumps(e).waermespeicher(0).esp
-        HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt + FormDataStore.Parameters(0).cam
+        HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt + HeatPumps(e).waermespeicher(0).Volume
+        HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt + FormDataStore.Parameters(0).RunTimeSeconds
 
         If HeatPumps(e).stromerzeuger_aktiv = True Then
             HeatPumps(e).kostengesamt = HeatPumps(e).kostengesamt + HeatPumps(e).stromerzeuger_brennstoffkosten(0)
@@ -270,24 +270,24 @@ Partial Module BoilerPlantReport
                     If waermeueberproduktion < 0.0# Then
                         HeatPumps(e).waermevergeudung(0, i) = HeatPumps(e).waermevergeudung(0, i) + HeatPumps(e).waermevergeudung(j, i)
                     ElseIf waermeueberproduktion >= 0.0# Then
-                        ' CurrentPortfolio.et arrays are indexed (year, hour), the reverse of the
+                        ' CurrentPortfolio.EnergyFlows arrays are indexed (year, hour), the reverse of the
                         ' HeatPumps arrays' (hour, year). et(11) is taken for heating and et(17)
                         ' for hot water.
-                        HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.et(11).erzeugung(i, j)
+                        HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.EnergyFlows(11).erzeugung(i, j)
                         HeatPumps(e).summeheizungungedeckt(i) = HeatPumps(e).summeheizungungedeckt(i) + HeatPumps(e).waermesaldoheizung(j, i)
                     End If
                     waermeueberproduktion = HeatPumps(e).waermesaldoww(j, i)
                     If waermeueberproduktion < 0.0# Then
                         HeatPumps(e).waermevergeudung(0, i) = HeatPumps(e).waermevergeudung(0, i) + HeatPumps(e).waermevergeudung(j, i)
                     ElseIf waermeueberproduktion >= 0.0# Then
-                        HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.et(17).erzeugung(i, j)
+                        HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.EnergyFlows(17).erzeugung(i, j)
                         HeatPumps(e).summewwungedeckt(i) = HeatPumps(e).summewwungedeckt(i) + HeatPumps(e).waermesaldoww(j, i)
                     End If
 
                     'wenn einspeisung = ivgm
                     HeatPumps(e).waermevergeudung(0, 0) = HeatPumps(e).waermevergeudung(0, 0) + HeatPumps(e).waermevergeudung(j, i)
                 Else
-                    HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.et(11).erzeugung(i, j) + CurrentPortfolio.et(17).erzeugung(i, j)
+                    HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.EnergyFlows(11).erzeugung(i, j) + CurrentPortfolio.EnergyFlows(17).erzeugung(i, j)
                     HeatPumps(e).summeheizungungedeckt(i) = HeatPumps(e).summeheizungungedeckt(i) + HeatPumps(e).waermesaldoheizung(j, i)
                     HeatPumps(e).summewwungedeckt(i) = HeatPumps(e).summewwungedeckt(i) + HeatPumps(e).waermesaldoww(j, i)
                     HeatPumps(e).waermevergeudung(0, i) = HeatPumps(e).waermevergeudung(0, i) + HeatPumps(e).waermevergeudung(j, i)
@@ -307,8 +307,8 @@ Partial Module BoilerPlantReport
             Next
 
             'stromfremderzeugung
-            CurrentPortfolio.et(20).erzeugung(i, 0) = CurrentPortfolio.et(20).erzeugung(i, 0) + HeatPumps(e).einzelmodule(0).stromfremdeinsatz(0, i) * FormDataStore.Parameters(0).bzt
-            CurrentPortfolio.et(20).erzeugung(0, 0) = CurrentPortfolio.et(20).erzeugung(0, 0) + HeatPumps(e).einzelmodule(0).stromfremdeinsatz(0, i) * FormDataStore.Parameters(0).bzt
+            CurrentPortfolio.EnergyFlows(20).erzeugung(i, 0) = CurrentPortfolio.EnergyFlows(20).erzeugung(i, 0) + HeatPumps(e).einzelmodule(0).stromfremdeinsatz(0, i) * FormDataStore.Parameters(0).PeakPower
+            CurrentPortfolio.EnergyFlows(20).erzeugung(0, 0) = CurrentPortfolio.EnergyFlows(20).erzeugung(0, 0) + HeatPumps(e).einzelmodule(0).stromfremdeinsatz(0, i) * FormDataStore.Parameters(0).PeakPower
 
             'selbstverbrauchsummen
             HeatPumps(e).waermeselbstverbrauchgesamt(0, 0) = HeatPumps(e).waermeselbstverbrauchgesamt(0, 0) + HeatPumps(e).waermeselbstverbrauchgesamt(0, i)
@@ -378,29 +378,29 @@ Partial Module BoilerPlantReport
         For i = jj To ii
             For k = 1 To CashflowLoader.ScheduleLength
                 If HeatPumps(e).zuschlag(k, 0).Enabled = True Then
-                    If CashflowLoader.Records(k).bsw = True Or CashflowLoader.Records(k).bsx = True Then
+                    If CashflowLoader.Records(k).IsCapitalized = True Or CashflowLoader.Records(k).IsGuaranteed = True Then
                         With HeatPumps(e).zuschlag(k, i)
                             ' ValuesD is updated only when Total is positive and otherwise keeps
-                            ' its previous value. ValuesC likewise skips a zero bqf.
+                            ' its previous value. ValuesC likewise skips a zero Factor.
                             If .Total > 0.0# Then
-                                .ValuesD(0) = .Items(1).awv(0) / .Total
+                                .ValuesD(0) = .Items(1).Amounts(0) / .Total
                             End If
-                            If CashflowLoader.Records(k).bsi(1).bqf <> 0 Then
-                                .ValuesC(0) = .ValuesD(0) / CashflowLoader.Records(k).bsi(1).bqf
+                            If CashflowLoader.Records(k).Tranches(1).Factor <> 0 Then
+                                .ValuesC(0) = .ValuesD(0) / CashflowLoader.Records(k).Tranches(1).Factor
                             End If
                         End With
-                        ' The bmr flag picks the unit label bmp or bmq, and with bmq the values
+                        ' The IsActive flag picks the unit label Name or Unit, and with Unit the values
                         ' are scaled by 100. Chr(178) is the superscript two of the "/m²" unit.
                         ' awx is appended to, not replaced, on each pass.
                         For m = 1 To 5     '1 rohstoffpreis formel
-                            If CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = False Then
-                                HeatPumps(e).zuschlag(k, i).Items(1).aww(m) = Format(HeatPumps(e).zuschlag(k, i).ValuesD(0), "0.00#") + " " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp + "/m" & Chr(178) & "" 'formel
-                                HeatPumps(e).zuschlag(k, i).Items(1).awx(m) = HeatPumps(e).zuschlag(k, i).Items(1).awx(m) + StringTable.TextTable245(m) + "[=]" + Format(HeatPumps(e).zuschlag(k, i).ValuesC(0), "0.000#") _
-                                + " = " + Format(CashflowLoader.Schedule(k, 1).bwd(1).bts(i), "0.00# " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp + "/m" & Chr(178) & StringResources.LabelSet3(FormTextLoader.StepCounter)) + "" 'formel
-                            ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = True Then
-                                HeatPumps(e).zuschlag(k, i).Items(1).aww(m) = Format(HeatPumps(e).zuschlag(k, i).ValuesD(0) * 100.0#, "0.00#") + " " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq + "/m" & Chr(178) & "" 'formel
-                                HeatPumps(e).zuschlag(k, i).Items(1).awx(m) = HeatPumps(e).zuschlag(k, i).Items(1).awx(m) + StringTable.TextTable245(m) + "[=]" + Format(HeatPumps(e).zuschlag(k, i).ValuesC(0), "0.000#") _
-                                + " = " + Format(CashflowLoader.Schedule(k, 1).bwd(1).bts(i) * 100.0#, "0.00# " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq + "/m" & Chr(178) & StringResources.LabelSet3(FormTextLoader.StepCounter)) + ""                       'formel
+                            If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
+                                HeatPumps(e).zuschlag(k, i).Items(1).TextsB(m) = Format(HeatPumps(e).zuschlag(k, i).ValuesD(0), "0.00#") + " " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name + "/m" & Chr(178) & "" 'formel
+                                HeatPumps(e).zuschlag(k, i).Items(1).TextsC(m) = HeatPumps(e).zuschlag(k, i).Items(1).TextsC(m) + StringTable.TextTable245(m) + "[=]" + Format(HeatPumps(e).zuschlag(k, i).ValuesC(0), "0.000#") _
+                                + " = " + Format(CashflowLoader.Schedule(k, 1).Tranches(1).Factors(i), "0.00# " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name + "/m" & Chr(178) & StringResources.LabelSet3(FormTextLoader.StepCounter)) + "" 'formel
+                            ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = True Then
+                                HeatPumps(e).zuschlag(k, i).Items(1).TextsB(m) = Format(HeatPumps(e).zuschlag(k, i).ValuesD(0) * 100.0#, "0.00#") + " " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit + "/m" & Chr(178) & "" 'formel
+                                HeatPumps(e).zuschlag(k, i).Items(1).TextsC(m) = HeatPumps(e).zuschlag(k, i).Items(1).TextsC(m) + StringTable.TextTable245(m) + "[=]" + Format(HeatPumps(e).zuschlag(k, i).ValuesC(0), "0.000#") _
+                                + " = " + Format(CashflowLoader.Schedule(k, 1).Tranches(1).Factors(i) * 100.0#, "0.00# " + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit + "/m" & Chr(178) & StringResources.LabelSet3(FormTextLoader.StepCounter)) + ""                       'formel
                             End If
                         Next
                     End If

@@ -820,7 +820,7 @@ Module CALDEFEN_Anlagen
 
         Catch ex As Exception
             ' On failure the project is marked closed and released, not only reported.
-            FormDataStore.State.ProjectOpen = False
+            FormDataStore.State.IsValid = False
             FormValidation.ApplyDisplayState(False)
             ProjectLoader.Release()
             MsgBox("Fehler", MsgBoxStyle.Critical, ApplicationHost.GetForms().VLB_Zeitreihendarstellung_Energie.Text)
@@ -833,7 +833,7 @@ Module CALDEFEN_Anlagen
     End Sub
 
     ''' <summary>
-    ''' Rebuilds CurrentPortfolio for FormDataStore.State.HouseholdNumber from the tables
+    ''' Rebuilds CurrentPortfolio for FormDataStore.State.ActiveRunId from the tables
     ''' SavePlantData writes. Detail rows are matched by anlagenummer = i, so plants must have been
     ''' saved with indices 1..anzahlanlagen.
     ''' </summary>
@@ -848,7 +848,7 @@ Module CALDEFEN_Anlagen
         CurrentPortfolio = New gesamtanlagentyp
         Dim reader As SQLite.SQLiteDataReader
         Try
-            command.CommandText = "Select count(*) FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.HouseholdNumber & yd
+            command.CommandText = "Select count(*) FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & yd
             reader = command.ExecuteReader()
             Do While reader.Read
                 CurrentPortfolio.anzahlanlagen = reader.GetInt32(0)
@@ -857,7 +857,7 @@ Module CALDEFEN_Anlagen
 
             ReDim CurrentPortfolio.anlagen(CurrentPortfolio.anzahlanlagen)
 
-            command.CommandText = "Select * FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.HouseholdNumber & yd
+            command.CommandText = "Select * FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & yd
             reader = command.ExecuteReader()
             Do While reader.Read
                 j = reader.GetInt32(0)
@@ -873,7 +873,7 @@ Module CALDEFEN_Anlagen
             For i = 1 To CurrentPortfolio.anzahlanlagen
                 Select Case CurrentPortfolio.anlagen(i).gruppe
                     Case 1 'Kessel
-                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, leistung, nutzungsgradhi, anschaffungskosten, einmalfoerderung, wartungkostenjahr, regelbarbisauf, leistungsaufnahmestromstandby, leistungsaufnahmestrombetrieb, warmwasserbereitungintegriert, warmwasser_leistung, warmwasser_nutzungsgradhi, warmwasser_speicherkapazitaet, brennstoff FROM kessel WHERE haushaltnummer = " & FormDataStore.State.HouseholdNumber & " AND anlagenummer = " & i & yd
+                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, leistung, nutzungsgradhi, anschaffungskosten, einmalfoerderung, wartungkostenjahr, regelbarbisauf, leistungsaufnahmestromstandby, leistungsaufnahmestrombetrieb, warmwasserbereitungintegriert, warmwasser_leistung, warmwasser_nutzungsgradhi, warmwasser_speicherkapazitaet, brennstoff FROM kessel WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & yd
                         reader = command.ExecuteReader()
                         Do While reader.Read
                             ' Each group's details go into that module's current record first and
@@ -900,7 +900,7 @@ Module CALDEFEN_Anlagen
                         CALDEFEN_Kessel.SaveBoilerToPlant(i, False)
 
                     Case 2 'Kälte
-                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung FROM referenzkaelte WHERE haushaltnummer = " & FormDataStore.State.HouseholdNumber & " AND anlagenummer = " & i & yd
+                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung FROM referenzkaelte WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & yd
                         reader = command.ExecuteReader()
                         Do While reader.Read
                             CALDEFEN_Referenz_Kaelte.CurrentRefrigeration = New CALDEFEN_Referenz_Kaelte.referenzkaeltetyp
@@ -921,7 +921,7 @@ Module CALDEFEN_Anlagen
                         CALDEFEN_Referenz_Kaelte.SaveRefrigerationToPlant(i, False)
 
                     Case 3 'Fernwärmeanbindung
-                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung, warmwasserbereitungintegriert FROM fernwaermeanbindung WHERE haushaltnummer = " & FormDataStore.State.HouseholdNumber & " AND anlagenummer = " & i & yd
+                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung, warmwasserbereitungintegriert FROM fernwaermeanbindung WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & yd
                         reader = command.ExecuteReader()
                         Do While reader.Read
                             CALDEFEN_Fernwaermeanbindung.CurrentConnection = New CALDEFEN_Fernwaermeanbindung.fernwaermeanbindungtyp

@@ -71,7 +71,7 @@ Module CALDEFEN_Fernwaermeanbindung
             .__n78ceffe687589b498037db67.SelectedIndex = -1
             .__n78ceffe687589b498037db67.SelectedIndex = CurrentConnection.inbetriebnahme_art - 1
             .__nf7556547e93a93b7b6f2c005.Value = CurrentConnection.inbetriebnahme_datum       'Inbetriebnahmedatum
-            .__n422363a542419c8755268f9b.Checked = CALDEFEN_Kessel.CurrentBoiler.warmwasserbereitungintegriert
+            .__n422363a542419c8755268f9b.Checked = CurrentConnection.warmwasserbereitungintegriert
 
         End With
 
@@ -233,8 +233,8 @@ Module CALDEFEN_Fernwaermeanbindung
 
         ' Defaults come from PriceTable record 18. The array holds only the base value until
         ' LoadConnection extends it.
-        CurrentConnection.arbeitspreis(0) = PriceTable.Records(18).bbt(0)
-        CurrentConnection.steigerungsrate = PriceTable.Records(18).bck
+        CurrentConnection.arbeitspreis(0) = PriceTable.Records(18).Prices(0)
+        CurrentConnection.steigerungsrate = PriceTable.Records(18).InterestRate
 
         ' 3 corresponds to combo box index 2.
         CurrentConnection.inbetriebnahme_art = 3                'Inbetriebnahmeart, jeweiliges Jahr (Bau usw. )

@@ -35,7 +35,7 @@ Module CALDEFEN_Hersteller
     Public Sub PopulateManufacturerComboBox()
 
         ' Herstellerauswahlbox füllen
-        With ApplicationHost.GetForms.kxm
+        With ApplicationHost.GetForms.BRIRARIX_Hersteller
             .ManufacturerComboBox.Items.Clear()
             .ManufacturerComboBox.Items.Add(StringResources.MessageTable054(FormTextLoader.StepCounter))
 
@@ -63,27 +63,27 @@ Module CALDEFEN_Hersteller
         ' are always default after saving.
         CurrentManufacturer = New herstellertyp
 
-        CurrentManufacturer.name = ApplicationHost.GetForms.kxm.FirstTextBox.Text            ' Name
-        CurrentManufacturer.strasse = ApplicationHost.GetForms.kxm.SecondTextBox.Text           ' Strasse
+        CurrentManufacturer.name = ApplicationHost.GetForms.BRIRARIX_Hersteller.FirstTextBox.Text            ' Name
+        CurrentManufacturer.strasse = ApplicationHost.GetForms.BRIRARIX_Hersteller.SecondTextBox.Text           ' Strasse
         ' The textbox-to-field mapping (Fifth = PLZ, Fourth = Ort, Third = Land) must stay
         ' identical to the one in ShowManufacturerDetails.
-        CurrentManufacturer.PostalCode = ApplicationHost.GetForms.kxm.FifthTextBox.Text              ' PLZ
-        CurrentManufacturer.City = ApplicationHost.GetForms.kxm.FourthTextBox.Text              ' Ort
-        CurrentManufacturer.land = ApplicationHost.GetForms.kxm.ThirdTextBox.Text              ' Land
-        CurrentManufacturer.telefon = ApplicationHost.GetForms.kxm.SeventhTextBox.Text          ' Telefon
-        CurrentManufacturer.internet = ApplicationHost.GetForms.kxm.EighthTextBox.Text          ' Internet
+        CurrentManufacturer.PostalCode = ApplicationHost.GetForms.BRIRARIX_Hersteller.FifthTextBox.Text              ' PLZ
+        CurrentManufacturer.City = ApplicationHost.GetForms.BRIRARIX_Hersteller.FourthTextBox.Text              ' Ort
+        CurrentManufacturer.land = ApplicationHost.GetForms.BRIRARIX_Hersteller.ThirdTextBox.Text              ' Land
+        CurrentManufacturer.telefon = ApplicationHost.GetForms.BRIRARIX_Hersteller.SeventhTextBox.Text          ' Telefon
+        CurrentManufacturer.internet = ApplicationHost.GetForms.BRIRARIX_Hersteller.EighthTextBox.Text          ' Internet
 
         ' nummer 0 marks a manufacturer entered by hand. Any other index takes the stored number
         ' of the listed manufacturer.
-        If ApplicationHost.GetForms.kxm.ManufacturerComboBox.SelectedIndex = 0 Then
+        If ApplicationHost.GetForms.BRIRARIX_Hersteller.ManufacturerComboBox.SelectedIndex = 0 Then
             CurrentManufacturer.nummer = 0
         Else
-            CurrentManufacturer.nummer = ManufacturerList(ApplicationHost.GetForms.kxm.ManufacturerComboBox.SelectedIndex).nummer
+            CurrentManufacturer.nummer = ManufacturerList(ApplicationHost.GetForms.BRIRARIX_Hersteller.ManufacturerComboBox.SelectedIndex).nummer
         End If
 
         ' Hide rather than Close ends ShowDialog but keeps the form instance and its controls for
         ' the next call.
-        ApplicationHost.GetForms.kxm.Hide()
+        ApplicationHost.GetForms.BRIRARIX_Hersteller.Hide()
 
     End Sub
 
@@ -93,9 +93,9 @@ Module CALDEFEN_Hersteller
         Dim hersteller As herstellertyp
         Dim herstellerw As Integer
 
-        herstellerw = ApplicationHost.GetForms.kxm.ManufacturerComboBox.SelectedIndex
+        herstellerw = ApplicationHost.GetForms.BRIRARIX_Hersteller.ManufacturerComboBox.SelectedIndex
 
-        With ApplicationHost.GetForms.kxm
+        With ApplicationHost.GetForms.BRIRARIX_Hersteller
 
             ' wenn leerer Hersteller ausgewählt wurde
             Select Case herstellerw
@@ -142,7 +142,7 @@ Module CALDEFEN_Hersteller
             dbcmd.Parameters.AddWithValue("@land", If(CurrentManufacturer.land, String.Empty))
             dbcmd.Parameters.AddWithValue("@telefon", If(CurrentManufacturer.telefon, String.Empty))
             dbcmd.Parameters.AddWithValue("@internet", If(CurrentManufacturer.internet, String.Empty))
-            dbcmd.Parameters.AddWithValue("@status", CStr(FormDataStore.State.cfx))
+            dbcmd.Parameters.AddWithValue("@status", CStr(FormDataStore.State.ActiveRunId))
 
             dbread = dbcmd.ExecuteReader
 
@@ -242,7 +242,7 @@ Module CALDEFEN_Hersteller
                 ReDim anla(anlw).hersteller_liste(anla(anlw).anzahlhersteller)
             Else
                 ' With zero rows, hersteller_liste is left unchanged and only a warning is shown.
-                MsgBox(StringResources.dsc(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.kzr.Text)
+                MsgBox(StringResources.dsc(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
                 dbconn.Close()
                 Exit Sub
             End If
@@ -270,7 +270,7 @@ Module CALDEFEN_Hersteller
                     ' Column 7 is an index into RecordLoader.Records. If the lookup fails, land
                     ' stays Nothing and the row is still loaded.
                     Try
-                        .land = RecordLoader.Records(dbread.GetInt32(7)).cnw(FormTextLoader.StepCounter)       ' Land
+                        .land = RecordLoader.Records(dbread.GetInt32(7)).Values(FormTextLoader.StepCounter)       ' Land
                     Catch
 
                     End Try

@@ -96,33 +96,33 @@ Module CALDEFEN_Kessel
             End If
         End If
 
-        With ApplicationHost.GetForms().kxn
+        With ApplicationHost.GetForms().BRIRARIX_Kessel
             ' The two indices ride along in form fields so the dialog's own handlers can pass them
             ' back to the save routine.
-            .__ndd60031605456f7cb435384a.Text = CStr(_ANa)
-            .__nf8a9fd689a59ea0cca0ceb17.Text = CStr(_ANl)
-            .__n2ac001618706f72bc2815f9b.Checked = True
+            .Label1.Text = CStr(_ANa)
+            .Label3.Text = CStr(_ANl)
+            .RadioButton2.Checked = True
 
             ' The title looks up the fuel record, so brennstoff must be a valid index into
             ' PriceTable.Records.
-            .Text = StringTable2.chy(643496964) & PriceTable.Records(CurrentBoiler.brennstoff).bbq(FormTextLoader.StepCounter) & StringTable2.chy(643498663)
-            .__n6b74faa43387407cdc0af56d.Text = CurrentBoiler.bezeichnung
-            .__nab2750c65ba4c731d65b8b43.Text = Format(CurrentBoiler.leistung, StringTable2.chy(643499731))
-            .__n81a98a359466f6648129a50e.Text = Format(CurrentBoiler.EfficiencyHi * 100, StringTable2.chy(643499731))
-            .__n46ff40872007f812a3c4d5da.Text = Format(CurrentBoiler.anschaffungskosten, StringTable2.chy(643499731))
+            .Text = StringTable2.chy(643496964) & PriceTable.Records(CurrentBoiler.brennstoff).Names(FormTextLoader.StepCounter) & StringTable2.chy(643498663)
+            .TextBox1.Text = CurrentBoiler.bezeichnung
+            .TextBox2.Text = Format(CurrentBoiler.leistung, StringTable2.chy(643499731))
+            .TextBox3.Text = Format(CurrentBoiler.EfficiencyHi * 100, StringTable2.chy(643499731))
+            .TextBox4.Text = Format(CurrentBoiler.anschaffungskosten, StringTable2.chy(643499731))
             'inbetriebnahme
-            If .__n380c6cdd6736fc17d84ec10e.Items.Count = 0 Then
-                .__n380c6cdd6736fc17d84ec10e.Items.Add(StringTable2.chy(643496523))
-                .__n380c6cdd6736fc17d84ec10e.Items.Add(StringTable2.chy(643496470))
-                .__n380c6cdd6736fc17d84ec10e.Items.Add(StringTable2.chy(643496662))
-                .__n380c6cdd6736fc17d84ec10e.Items.Add(StringTable2.chy(643496609))
-                .__n380c6cdd6736fc17d84ec10e.Items.Add(StringTable2.chy(643497302))
+            If .ComboBox1.Items.Count = 0 Then
+                .ComboBox1.Items.Add(StringTable2.chy(643496523))
+                .ComboBox1.Items.Add(StringTable2.chy(643496470))
+                .ComboBox1.Items.Add(StringTable2.chy(643496662))
+                .ComboBox1.Items.Add(StringTable2.chy(643496609))
+                .ComboBox1.Items.Add(StringTable2.chy(643497302))
             End If
             ' When _laden is True, the selection and date already on the form are left untouched.
             If _laden = False Then
-                .__n380c6cdd6736fc17d84ec10e.SelectedIndex = -1 'Sonderlocke um Wechsel des aktuellen Textfeldes zu sehen.
-                .__n380c6cdd6736fc17d84ec10e.SelectedIndex = CurrentBoiler.inbetriebnahme_art - 1
-                .__na8ff225e3f7be24da94b81d4.Value = CurrentBoiler.inbetriebnahme_datum
+                .ComboBox1.SelectedIndex = -1 'Sonderlocke um Wechsel des aktuellen Textfeldes zu sehen.
+                .ComboBox1.SelectedIndex = CurrentBoiler.inbetriebnahme_art - 1
+                .DateTimePicker1.Value = CurrentBoiler.inbetriebnahme_datum
             End If
         End With
 
@@ -144,7 +144,7 @@ Module CALDEFEN_Kessel
 
 
         If _Bearbeitung_anzeigen = True Then
-            ApplicationHost.GetForms().kxn.ShowDialog()
+            ApplicationHost.GetForms().BRIRARIX_Kessel.ShowDialog()
         End If
     End Sub
 
@@ -154,13 +154,13 @@ Module CALDEFEN_Kessel
     ''' </summary>
     Public Sub ReadBoilerForm()
         Utilities2.IsLocked = False
-        CurrentBoiler.bezeichnung = ApplicationHost.GetForms().kxn.__n6b74faa43387407cdc0af56d.Text
-        CurrentBoiler.leistung = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxn.__nab2750c65ba4c731d65b8b43.Text)
-        CurrentBoiler.EfficiencyHi = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxn.__n81a98a359466f6648129a50e.Text) / 100
+        CurrentBoiler.bezeichnung = ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox1.Text
+        CurrentBoiler.leistung = NumericParsing.ParseDouble(ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox2.Text)
+        CurrentBoiler.EfficiencyHi = NumericParsing.ParseDouble(ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox3.Text) / 100
         If CurrentBoiler.EfficiencyHi = 0.0 Then
             Utilities2.IsLocked = True
         End If
-        CurrentBoiler.anschaffungskosten = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxn.__n46ff40872007f812a3c4d5da.Text)
+        CurrentBoiler.anschaffungskosten = NumericParsing.ParseDouble(ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox4.Text)
         CurrentBoiler.einmalfoerderung = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox11.Text)
         CurrentBoiler.wartungkostenjahr = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox12.Text)
         CurrentBoiler.regelbarbisauf = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox21.Text) / 100
@@ -180,14 +180,14 @@ Module CALDEFEN_Kessel
         CurrentBoiler.warmwasser_speicherkapazitaet = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox26.Text)
 
         ' An empty selection (-1) yields 0.
-        CurrentBoiler.inbetriebnahme_art = ApplicationHost.GetForms().kxn.__n380c6cdd6736fc17d84ec10e.SelectedIndex + 1
-        CurrentBoiler.inbetriebnahme_datum = ApplicationHost.GetForms().kxn.__na8ff225e3f7be24da94b81d4.Value
+        CurrentBoiler.inbetriebnahme_art = ApplicationHost.GetForms().BRIRARIX_Kessel.ComboBox1.SelectedIndex + 1
+        CurrentBoiler.inbetriebnahme_datum = ApplicationHost.GetForms().BRIRARIX_Kessel.DateTimePicker1.Value
 
 
         If Utilities2.IsLocked = True Then
-            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr.Text)
+            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
         Else
-            ApplicationHost.GetForms().kxn.Hide()
+            ApplicationHost.GetForms().BRIRARIX_Kessel.Hide()
         End If
     End Sub
 
@@ -309,36 +309,36 @@ Module CALDEFEN_Kessel
         End With
 
         If _Bearbeitung_anzeigen = True Then
-            ApplicationHost.GetForms().kxn.Close()
+            ApplicationHost.GetForms().BRIRARIX_Kessel.Close()
             RefreshPlantGrid()
         End If
     End Sub
     Public Sub SetPriceFieldsEnabled(ByVal _Enabled As Boolean)
-        ApplicationHost.GetForms().kxn.__n46ff40872007f812a3c4d5da.Enabled = _Enabled
+        ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox4.Enabled = _Enabled
         ApplicationHost.GetForms().kxo.TextBox11.Enabled = _Enabled
     End Sub
 
     ''' <summary>
-    ''' Converts the Hi-based efficiency with the fuel record's bcm, then derives fuel per full-load
-    ''' hour. Example: output 20, Hi 0.98 and bcm 1.1 give Ho ≈ 0.891 and about 22.45 per full-load
+    ''' Converts the Hi-based efficiency with the fuel record's Density, then derives fuel per full-load
+    ''' hour. Example: output 20, Hi 0.98 and Density 1.1 give Ho ≈ 0.891 and about 22.45 per full-load
     ''' hour.
     ''' </summary>
     Public Sub ComputeBoilerEfficiency(_ANa As Integer)
         With CurrentPortfolio.anlagen(_ANa)
             '------------------------Brennstoffeinsatz Heizung------------------------------------------------------------
-            .basiskessel.EfficiencyHo = .basiskessel.EfficiencyHi / PriceTable.Records(.basiskessel.brennstoff).bcm
+            .basiskessel.EfficiencyHo = .basiskessel.EfficiencyHi / PriceTable.Records(.basiskessel.brennstoff).Density
             .basiskessel.brennstoffeinsatzvollestunde = .basiskessel.leistung / .basiskessel.EfficiencyHo
 
             '------------------------Brennstoffeinsatz Warmwasser-------------------------------------------------------
             If .basiskessel.warmwasserbereitungintegriert = True Then
-                .basiskessel.warmwasser_nutzungsgradho = .basiskessel.warmwasser_nutzungsgradhi / PriceTable.Records(.basiskessel.brennstoff).bcm
+                .basiskessel.warmwasser_nutzungsgradho = .basiskessel.warmwasser_nutzungsgradhi / PriceTable.Records(.basiskessel.brennstoff).Density
                 .basiskessel.warmwasser_brennstoffeinsatzvollestunde = .basiskessel.warmwasser_leistung / .basiskessel.warmwasser_nutzungsgradho
             End If
         End With
     End Sub
 
     ''' <summary>
-    ''' The first query sizes cew from the count in its row. The second fills cew from index 1. Rows
+    ''' The first query sizes ZoneModels from the count in its row. The second fills ZoneModels from index 1. Rows
     ''' beyond that count raise an error, which ends up in the message box.
     ''' </summary>
     Public Sub LoadBoilerRecords(_ANl As Integer)
@@ -357,8 +357,8 @@ Module CALDEFEN_Kessel
             r = cm.ExecuteReader
             While r.Read()
                 ' If several rows come back, the last one wins and the array is resized again.
-                FormDataStore.Parameters(0).cev = r.GetInt32(0)
-                ReDim FormDataStore.Parameters(0).cew(FormDataStore.Parameters(0).cev)
+                FormDataStore.Parameters(0).StorageStateIndex = r.GetInt32(0)
+                ReDim FormDataStore.Parameters(0).ZoneModels(FormDataStore.Parameters(0).StorageStateIndex)
             End While
             r.Close()
 
@@ -369,7 +369,7 @@ Module CALDEFEN_Kessel
             r = cm.ExecuteReader
             While r.Read()
                 i += 1
-                With FormDataStore.Parameters(0).cew(i)
+                With FormDataStore.Parameters(0).ZoneModels(i)
                     .Name = r.GetString(0)
                     ' The stored volume is scaled by Utilities2.Balance on every load.
                     .Volume = r.GetDecimal(1) * Utilities2.Balance

@@ -44,8 +44,8 @@ Module CALDEFEN_Waermepumpe
         Dim tempid As Integer
         Dim tempkontrol() As Control, tempkontrol_1() As Control
 
-        If Global.ManufacturerList.ManufacturerCount = 0 Then
-            Global.ManufacturerList.LoadManufacturerList(0)
+        If Global.WindowsApplication1.ManufacturerList.ManufacturerCount = 0 Then
+            Global.WindowsApplication1.ManufacturerList.LoadManufacturerList(0)
         End If
 
         CALDEFEN_Hersteller.ManufacturerList = CALDEFEN_Anlagen.PlantKinds(13).hersteller_liste 'Wärmepumpe=Id 13
@@ -628,7 +628,7 @@ Module CALDEFEN_Waermepumpe
         Try
             verbindung.Open()
             befehl.Connection = verbindung
-            befehl.CommandText = "SELECT count(*) FROM heizung_waermepumpe WHERE rechnungid=" & FormDataStore.State.cfx & ";"
+            befehl.CommandText = "SELECT count(*) FROM heizung_waermepumpe WHERE rechnungid=" & FormDataStore.State.ActiveRunId & ";"
             zeile = befehl.ExecuteReader
             Do While zeile.Read
                 PumpCount = zeile.GetInt32(0)
@@ -642,7 +642,7 @@ Module CALDEFEN_Waermepumpe
                 Exit Sub
             End If
 
-            befehl.CommandText = "SELECT * FROM heizung_waermepumpe WHERE rechnungid=" & FormDataStore.State.cfx & " ORDER BY position;"
+            befehl.CommandText = "SELECT * FROM heizung_waermepumpe WHERE rechnungid=" & FormDataStore.State.ActiveRunId & " ORDER BY position;"
             zeile = befehl.ExecuteReader
             Do While zeile.Read
                 tempint = tempint + 1

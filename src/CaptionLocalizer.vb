@@ -13,13 +13,13 @@ Friend Module CaptionLocalizer
     Sub ApplyCaptionSet1()
         Dim _Flastganggenerator As WindowsApplication1.FLastgangGenerator = ApplicationHost.GetForms().FLastgangGenerator
         With _Flastganggenerator
-            .GetLabel4().Text = StringTable2.GetString(643543571)
+            .Label4.Text = StringTable2.GetString(643543571)
             ' Label52 uses this key in sets 1, 2 and 4, and sets 3 and 5 share another key.
             ' Changing the table entry behind either key changes several sets at once.
-            .GetLabel52().Text = StringTable2.GetString(643544365)
-            .GetLabel72().Text = StringTable2.GetString(643544329)
-            .GetLabel12().Text = StringTable2.GetString(643544560)
-            .GetLabel172().Text = StringTable2.GetString(643544527)
+            .Label52.Text = StringTable2.GetString(643544365)
+            .Label72.Text = StringTable2.GetString(643544329)
+            .Label12.Text = StringTable2.GetString(643544560)
+            .Label172.Text = StringTable2.GetString(643544527)
             ' LabelSlot11, LabelSlot13 and LabelSlot45 use the same keys in sets 1 to 4, and only
             ' set 5 gives them their own. Giving one of these a set-specific caption needs a new
             ' key in that routine, not an edit of the shared entry.
@@ -32,8 +32,8 @@ Friend Module CaptionLocalizer
             .LabelSlot30.Text = StringTable2.GetString(643544157)
             .LabelSlot38.Text = StringTable2.GetString(643544132)
             .LabelSlot45.Text = StringTable2.GetString(643544111)
-            .GetButton62().Text = StringTable2.GetString(643349222)
-            .GetButton14().Text = StringTable2.GetString(643349158)
+            .Button62.Text = StringTable2.GetString(643349222)
+            .Button14.Text = StringTable2.GetString(643349158)
         End With
         ' This clears only the local variable. It does not close or dispose the form, and the
         ' captions just written stay on its controls.
@@ -87,11 +87,11 @@ Friend Module CaptionLocalizer
     Sub ApplyCaptionSet2()
         Dim _Flastganggenerator As WindowsApplication1.FLastgangGenerator = ApplicationHost.GetForms().FLastgangGenerator
         With _Flastganggenerator
-            .GetLabel4().Text = StringTable2.GetString(643349857)
-            .GetLabel52().Text = StringTable2.GetString(643544365)
-            .GetLabel72().Text = StringTable2.GetString(643418359)
-            .GetLabel12().Text = StringTable2.GetString(643544560)
-            .GetLabel172().Text = StringTable2.GetString(643544527)
+            .Label4.Text = StringTable2.GetString(643349857)
+            .Label52.Text = StringTable2.GetString(643544365)
+            .Label72.Text = StringTable2.GetString(643418359)
+            .Label12.Text = StringTable2.GetString(643544560)
+            .Label172.Text = StringTable2.GetString(643544527)
             .LabelSlot11.Text = StringTable2.GetString(643544502)
             .LabelSlot13.Text = StringTable2.GetString(643544488)
             .LabelSlot17.Text = StringTable2.GetString(643420403)
@@ -100,8 +100,8 @@ Friend Module CaptionLocalizer
             .LabelSlot30.Text = StringTable2.GetString(643421423)
             .LabelSlot38.Text = StringTable2.GetString(643544132)
             .LabelSlot45.Text = StringTable2.GetString(643544111)
-            .GetButton62().Text = StringTable2.GetString(643349851)
-            .GetButton14().Text = StringTable2.GetString(643349789)
+            .Button62.Text = StringTable2.GetString(643349851)
+            .Button14.Text = StringTable2.GetString(643349789)
         End With
         _Flastganggenerator = Nothing
         Dim _Details As WindowsApplication1.FLastgangGeneratorDetails = ApplicationHost.GetForms().FLastgangGeneratorDetails
@@ -148,11 +148,11 @@ Friend Module CaptionLocalizer
     Sub ApplyCaptionSet3()
         Dim _Flastganggenerator As WindowsApplication1.FLastgangGenerator = ApplicationHost.GetForms().FLastgangGenerator
         With _Flastganggenerator
-            .GetLabel4().Text = StringTable2.GetString(643350324)
-            .GetLabel52().Text = StringTable2.GetString(643350318)
-            .GetLabel72().Text = StringTable2.GetString(643350304)
-            .GetLabel12().Text = StringTable2.GetString(643350295)
-            .GetLabel172().Text = StringTable2.GetString(643544527)
+            .Label4.Text = StringTable2.GetString(643350324)
+            .Label52.Text = StringTable2.GetString(643350318)
+            .Label72.Text = StringTable2.GetString(643350304)
+            .Label12.Text = StringTable2.GetString(643350295)
+            .Label172.Text = StringTable2.GetString(643544527)
             .LabelSlot11.Text = StringTable2.GetString(643544502)
             .LabelSlot13.Text = StringTable2.GetString(643544488)
             ' This LabelSlot17 key appears only in this set.
@@ -161,8 +161,8 @@ Friend Module CaptionLocalizer
             .LabelSlot30.Text = StringTable2.GetString(643421423)
             .LabelSlot38.Text = StringTable2.GetString(643350275)
             .LabelSlot45.Text = StringTable2.GetString(643544111)
-            .GetButton62().Text = StringTable2.GetString(643350517)
-            .GetButton14().Text = StringTable2.GetString(643350120)
+            .Button62.Text = StringTable2.GetString(643350517)
+            .Button14.Text = StringTable2.GetString(643350120)
         End With
         _Flastganggenerator = Nothing
         Dim _Details As WindowsApplication1.FLastgangGeneratorDetails = ApplicationHost.GetForms().FLastgangGeneratorDetails
@@ -209,11 +209,11 @@ Friend Module CaptionLocalizer
     Sub ApplyCaptionSet4()
         Dim _Flastganggenerator As WindowsApplication1.FLastgangGenerator = ApplicationHost.GetForms().FLastgangGenerator
         With _Flastganggenerator
-            .GetLabel4().Text = StringTable2.GetString(643418365)
-            .GetLabel52().Text = StringTable2.GetString(643544365)
-            .GetLabel72().Text = StringTable2.GetString(643418359)
-            .GetLabel12().Text = StringTable2.GetString(643544560)
-            .GetLabel172().Text = StringTable2.GetString(643346483)
+            .Label4.Text = StringTable2.GetString(643418365)
+            .Label52.Text = StringTable2.GetString(643544365)
+            .Label72.Text = StringTable2.GetString(643418359)
+            .Label12.Text = StringTable2.GetString(643544560)
+            .Label172.Text = StringTable2.GetString(643346483)
             .LabelSlot11.Text = StringTable2.GetString(643544502)
             .LabelSlot13.Text = StringTable2.GetString(643544488)
             .LabelSlot17.Text = StringTable2.GetString(643544448)
@@ -222,8 +222,8 @@ Friend Module CaptionLocalizer
             ' This LabelSlot38 key appears only in this set.
             .LabelSlot38.Text = StringTable2.GetString(643418290)
             .LabelSlot45.Text = StringTable2.GetString(643544111)
-            .GetButton62().Text = StringTable2.GetString(643346463)
-            .GetButton14().Text = StringTable2.GetString(643346657)
+            .Button62.Text = StringTable2.GetString(643346463)
+            .Button14.Text = StringTable2.GetString(643346657)
         End With
         _Flastganggenerator = Nothing
         Dim _Details As WindowsApplication1.FLastgangGeneratorDetails = ApplicationHost.GetForms().FLastgangGeneratorDetails
@@ -271,11 +271,11 @@ Friend Module CaptionLocalizer
     Sub ApplyCaptionSet5()
         Dim _Flastganggenerator As WindowsApplication1.FLastgangGenerator = ApplicationHost.GetForms().FLastgangGenerator
         With _Flastganggenerator
-            .GetLabel4().Text = StringTable2.GetString(643347013)
-            .GetLabel52().Text = StringTable2.GetString(643350318)
-            .GetLabel72().Text = StringTable2.GetString(643347007)
-            .GetLabel12().Text = StringTable2.GetString(643346994)
-            .GetLabel172().Text = StringTable2.GetString(643346977)
+            .Label4.Text = StringTable2.GetString(643347013)
+            .Label52.Text = StringTable2.GetString(643350318)
+            .Label72.Text = StringTable2.GetString(643347007)
+            .Label12.Text = StringTable2.GetString(643346994)
+            .Label172.Text = StringTable2.GetString(643346977)
             .LabelSlot11.Text = StringTable2.GetString(643346971)
             .LabelSlot13.Text = StringTable2.GetString(643346958)
             .LabelSlot17.Text = StringTable2.GetString(643347197)
@@ -283,8 +283,8 @@ Friend Module CaptionLocalizer
             .LabelSlot30.Text = StringTable2.GetString(643347178)
             .LabelSlot38.Text = StringTable2.GetString(643347161)
             .LabelSlot45.Text = StringTable2.GetString(643347155)
-            .GetButton62().Text = StringTable2.GetString(643347141)
-            .GetButton14().Text = StringTable2.GetString(643347770)
+            .Button62.Text = StringTable2.GetString(643347141)
+            .Button14.Text = StringTable2.GetString(643347770)
         End With
         _Flastganggenerator = Nothing
         Dim _Details As WindowsApplication1.FLastgangGeneratorDetails = ApplicationHost.GetForms().FLastgangGeneratorDetails

@@ -98,6 +98,7 @@ Module CashflowLoader
         Dim IsCorrected As Boolean
         Dim Adjustment As Double
         Dim Finalized As Integer
+        Dim KeepOriginalText As Boolean
     End Structure
     ''' <summary>
     ''' One consumption band of a tariff, with its price factor.
@@ -173,6 +174,11 @@ Module CashflowLoader
         Dim IsEnabled As Boolean
         Dim Flagged As Boolean
         Dim Count As Integer
+        Dim FundingKind As Integer
+        Dim IsInvestmentGrant As Boolean
+        Dim IsRelative As Boolean
+        Dim MaxEligibleCost As Double
+        Dim ExcludesFossilHeating As Boolean
 
     End Structure
     ''' <summary>
@@ -201,7 +207,7 @@ Module CashflowLoader
 
         command = New SQLite.SQLiteCommand
 
-        connection.ConnectionString = Utilities2.ConnectionString
+        connection.ConnectionString = Utilities2.ServerAddress
         Try
             connection.Open()
             command.Connection = connection
@@ -252,10 +258,10 @@ Module CashflowLoader
                             If CatalogLoader.SelectedIndex = 3 Then
                                 Records(index).Tranches(1).Factor = reader.GetDecimal(11)
                             Else
-                                Records(index).Tranches(1).Factor = reader.GetDecimal(11) / CatalogLoader.Entries(3).bms * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                                Records(index).Tranches(1).Factor = reader.GetDecimal(11) / CatalogLoader.Entries(3).Price * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                             End If
                         Case Else
-                            Records(index).Tranches(1).Factor = reader.GetDecimal(11) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                            Records(index).Tranches(1).Factor = reader.GetDecimal(11) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                     End Select
                 End If
 
@@ -279,10 +285,10 @@ Module CashflowLoader
                         If CatalogLoader.SelectedIndex = 3 Then
                             Records(index).Premium = reader.GetDecimal(26)
                         Else
-                            Records(index).Premium = reader.GetDecimal(26) / CatalogLoader.Entries(3).bms * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                            Records(index).Premium = reader.GetDecimal(26) / CatalogLoader.Entries(3).Price * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                         End If
                     Case Else
-                        Records(index).Premium = reader.GetDecimal(26) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                        Records(index).Premium = reader.GetDecimal(26) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 End Select
                 Records(index).IsCompounded = reader.GetBoolean(27)
                 Records(index).Spread = reader.GetDecimal(28)
@@ -335,10 +341,10 @@ Module CashflowLoader
                             ' significant digits.
                             Records(index).Margin = reader.GetDecimal(61)
                         Else
-                            Records(index).Margin = reader.GetDecimal(61) / CatalogLoader.Entries(3).bms * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                            Records(index).Margin = reader.GetDecimal(61) / CatalogLoader.Entries(3).Price * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                         End If
                     Case Else
-                        Records(index).Margin = reader.GetDecimal(61) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                        Records(index).Margin = reader.GetDecimal(61) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 End Select
                 Records(index).MarginAlt = reader.GetDecimal(62)
 
@@ -396,35 +402,35 @@ Module CashflowLoader
     End Sub
     ''' <summary>
     ''' Builds a price cell for every kept record and year. The steps run in this order: band text,
-    ''' premium switch, escalation, indexation, the cdd and cde factors, price table multipliers,
+    ''' premium switch, escalation, indexation, the MinFlowTemperature and MaxFlowTemperature factors, price table multipliers,
     ''' Adjust, Delta, display text. The order changes results.
     ''' </summary>
     Sub BuildSchedule()
-        ReDim Schedule(RecordCount, Utilities2.YearCount)
+        ReDim Schedule(RecordCount, Utilities2.StatusCode)
         ScheduleLength = RecordCount
         Dim yearIndex, baseYear, period, steps, yr, rec, lang, bucket, hour, startHour, price As Integer
-        ' With cbp set, escalation is based on year cbo from hour 1. Otherwise it uses the
+        ' With ShowYearSelector set, escalation is based on year YearSelection from hour 1. Otherwise it uses the
         ' selected year and the actual start hour, which also feeds the retro review steps.
-        If FormDataStore.Parameters(0).cbp Then
-            baseYear = FormDataStore.Parameters(0).cbo
+        If FormDataStore.Parameters(0).ShowYearSelector Then
+            baseYear = FormDataStore.Parameters(0).YearSelection
             startHour = 1
         Else
             baseYear = FormDataStore.SelectedYear
             startHour = FormDataStore.HourOffset
         End If
-        For yearIndex = 1 To Utilities2.YearCount
+        For yearIndex = 1 To Utilities2.StatusCode
             For rec = 1 To RecordCount
                 ' Records removed by these filters leave their cells at default values: Index 0,
                 ' TrancheCount 0, no arrays. Consumers have to skip such cells rather than index
                 ' into them.
-                If FormDataStore.Parameters(0).cbl And Records(rec).Kind = 8 Then Continue For
-                If FormDataStore.Parameters(0).cbm And Records(rec).Kind = 2 Then Continue For
-                If Not FormDataStore.Parameters(0).cca And Records(rec).Direction = 1 Then Continue For
-                If FormDataStore.Parameters(0).cca And Records(rec).Direction = -1 Then Continue For
-                If Not FormDataStore.Parameters(0).cbq And Records(rec).IsDiscounted Then Continue For
-                ' cbn keeps records with Offset 0 or 1, and otherwise keeps Offset 0 or -1. Offset
+                If FormDataStore.Parameters(0).UseGridCharge And Records(rec).Kind = 8 Then Continue For
+                If FormDataStore.Parameters(0).UseStorageCharge And Records(rec).Kind = 2 Then Continue For
+                If Not FormDataStore.Parameters(0).UseTariffC And Records(rec).Direction = 1 Then Continue For
+                If FormDataStore.Parameters(0).UseTariffC And Records(rec).Direction = -1 Then Continue For
+                If Not FormDataStore.Parameters(0).InvertMonitoring And Records(rec).IsDiscounted Then Continue For
+                ' UseDemandResponse keeps records with Offset 0 or 1, and otherwise keeps Offset 0 or -1. Offset
                 ' 0 is kept either way.
-                If FormDataStore.Parameters(0).cbn Then
+                If FormDataStore.Parameters(0).UseDemandResponse Then
                     If Records(rec).Offset = -1 Then Continue For
                 Else
                     If Records(rec).Offset = 1 Then Continue For
@@ -519,12 +525,12 @@ Module CashflowLoader
                 Schedule(rec, yearIndex).IsRevised = Records(rec).IsTaxable
                 Schedule(rec, yearIndex).Kind = Records(rec).Kind
                 If Records(rec).HasWindow Then
-                    ' Flagged is set from the calendar year WindowLimit onward. cdh overrides it
+                    ' Flagged is set from the calendar year WindowLimit onward. UseSummerMode overrides it
                     ' back to False.
                     If yearIndex + FormDataStore.SelectedYear - 1 >= Records(rec).WindowLimit Then
                         Schedule(rec, yearIndex).Flagged = True
                     End If
-                    If FormDataStore.Parameters(0).cdh Then
+                    If FormDataStore.Parameters(0).UseSummerMode Then
                         Schedule(rec, yearIndex).Flagged = False
                     End If
                 End If
@@ -562,7 +568,7 @@ Module CashflowLoader
                         ' the last year, so the two add up to one full year. CLng rounds half to
                         ' even. If YearCount is 1, only the first-year case applies.
                         Schedule(rec, yearIndex).Amount = CLng(Records(rec).Amount * (8760 - FormDataStore.HourOffset + 1) / 8760)
-                    Case Utilities2.YearCount
+                    Case Utilities2.StatusCode
                         ' HourOffset 1 means the run starts at the first hour. The final year is
                         ' then a full year, not zero hours.
                         If FormDataStore.HourOffset = 1 Then
@@ -589,11 +595,11 @@ Module CashflowLoader
                 If Records(rec).DeferralEnd <> 0 AndAlso FormDataStore.SelectedYear + yearIndex - 1 > Records(rec).DeferralEnd Then
                     Schedule(rec, yearIndex).Deadline = 8761
                 End If
-                ' Records starting before 2018 always get a base rate, chosen by cbn. Later
+                ' Records starting before 2018 always get a base rate, chosen by UseDemandResponse. Later
                 ' records get one only in Category 3.
                 Select Case Records(rec).StartYear
                     Case Is < 2018
-                        If FormDataStore.Parameters(0).cbn Then
+                        If FormDataStore.Parameters(0).UseDemandResponse Then
                             Schedule(rec, yearIndex).Adjust = Records(rec).AltBaseRate
                         Else
                             Schedule(rec, yearIndex).Adjust = Records(rec).BaseRate
@@ -601,19 +607,19 @@ Module CashflowLoader
                     Case Else
                         If Records(rec).Category = 3 Then
                             If Schedule(rec, yearIndex).Tier = 0 Then
-                                If FormDataStore.Parameters(0).cbn Then
+                                If FormDataStore.Parameters(0).UseDemandResponse Then
                                     Schedule(rec, yearIndex).Adjust = Records(rec).AltBaseRate
                                 Else
                                     Schedule(rec, yearIndex).Adjust = Records(rec).BaseRate
                                 End If
                             End If
-                            ' The loop is a lookup by position: Adjust takes bdd of the PriceTable
+                            ' The loop is a lookup by position: Adjust takes Discount of the PriceTable
                             ' entry whose index equals Tier. A Tier outside 1 to
                             ' PriceTable.RecordCount leaves Adjust at its earlier value, which is
                             ' 0 unless Tier is 0.
                             For price = 1 To PriceTable.RecordCount
                                 If Schedule(rec, yearIndex).Tier = price Then
-                                    Schedule(rec, yearIndex).Adjust = PriceTable.Records(price).bdd
+                                    Schedule(rec, yearIndex).Adjust = PriceTable.Records(price).Discount
                                 End If
                             Next
                         End If
@@ -621,13 +627,13 @@ Module CashflowLoader
                 Schedule(rec, yearIndex).Delta = Records(rec).MaxRate
                 Schedule(rec, yearIndex).IsPaused = Records(rec).IsCapped
                 ReDim Schedule(rec, yearIndex).Marks(9)
-                ' With cbp off, baseYear equals SelectedYear, so the right side is just yearIndex.
+                ' With ShowYearSelector off, baseYear equals SelectedYear, so the right side is just yearIndex.
                 ' Marks(0) is then set in year LastPeriod + 1, and Marks(p) one year later per
                 ' period.
                 If Records(rec).LastPeriod + 1 = yearIndex - FormDataStore.SelectedYear + baseYear Then
                     Schedule(rec, yearIndex).Marks(0) = True
                 End If
-                Select Case FormDataStore.Parameters(0).cbp
+                Select Case FormDataStore.Parameters(0).ShowYearSelector
                     Case False
                         For period = 1 To 9
                             If Records(rec).LastPeriod + 1 + period - 1 = yearIndex - FormDataStore.SelectedYear + baseYear Then
@@ -636,24 +642,24 @@ Module CashflowLoader
                         Next
                     Case True
                         For period = 1 To 9
-                            ' With cbp on, every period is marked in the same year as Marks(0).
+                            ' With ShowYearSelector on, every period is marked in the same year as Marks(0).
                             If Records(rec).LastPeriod + 1 = yearIndex - FormDataStore.SelectedYear + baseYear Then
                                 Schedule(rec, yearIndex).Marks(period) = True
                             End If
                         Next
                 End Select
-                ' Once the year is past LastPeriod + 1, or cdh is set and Premium is positive, the
+                ' Once the year is past LastPeriod + 1, or UseSummerMode is set and Premium is positive, the
                 ' record's Premium replaces the tranche factors. Only tranche 1 is written in that
-                ' case, so other tranches keep 0 for that period. With cbp off, baseYear equals
+                ' case, so other tranches keep 0 for that period. With ShowYearSelector off, baseYear equals
                 ' SelectedYear, and the test reduces to yearIndex > LastPeriod + 1.
-                If yearIndex + FormDataStore.SelectedYear - baseYear > Records(rec).LastPeriod + 1 OrElse (FormDataStore.Parameters(0).cdh And Records(rec).Premium > 0) Then
+                If yearIndex + FormDataStore.SelectedYear - baseYear > Records(rec).LastPeriod + 1 OrElse (FormDataStore.Parameters(0).UseSummerMode And Records(rec).Premium > 0) Then
                     Schedule(rec, yearIndex).Tranches(1).Factors(0) = Records(rec).Premium
                 Else
                     For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                         Schedule(rec, yearIndex).Tranches(bucket).Factors(0) = Records(rec).Tranches(bucket).Factor
                     Next
                 End If
-                Select Case FormDataStore.Parameters(0).cbp
+                Select Case FormDataStore.Parameters(0).ShowYearSelector
                     Case False
                         For period = 1 To 9
                             ' For period p the same switch happens p - 1 years later. Example:
@@ -732,11 +738,11 @@ Module CashflowLoader
                             For period = 1 To 9
                                 For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                                     If bucket > 1 OrElse Not Records(rec).SkipFirst Then
-                                        Select Case FormDataStore.Parameters(0).cbp
+                                        Select Case FormDataStore.Parameters(0).ShowYearSelector
                                             Case False
-                                                ' With cbp off, period p is escalated p - 1 years
+                                                ' With ShowYearSelector off, period p is escalated p - 1 years
                                                 ' beyond baseYear, so period 1 matches Factors(0).
-                                                ' With cbp on, every period uses the baseYear
+                                                ' With ShowYearSelector on, every period uses the baseYear
                                                 ' exponent and stays flat.
                                                 Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= Records(rec).Inflation ^ (period - 1 + baseYear - Records(rec).StartYear)
                                             Case True
@@ -770,7 +776,7 @@ Module CashflowLoader
                                 Next
                                 For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                                     If bucket > 1 OrElse Not Records(rec).SkipFirst Then
-                                        Select Case FormDataStore.Parameters(0).cbp
+                                        Select Case FormDataStore.Parameters(0).ShowYearSelector
                                             Case False
                                                 Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= Records(rec).Inflation ^ steps
                                             Case True
@@ -795,10 +801,10 @@ Module CashflowLoader
                     Next
                     For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                         If Records(rec).ApplyFactorA Then
-                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= FormDataStore.Parameters(0).cdd
+                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= FormDataStore.Parameters(0).MinFlowTemperature
                         End If
                         If Records(rec).ApplyFactorB Then
-                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= FormDataStore.Parameters(0).cde
+                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= FormDataStore.Parameters(0).MaxFlowTemperature
                         End If
                     Next
                     ' The text for each multiplier is appended only for period 0, and before the
@@ -809,47 +815,47 @@ Module CashflowLoader
                         For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                             If period = 0 Then
                                 For lang = 1 To 5
-                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                         Case False
-                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).bco, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period), StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).Minimum, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period), StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                         Case True
-                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).bco, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).Minimum, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                     End Select
                                 Next
                             End If
-                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= PriceTable.Records(Schedule(rec, yearIndex).Tier).bco
+                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= PriceTable.Records(Schedule(rec, yearIndex).Tier).Minimum
                         Next
                     End If
                     If Schedule(rec, yearIndex).ShowC Then
                         If period = 0 Then
                             For lang = 1 To 5
-                                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                     Case False
                                         ' The ShowC text quotes tranche 1 only, but the multiplier
                                         ' below is applied to every tranche.
-                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).bcp, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).Maximum, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                     Case True
-                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).bcp, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).Maximum, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                 End Select
                             Next
                         End If
                         For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
-                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= PriceTable.Records(Schedule(rec, yearIndex).Tier).bcp
+                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= PriceTable.Records(Schedule(rec, yearIndex).Tier).Maximum
                         Next
                     End If
                     If Schedule(rec, yearIndex).ShowE Then
                         For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                             If period = 0 Then
                                 For lang = 1 To 5
-                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                         Case False
-                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).bcq, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).Typical, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                         Case True
-                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).bcq, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                            Schedule(rec, yearIndex).Tranches(bucket).Notes(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(PriceTable.Records(Schedule(rec, yearIndex).Tier).Typical, StringTable2.chy(643015396)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                     End Select
                                 Next
                             End If
-                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= PriceTable.Records(Schedule(rec, yearIndex).Tier).bcq
+                            Schedule(rec, yearIndex).Tranches(bucket).Factors(period) *= PriceTable.Records(Schedule(rec, yearIndex).Tier).Typical
                         Next
                     End If
                     ' Stages 5 and 6 never apply Adjust. Elsewhere it applies only to Category 3
@@ -861,11 +867,11 @@ Module CashflowLoader
                             If Records(rec).Category = 3 And Schedule(rec, yearIndex).Adjust >= 0 Then
                                 If period = 0 Then
                                     For lang = 1 To 5
-                                        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                             Case False
-                                                Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Adjust, StringTable2.chy(643530957)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                                Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Adjust, StringTable2.chy(643530957)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                             Case True
-                                                Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Adjust, StringTable2.chy(643530957)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
+                                                Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Adjust, StringTable2.chy(643530957)) & StringTable2.chy(643507284) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)) & StringTable2.chy(643507213)
                                         End Select
                                     Next
                                 End If
@@ -877,11 +883,11 @@ Module CashflowLoader
                     If Schedule(rec, yearIndex).Delta <> 0 Then
                         If period = 0 Then
                             For lang = 1 To 5
-                                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                     Case False
-                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643015374)) & StringTable2.chy(643015356) & Format(Schedule(rec, yearIndex).Delta, StringTable2.chy(643499764) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643015374)) & StringTable2.chy(643015345)
+                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643015384) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643015374)) & StringTable2.chy(643015356) & Format(Schedule(rec, yearIndex).Delta, StringTable2.chy(643499764) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643015374)) & StringTable2.chy(643015345)
                                     Case True
-                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643015374)) & StringTable2.chy(643015356) & Format(Schedule(rec, yearIndex).Delta * 100, StringTable2.chy(643507242) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643015374)) & StringTable2.chy(643015345)
+                                        Schedule(rec, yearIndex).Remarks(lang) &= StringTable.TextTable245(lang) & StringTable2.chy(643507251) & Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643015374)) & StringTable2.chy(643015356) & Format(Schedule(rec, yearIndex).Delta * 100, StringTable2.chy(643507242) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643015374)) & StringTable2.chy(643015345)
                                 End Select
                             Next
                         End If
@@ -891,30 +897,30 @@ Module CashflowLoader
                         If Not Records(rec).IsBalloon Then
                             If Not Records(rec).IsInterestOnly Then
                                 If Schedule(rec, yearIndex).TrancheCount = 1 Then
-                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                         Case False
-                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
+                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
                                         Case True
-                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
+                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
                                     End Select
                                 Else
                                     Schedule(rec, yearIndex).Details(lang) = StringTable.TextTable246(lang)
                                     For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
-                                        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                             Case False
-                                                Schedule(rec, yearIndex).Tranches(bucket).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period), StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
+                                                Schedule(rec, yearIndex).Tranches(bucket).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period), StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
                                             Case True
-                                                Schedule(rec, yearIndex).Tranches(bucket).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period) * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
+                                                Schedule(rec, yearIndex).Tranches(bucket).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(bucket).Factors(period) * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet3(FormTextLoader.StepCounter)
                                         End Select
                                     Next
                                 End If
                             Else
                                 If Schedule(rec, yearIndex).TrancheCount = 1 Then
-                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                                         Case False
-                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507225) & StringResources.LabelSet4(FormTextLoader.StepCounter)
+                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507225) & StringResources.LabelSet4(FormTextLoader.StepCounter)
                                         Case True
-                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet4(FormTextLoader.StepCounter)
+                                            Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period) * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet4(FormTextLoader.StepCounter)
                                     End Select
                                 Else
                                     Schedule(rec, yearIndex).Details(lang) = StringTable.TextTable246(lang)
@@ -925,10 +931,10 @@ Module CashflowLoader
                                 Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = StringTable2.chy(643015338) & StringTable.TextTable247(lang)
                             ElseIf Schedule(rec, yearIndex).HasMarkA Or Schedule(rec, yearIndex).HasMarkB Or Schedule(rec, yearIndex).HasMarkC Then
                                 Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = StringTable2.chy(643015322) & StringTable.TextTable247(lang) & StringTable2.chy(643015310)
-                            ElseIf Schedule(rec, yearIndex).Tranches(1).Factors(period) = 5700 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms Then
+                            ElseIf Schedule(rec, yearIndex).Tranches(1).Factors(period) = 5700 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price Then
                                 Schedule(rec, yearIndex).Tranches(1).Grid(lang, period) = StringTable2.chy(643015298)
                             Else
-                                Schedule(rec, yearIndex).Details(lang) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp) & StringTable2.chy(643529776) & StringTable.TextTable248(lang)
+                                Schedule(rec, yearIndex).Details(lang) = Format(Schedule(rec, yearIndex).Tranches(1).Factors(period), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.chy(643529776) & StringTable.TextTable248(lang)
                             End If
                         End If
                     Next
@@ -968,11 +974,11 @@ Module CashflowLoader
                         Schedule(rec, yearIndex).Remarks(lang) = Schedule(rec, yearIndex).Remarks(lang) & StringTable.TextTable254(lang) & StringTable2.chy(643529776) & CStr(Records(rec).LastPeriod) & StringTable2.chy(643529776) & StringTable.TextTable038(lang) & StringTable2.chy(643507213)
                     End If
                     If Records(rec).Premium > 0 Then
-                        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                             Case False
-                                Schedule(rec, yearIndex).Remarks(lang) = Schedule(rec, yearIndex).Remarks(lang) & StringTable.TextTable256(lang) & StringTable2.chy(643529776) & CStr(Records(rec).LastPeriod + 1) & StringTable2.chy(643507213) & StringTable.TextTable037(lang) & StringTable.TextTable368(lang) & StringTable2.chy(643498760) & Format(Records(rec).Premium, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet12(FormTextLoader.StepCounter)
+                                Schedule(rec, yearIndex).Remarks(lang) = Schedule(rec, yearIndex).Remarks(lang) & StringTable.TextTable256(lang) & StringTable2.chy(643529776) & CStr(Records(rec).LastPeriod + 1) & StringTable2.chy(643507213) & StringTable.TextTable037(lang) & StringTable.TextTable368(lang) & StringTable2.chy(643498760) & Format(Records(rec).Premium, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet12(FormTextLoader.StepCounter)
                             Case True
-                                Schedule(rec, yearIndex).Remarks(lang) = Schedule(rec, yearIndex).Remarks(lang) & StringTable.TextTable256(lang) & StringTable2.chy(643529776) & CStr(Records(rec).LastPeriod + 1) & StringTable2.chy(643507213) & StringTable.TextTable037(lang) & StringTable.TextTable368(lang) & StringTable2.chy(643498760) & Format(Records(rec).Premium * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507225) & StringResources.LabelSet12(FormTextLoader.StepCounter)
+                                Schedule(rec, yearIndex).Remarks(lang) = Schedule(rec, yearIndex).Remarks(lang) & StringTable.TextTable256(lang) & StringTable2.chy(643529776) & CStr(Records(rec).LastPeriod + 1) & StringTable2.chy(643507213) & StringTable.TextTable037(lang) & StringTable.TextTable368(lang) & StringTable2.chy(643498760) & Format(Records(rec).Premium * 100, StringTable2.chy(643513917)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507225) & StringResources.LabelSet12(FormTextLoader.StepCounter)
                         End Select
                     End If
                     If Records(rec).IsCompounded Then
@@ -1003,7 +1009,7 @@ Module CashflowLoader
         ' TrancheCount 0, so the inner loop does nothing for them.
         For period = 1 To 9
             For rec = 1 To RecordCount
-                For yearIndex = 1 To Utilities2.YearCount
+                For yearIndex = 1 To Utilities2.StatusCode
                     For bucket = 1 To Schedule(rec, yearIndex).TrancheCount
                         If Schedule(rec, yearIndex).Tranches(bucket).Factors(period) = 0 Then
                             Schedule(rec, yearIndex).Tranches(bucket).Factors(period) = Schedule(rec, yearIndex).Tranches(bucket).Factors(0)
@@ -1017,27 +1023,27 @@ Module CashflowLoader
         ' before 2021, gets 8760. This runs for skipped records too.
         For rec = 1 To RecordCount
             If Records(rec).Term1 <> 8760 Then
-                For yearIndex = 1 To Utilities2.YearCount
+                For yearIndex = 1 To Utilities2.StatusCode
                     If baseYear + yearIndex - 1 = 2021 Or baseYear + yearIndex - 1 = 2022 Then
                         Schedule(rec, yearIndex).Count = Records(rec).Term1
                     End If
                 Next
             End If
             If Records(rec).Term2 <> 8760 Then
-                For yearIndex = 1 To Utilities2.YearCount
+                For yearIndex = 1 To Utilities2.StatusCode
                     If baseYear + yearIndex - 1 = 2023 Or baseYear + yearIndex - 1 = 2024 Then
                         Schedule(rec, yearIndex).Count = Records(rec).Term2
                     End If
                 Next
             End If
             If Records(rec).Term3 <> 8760 Then
-                For yearIndex = 1 To Utilities2.YearCount
+                For yearIndex = 1 To Utilities2.StatusCode
                     If baseYear + yearIndex - 1 > 2024 Then
                         Schedule(rec, yearIndex).Count = Records(rec).Term3
                     End If
                 Next
             End If
-            For yearIndex = 1 To Utilities2.YearCount
+            For yearIndex = 1 To Utilities2.StatusCode
                 If Schedule(rec, yearIndex).Count = 0 Then
                     Schedule(rec, yearIndex).Count = 8760
                 End If
@@ -1045,17 +1051,17 @@ Module CashflowLoader
         Next
     End Sub
     ''' <summary>
-    ''' Builds two fixed rows for every year. Row 1 uses factor cet and row 2 uses ceu. Every hour
+    ''' Builds two fixed rows for every year. Row 1 uses factor StorageCapacity and row 2 uses StorageLossRate. Every hour
     ''' is marked active and no period is marked. The value argument is not read.
     ''' </summary>
     Sub InitializeDefaults(ByVal value As Single)
         'Anlagendatenbank initialisieren
         ScheduleLength = 2
-        ReDim Schedule(ScheduleLength, Utilities2.YearCount)
+        ReDim Schedule(ScheduleLength, Utilities2.StatusCode)
         Dim selectedYear, period, row, lang, bucket, hour, yearIndex, lastYear As Integer
         selectedYear = FormDataStore.SelectedYear
         lang = 1
-        lastYear = Utilities2.YearCount
+        lastYear = Utilities2.StatusCode
         ' lang starts at 1 here, so this loop begins at year 1.
         For yearIndex = lang To lastYear
             For row = 1 To 2
@@ -1087,10 +1093,10 @@ Module CashflowLoader
                 For period = 0 To 9
                     Select Case row
                         Case = 1
-                            Schedule(row, yearIndex).Tranches(1).Factors(period) = FormDataStore.Parameters(0).cet
+                            Schedule(row, yearIndex).Tranches(1).Factors(period) = FormDataStore.Parameters(0).StorageCapacity
                             Schedule(row, yearIndex).IsRevised = False
                         Case = 2
-                            Schedule(row, yearIndex).Tranches(1).Factors(period) = FormDataStore.Parameters(0).ceu
+                            Schedule(row, yearIndex).Tranches(1).Factors(period) = FormDataStore.Parameters(0).StorageLossRate
                             Schedule(row, yearIndex).IsRevised = True
                     End Select
                 Next
@@ -1098,7 +1104,7 @@ Module CashflowLoader
                 For lang = 1 To 5
                     Select Case row
                         Case = 1
-                            Schedule(row, yearIndex).Headers(lang) = StringTable.TextTable411(lang) + StringTable2.chy(643508141) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp + StringTable2.chy(643508132)
+                            Schedule(row, yearIndex).Headers(lang) = StringTable.TextTable411(lang) + StringTable2.chy(643508141) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name + StringTable2.chy(643508132)
                         Case = 2
                             Schedule(row, yearIndex).Headers(lang) = StringTable.TextTable411(lang) + StringTable2.chy(643508222)
                     End Select
@@ -1130,7 +1136,7 @@ Module CashflowLoader
     ''' schedule.
     ''' </summary>
     Sub ClearSchedule()
-        ReDim Schedule(0, Utilities2.YearCount)
+        ReDim Schedule(0, Utilities2.StatusCode)
         ScheduleLength = 0
     End Sub
     ''' <summary>
@@ -1146,7 +1152,7 @@ Module CashflowLoader
 
         command = New SQLite.SQLiteCommand
 
-        connection.ConnectionString = Utilities2.ConnectionString
+        connection.ConnectionString = Utilities2.ServerAddress
         Try
             connection.Open()
             For index = 1 To RecordCount
@@ -1166,9 +1172,9 @@ Module CashflowLoader
                             ' Same stage 7 rescaling as in Load, applied to each band factor.
                             Select Case DatabaseHelper.StageIndex
                                 Case = 7
-                                    .Tranches(.TrancheCount).Factor = (reader.GetDouble(2) / CatalogLoader.Entries(3).bms * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms)
+                                    .Tranches(.TrancheCount).Factor = (reader.GetDouble(2) / CatalogLoader.Entries(3).Price * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price)
                                 Case Else
-                                    .Tranches(.TrancheCount).Factor = (reader.GetDouble(2) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms)
+                                    .Tranches(.TrancheCount).Factor = (reader.GetDouble(2) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price)
                             End Select
                         End While
                         reader.Close()

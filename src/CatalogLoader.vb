@@ -85,7 +85,7 @@ Module CatalogLoader
 
         ' Selected price over reference price, e.g. 150 / 100 gives 1.5; a reference price of 0
         ' throws DivideByZeroException.
-        Utilities2.Balance = Entries(SelectedIndex).Price / Entries(FormDataStore.Parameters(0).ReferenceIndex).Price
+        Utilities2.Balance = Entries(SelectedIndex).Price / Entries(FormDataStore.Parameters(0).FallbackIndex).Price
 
     End Sub
 

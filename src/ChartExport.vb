@@ -27,7 +27,7 @@ Module ChartExport
                 Else
                     saveDialog.InitialDirectory = InstallationReportWriter.LastExportDirectory
                 End If
-                saveDialog.FileName = Replace(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.GetString(643507116), StringTable2.GetString(643501715)) + StringTable2.GetString(643498142) + ProjectForm.Data.ProjectName + StringTable2.GetString(643609500)
+                saveDialog.FileName = Replace(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.GetString(643507116), StringTable2.GetString(643501715)) + StringTable2.GetString(643498142) + ProjectForm.Data.Name + StringTable2.GetString(643609500)
 
                 If saveDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                     Exit Sub
@@ -46,12 +46,12 @@ Module ChartExport
                     End Try
 
                     If saveDialog.ValidateNames = False Then
-                        MsgBox(StringResources.InvalidFileName(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm().Text)
+                        MsgBox(StringResources.InvalidFileName(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                     Else
                         ' A locked file would make SaveImage fail, so the user picks again
                         ' instead.
                         If Utilities2.IsFileLocked(fileName) = True Then
-                            MsgBox(StringResources.FileLocked(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm().Text)
+                            MsgBox(StringResources.FileLocked(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                         Else
                             Exit Do
                         End If
@@ -65,20 +65,20 @@ Module ChartExport
 
             ' Each checked radio redraws the chart; the second argument is True for the second and
             ' third radio, the last only for the third.
-            If details.GetSecondRadio().Checked = True Then
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().MainForm().GetColorCheck().Checked = False, True, CByte(details.GetFirstCombo().SelectedIndex + 1), details.GetSecondCombo().SelectedIndex, details.GetThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.GetFirstCheck().Checked, details.GetSecondCheck().Checked, details.GetThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
+            If details.SecondRadio().Checked = True Then
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().GetColorCheck().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
 
             End If
 
-            If details.GetFirstRadio().Checked = True Then
+            If details.FirstRadio().Checked = True Then
 
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().MainForm().GetColorCheck().Checked = False, False, CByte(details.GetFirstCombo().SelectedIndex + 1), details.GetSecondCombo().SelectedIndex, details.GetThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.GetFirstCheck().Checked, details.GetSecondCheck().Checked, details.GetThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().GetColorCheck().Checked = False, False, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
 
             End If
 
-            If details.GetThirdRadio().Checked = True Then
+            If details.ThirdRadio().Checked = True Then
 
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().MainForm().GetColorCheck().Checked = False, True, CByte(details.GetFirstCombo().SelectedIndex + 1), details.GetSecondCombo().SelectedIndex, details.GetThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.GetFirstCheck().Checked, details.GetSecondCheck().Checked, details.GetThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), True)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().GetColorCheck().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), True)
 
             End If
 
@@ -108,14 +108,14 @@ Module ChartExport
 
             ' Without an associated program the image is saved but not opened.
             If Utilities2.GetAssociatedExecutable(fileName) = String.Empty Then
-                MsgBox(StringResources.NoAssociatedProgram(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm().Text)
+                MsgBox(StringResources.NoAssociatedProgram(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             Else
                 Process.Start(fileName)
             End If
 
         Catch
             ' Any failure in dialog, redraw or save ends here with one message.
-            MsgBox(StringResources.SaveImageFailed(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm().Text)
+            MsgBox(StringResources.SaveImageFailed(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
         End Try
 
     End Sub

@@ -121,24 +121,24 @@ Module ChartRenderer
 		total = total + MWP_Anlagen.HeatPumps(e).einnahmenwaermeeinspeisung(0)
 
 		labels(1) = StringTable.TextTable045(StringTable.TableVersion)
-		labels(2) = ApplicationHost.GetForms().ResultForm.FuelCostCaption.Text
-		labels(3) = ApplicationHost.GetForms().ResultForm.ElectricityCostCaption.Text
-		labels(4) = ApplicationHost.GetForms().ResultForm.WaterCostCaption.Text
-		labels(5) = ApplicationHost.GetForms().ResultForm.MaintenanceCostCaption.Text
-		labels(6) = ApplicationHost.GetForms().ResultForm.OperatingCostCaption.Text
+		labels(2) = ApplicationHost.GetForms().DetailsForm.LabelTwelve.Text
+		labels(3) = ApplicationHost.GetForms().DetailsForm.LabelEleven.Text
+		labels(4) = ApplicationHost.GetForms().DetailsForm.LabelEight.Text
+		labels(5) = ApplicationHost.GetForms().DetailsForm.LabelSeven.Text
+		labels(6) = ApplicationHost.GetForms().DetailsForm.LabelSix.Text
 
 		' With total 0 all six shares stay 0 and the pie gets six zero points.
 		If total <> 0 Then
 			' Example: investment plus storage of 20000 against a total of 80000 gives 0.25.
-			shares(1) = (MWP_Anlagen.HeatPumps(e).kosteninvest(0) + MWP_Anlagen.HeatPumps(e).waermespeicher(0).InvestmentCost) / total 'Anteil Investitionskosten
-			shares(2) = (CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).et(11).aufwandkosten(0, 0) + CALDEFEN_Anlagen.CurrentPortfolio.et(11).aufwandkosten(0, 0)) / total
-			shares(3) = (CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).et(17).aufwandkosten(0, 0) + CALDEFEN_Anlagen.CurrentPortfolio.et(17).aufwandkosten(0, 0)) / total
-			shares(4) = (CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).et(13).aufwandkosten(0, 0) + CALDEFEN_Anlagen.CurrentPortfolio.et(13).aufwandkosten(0, 0)) / total
+			shares(1) = (MWP_Anlagen.HeatPumps(e).kosteninvest(0) + MWP_Anlagen.HeatPumps(e).waermespeicher(0).Volume) / total 'Anteil Investitionskosten
+			shares(2) = (CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).EnergyFlows(11).aufwandkosten(0, 0) + CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(11).aufwandkosten(0, 0)) / total
+			shares(3) = (CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).EnergyFlows(17).aufwandkosten(0, 0) + CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(17).aufwandkosten(0, 0)) / total
+			shares(4) = (CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).EnergyFlows(13).aufwandkosten(0, 0) + CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(13).aufwandkosten(0, 0)) / total
 			shares(5) = (MWP_Anlagen.HeatPumps(e).kostensummeinstandgesamt + CALDEFEN_Anlagen.CurrentPortfolio.kosten(4, 0, 0)) / total
 			shares(6) = CALDEFEN_Anlagen.CurrentPortfolio.kosten(3, 0, 0) / total
 		End If
 
-		chart = ApplicationHost.GetForms().ResultForm.CostPieChart
+		chart = ApplicationHost.GetForms().DetailsForm.ChartOne
 		With chart
 			.Series.Clear()
 			.Titles.Clear()
@@ -190,17 +190,17 @@ Module ChartRenderer
 
 		For j = firstModule To lastModule
 			For i = 1 To CashflowLoader.ScheduleLength
-				If MWP_Anlagen.HeatPumps(e).zuschlag(i, j).IsActive Then
+				If MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Enabled Then
 					' Only active entries with a positive first amount get a slice; both arrays
 					' grow by one for each.
-					If MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Positions(0).Amounts(0) > 0 Then 'Kostenanteile mit Wert > 0 aufzählen
+					If MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Items(0).Amounts(0) > 0 Then 'Kostenanteile mit Wert > 0 aufzählen
 						count = count + 1
 						ReDim Preserve labels(count) : ReDim Preserve shares(count)
-						labels(count) = MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Positions(0).Names(StringTable.TableVersion)
+						labels(count) = MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Items(0).Texts(StringTable.TableVersion)
 						' Slices are fractions of the investment cost kosteninvest(0), not of the
 						' sum of all slices.
-						shares(count) = MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Positions(0).Amounts(0) / total
-						remaining = remaining - MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Positions(0).Amounts(0)
+						shares(count) = MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Items(0).Amounts(0) / total
+						remaining = remaining - MWP_Anlagen.HeatPumps(e).zuschlag(i, j).Items(0).Amounts(0)
 					End If
 
 				End If
@@ -214,9 +214,9 @@ Module ChartRenderer
 		labels(0) = StringTable.TextTable412(FormTextLoader.StepCounter) : shares(0) = remaining / total
 		' With no subsidy the chart is hidden and keeps its old content.
 		If count = 0 Then
-			ApplicationHost.GetForms().ResultForm.SubsidyPieChart.Visible = False
-		Else : ApplicationHost.GetForms().ResultForm.SubsidyPieChart.Visible = True
-			chart = ApplicationHost.GetForms().ResultForm.SubsidyPieChart
+			ApplicationHost.GetForms().DetailsForm.ChartTwo.Visible = False
+		Else : ApplicationHost.GetForms().DetailsForm.ChartTwo.Visible = True
+			chart = ApplicationHost.GetForms().DetailsForm.ChartTwo
 			With chart
 				.Series.Clear()
 				.Titles.Clear()
@@ -244,7 +244,7 @@ Module ChartRenderer
 		unit = String.Empty
 		' e is the 1-based row number; a row with empty first column returns False and leaves the
 		' chart unchanged.
-		If ApplicationHost.GetForms().ResultForm.ResultListView.Items(e - 1).Text = String.Empty Then
+		If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(e - 1).Text = String.Empty Then
 			Return False
 		Else
 			allNonPositive = True
@@ -252,24 +252,24 @@ Module ChartRenderer
 				' Column i holds year SelectedYear + i - 1, so column 1 is the selected year.
 				years(i) = CStr(FormDataStore.SelectedYear + i - 1)
 				Dim lastChar As String
-				lastChar = Right(ApplicationHost.GetForms().ResultForm.ResultListView.Items(e - 1).SubItems(i).Text, 1)
+				lastChar = Right(ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(e - 1).SubItems(i).Text, 1)
 				' Values with this trailing unit are stored times 100 as Long so two decimals
 				' survive; they are divided by 100 again for plotting and labels. Example: 12.34
 				' becomes 1234 and is shown as 12.34.
 				If lastChar = StringTable2.GetString(643549720) Then
 					unit = StringTable2.GetString(643549720)
 					Dim numberText As String
-					numberText = Replace(ApplicationHost.GetForms().ResultForm.ResultListView.Items(e - 1).SubItems(i).Text, StringTable2.GetString(643529776) & unit, String.Empty)
+					numberText = Replace(ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(e - 1).SubItems(i).Text, StringTable2.GetString(643529776) & unit, String.Empty)
 					values(i) = CLng(CDbl(numberText) * 100)
-				Else : unit = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText
+				Else : unit = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 					' Other values go through Single and CLng, so decimals are rounded to whole
 					' numbers.
-					values(i) = CLng(CSng(Replace(ApplicationHost.GetForms().ResultForm.ResultListView.Items(e - 1).SubItems(i).Text, StringTable2.GetString(643529776) & unit, String.Empty)))
+					values(i) = CLng(CSng(Replace(ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(e - 1).SubItems(i).Text, StringTable2.GetString(643529776) & unit, String.Empty)))
 				End If
 				If values(i) > 0 Then allNonPositive = False
 			Next
 			' The row at Count - 2 is never flipped, even when none of its values is positive.
-			If e = ApplicationHost.GetForms().ResultForm.ResultListView.Items.Count - 2 Then allNonPositive = False
+			If e = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items.Count - 2 Then allNonPositive = False
 			' If no year is positive, all values become absolute and every bar is drawn red, so an
 			' all-cost row shows as upward bars.
 			If allNonPositive Then
@@ -286,7 +286,7 @@ Module ChartRenderer
 			With chart
 				.Series.Clear()
 				.Titles.Clear()
-				.Titles.Add(ApplicationHost.GetForms().ResultForm.ResultListView.Items(e - 1).Text)
+				.Titles.Add(ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(e - 1).Text)
 				.Legends(0).LegendStyle = DataVisualization.Charting.LegendStyle.Table
 				.ChartAreas(0).Area3DStyle.Enable3D = False
 				.ChartAreas(0).BackColor = Color.White
@@ -308,13 +308,13 @@ Module ChartRenderer
 					Select Case unit
 						Case StringTable2.GetString(643549720)
 							barSeries.Points.AddXY(years(i), values(i) / 100)
-						Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText
+						Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 							barSeries.Points.AddXY(years(i), values(i))
 					End Select
 					Select Case unit
 						Case StringTable2.GetString(643549720)
 							barSeries.Points(i - 1).Label = Format(values(i) / 100, StringTable2.GetString(643481618)) 'Balkenbeschriftung
-						Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText
+						Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 							' Large numbers are shortened: below 10000 as they are, below a
 							' million divided by 1000 with the thousands suffix, up to a billion
 							' divided by a million; 25300 is formatted as 25.3. Larger magnitudes
@@ -351,7 +351,7 @@ Module ChartRenderer
 							rowOffset = 0
 						End If
 						If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(0) <> 0 Then rowOffset += 1
-						If e = ApplicationHost.GetForms().ResultForm.ResultListView.Items.Count - rowOffset Then
+						If e = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items.Count - rowOffset Then
 							' In that row a green bar right after a red bar gets a gold star,
 							' marking each year where the value turns from negative to positive.
 							If i > 1 Then
@@ -487,14 +487,14 @@ Module ChartRenderer
 
 	Public Function BuildSavingsBarChart(ByVal e As Byte) As Boolean
 		Dim years(Utilities2.StatusCode) As String, i As Integer, allNonPositive As Boolean, values(Utilities2.StatusCode) As Long, maxValue As Long, minValue As Long, firstEmptyRow As Integer
-		If ApplicationHost.GetForms().ResultForm.SavingsListView.Items(e - 1).Text = String.Empty Then
+		If ApplicationHost.GetForms().DetailsForm.ItemList.Items(e - 1).Text = String.Empty Then
 			Return False
 		Else
 
 			' firstEmptyRow is the 1-based position of the first row with empty text, or 0 when
 			' there is none.
-			For i = 0 To ApplicationHost.GetForms().ResultForm.SavingsListView.Items.Count - 1
-				If ApplicationHost.GetForms().ResultForm.SavingsListView.Items(i).Text = String.Empty Then firstEmptyRow = i + 1 : Exit For
+			For i = 0 To ApplicationHost.GetForms().DetailsForm.ItemList.Items.Count - 1
+				If ApplicationHost.GetForms().DetailsForm.ItemList.Items(i).Text = String.Empty Then firstEmptyRow = i + 1 : Exit For
 			Next
 			' Any failure while parsing or drawing returns False; after Series.Clear the chart
 			' then stays partly built.
@@ -504,7 +504,7 @@ Module ChartRenderer
 					years(i) = CStr(FormDataStore.SelectedYear + i - 1)
 
 					' CLng rounds the parsed text to whole units.
-					values(i) = CLng(Replace(ApplicationHost.GetForms().ResultForm.SavingsListView.Items(e - 1).SubItems(i).Text, StringTable2.GetString(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText, String.Empty))
+					values(i) = CLng(Replace(ApplicationHost.GetForms().DetailsForm.ItemList.Items(e - 1).SubItems(i).Text, StringTable2.GetString(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name, String.Empty))
 					If values(i) > 0 Then allNonPositive = False
 				Next
 				If allNonPositive Then
@@ -516,10 +516,10 @@ Module ChartRenderer
 					maxValue = Math.Max(maxValue, values(i))
 					minValue = Math.Min(minValue, values(i))
 				Next
-				With ApplicationHost.GetForms().ResultForm.SavingsChart
+				With ApplicationHost.GetForms().DetailsForm.SecondChart
 					.Series.Clear()
 					.Titles.Clear()
-					.Titles.Add(ApplicationHost.GetForms().ResultForm.SavingsListView.Items(e - 1).Text)
+					.Titles.Add(ApplicationHost.GetForms().DetailsForm.ItemList.Items(e - 1).Text)
 					.Legends(0).LegendStyle = DataVisualization.Charting.LegendStyle.Table
 					.ChartAreas(0).Area3DStyle.Enable3D = False
 					.ChartAreas(0).BackColor = Color.White
@@ -530,7 +530,7 @@ Module ChartRenderer
 					.ChartAreas(0).AxisX.MajorTickMark.Enabled = False : .ChartAreas(0).AxisX.MinorTickMark.Enabled = False
 					.ChartAreas(0).AxisX.Title = StringTable.TextTable037(StringTable.TableVersion)  'Achsbeschriftung
 					.ChartAreas(0).AxisX.TitleAlignment = System.Drawing.StringAlignment.Center
-					.ChartAreas(0).AxisY.Title = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText 'Achsbeschriftung
+					.ChartAreas(0).AxisY.Title = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name 'Achsbeschriftung
 					.ChartAreas(0).AxisY.TitleAlignment = System.Drawing.StringAlignment.Center
 					Dim barSeries As DataVisualization.Charting.Series
 					barSeries = .Series.Add(StringTable.TextTable231(StringTable.TableVersion)) : barSeries.ChartType = DataVisualization.Charting.SeriesChartType.Column 'Balken
@@ -539,10 +539,10 @@ Module ChartRenderer
 						barSeries.Points.AddXY(years(i), values(i))
 
 						Select Case Math.Abs(values(i))
-							Case Is < 10000 : barSeries.Points(i - 1).Label = Format(values(i), StringTable2.GetString(643481747) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText) 'Balkenbeschriftung
-							Case Is < 1000000 : barSeries.Points(i - 1).Label = Format(values(i) / 1000, StringTable2.GetString(643481747) & StringTable.TextTable280(StringTable.TableVersion) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText) 'Balkenbeschriftung
-							Case Is < 10000000 : barSeries.Points(i - 1).Label = Format(values(i) / 1000000, StringTable2.GetString(643481848) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText) 'Balkenbeschriftung
-							Case Is < 1000000000 : barSeries.Points(i - 1).Label = Format(values(i) / 1000000, StringTable2.GetString(643481838) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText) 'Balkenbeschriftung
+							Case Is < 10000 : barSeries.Points(i - 1).Label = Format(values(i), StringTable2.GetString(643481747) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) 'Balkenbeschriftung
+							Case Is < 1000000 : barSeries.Points(i - 1).Label = Format(values(i) / 1000, StringTable2.GetString(643481747) & StringTable.TextTable280(StringTable.TableVersion) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) 'Balkenbeschriftung
+							Case Is < 10000000 : barSeries.Points(i - 1).Label = Format(values(i) / 1000000, StringTable2.GetString(643481848) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) 'Balkenbeschriftung
+							Case Is < 1000000000 : barSeries.Points(i - 1).Label = Format(values(i) / 1000000, StringTable2.GetString(643481838) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) 'Balkenbeschriftung
 						End Select
 						barSeries.Points(i - 1).LabelForeColor = Color.Black
 						barSeries.Points(i - 1)(StringTable2.GetString(643481826)) = StringTable2.GetString(643481807)
@@ -784,9 +784,9 @@ Module ChartRenderer
 							If Not hotWater Then
 								' Each producer is capped at that hour's demand, so a single
 								' plant's column never exceeds the demand line.
-								plantSeries.Points.AddXY(xLabels(j), Math.Min(CALDEFEN_Anlagen.CurrentPortfolio.anlagen(plant).et(11).erzeugung(yearIndex, j), CSng(MWaerme.YearlyNormalizedValues(j, yearIndex).wertheizungsumme)))
+								plantSeries.Points.AddXY(xLabels(j), Math.Min(CALDEFEN_Anlagen.CurrentPortfolio.anlagen(plant).EnergyFlows(11).erzeugung(yearIndex, j), CSng(MWaerme.YearlyNormalizedValues(j, yearIndex).wertheizungsumme)))
 							ElseIf hotWater Then
-								plantSeries.Points.AddXY(xLabels(j), Math.Min(CALDEFEN_Anlagen.CurrentPortfolio.anlagen(plant).et(17).erzeugung(yearIndex, j), CSng(MWaerme.YearlyNormalizedValues(j, yearIndex).wertww)))
+								plantSeries.Points.AddXY(xLabels(j), Math.Min(CALDEFEN_Anlagen.CurrentPortfolio.anlagen(plant).EnergyFlows(17).erzeugung(yearIndex, j), CSng(MWaerme.YearlyNormalizedValues(j, yearIndex).wertww)))
 							End If
 							plantSeries.Points(pointIndex).Color = plantColors(plant)
 							pointIndex = pointIndex + 1
@@ -808,9 +808,9 @@ Module ChartRenderer
 						pointIndex = 0
 						For j = first To last
 							If Not hotWater Then
-								producerSeries.Points.AddXY(xLabels(j), CALDEFEN_Anlagen.CurrentPortfolio.et(11).erzeugung(yearIndex, j))
+								producerSeries.Points.AddXY(xLabels(j), CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(11).erzeugung(yearIndex, j))
 							ElseIf hotWater Then
-								producerSeries.Points.AddXY(xLabels(j), CALDEFEN_Anlagen.CurrentPortfolio.et(17).erzeugung(yearIndex, j))
+								producerSeries.Points.AddXY(xLabels(j), CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(17).erzeugung(yearIndex, j))
 							End If
 							producerSeries.Points(pointIndex).Color = producerColor
 							pointIndex = pointIndex + 1
@@ -820,9 +820,9 @@ Module ChartRenderer
 						pointIndex = 0
 						For j = first To last
 							If Not hotWater Then
-								producerSeries.Points.AddXY(j, CALDEFEN_Anlagen.CurrentPortfolio.et(11).erzeugung(yearIndex, j))
+								producerSeries.Points.AddXY(j, CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(11).erzeugung(yearIndex, j))
 							ElseIf hotWater Then
-								producerSeries.Points.AddXY(j, CALDEFEN_Anlagen.CurrentPortfolio.et(17).erzeugung(yearIndex, j))
+								producerSeries.Points.AddXY(j, CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(17).erzeugung(yearIndex, j))
 							End If
 							producerSeries.Points(pointIndex).Color = producerColor
 							producerSeries.Points(pointIndex).AxisLabel = CStr(j)
@@ -1027,7 +1027,7 @@ Module ChartRenderer
 
 			.ChartAreas(0).AxisY.LabelStyle.Format = StringTable2.GetString(643508112)
 			' Style index 0 applies one custom property string to every series drawn above.
-			If ApplicationHost.GetForms().ResultForm.ChartStyleComboBox.SelectedIndex = 0 Then
+			If ApplicationHost.GetForms().DetailsForm.ChartStyleComboBox.SelectedIndex = 0 Then
 				For j = 0 To .Series.Count - 1
 					.Series(j).CustomProperties = StringTable2.GetString(643481732)
 				Next

@@ -98,7 +98,7 @@ Module ChartReportBuilder
       If Scheduler.IsLeapYear(year) Then labels = Utilities2.LeapHourlyKeys Else labels = Utilities2.HourlyKeys
     End If
 
-    Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = ApplicationHost.GetForms.LoadProfileForm.Chart1
+    Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = ApplicationHost.GetForms.FLastgangGenerator.Chart1
     With chart
       .Series.Clear()
       .Titles.Clear()
@@ -151,7 +151,7 @@ Module ChartReportBuilder
     For hour = firstHour To lastHour
       Scheduler._session.Records(hour).Index = -1
     Next
-    Scheduler._session.SelectedCount = lastHour - firstHour + 1
+    Scheduler._session.ExtraRecordCount = lastHour - firstHour + 1
     PopulateResultsList(24)
     chart = Nothing
   End Sub
@@ -159,7 +159,7 @@ Module ChartReportBuilder
   Public Sub PopulateMonthList()
     Dim monthNumber As Integer
     Dim monthCombo As System.Windows.Forms.ComboBox
-    monthCombo = ApplicationHost.GetForms.LoadProfileForm.MonthComboBox
+    monthCombo = ApplicationHost.GetForms.FLastgangGenerator.ComboBox22
     ' The months are added only on the first call, but the selection always resets to index 0,
     ' which is the whole year.
     If monthCombo.Items.Count = 0 Then
@@ -192,7 +192,7 @@ Module ChartReportBuilder
     End Select
 
     Dim dayCombo As System.Windows.Forms.ComboBox
-    dayCombo = ApplicationHost.GetForms.LoadProfileForm.DayComboBox
+    dayCombo = ApplicationHost.GetForms.FLastgangGenerator.ComboBox3
     With dayCombo
       .Items.Clear()
       .Items.Add(StringResources.AllDaysText(FormTextLoader.StepCounter))
@@ -218,7 +218,7 @@ Module ChartReportBuilder
       week += 1
     Loop
     Dim weekCombo As System.Windows.Forms.ComboBox
-    weekCombo = ApplicationHost.GetForms.LoadProfileForm.WeekComboBox
+    weekCombo = ApplicationHost.GetForms.FLastgangGenerator.ComboBox1
     With weekCombo
       .Items.Clear()
       For labelIndex As Integer = 1 To weekCount
@@ -254,28 +254,28 @@ Module ChartReportBuilder
   End Function
 
   ''' <summary>
-  ''' Keeps the 24 highest marked records in TopRecords(1..24), in descending order. The ReDim
+  ''' Keeps the 24 highest marked records in ExtraRecords(1..24), in descending order. The ReDim
   ''' discards the previous result. A record is inserted only if it beats the current 24th entry, so
   ''' ties keep the earlier hour first. Values at or below the empty slots' value never enter.
   ''' </summary>
   Public Sub SortRecordsByValue()
     Const topCount = 24
     Dim recordIndex As Long
-    ReDim Scheduler._session.TopRecords(topCount)
+    ReDim Scheduler._session.ExtraRecords(topCount)
     For recordIndex = 1 To UBound(Scheduler._session.Records, 1)
       If Scheduler._session.Records(recordIndex).Index = -1 Then
-        If Scheduler._session.Records(recordIndex).Value <= Scheduler._session.TopRecords(topCount).Value Then
+        If Scheduler._session.Records(recordIndex).Value <= Scheduler._session.ExtraRecords(topCount).Value Then
           Continue For
         Else
           Dim position As Integer
           For position = 1 To topCount
-            If Scheduler._session.Records(recordIndex).Value > Scheduler._session.TopRecords(position).Value Then
+            If Scheduler._session.Records(recordIndex).Value > Scheduler._session.ExtraRecords(position).Value Then
               Dim shiftIndex As Integer
               ' Shifts the lower entries down one place, and the 24th entry drops out.
               For shiftIndex = topCount To position + 1 Step -1
-                Scheduler._session.TopRecords(shiftIndex) = Scheduler._session.TopRecords(shiftIndex - 1)
+                Scheduler._session.ExtraRecords(shiftIndex) = Scheduler._session.ExtraRecords(shiftIndex - 1)
               Next
-              Scheduler._session.TopRecords(position) = Scheduler._session.Records(recordIndex)
+              Scheduler._session.ExtraRecords(position) = Scheduler._session.Records(recordIndex)
               Exit For
             End If
           Next
@@ -285,7 +285,7 @@ Module ChartReportBuilder
   End Sub
 
   ''' <summary>
-  ''' Sorts values in descending order. Each swap is repeated on TopRecords at the same indices, so
+  ''' Sorts values in descending order. Each swap is repeated on ExtraRecords at the same indices, so
   ''' both must be indexed alike over low..high.
   ''' </summary>
   Public Sub QuickSortRecords(ByRef values As Object, ByVal low As Long, ByVal high As Long)
@@ -311,9 +311,9 @@ Module ChartReportBuilder
           swapValue = values(rightIndex)
           values(rightIndex) = values(leftIndex)
           values(leftIndex) = swapValue
-          swapRecord = Scheduler._session.TopRecords(rightIndex)
-          Scheduler._session.TopRecords(rightIndex) = Scheduler._session.TopRecords(leftIndex)
-          Scheduler._session.TopRecords(leftIndex) = swapRecord
+          swapRecord = Scheduler._session.ExtraRecords(rightIndex)
+          Scheduler._session.ExtraRecords(rightIndex) = Scheduler._session.ExtraRecords(leftIndex)
+          Scheduler._session.ExtraRecords(leftIndex) = swapRecord
           leftIndex = leftIndex + 1
           rightIndex = rightIndex - 1
         End If
@@ -327,7 +327,7 @@ Module ChartReportBuilder
     Dim rowIndex As Integer
     Dim resultsView As System.Windows.Forms.ListView
     SortRecordsByValue()
-    resultsView = ApplicationHost.GetForms.LoadProfileForm.ResultsListView
+    resultsView = ApplicationHost.GetForms.FLastgangGenerator.ResultsListView
     With resultsView
       .Clear()
       .Columns.Clear()
@@ -348,12 +348,12 @@ Module ChartReportBuilder
       ' Empty slots hold a zero value, so the list stops at the first one when fewer than count
       ' hours qualified.
       For rowIndex = 1 To CInt(count)
-        If Scheduler._session.TopRecords(rowIndex).Value = 0 Then Exit For
-        .Items.Add(Format(Scheduler._session.TopRecords(rowIndex).Value, StringTable2.GetString(643488106)))
-        ' ListView items are 0-based while TopRecords starts at 1.
-        .Items(rowIndex - 1).SubItems.Add(Format(Scheduler._session.TopRecords(rowIndex).Day, StringTable2.GetString(643501568)) & StringTable2.GetString(643532695) & Format(Scheduler._session.TopRecords(rowIndex).Month, StringTable2.GetString(643501568)) & StringTable2.GetString(643532695) & Scheduler._session.Year)
+        If Scheduler._session.ExtraRecords(rowIndex).Value = 0 Then Exit For
+        .Items.Add(Format(Scheduler._session.ExtraRecords(rowIndex).Value, StringTable2.GetString(643488106)))
+        ' ListView items are 0-based while ExtraRecords starts at 1.
+        .Items(rowIndex - 1).SubItems.Add(Format(Scheduler._session.ExtraRecords(rowIndex).Day, StringTable2.GetString(643501568)) & StringTable2.GetString(643532695) & Format(Scheduler._session.ExtraRecords(rowIndex).Month, StringTable2.GetString(643501568)) & StringTable2.GetString(643532695) & Scheduler._session.Year)
         ' Slot is counted from 1, but the hour is shown counted from 0.
-        .Items(rowIndex - 1).SubItems.Add(Scheduler._session.TopRecords(rowIndex).Slot - 1 & StringTable2.GetString(643529776) & StringResources.HourUnitText(FormTextLoader.StepCounter))
+        .Items(rowIndex - 1).SubItems.Add(Scheduler._session.ExtraRecords(rowIndex).Slot - 1 & StringTable2.GetString(643529776) & StringResources.HourUnitText(FormTextLoader.StepCounter))
       Next
       ' A width of -2 autosizes each column to its header.
       .Columns(0).Width = -2

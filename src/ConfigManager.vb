@@ -318,7 +318,7 @@ Module ConfigManager
             Case StringTable2.GetString(643610564)
                 CatalogLoader.SelectedIndex = 6
         End Select
-        CatalogLoader.PendingText = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitName
+        CatalogLoader.PendingText = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
     End Sub
 
     ''' <summary>
@@ -519,6 +519,7 @@ Module ConfigManager
         Public ShowMessages As Boolean
         Public OptionalTextSet As Boolean
         Public OptionalText As String
+        Public HintsReset As Boolean
     End Structure
 
 End Module

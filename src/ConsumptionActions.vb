@@ -39,7 +39,7 @@ Module ConsumptionActions
             Exit For
           End If
         Next
-        .GetResultUnitLabel().Text = PriceTable.Records(suchindex).Unit
+        .GetResultUnitLabel().Text = PriceTable.Records(suchindex).Code
       Else
         .GetResultTextBox().Text = String.Empty
       End If
@@ -47,7 +47,7 @@ Module ConsumptionActions
       If IsNumeric(.GetValueTextBox().Text) And IsNumeric(.GetSecondValueTextBox().Text) Then
         ' Result = value × EnergyFactor × (percent / 100) / ConversionDivisor. For example, 1000 ×
         ' 10 × 50/100 / 2 = 2500. CLng rounds the first value to a whole number.
-        .GetResultTextBox().Text = Format(CLng(.GetValueTextBox().Text) * PriceTable.Records(suchindex).EnergyFactor * (CDbl(.GetSecondValueTextBox().Text) / 100.0) / PriceTable.Records(suchindex).ConversionDivisor, StringTable2.GetText(643530951))
+        .GetResultTextBox().Text = Format(CLng(.GetValueTextBox().Text) * PriceTable.Records(suchindex).Factor * (CDbl(.GetSecondValueTextBox().Text) / 100.0) / PriceTable.Records(suchindex).ConversionDivisor, StringTable2.GetText(643530951))
       Else
         .GetResultTextBox().Text = String.Empty
       End If

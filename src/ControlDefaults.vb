@@ -71,10 +71,10 @@ Module ControlDefaults
 
         ' Checked states come only from the first parameter set, so calling this again resets any
         ' unsaved ticks.
-        ApplicationHost.GetForms().Hauptform.GetCheckBox05().Checked = FormDataStore.Parameters(0).OptionFlag1
-        ApplicationHost.GetForms().Hauptform.GetCheckBox04().Checked = FormDataStore.Parameters(0).OptionFlag2
-        ApplicationHost.GetForms().Hauptform.GetCheckBox03().Checked = FormDataStore.Parameters(0).OptionFlag3
-        ApplicationHost.GetForms().Hauptform.GetCheckBox02().Checked = FormDataStore.Parameters(0).OptionFlag4
-        ApplicationHost.GetForms().Hauptform.GetCheckBox012().Checked = FormDataStore.Parameters(0).OptionFlag5
+        ApplicationHost.GetForms().Hauptform.GetCheckBox05().Checked = FormDataStore.Parameters(0).EnablePumpA
+        ApplicationHost.GetForms().Hauptform.GetCheckBox04().Checked = FormDataStore.Parameters(0).EnablePumpB
+        ApplicationHost.GetForms().Hauptform.GetCheckBox03().Checked = FormDataStore.Parameters(0).EnablePumpC
+        ApplicationHost.GetForms().Hauptform.GetCheckBox02().Checked = FormDataStore.Parameters(0).EnablePumpD
+        ApplicationHost.GetForms().Hauptform.GetCheckBox012().Checked = FormDataStore.Parameters(0).EnablePumpE
     End Sub
 End Module

@@ -41,20 +41,20 @@ Module DatabaseExport
             Catch
             End Try
             If objSFD.ValidateNames = False Then
-                MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+                MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             Else
                 Exit Do
             End If
         Loop
 
-        FormDataStore.SaveInputsToDatabase(FormDataStore.State.cfx, False)
+        FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
         Utilities2.SetFormStatus(False, False, String.Empty)
 
-        frmMain.ExportProgressBar.Visible = True
-        frmMain.ExportProgressBar.Minimum = 0
-        frmMain.ExportProgressBar.Maximum = 9
-        frmMain.ExportProgressBar.Value = 0
-        frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+        Hauptform.ExportProgressBar.Visible = True
+        Hauptform.ExportProgressBar.Minimum = 0
+        Hauptform.ExportProgressBar.Maximum = 9
+        Hauptform.ExportProgressBar.Value = 0
+        Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
         System.Windows.Forms.Application.DoEvents()
         objSw = New StreamWriter(ExportPath, False)
         conn.ConnectionString = Utilities2.TimeText
@@ -115,7 +115,7 @@ Module DatabaseExport
             strInsert = strInsert & StringTable2.chy(643498663)
             dr.Close()
             objSw.WriteLine(strInsert)
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -156,7 +156,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -198,7 +198,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -239,7 +239,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -281,7 +281,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -336,7 +336,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             For GrootVar1 As Integer = 1 To INTEIDCount
@@ -353,7 +353,7 @@ Module DatabaseExport
                 objSw.WriteLine()
                 dr.Close()
             Next
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             strattachment = String.Empty
@@ -428,7 +428,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             For GrootVar2 As Integer = 1 To INTOS
@@ -497,10 +497,10 @@ Module DatabaseExport
 
             MsgBox(StringResources.MessageTable099(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & localname & StringTable2.chy(643501423) & StringResources.MessageTable100(FormTextLoader.StepCounter))
         Catch ex As Exception
-            MsgBox(StringResources.MessageTable101(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+            MsgBox(StringResources.MessageTable101(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             conn.Close()
         End Try
-        frmMain.ExportProgressBar.Visible = False
+        Hauptform.ExportProgressBar.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 
@@ -541,16 +541,16 @@ Module DatabaseExport
                 Catch
                 End Try
                 If objOFD.ValidateNames = False Then
-                    MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+                    MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
                 Else
                     Exit Do
                 End If
             Loop
             Utilities2.SetFormStatus(False, False, String.Empty)
-            frmMain.ExportProgressBar.Visible = True
-            frmMain.ExportProgressBar.Minimum = 0
-            frmMain.ExportProgressBar.Maximum = 20
-            frmMain.ExportProgressBar.Value = 0
+            Hauptform.ExportProgressBar.Visible = True
+            Hauptform.ExportProgressBar.Minimum = 0
+            Hauptform.ExportProgressBar.Maximum = 20
+            Hauptform.ExportProgressBar.Value = 0
         Else
             ExportPath = importPath
         End If
@@ -564,7 +564,7 @@ Module DatabaseExport
                 lines(lineCount) = sr.ReadLine()
             End While
             sr.Close()
-            frmMain.ExportProgressBar.Maximum = lineCount
+            Hauptform.ExportProgressBar.Maximum = lineCount
             insertIds = New Integer(0) {}
             mappedIds = New Integer(0) {}
             conn.ConnectionString = Utilities2.TimeText
@@ -881,13 +881,13 @@ Module DatabaseExport
                         End While
                         dr.Close()
                 End Select
-                frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+                Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
                 System.Windows.Forms.Application.DoEvents()
             Next
 
             entryIds = New Integer(0) {}
-            If Not FormDataStore.State.cgb = 0 Then
-                cmd.CommandText = StringTable2.chy(643597251) + CType(FormDataStore.State.cgb, String) + StringTable2.chy(643501819)
+            If Not FormDataStore.State.StepCountA = 0 Then
+                cmd.CommandText = StringTable2.chy(643597251) + CType(FormDataStore.State.StepCountA, String) + StringTable2.chy(643501819)
                 dr = cmd.ExecuteReader()
                 While dr.Read
                     ReDim Preserve entryIds(UBound(entryIds) + 1)
@@ -906,17 +906,17 @@ Module DatabaseExport
             tempFile.Delete()
             ProfileStore.RefreshList(True)
             If importPath = String.Empty Then
-                If MsgBox(StringResources.MessageTable099(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ProfileStore.Records(ProfileStore.RecordCount).erz & StringTable2.chy(643501423) & StringResources.MessageTable103(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, frmMain.Text) = MsgBoxResult.Yes Then
-                    ProfileStore.SelectProfile(ProfileStore.Records(ProfileStore.RecordCount).ery, True, False)
+                If MsgBox(StringResources.MessageTable099(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ProfileStore.Records(ProfileStore.RecordCount).Name & StringTable2.chy(643501423) & StringResources.MessageTable103(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Hauptform.Text) = MsgBoxResult.Yes Then
+                    ProfileStore.SelectProfile(ProfileStore.Records(ProfileStore.RecordCount).Id, True, False)
                 End If
             Else
-                ProfileStore.SelectProfile(ProfileStore.Records(ProfileStore.RecordCount).ery, True, False)
+                ProfileStore.SelectProfile(ProfileStore.Records(ProfileStore.RecordCount).Id, True, False)
             End If
         Catch ex As Exception
-            MsgBox(StringResources.MessageTable105(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & frmMain.Text & StringTable2.chy(643597047) & StringResources.MessageTable104(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+            MsgBox(StringResources.MessageTable105(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & Hauptform.Text & StringTable2.chy(643597047) & StringResources.MessageTable104(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             If Not importPath = String.Empty Then Environment.Exit(-1)
         End Try
-        frmMain.ExportProgressBar.Visible = False
+        Hauptform.ExportProgressBar.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 
@@ -985,7 +985,7 @@ Module DatabaseExport
             Catch
             End Try
             If objSFD.ValidateNames = False Then
-                MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+                MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             Else
                 Exit Do
             End If
@@ -994,26 +994,26 @@ Module DatabaseExport
         Try
             Utilities2.SetFormStatus(False, False, String.Empty)
 
-            frmMain.ExportProgressBar.Visible = True
-            frmMain.ExportProgressBar.Minimum = 0
-            frmMain.ExportProgressBar.Maximum = 10
-            frmMain.ExportProgressBar.Value = 0
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Visible = True
+            Hauptform.ExportProgressBar.Minimum = 0
+            Hauptform.ExportProgressBar.Maximum = 10
+            Hauptform.ExportProgressBar.Value = 0
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
-            FormDataStore.SaveInputsToDatabase(FormDataStore.State.cfx, False)
+            FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
 
-            frmMain.ExportProgressBar.Maximum = frmMain.ExportProgressBar.Maximum + 2
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Maximum = Hauptform.ExportProgressBar.Maximum + 2
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
             System.IO.File.Copy(System.Windows.Forms.Application.StartupPath & StringTable2.chy(643596978), ExportPath, True)
-            frmMain.ExportProgressBar.Value = frmMain.ExportProgressBar.Value + 1
+            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
             System.Windows.Forms.Application.DoEvents()
-            MsgBox(StringResources.MessageTable108(FormTextLoader.StepCounter) & StringTable2.chy(643533007) & ExportPath & StringTable2.chy(643533007) & StringResources.MessageTable109(FormTextLoader.StepCounter), MsgBoxStyle.Information, frmMain.Text)
+            MsgBox(StringResources.MessageTable108(FormTextLoader.StepCounter) & StringTable2.chy(643533007) & ExportPath & StringTable2.chy(643533007) & StringResources.MessageTable109(FormTextLoader.StepCounter), MsgBoxStyle.Information, Hauptform.Text)
         Catch
-            MsgBox(StringResources.MessageTable101(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+            MsgBox(StringResources.MessageTable101(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
         End Try
-        frmMain.ExportProgressBar.Visible = False
+        Hauptform.ExportProgressBar.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 
@@ -1052,7 +1052,7 @@ Module DatabaseExport
             Catch
             End Try
             If objOFD.ValidateNames = False Then
-                MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+                MsgBox(StringResources.MessageTable098(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             Else
                 Exit Do
             End If
@@ -1060,10 +1060,10 @@ Module DatabaseExport
 
         Utilities2.SetFormStatus(False, False, String.Empty)
 
-        frmMain.ExportProgressBar.Visible = True
-        frmMain.ExportProgressBar.Minimum = 0
-        frmMain.ExportProgressBar.Maximum = 10
-        frmMain.ExportProgressBar.Value = 0
+        Hauptform.ExportProgressBar.Visible = True
+        Hauptform.ExportProgressBar.Minimum = 0
+        Hauptform.ExportProgressBar.Maximum = 10
+        Hauptform.ExportProgressBar.Value = 0
 
         conn.ConnectionString = Utilities2.TimeText
         Try
@@ -1071,7 +1071,7 @@ Module DatabaseExport
             cmd.Connection = conn
             cmd.CommandText = StringTable2.chy(643596959) + ExportPath + StringTable2.chy(643596940)
             cmd.ExecuteNonQuery()
-            frmMain.ExportProgressBar.Value = 1
+            Hauptform.ExportProgressBar.Value = 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643597623)
@@ -1087,10 +1087,10 @@ Module DatabaseExport
                 versionText = dr.GetString(0)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = 2
+            Hauptform.ExportProgressBar.Value = 2
             System.Windows.Forms.Application.DoEvents()
             If importedVersion > currentVersion Then
-                MsgBox(StringResources.MessageTable111(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+                MsgBox(StringResources.MessageTable111(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
                 Exit Try
             End If
 
@@ -1106,12 +1106,12 @@ Module DatabaseExport
                 secondCount = dr.GetInt32(0)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = 3
+            Hauptform.ExportProgressBar.Value = 3
             System.Windows.Forms.Application.DoEvents()
-            If MsgBox(StringResources.MessageTable112(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CType(firstCount, String) & StringTable2.chy(643553676) & StringResources.MessageTable113(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CType(secondCount, String) & StringTable2.chy(643533007) & StringResources.MessageTable114(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, frmMain.Text) = MsgBoxResult.No Then
+            If MsgBox(StringResources.MessageTable112(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CType(firstCount, String) & StringTable2.chy(643553676) & StringResources.MessageTable113(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CType(secondCount, String) & StringTable2.chy(643533007) & StringResources.MessageTable114(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Hauptform.Text) = MsgBoxResult.No Then
                 Exit Try
             End If
-            frmMain.ExportProgressBar.Value = 4
+            Hauptform.ExportProgressBar.Value = 4
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643597415)
@@ -1129,7 +1129,7 @@ Module DatabaseExport
                 tableNames(k) = dr.GetString(0)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = 5
+            Hauptform.ExportProgressBar.Value = 5
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643598157)
@@ -1149,7 +1149,7 @@ Module DatabaseExport
                 createStatements(k) = dr.GetString(1)
             End While
             dr.Close()
-            frmMain.ExportProgressBar.Value = 6
+            Hauptform.ExportProgressBar.Value = 6
             System.Windows.Forms.Application.DoEvents()
 
             trans = conn.BeginTransaction()
@@ -1166,36 +1166,36 @@ Module DatabaseExport
                 cmd.ExecuteNonQuery()
             Next
             trans.Commit()
-            frmMain.ExportProgressBar.Value = 7
+            Hauptform.ExportProgressBar.Value = 7
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643598041) + versionText + StringTable2.chy(643598011)
             cmd.ExecuteNonQuery()
             cmd.CommandText = StringTable2.chy(643597975)
             cmd.ExecuteNonQuery()
-            bg.bew()
+            Utilities.DoNothing()
             cmd.CommandText = StringTable2.chy(643611004)
             cmd.ExecuteNonQuery()
-            frmMain.ExportProgressBar.Value = 8
+            Hauptform.ExportProgressBar.Value = 8
             System.Windows.Forms.Application.DoEvents()
             conn.Close()
-            frmMain.ExportProgressBar.Value = 9
+            Hauptform.ExportProgressBar.Value = 9
             System.Windows.Forms.Application.DoEvents()
 
             ProfileStore.LoadRecords()
-            FormDataStore.State.cfx = 0
+            FormDataStore.State.ActiveRunId = 0
             Utilities2.IsLoaded = False
             ProfileStore.SelectProfile(ProfileStore.FindLatestRecordId(), False, False)
-            frmMain.cboParentCategories.SelectedIndex = 0
-            frmMain.ExportProgressBar.Value = 10
+            Hauptform.cboParentCategories.SelectedIndex = 0
+            Hauptform.ExportProgressBar.Value = 10
             System.Windows.Forms.Application.DoEvents()
-            MsgBox(StringResources.MessageTable115(FormTextLoader.StepCounter), MsgBoxStyle.Information, frmMain.Text)
+            MsgBox(StringResources.MessageTable115(FormTextLoader.StepCounter), MsgBoxStyle.Information, Hauptform.Text)
         Catch ex As Exception
             MsgBox(ex.Message)
-            MsgBox(StringResources.MessageTable116(FormTextLoader.StepCounter), MsgBoxStyle.Critical, frmMain.Text)
+            MsgBox(StringResources.MessageTable116(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
         End Try
         conn.Close()
-        frmMain.ExportProgressBar.Visible = False
+        Hauptform.ExportProgressBar.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 

@@ -17,15 +17,15 @@ Module DatabaseHelper
     Public LevelNamesG As String() = {String.Empty, StringTable2.GetString(643466252), StringTable2.GetString(643466252), StringTable2.GetString(643466252), StringTable2.GetString(643466252), StringTable2.GetString(643466252), StringTable2.GetString(643466252), StringTable2.GetString(643466252)}
     Public Sub RefreshStageView()
         GridDefaults.LoadGridValues()
-        ApplicationHost.GetForms().MainForm.lblStageValue.Text = GridDefaults.GridValues(FormTextLoader.StepCounter, StageIndex)
-        ApplicationHost.GetForms().MainForm.pnlOptionsA.Visible = False
-        ApplicationHost.GetForms().MainForm.pnlOptionsB.Visible = False
-        ApplicationHost.GetForms().MainForm.pnlOptionsC.Visible = False
+        ApplicationHost.GetForms().Hauptform.lblStageValue.Text = GridDefaults.GridValues(FormTextLoader.StepCounter, StageIndex)
+        ApplicationHost.GetForms().Hauptform.pnlOptionsA.Visible = False
+        ApplicationHost.GetForms().Hauptform.pnlOptionsB.Visible = False
+        ApplicationHost.GetForms().Hauptform.pnlOptionsC.Visible = False
         Select Case StageIndex
             Case 1
-                ApplicationHost.GetForms().MainForm.pnlStageExtra.Visible = True
+                ApplicationHost.GetForms().Hauptform.pnlStageExtra.Visible = True
             Case Else
-                ApplicationHost.GetForms().MainForm.pnlStageExtra.Visible = False
+                ApplicationHost.GetForms().Hauptform.pnlStageExtra.Visible = False
         End Select
     End Sub
     Public Sub ApplyPreset(ByVal presetType As Integer)
@@ -33,197 +33,197 @@ Module DatabaseHelper
         Dim command As New SQLite.SQLiteCommand
         Select Case presetType
             Case enumGameType.IpBpPlague
-                FormDataStore.Parameters(0).RateA = 0.25
-                FormDataStore.Parameters(0).RateB = 0.25
-                FormDataStore.Parameters(0).BaseRate = 0.03
-                FormDataStore.Parameters(0).Duration = 120
-                ReDim FormDataStore.Parameters(0).Factors(0)
-                FormDataStore.Parameters(0).Factors(0) = 0.14
+                FormDataStore.Parameters(0).FlowTemperature = 0.25
+                FormDataStore.Parameters(0).ReturnTemperature = 0.25
+                FormDataStore.Parameters(0).OutdoorTempOffset = 0.03
+                FormDataStore.Parameters(0).SimulationWeek = 120
+                ReDim FormDataStore.Parameters(0).MonthlyFactors(0)
+                FormDataStore.Parameters(0).MonthlyFactors(0) = 0.14
                 FormDataStore.Parameters(0).StepSize = 1
-                FormDataStore.Parameters(0).Capacity = 1000000
-                FormDataStore.Parameters(0).Threshold = 250000
-                FormDataStore.Parameters(0).Code = StringTable2.GetString(643544539)
-                FormDataStore.Parameters(0).Period = 120
-                ProjectForm.Data.NameA = StringTable2.GetString(643466481)
-                ProjectForm.Data.CodeA = StringTable2.GetString(643544539)
-                ProjectForm.Data.TextA = StringTable2.GetString(643466460)
-                ProjectForm.Data.Category = StringTable2.GetString(643466448)
-                ProjectForm.Data.NameB = StringTable2.GetString(643466481)
-                ProjectForm.Data.CodeB = StringTable2.GetString(643544539)
-                ProjectForm.Data.TextB = StringTable2.GetString(643466460)
-                FormDataStore.Parameters(0).FlagA = True
-                FormDataStore.Parameters(0).FlagB = True
-                FormDataStore.Parameters(0).FlagC = True
-                FormDataStore.Parameters(0).FlagD = True
-                FormDataStore.Parameters(0).FlagE = True
-                FormDataStore.Parameters(0).CreatedAt = Now
-                FormDataStore.Parameters(0).Interval = 10
-                FormDataStore.Parameters(0).LimitA = 0.3
-                FormDataStore.Parameters(0).LimitB = 0.3
+                FormDataStore.Parameters(0).UsageUnitsA = 1000000
+                FormDataStore.Parameters(0).UsageUnitsC = 250000
+                FormDataStore.Parameters(0).ProjectName = StringTable2.GetString(643544539)
+                FormDataStore.Parameters(0).InsulationClass = 120
+                ProjectForm.Data.Code = StringTable2.GetString(643466481)
+                ProjectForm.Data.Address = StringTable2.GetString(643544539)
+                ProjectForm.Data.Location = StringTable2.GetString(643466460)
+                ProjectForm.Data.Contact = StringTable2.GetString(643466448)
+                ProjectForm.Data.Email = StringTable2.GetString(643466481)
+                ProjectForm.Data.Notes = StringTable2.GetString(643544539)
+                ProjectForm.Data.Remarks = StringTable2.GetString(643466460)
+                FormDataStore.Parameters(0).EnablePumpA = True
+                FormDataStore.Parameters(0).EnablePumpB = True
+                FormDataStore.Parameters(0).EnablePumpC = True
+                FormDataStore.Parameters(0).EnablePumpD = True
+                FormDataStore.Parameters(0).EnablePumpE = True
+                FormDataStore.Parameters(0).StartDate = Now
+                FormDataStore.Parameters(0).StartMonthIndex = 10
+                FormDataStore.Parameters(0).AltFlowTemperature = 0.3
+                FormDataStore.Parameters(0).AltReturnTemperature = 0.3
                 FormDataStore.Parameters(0).Level = 1
-                FormDataStore.Parameters(0).MarginA = 0.05
-                FormDataStore.Parameters(0).MarginB = 0.05
+                FormDataStore.Parameters(0).MinFlowTemperature = 0.05
+                FormDataStore.Parameters(0).MaxFlowTemperature = 0.05
             Case enumGameType.IpLp
-                FormDataStore.Parameters(0).RateA = 0.1
-                FormDataStore.Parameters(0).RateB = 0.1
-                FormDataStore.Parameters(0).BaseRate = 0.03
-                FormDataStore.Parameters(0).Duration = 180
-                ReDim FormDataStore.Parameters(0).Factors(0)
-                FormDataStore.Parameters(0).Factors(0) = 0.09
+                FormDataStore.Parameters(0).FlowTemperature = 0.1
+                FormDataStore.Parameters(0).ReturnTemperature = 0.1
+                FormDataStore.Parameters(0).OutdoorTempOffset = 0.03
+                FormDataStore.Parameters(0).SimulationWeek = 180
+                ReDim FormDataStore.Parameters(0).MonthlyFactors(0)
+                FormDataStore.Parameters(0).MonthlyFactors(0) = 0.09
                 FormDataStore.Parameters(0).StepSize = 1
-                FormDataStore.Parameters(0).Capacity = 1000000
-                FormDataStore.Parameters(0).Threshold = 250000
-                FormDataStore.Parameters(0).Code = StringTable2.GetString(643466425)
-                FormDataStore.Parameters(0).Period = 180
-                ProjectForm.Data.NameA = StringTable2.GetString(643466418)
-                ProjectForm.Data.CodeA = StringTable2.GetString(643466425)
-                ProjectForm.Data.TextA = StringTable2.GetString(643466398)
-                ProjectForm.Data.Category = StringTable2.GetString(643466387)
-                ProjectForm.Data.NameB = StringTable2.GetString(643466418)
-                ProjectForm.Data.CodeB = StringTable2.GetString(643466425)
-                ProjectForm.Data.TextB = StringTable2.GetString(643466398)
-                FormDataStore.Parameters(0).FlagA = True
-                FormDataStore.Parameters(0).FlagB = True
-                FormDataStore.Parameters(0).CreatedAt = Now
-                FormDataStore.Parameters(0).Interval = 15
-                FormDataStore.Parameters(0).LimitA = 0.12
-                FormDataStore.Parameters(0).LimitB = 0.12
+                FormDataStore.Parameters(0).UsageUnitsA = 1000000
+                FormDataStore.Parameters(0).UsageUnitsC = 250000
+                FormDataStore.Parameters(0).ProjectName = StringTable2.GetString(643466425)
+                FormDataStore.Parameters(0).InsulationClass = 180
+                ProjectForm.Data.Code = StringTable2.GetString(643466418)
+                ProjectForm.Data.Address = StringTable2.GetString(643466425)
+                ProjectForm.Data.Location = StringTable2.GetString(643466398)
+                ProjectForm.Data.Contact = StringTable2.GetString(643466387)
+                ProjectForm.Data.Email = StringTable2.GetString(643466418)
+                ProjectForm.Data.Notes = StringTable2.GetString(643466425)
+                ProjectForm.Data.Remarks = StringTable2.GetString(643466398)
+                FormDataStore.Parameters(0).EnablePumpA = True
+                FormDataStore.Parameters(0).EnablePumpB = True
+                FormDataStore.Parameters(0).StartDate = Now
+                FormDataStore.Parameters(0).StartMonthIndex = 15
+                FormDataStore.Parameters(0).AltFlowTemperature = 0.12
+                FormDataStore.Parameters(0).AltReturnTemperature = 0.12
                 FormDataStore.Parameters(0).Level = 1
-                FormDataStore.Parameters(0).MarginA = 0.05
-                FormDataStore.Parameters(0).MarginB = 0.05
+                FormDataStore.Parameters(0).MinFlowTemperature = 0.05
+                FormDataStore.Parameters(0).MaxFlowTemperature = 0.05
             Case enumGameType.Survival
-                FormDataStore.Parameters(0).RateA = 0.1
-                FormDataStore.Parameters(0).RateB = 0.1
-                FormDataStore.Parameters(0).BaseRate = 0.03
-                FormDataStore.Parameters(0).Duration = 180
-                ReDim FormDataStore.Parameters(0).Factors(0)
-                FormDataStore.Parameters(0).Factors(0) = 0.09
+                FormDataStore.Parameters(0).FlowTemperature = 0.1
+                FormDataStore.Parameters(0).ReturnTemperature = 0.1
+                FormDataStore.Parameters(0).OutdoorTempOffset = 0.03
+                FormDataStore.Parameters(0).SimulationWeek = 180
+                ReDim FormDataStore.Parameters(0).MonthlyFactors(0)
+                FormDataStore.Parameters(0).MonthlyFactors(0) = 0.09
                 FormDataStore.Parameters(0).StepSize = 1
-                FormDataStore.Parameters(0).Capacity = 1000000
-                FormDataStore.Parameters(0).Threshold = 250000
-                FormDataStore.Parameters(0).Code = StringTable2.GetString(643466370)
-                FormDataStore.Parameters(0).Period = 180
-                ProjectForm.Data.NameA = StringTable2.GetString(643467127)
-                ProjectForm.Data.CodeA = StringTable2.GetString(643466370)
-                ProjectForm.Data.TextA = StringTable2.GetString(643467103)
-                ProjectForm.Data.Category = StringTable2.GetString(643467087)
-                ProjectForm.Data.NameB = StringTable2.GetString(643467127)
-                ProjectForm.Data.CodeB = StringTable2.GetString(643466370)
-                ProjectForm.Data.TextB = StringTable2.GetString(643467103)
-                FormDataStore.Parameters(0).FlagA = True
-                FormDataStore.Parameters(0).FlagB = True
-                FormDataStore.Parameters(0).CreatedAt = Now
-                FormDataStore.Parameters(0).Interval = 15
-                FormDataStore.Parameters(0).LimitA = 0.12
-                FormDataStore.Parameters(0).LimitB = 0.12
+                FormDataStore.Parameters(0).UsageUnitsA = 1000000
+                FormDataStore.Parameters(0).UsageUnitsC = 250000
+                FormDataStore.Parameters(0).ProjectName = StringTable2.GetString(643466370)
+                FormDataStore.Parameters(0).InsulationClass = 180
+                ProjectForm.Data.Code = StringTable2.GetString(643467127)
+                ProjectForm.Data.Address = StringTable2.GetString(643466370)
+                ProjectForm.Data.Location = StringTable2.GetString(643467103)
+                ProjectForm.Data.Contact = StringTable2.GetString(643467087)
+                ProjectForm.Data.Email = StringTable2.GetString(643467127)
+                ProjectForm.Data.Notes = StringTable2.GetString(643466370)
+                ProjectForm.Data.Remarks = StringTable2.GetString(643467103)
+                FormDataStore.Parameters(0).EnablePumpA = True
+                FormDataStore.Parameters(0).EnablePumpB = True
+                FormDataStore.Parameters(0).StartDate = Now
+                FormDataStore.Parameters(0).StartMonthIndex = 15
+                FormDataStore.Parameters(0).AltFlowTemperature = 0.12
+                FormDataStore.Parameters(0).AltReturnTemperature = 0.12
                 FormDataStore.Parameters(0).Level = 1
-                FormDataStore.Parameters(0).MarginA = 0.05
-                FormDataStore.Parameters(0).MarginB = 0.05
+                FormDataStore.Parameters(0).MinFlowTemperature = 0.05
+                FormDataStore.Parameters(0).MaxFlowTemperature = 0.05
             Case enumGameType.Onslaught
-                FormDataStore.Parameters(0).RateA = 0.1
-                FormDataStore.Parameters(0).RateB = 0.1
-                FormDataStore.Parameters(0).BaseRate = 0.03
-                FormDataStore.Parameters(0).Duration = 180
-                ReDim FormDataStore.Parameters(0).Factors(0)
-                FormDataStore.Parameters(0).Factors(0) = 0.09
+                FormDataStore.Parameters(0).FlowTemperature = 0.1
+                FormDataStore.Parameters(0).ReturnTemperature = 0.1
+                FormDataStore.Parameters(0).OutdoorTempOffset = 0.03
+                FormDataStore.Parameters(0).SimulationWeek = 180
+                ReDim FormDataStore.Parameters(0).MonthlyFactors(0)
+                FormDataStore.Parameters(0).MonthlyFactors(0) = 0.09
                 FormDataStore.Parameters(0).StepSize = 1
-                FormDataStore.Parameters(0).Capacity = 1000000
-                FormDataStore.Parameters(0).Threshold = 250000
-                FormDataStore.Parameters(0).Code = StringTable2.GetString(643467065)
-                FormDataStore.Parameters(0).Period = 180
-                ProjectForm.Data.NameA = StringTable2.GetString(643467127)
-                ProjectForm.Data.CodeA = StringTable2.GetString(643467065)
-                ProjectForm.Data.TextA = StringTable2.GetString(643467053)
-                ProjectForm.Data.Category = StringTable2.GetString(643467087)
-                ProjectForm.Data.NameB = StringTable2.GetString(643467127)
-                ProjectForm.Data.CodeB = StringTable2.GetString(643467065)
-                ProjectForm.Data.TextB = StringTable2.GetString(643467053)
-                FormDataStore.Parameters(0).FlagA = True
-                FormDataStore.Parameters(0).FlagB = True
-                FormDataStore.Parameters(0).CreatedAt = Now
-                FormDataStore.Parameters(0).Interval = 15
-                FormDataStore.Parameters(0).LimitA = 0.12
-                FormDataStore.Parameters(0).LimitB = 0.12
+                FormDataStore.Parameters(0).UsageUnitsA = 1000000
+                FormDataStore.Parameters(0).UsageUnitsC = 250000
+                FormDataStore.Parameters(0).ProjectName = StringTable2.GetString(643467065)
+                FormDataStore.Parameters(0).InsulationClass = 180
+                ProjectForm.Data.Code = StringTable2.GetString(643467127)
+                ProjectForm.Data.Address = StringTable2.GetString(643467065)
+                ProjectForm.Data.Location = StringTable2.GetString(643467053)
+                ProjectForm.Data.Contact = StringTable2.GetString(643467087)
+                ProjectForm.Data.Email = StringTable2.GetString(643467127)
+                ProjectForm.Data.Notes = StringTable2.GetString(643467065)
+                ProjectForm.Data.Remarks = StringTable2.GetString(643467053)
+                FormDataStore.Parameters(0).EnablePumpA = True
+                FormDataStore.Parameters(0).EnablePumpB = True
+                FormDataStore.Parameters(0).StartDate = Now
+                FormDataStore.Parameters(0).StartMonthIndex = 15
+                FormDataStore.Parameters(0).AltFlowTemperature = 0.12
+                FormDataStore.Parameters(0).AltReturnTemperature = 0.12
                 FormDataStore.Parameters(0).Level = 1
-                FormDataStore.Parameters(0).MarginA = 0.05
-                FormDataStore.Parameters(0).MarginB = 0.05
+                FormDataStore.Parameters(0).MinFlowTemperature = 0.05
+                FormDataStore.Parameters(0).MaxFlowTemperature = 0.05
             Case Else
-                FormDataStore.Parameters(0).RateA = 0.32
-                FormDataStore.Parameters(0).RateB = 0.32
-                FormDataStore.Parameters(0).BaseRate = 0.03
-                FormDataStore.Parameters(0).Duration = 120
-                ReDim FormDataStore.Parameters(0).Factors(0)
-                FormDataStore.Parameters(0).Factors(0) = 0.2
+                FormDataStore.Parameters(0).FlowTemperature = 0.32
+                FormDataStore.Parameters(0).ReturnTemperature = 0.32
+                FormDataStore.Parameters(0).OutdoorTempOffset = 0.03
+                FormDataStore.Parameters(0).SimulationWeek = 120
+                ReDim FormDataStore.Parameters(0).MonthlyFactors(0)
+                FormDataStore.Parameters(0).MonthlyFactors(0) = 0.2
                 FormDataStore.Parameters(0).StepSize = 15
-                FormDataStore.Parameters(0).Capacity = 100000
-                FormDataStore.Parameters(0).Threshold = 25000
-                FormDataStore.Parameters(0).Code = StringTable2.GetString(643467041)
-                FormDataStore.Parameters(0).Period = 120
-                ProjectForm.Data.NameA = StringTable2.GetString(643466418)
-                ProjectForm.Data.CodeA = StringTable2.GetString(643467041)
-                ProjectForm.Data.TextA = StringTable2.GetString(643467029)
-                ProjectForm.Data.Category = StringTable2.GetString(643466387)
-                ProjectForm.Data.NameB = StringTable2.GetString(643466418)
-                ProjectForm.Data.CodeB = StringTable2.GetString(643467041)
-                ProjectForm.Data.TextB = StringTable2.GetString(643467029)
-                FormDataStore.Parameters(0).FlagA = True
-                FormDataStore.Parameters(0).FlagB = True
-                FormDataStore.Parameters(0).FlagC = True
-                FormDataStore.Parameters(0).FlagD = True
-                FormDataStore.Parameters(0).FlagE = True
-                FormDataStore.Parameters(0).CreatedAt = Now
-                FormDataStore.Parameters(0).Interval = 10
-                FormDataStore.Parameters(0).LimitA = 0.27
-                FormDataStore.Parameters(0).LimitB = 0.27
+                FormDataStore.Parameters(0).UsageUnitsA = 100000
+                FormDataStore.Parameters(0).UsageUnitsC = 25000
+                FormDataStore.Parameters(0).ProjectName = StringTable2.GetString(643467041)
+                FormDataStore.Parameters(0).InsulationClass = 120
+                ProjectForm.Data.Code = StringTable2.GetString(643466418)
+                ProjectForm.Data.Address = StringTable2.GetString(643467041)
+                ProjectForm.Data.Location = StringTable2.GetString(643467029)
+                ProjectForm.Data.Contact = StringTable2.GetString(643466387)
+                ProjectForm.Data.Email = StringTable2.GetString(643466418)
+                ProjectForm.Data.Notes = StringTable2.GetString(643467041)
+                ProjectForm.Data.Remarks = StringTable2.GetString(643467029)
+                FormDataStore.Parameters(0).EnablePumpA = True
+                FormDataStore.Parameters(0).EnablePumpB = True
+                FormDataStore.Parameters(0).EnablePumpC = True
+                FormDataStore.Parameters(0).EnablePumpD = True
+                FormDataStore.Parameters(0).EnablePumpE = True
+                FormDataStore.Parameters(0).StartDate = Now
+                FormDataStore.Parameters(0).StartMonthIndex = 10
+                FormDataStore.Parameters(0).AltFlowTemperature = 0.27
+                FormDataStore.Parameters(0).AltReturnTemperature = 0.27
         End Select
         Select Case StringTable.TableVersion
             Case enumEd.Original1_5
-                ProjectForm.Data.Caption = StringTable2.GetString(643467011)
-                ProjectForm.Data.Heading = StringTable2.GetString(643467247)
-                ProjectForm.Data.Subtitle = StringTable2.GetString(643467226)
-                ProjectForm.Data.Footer = StringTable2.GetString(643467202)
-                ProjectForm.Data.Edition = StringResources.EditionNames(StringTable.TableVersion)
-                FormDataStore.Parameters(0).NoteA = StringTable2.GetString(643467169)
-                FormDataStore.Parameters(0).NoteB = StringTable2.GetString(643467148)
+                ProjectForm.Data.Name = StringTable2.GetString(643467011)
+                ProjectForm.Data.Owner = StringTable2.GetString(643467247)
+                ProjectForm.Data.Phone = StringTable2.GetString(643467226)
+                ProjectForm.Data.Fax = StringTable2.GetString(643467202)
+                ProjectForm.Data.SpareA = StringResources.EditionNames(StringTable.TableVersion)
+                FormDataStore.Parameters(0).TextA = StringTable2.GetString(643467169)
+                FormDataStore.Parameters(0).TextB = StringTable2.GetString(643467148)
             Case enumEd.Original1_5_N
-                ProjectForm.Data.Caption = StringTable2.GetString(643466869)
-                ProjectForm.Data.Heading = StringTable2.GetString(643466849)
-                ProjectForm.Data.Subtitle = StringTable2.GetString(643466838)
-                ProjectForm.Data.Footer = StringTable2.GetString(643466809)
-                ProjectForm.Data.Edition = StringResources.EditionNames(StringTable.TableVersion)
-                FormDataStore.Parameters(0).NoteA = StringTable2.GetString(643466786)
-                FormDataStore.Parameters(0).NoteB = StringTable2.GetString(643466761)
+                ProjectForm.Data.Name = StringTable2.GetString(643466869)
+                ProjectForm.Data.Owner = StringTable2.GetString(643466849)
+                ProjectForm.Data.Phone = StringTable2.GetString(643466838)
+                ProjectForm.Data.Fax = StringTable2.GetString(643466809)
+                ProjectForm.Data.SpareA = StringResources.EditionNames(StringTable.TableVersion)
+                FormDataStore.Parameters(0).TextA = StringTable2.GetString(643466786)
+                FormDataStore.Parameters(0).TextB = StringTable2.GetString(643466761)
             Case enumEd.PoA
-                ProjectForm.Data.Caption = StringTable2.GetString(643466995)
-                ProjectForm.Data.Heading = StringTable2.GetString(643466968)
-                ProjectForm.Data.Subtitle = StringTable2.GetString(643466949)
-                ProjectForm.Data.Footer = StringTable2.GetString(643466921)
-                ProjectForm.Data.Edition = StringResources.EditionNames(StringTable.TableVersion)
-                FormDataStore.Parameters(0).NoteA = StringTable2.GetString(643479928)
-                FormDataStore.Parameters(0).NoteB = StringTable2.GetString(643479887)
+                ProjectForm.Data.Name = StringTable2.GetString(643466995)
+                ProjectForm.Data.Owner = StringTable2.GetString(643466968)
+                ProjectForm.Data.Phone = StringTable2.GetString(643466949)
+                ProjectForm.Data.Fax = StringTable2.GetString(643466921)
+                ProjectForm.Data.SpareA = StringResources.EditionNames(StringTable.TableVersion)
+                FormDataStore.Parameters(0).TextA = StringTable2.GetString(643479928)
+                FormDataStore.Parameters(0).TextB = StringTable2.GetString(643479887)
             Case enumEd.Maelstrom
-                ProjectForm.Data.Caption = StringTable2.GetString(643479838)
-                ProjectForm.Data.Heading = StringTable2.GetString(643479814)
-                ProjectForm.Data.Subtitle = StringTable2.GetString(643480048)
-                ProjectForm.Data.Footer = StringTable2.GetString(643480031)
-                ProjectForm.Data.Edition = StringResources.EditionNames(StringTable.TableVersion)
-                FormDataStore.Parameters(0).NoteA = StringTable2.GetString(643480002)
-                FormDataStore.Parameters(0).NoteB = StringTable2.GetString(643479971)
+                ProjectForm.Data.Name = StringTable2.GetString(643479838)
+                ProjectForm.Data.Owner = StringTable2.GetString(643479814)
+                ProjectForm.Data.Phone = StringTable2.GetString(643480048)
+                ProjectForm.Data.Fax = StringTable2.GetString(643480031)
+                ProjectForm.Data.SpareA = StringResources.EditionNames(StringTable.TableVersion)
+                FormDataStore.Parameters(0).TextA = StringTable2.GetString(643480002)
+                FormDataStore.Parameters(0).TextB = StringTable2.GetString(643479971)
             Case enumEd.VotE
-                ProjectForm.Data.Caption = StringTable2.GetString(643479676)
-                ProjectForm.Data.Heading = StringTable2.GetString(643479653)
-                ProjectForm.Data.Subtitle = StringTable2.GetString(643479637)
-                ProjectForm.Data.Footer = StringTable2.GetString(643479622)
-                ProjectForm.Data.Edition = StringResources.EditionNames(StringTable.TableVersion)
-                FormDataStore.Parameters(0).NoteA = StringTable2.GetString(643479575)
-                FormDataStore.Parameters(0).NoteB = StringTable2.GetString(643479805)
+                ProjectForm.Data.Name = StringTable2.GetString(643479676)
+                ProjectForm.Data.Owner = StringTable2.GetString(643479653)
+                ProjectForm.Data.Phone = StringTable2.GetString(643479637)
+                ProjectForm.Data.Fax = StringTable2.GetString(643479622)
+                ProjectForm.Data.SpareA = StringResources.EditionNames(StringTable.TableVersion)
+                FormDataStore.Parameters(0).TextA = StringTable2.GetString(643479575)
+                FormDataStore.Parameters(0).TextB = StringTable2.GetString(643479805)
         End Select
         connection.ConnectionString = Utilities2.TimeText
         connection.Open()
         command.Connection = connection
         With command
             Dim reader As SQLite.SQLiteDataReader
-            .CommandText = StringTable2.GetString(643499689) & Replace(Format(FormDataStore.Parameters(0).RateA, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643512698) & Replace(Format(FormDataStore.Parameters(0).RateB, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643513099) & Replace(Format(FormDataStore.Parameters(0).BaseRate, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643513280) & FormDataStore.Parameters(0).Duration & StringTable2.GetString(643512957) & Replace(Format(FormDataStore.Parameters(0).Factors(0), StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643513079) & FormDataStore.Parameters(0).Capacity & StringTable2.GetString(643513016) & FormDataStore.Parameters(0).Threshold & StringTable2.GetString(643512988) & FormDataStore.Parameters(0).Code & StringTable2.GetString(643513847) & FormDataStore.Parameters(0).Period & StringTable2.GetString(643513826) & ProjectForm.Data.Key & StringTable2.GetString(643513801) & ProjectForm.Data.Caption & StringTable2.GetString(643513784) & ProjectForm.Data.NameA & StringTable2.GetString(643513741) & ProjectForm.Data.CodeA & StringTable2.GetString(643513469) & ProjectForm.Data.TextA & StringTable2.GetString(643513453) & ProjectForm.Data.Heading & StringTable2.GetString(643513434) & ProjectForm.Data.Category & StringTable2.GetString(643513414) & ProjectForm.Data.Subtitle & StringTable2.GetString(643513392) & ProjectForm.Data.Footer & StringTable2.GetString(643513374) & ProjectForm.Data.NameB & StringTable2.GetString(643513573) & ProjectForm.Data.CodeB & StringTable2.GetString(643513552) & ProjectForm.Data.TextB & StringTable2.GetString(643513535) & CByte(FormDataStore.Parameters(0).FlagA) & StringTable2.GetString(643513517) & CByte(FormDataStore.Parameters(0).FlagB) & StringTable2.GetString(643514229) & Format(FormDataStore.Parameters(0).CreatedAt, StringTable2.GetString(643514202)) & StringTable2.GetString(643514181) & FormDataStore.Parameters(0).Interval & StringTable2.GetString(643514114) & ProjectForm.Data.Edition & StringTable2.GetString(643510413) & FormDataStore.Parameters(0).NoteA & StringTable2.GetString(643511159) & FormDataStore.Parameters(0).NoteB & StringTable2.GetString(643510985) & Replace(Format(FormDataStore.Parameters(0).LimitA, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643510958) & Replace(Format(FormDataStore.Parameters(0).LimitB, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643479784) & FormDataStore.Parameters(0).Level & StringTable2.GetString(643511397) & Replace(Format(FormDataStore.Parameters(0).MarginA, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643511372) & Replace(Format(FormDataStore.Parameters(0).MarginB, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643509367) & 1 & StringTable2.GetString(643501819)
+            .CommandText = StringTable2.GetString(643499689) & Replace(Format(FormDataStore.Parameters(0).FlowTemperature, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643512698) & Replace(Format(FormDataStore.Parameters(0).ReturnTemperature, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643513099) & Replace(Format(FormDataStore.Parameters(0).OutdoorTempOffset, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643513280) & FormDataStore.Parameters(0).SimulationWeek & StringTable2.GetString(643512957) & Replace(Format(FormDataStore.Parameters(0).MonthlyFactors(0), StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643513079) & FormDataStore.Parameters(0).UsageUnitsA & StringTable2.GetString(643513016) & FormDataStore.Parameters(0).UsageUnitsC & StringTable2.GetString(643512988) & FormDataStore.Parameters(0).ProjectName & StringTable2.GetString(643513847) & FormDataStore.Parameters(0).InsulationClass & StringTable2.GetString(643513826) & ProjectForm.Data.ProjectNumber & StringTable2.GetString(643513801) & ProjectForm.Data.Name & StringTable2.GetString(643513784) & ProjectForm.Data.Code & StringTable2.GetString(643513741) & ProjectForm.Data.Address & StringTable2.GetString(643513469) & ProjectForm.Data.Location & StringTable2.GetString(643513453) & ProjectForm.Data.Owner & StringTable2.GetString(643513434) & ProjectForm.Data.Contact & StringTable2.GetString(643513414) & ProjectForm.Data.Phone & StringTable2.GetString(643513392) & ProjectForm.Data.Fax & StringTable2.GetString(643513374) & ProjectForm.Data.Email & StringTable2.GetString(643513573) & ProjectForm.Data.Notes & StringTable2.GetString(643513552) & ProjectForm.Data.Remarks & StringTable2.GetString(643513535) & CByte(FormDataStore.Parameters(0).EnablePumpA) & StringTable2.GetString(643513517) & CByte(FormDataStore.Parameters(0).EnablePumpB) & StringTable2.GetString(643514229) & Format(FormDataStore.Parameters(0).StartDate, StringTable2.GetString(643514202)) & StringTable2.GetString(643514181) & FormDataStore.Parameters(0).StartMonthIndex & StringTable2.GetString(643514114) & ProjectForm.Data.SpareA & StringTable2.GetString(643510413) & FormDataStore.Parameters(0).TextA & StringTable2.GetString(643511159) & FormDataStore.Parameters(0).TextB & StringTable2.GetString(643510985) & Replace(Format(FormDataStore.Parameters(0).AltFlowTemperature, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643510958) & Replace(Format(FormDataStore.Parameters(0).AltReturnTemperature, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643479784) & FormDataStore.Parameters(0).Level & StringTable2.GetString(643511397) & Replace(Format(FormDataStore.Parameters(0).MinFlowTemperature, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643511372) & Replace(Format(FormDataStore.Parameters(0).MaxFlowTemperature, StringTable2.GetString(643499655)), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643509367) & 1 & StringTable2.GetString(643501819)
             reader = .ExecuteReader()
             reader.Close()
         End With
@@ -339,5 +339,11 @@ Module DatabaseHelper
     Partial Public NotInheritable Class ServerResponse
         Private _version As String
         Private _link As String
+        Public Sub SetVersion(ByVal value As String)
+            _version = value
+        End Sub
+        Public Sub SetLink(ByVal value As String)
+            _link = value
+        End Sub
     End Class
 End Module

@@ -305,7 +305,7 @@ Module DatabaseLoader
                 ' Combo entries are taken as consecutive years from 2009, so year Y sits at index
                 ' Y-2009. For example, 2012 is at index 3.
                 For YearIndex = 2009 To Year(Now)
-                    If YearIndex = FormDataStore.Parameters(0).Year Then
+                    If YearIndex = FormDataStore.Parameters(0).YearSelection Then
                         .UnitCombo.SelectedIndex = YearIndex - 2009
                         Exit Sub
                     End If

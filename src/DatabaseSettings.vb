@@ -86,7 +86,7 @@ Module DatabaseSettings
 
 	Public Sub ReadSettingsFromForm()
 
-		Dim hf As WindowsApplication1.Hauptform = ApplicationHost.GetForms().GetHauptform()
+		Dim hf As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform()
 
 		' If several items are checked, the later test wins. If none is checked, SelectedOption
 		' keeps its old value.
@@ -120,7 +120,7 @@ Module DatabaseSettings
 	Public Sub ApplySettingsToForm()
 		Dim wert As Boolean = True
 
-		Dim hf As WindowsApplication1.Hauptform = ApplicationHost.GetForms().GetHauptform()
+		Dim hf As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform()
 
 		' Only checks the matching item and leaves the others as they are. A value outside 0 to 3
 		' checks nothing.

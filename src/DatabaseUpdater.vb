@@ -5,7 +5,7 @@
 Friend Module DatabaseUpdater
 
     ''' <summary>
-    ''' Reads bqf and brg for each record whose brf is True, keyed by FormDataStore.State.cfx and
+    ''' Reads Factor and Indexation for each record whose IsSeasonal is True, keyed by FormDataStore.State.ActiveRunId and
     ''' the record index. With several rows the last one wins; with none the record keeps its
     ''' current values.
     ''' </summary>
@@ -20,18 +20,18 @@ Friend Module DatabaseUpdater
 
         ' Records are addressed from index 1 to RecordCount; index 0 is never touched here.
         For intRow As Integer = 1 To CashflowLoader.RecordCount
-            If CashflowLoader.Records(intRow).brf = True Then
+            If CashflowLoader.Records(intRow).IsSeasonal = True Then
                 Try
                     sqlCmd.CommandText = _
-                        StringTable2.chy(643015941) & FormDataStore.State.cfx & _
+                        StringTable2.chy(643015941) & FormDataStore.State.ActiveRunId & _
                         StringTable2.chy(643016113) & intRow & _
                         StringTable2.chy(643501819)
                     sqlReader = sqlCmd.ExecuteReader()
                     While sqlReader.Read = True
                         ' The stored amount is multiplied by Utilities2.Balance before it is
-                        ' placed in bsi(1).bqf.
-                        CashflowLoader.Records(intRow).bsi(1).bqf = sqlReader.GetDecimal(0) * Utilities2.Balance
-                        CashflowLoader.Records(intRow).brg = sqlReader.GetDecimal(1)
+                        ' placed in Tranches(1).Factor.
+                        CashflowLoader.Records(intRow).Tranches(1).Factor = sqlReader.GetDecimal(0) * Utilities2.Balance
+                        CashflowLoader.Records(intRow).Indexation = sqlReader.GetDecimal(1)
                     End While
                     sqlReader.Close()
                 Catch ex As Exception
@@ -41,15 +41,15 @@ Friend Module DatabaseUpdater
             End If
         Next
         ' This pass must follow the reads, or the database values would overwrite the copies. From
-        ' record 24 on, every brh 3 record with brt outside 2021–2022 takes record 23's bqf and
-        ' brg, whatever its brf.
+        ' record 24 on, every Category 3 record with StartPeriod outside 2021–2022 takes record 23's Factor and
+        ' Indexation, whatever its IsSeasonal.
         For intRow As Integer = 24 To CashflowLoader.RecordCount
-            If CashflowLoader.Records(intRow).brh = 3 And _
-                ((CashflowLoader.Records(intRow).brt < 2021) Or _
-                (CashflowLoader.Records(intRow).brt > 2022)) Then
-                CashflowLoader.Records(intRow).bsi(1).bqf = _
-                CashflowLoader.Records(23).bsi(1).bqf
-                CashflowLoader.Records(intRow).brg = CashflowLoader.Records(23).brg
+            If CashflowLoader.Records(intRow).Category = 3 And _
+                ((CashflowLoader.Records(intRow).StartPeriod < 2021) Or _
+                (CashflowLoader.Records(intRow).StartPeriod > 2022)) Then
+                CashflowLoader.Records(intRow).Tranches(1).Factor = _
+                CashflowLoader.Records(23).Tranches(1).Factor
+                CashflowLoader.Records(intRow).Indexation = CashflowLoader.Records(23).Indexation
 
             End If
         Next
@@ -58,9 +58,9 @@ Friend Module DatabaseUpdater
     End Sub
 
     ''' <summary>
-    ''' Writes bqf and brg of every brf record. A count-style first column of zero selects the
+    ''' Writes Factor and Indexation of every IsSeasonal record. A count-style first column of zero selects the
     ''' command keyed by intChangeDay and the index; any positive value selects the command keyed by
-    ''' FormDataStore.State.cfx and the index.
+    ''' FormDataStore.State.ActiveRunId and the index.
     ''' </summary>
     Public Sub UpsertRecord(ByVal intChangeDay As Integer)
 
@@ -77,7 +77,7 @@ Friend Module DatabaseUpdater
         sqlCmd.Connection = connection
 
         For intRow As Integer = 1 To CashflowLoader.RecordCount
-            If CashflowLoader.Records(intRow).brf = True Then
+            If CashflowLoader.Records(intRow).IsSeasonal = True Then
                 Try
                     sqlCmd.CommandText = _
                         StringTable2.chy(643016094) & intChangeDay & _
@@ -99,10 +99,10 @@ Friend Module DatabaseUpdater
                         sqlCmd.CommandText = StringTable2.chy(643015772) & intChangeDay & _
                             StringTable2.chy(643509791) & intRow & _
                             StringTable2.chy(643509791) & _
-                            Replace(Format(CashflowLoader.Records(intRow).bsi(1).bqf, StringTable2.chy(643509776)), _
+                            Replace(Format(CashflowLoader.Records(intRow).Tranches(1).Factor, StringTable2.chy(643509776)), _
                             StringTable2.chy(643498903), StringTable2.chy(643532695)) & _
                             StringTable2.chy(643509791) & _
-                            Replace(Format(CashflowLoader.Records(intRow).brg, StringTable2.chy(643510838)), _
+                            Replace(Format(CashflowLoader.Records(intRow).Indexation, StringTable2.chy(643510838)), _
                             StringTable2.chy(643498903), StringTable2.chy(643532695)) & _
                             StringTable2.chy(643510001)
 
@@ -112,12 +112,12 @@ Friend Module DatabaseUpdater
 
                         sqlCmd.Connection = connection
                         sqlCmd.CommandText = StringTable2.chy(643015929) & _
-                            Replace(Format(CashflowLoader.Records(intRow).bsi(1).bqf, StringTable2.chy(643509776)), _
+                            Replace(Format(CashflowLoader.Records(intRow).Tranches(1).Factor, StringTable2.chy(643509776)), _
                             StringTable2.chy(643498903), StringTable2.chy(643532695)) & _
                             StringTable2.chy(643015877) & _
-                            Replace(Format(CashflowLoader.Records(intRow).brg, StringTable2.chy(643510838)), _
+                            Replace(Format(CashflowLoader.Records(intRow).Indexation, StringTable2.chy(643510838)), _
                             StringTable2.chy(643498903), StringTable2.chy(643532695)) & _
-                            StringTable2.chy(643506310) & FormDataStore.State.cfx & _
+                            StringTable2.chy(643506310) & FormDataStore.State.ActiveRunId & _
                             StringTable2.chy(643016113) & intRow & _
                             StringTable2.chy(643501819)
 
@@ -130,11 +130,11 @@ Friend Module DatabaseUpdater
                     ' On failure the display state is cleared, the project is released and two
                     ' messages follow: a critical one titled with the main form's caption, then
                     ' the exception text.
-                    FormDataStore.State.cga = False
+                    FormDataStore.State.IsValid = False
                     FormValidation.ApplyDisplayState(False)
                     ProjectLoader.Release()
                     MsgBox(StringTable2.chy(643015854), _
-                        MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                        MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                     MessageBox.Show(ex.Message)
                     connection.Close()
                 End Try
@@ -145,14 +145,14 @@ Friend Module DatabaseUpdater
     End Sub
 
     ''' <summary>
-    ''' Rebuilds the list: one row per run of consecutive brf records sharing a brh, taken from the
-    ''' first record of the run. Hidden columns 3 and 4 keep the record index and brh.
+    ''' Rebuilds the list: one row per run of consecutive IsSeasonal records sharing a Category, taken from the
+    ''' first record of the run. Hidden columns 3 and 4 keep the record index and Category.
     ''' </summary>
     Public Sub RefreshListView()
 
         Dim boolEntity As Boolean = True
 
-        With ApplicationHost.GetForms().kzr().__nae70409968245416aee59c29
+        With ApplicationHost.GetForms().Hauptform().__nae70409968245416aee59c29
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False
@@ -176,62 +176,62 @@ Friend Module DatabaseUpdater
 
             For intRow As Integer = 1 To CashflowLoader.RecordCount
 
-                If CashflowLoader.Records(intRow).brf = True Then
+                If CashflowLoader.Records(intRow).IsSeasonal = True Then
 
-                    ' The first row has no previous row to compare brh with.
+                    ' The first row has no previous row to compare Category with.
                     If intListCount = 0 Then
 
-                        .Items.Add(CashflowLoader.Records(intRow).bqm(StringTable.TableVersion))
+                        .Items.Add(CashflowLoader.Records(intRow).Labels(StringTable.TableVersion))
 
-                        ' With bmr True the amount is shown as a percentage, e.g. bqf 0.25 appears
-                        ' as 25 with the bmq unit; otherwise as stored with the bmp unit.
-                        If CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = False Then
+                        ' With IsActive True the amount is shown as a percentage, e.g. Factor 0.25 appears
+                        ' as 25 with the Unit unit; otherwise as stored with the Name unit.
+                        If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
                             .Items(intListCount).SubItems.Add(Format( _
-                                CashflowLoader.Records(intRow).bsi(1).bqf, StringTable2.chy(643015384) _
-                                 & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507266) _
+                                CashflowLoader.Records(intRow).Tranches(1).Factor, StringTable2.chy(643015384) _
+                                 & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507266) _
                                ))
-                        ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = boolEntity Then
+                        ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = boolEntity Then
                             .Items(intListCount).SubItems.Add(Format( _
-                              CashflowLoader.Records(intRow).bsi(1).bqf * 100, _
+                              CashflowLoader.Records(intRow).Tranches(1).Factor * 100, _
                               StringTable2.chy(643015384) _
-                                & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507266) _
+                                & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507266) _
                               ))
                         End If
 
                         .Items(intListCount).SubItems.Add(Format( _
-                            CashflowLoader.Records(intRow).brg, StringTable2.chy(643506936)))
+                            CashflowLoader.Records(intRow).Indexation, StringTable2.chy(643506936)))
                         .Items(intListCount).SubItems.Add(intRow)
-                        .Items(intListCount).SubItems.Add(CashflowLoader.Records(intRow).brh)
+                        .Items(intListCount).SubItems.Add(CashflowLoader.Records(intRow).Category)
 
                         intListCount += 1
 
                     Else
 
-                        ' Only the last added row is compared, so brh values 1, 1, 2, 1 yield
+                        ' Only the last added row is compared, so Category values 1, 1, 2, 1 yield
                         ' three rows, not two.
                         If CInt(.Items(intListCount - 1).SubItems(4).Text) = _
-                            CashflowLoader.Records(intRow).brh Then
+                            CashflowLoader.Records(intRow).Category Then
                         Else
 
-                            .Items.Add(CashflowLoader.Records(intRow).bqm(StringTable.TableVersion))
+                            .Items.Add(CashflowLoader.Records(intRow).Labels(StringTable.TableVersion))
 
-                            If CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = False Then
+                            If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
                                 .Items(intListCount).SubItems.Add(Format( _
-                                    CashflowLoader.Records(intRow).bsi(1).bqf, StringTable2.chy(643015384) _
-                                     & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507266) _
+                                    CashflowLoader.Records(intRow).Tranches(1).Factor, StringTable2.chy(643015384) _
+                                     & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507266) _
                                    ))
-                            ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = boolEntity Then
+                            ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = boolEntity Then
                                 .Items(intListCount).SubItems.Add(Format( _
-                                  CashflowLoader.Records(intRow).bsi(1).bqf * 100, _
+                                  CashflowLoader.Records(intRow).Tranches(1).Factor * 100, _
                                   StringTable2.chy(643015384) _
-                                    & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643507266) _
+                                    & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643507266) _
                                   ))
                             End If
 
                             .Items(intListCount).SubItems.Add(Format( _
-                                CashflowLoader.Records(intRow).brg, StringTable2.chy(643506936)))
+                                CashflowLoader.Records(intRow).Indexation, StringTable2.chy(643506936)))
                             .Items(intListCount).SubItems.Add(intRow)
-                            .Items(intListCount).SubItems.Add(CashflowLoader.Records(intRow).brh)
+                            .Items(intListCount).SubItems.Add(CashflowLoader.Records(intRow).Category)
 
                             intListCount += 1
 
@@ -256,52 +256,52 @@ Friend Module DatabaseUpdater
     End Sub
 
     ''' <summary>
-    ''' Fills the modal surcharge dialog from record intCases. brg shows as a percentage;
+    ''' Fills the modal surcharge dialog from record intCases. Indexation shows as a percentage;
     ''' ResultLabel holds the record index.
     ''' </summary>
     Public Sub ShowDetailDialog(ByVal intCases As Integer)
 
         Dim boolEntity As Boolean = True
-        Dim ShowZuschlag As WindowsApplication1.FZuschlag = ApplicationHost.GetForms().kzq()
+        Dim ShowZuschlag As WindowsApplication1.FZuschlag = ApplicationHost.GetForms().FZuschlag
 
-        ShowZuschlag.Text = CashflowLoader.Records(intCases).bqm(StringTable.TableVersion) & _
+        ShowZuschlag.Text = CashflowLoader.Records(intCases).Labels(StringTable.TableVersion) & _
             StringResources.LabelSet18(FormTextLoader.StepCounter)
         ShowZuschlag.PercentTextBox.Text = Format( _
-            CashflowLoader.Records(intCases).brg * 100, StringTable2.chy(643499764))
-        If CashflowLoader.Records(intCases).brs = False Then
+            CashflowLoader.Records(intCases).Indexation * 100, StringTable2.chy(643499764))
+        If CashflowLoader.Records(intCases).IsCapped = False Then
             ShowZuschlag.AmountLabel.Text = StringResources.LabelSet19(FormTextLoader.StepCounter)
         Else
             ShowZuschlag.AmountLabel.Text = StringResources.LabelSet20(FormTextLoader.StepCounter)
         End If
 
-        If CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = False Then
-            If CashflowLoader.Records(intCases).brs = False Then
+        If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
+            If CashflowLoader.Records(intCases).IsCapped = False Then
                 ShowZuschlag.AmountTextBox.Text = Format( _
-                           CashflowLoader.Records(intCases).bsi(1).bqf, StringTable2.chy(643499764))
+                           CashflowLoader.Records(intCases).Tranches(1).Factor, StringTable2.chy(643499764))
             Else
-                ' For brs records bqf is stored negative; the dialog shows it with the sign
+                ' For IsCapped records Factor is stored negative; the dialog shows it with the sign
                 ' flipped, e.g. -8 shows as 8.
                 ShowZuschlag.AmountTextBox.Text = Format( _
-                           (-CashflowLoader.Records(intCases).bsi(1).bqf), StringTable2.chy(643499764))
+                           (-CashflowLoader.Records(intCases).Tranches(1).Factor), StringTable2.chy(643499764))
             End If
-            ShowZuschlag.AmountUnitLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp _
+            ShowZuschlag.AmountUnitLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name _
                 & StringTable2.chy(643499755)
 
-        ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = boolEntity Then
-            If CashflowLoader.Records(intCases).brs = False Then
+        ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = boolEntity Then
+            If CashflowLoader.Records(intCases).IsCapped = False Then
                 ShowZuschlag.AmountTextBox.Text = Format( _
-                           CashflowLoader.Records(intCases).bsi(1).bqf * 100, StringTable2.chy(643499764))
+                           CashflowLoader.Records(intCases).Tranches(1).Factor * 100, StringTable2.chy(643499764))
             Else
                 ShowZuschlag.AmountTextBox.Text = Format( _
-                           (-CashflowLoader.Records(intCases).bsi(1).bqf * 100), StringTable2.chy(643499764))
+                           (-CashflowLoader.Records(intCases).Tranches(1).Factor * 100), StringTable2.chy(643499764))
             End If
-            ShowZuschlag.AmountUnitLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq _
+            ShowZuschlag.AmountUnitLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit _
                 & StringTable2.chy(643499755)
         End If
 
         ShowZuschlag.ResultLabel.Text = intCases
-        ShowZuschlag.InfoLabel.Text = CashflowLoader.Records(intCases).btd(FormTextLoader.StepCounter)
-        ShowZuschlag.NoteLabel.Text = CashflowLoader.Records(intCases).bte(FormTextLoader.StepCounter)
+        ShowZuschlag.InfoLabel.Text = CashflowLoader.Records(intCases).NotesA(FormTextLoader.StepCounter)
+        ShowZuschlag.NoteLabel.Text = CashflowLoader.Records(intCases).NotesB(FormTextLoader.StepCounter)
 
         ShowZuschlag.ShowDialog()
         ShowZuschlag = Nothing
@@ -309,54 +309,54 @@ Friend Module DatabaseUpdater
     End Sub
 
     ''' <summary>
-    ''' Applies the dialog to record IchStundenpaket and to every record with the same brh, brf or
-    ''' not. A percent of 15 becomes brg 0.15.
+    ''' Applies the dialog to record IchStundenpaket and to every record with the same Category, IsSeasonal or
+    ''' not. A percent of 15 becomes Indexation 0.15.
     ''' </summary>
     Public Sub ApplyDialogValues(IchStundenpaket As Integer)
 
         Dim Stunden As Double
         Dim boolEntity As Boolean = True
-        Dim IchZuschlag As WindowsApplication1.FZuschlag = ApplicationHost.GetForms().kzq()
+        Dim IchZuschlag As WindowsApplication1.FZuschlag = ApplicationHost.GetForms().FZuschlag
 
-        ' CDbl throws on text it cannot parse; the amount is read only after this, so brg of the
+        ' CDbl throws on text it cannot parse; the amount is read only after this, so Indexation of the
         ' chosen record may already be changed when that happens.
-        CashflowLoader.Records(IchStundenpaket).brg = _
+        CashflowLoader.Records(IchStundenpaket).Indexation = _
             CDbl(IchZuschlag.PercentTextBox.Text) / 100
 
         For Stundenpaket As Integer = 1 To CashflowLoader.RecordCount
 
-            If CashflowLoader.Records(IchStundenpaket).brh = _
-                CashflowLoader.Records(Stundenpaket).brh Then
+            If CashflowLoader.Records(IchStundenpaket).Category = _
+                CashflowLoader.Records(Stundenpaket).Category Then
 
-                If CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = False Then
+                If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
                     Stunden = _
                         CDbl(IchZuschlag.AmountTextBox.Text)
-                ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr = boolEntity Then
-                    ' With bmr True the amount was shown times 100, so it is divided back, e.g. 25
+                ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = boolEntity Then
+                    ' With IsActive True the amount was shown times 100, so it is divided back, e.g. 25
                     ' becomes 0.25.
                     Stunden = _
                         CDbl(IchZuschlag.AmountTextBox.Text) / 100
                 End If
 
-                If CashflowLoader.Records(Stundenpaket).brs = False Then
-                    CashflowLoader.Records(Stundenpaket).bsi(1).bqf = _
+                If CashflowLoader.Records(Stundenpaket).IsCapped = False Then
+                    CashflowLoader.Records(Stundenpaket).Tranches(1).Factor = _
                         Stunden
                 Else
-                    ' For brs records with btf True the negated amount goes to brj, and bqf is
+                    ' For IsCapped records with IsFlagged True the negated amount goes to Premium, and Factor is
                     ' left unchanged.
-                    If CashflowLoader.Records(Stundenpaket).btf = True Then
-                        CashflowLoader.Records(Stundenpaket).brj = _
+                    If CashflowLoader.Records(Stundenpaket).IsFlagged = True Then
+                        CashflowLoader.Records(Stundenpaket).Premium = _
                             -Stunden
                     Else
-                        ' brh 3 records with brt 2021 or 2022 keep their bqf on this negated path;
-                        ' records with brs False are set regardless.
-                        If CashflowLoader.Records(Stundenpaket).brh = 3 And _
-                           (CashflowLoader.Records(Stundenpaket).brt > 2020 And _
-                            CashflowLoader.Records(Stundenpaket).brt < 2023) Then
+                        ' Category 3 records with StartPeriod 2021 or 2022 keep their Factor on this negated path;
+                        ' records with IsCapped False are set regardless.
+                        If CashflowLoader.Records(Stundenpaket).Category = 3 And _
+                           (CashflowLoader.Records(Stundenpaket).StartPeriod > 2020 And _
+                            CashflowLoader.Records(Stundenpaket).StartPeriod < 2023) Then
 
                         Else
 
-                            CashflowLoader.Records(Stundenpaket).bsi(1).bqf = _
+                            CashflowLoader.Records(Stundenpaket).Tranches(1).Factor = _
                                 -Stunden
 
                         End If
@@ -364,16 +364,16 @@ Friend Module DatabaseUpdater
                     End If
                 End If
 
-                ' brh 3 records with brt 2021 or 2022 keep their brg, except the chosen record,
-                ' whose brg was already set above.
-                If CashflowLoader.Records(Stundenpaket).brh = 3 And _
-                    (CashflowLoader.Records(Stundenpaket).brt > 2020 And _
-                     CashflowLoader.Records(Stundenpaket).brt < 2023) Then
+                ' Category 3 records with StartPeriod 2021 or 2022 keep their Indexation, except the chosen record,
+                ' whose Indexation was already set above.
+                If CashflowLoader.Records(Stundenpaket).Category = 3 And _
+                    (CashflowLoader.Records(Stundenpaket).StartPeriod > 2020 And _
+                     CashflowLoader.Records(Stundenpaket).StartPeriod < 2023) Then
 
                 Else
 
-                    CashflowLoader.Records(Stundenpaket).brg = _
-                        CashflowLoader.Records(IchStundenpaket).brg
+                    CashflowLoader.Records(Stundenpaket).Indexation = _
+                        CashflowLoader.Records(IchStundenpaket).Indexation
 
                 End If
 

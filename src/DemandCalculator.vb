@@ -45,7 +45,7 @@ Module DemandCalculator
                 ' ReDim to the count gives count + 1 slots, so rows fill 1 to count.
                 ReDim BuildingTypes(BuildingTypeCount)
             Else
-                MsgBox(StringTable2.chy(643020438), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+                MsgBox(StringTable2.chy(643020438), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
                 connection.Close()
                 Exit Sub
             End If
@@ -86,7 +86,7 @@ Module DemandCalculator
             End While
             reader.Close()
         Catch ex As Exception
-            MsgBox(StringTable2.chy(643017034), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+            MsgBox(StringTable2.chy(643017034), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
             connection.Close()
         End Try
         connection.Close()
@@ -120,7 +120,7 @@ Module DemandCalculator
             If PostalCodeCount > 0 Then
                 ReDim PostalCodes(PostalCodeCount)
             Else
-                MsgBox(StringTable2.chy(643019977), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+                MsgBox(StringTable2.chy(643019977), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
                 connection.Close()
                 Exit Sub
             End If
@@ -139,7 +139,7 @@ Module DemandCalculator
             End While
             reader.Close()
         Catch ex As Exception
-            MsgBox(StringTable2.chy(643019910), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+            MsgBox(StringTable2.chy(643019910), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
             connection.Close()
         End Try
         connection.Close()
@@ -178,7 +178,7 @@ Module DemandCalculator
             If DailyProfileCount > 0 Then
                 ReDim DailyProfiles(DailyProfileCount)
             Else
-                MsgBox(StringTable2.chy(643020127), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+                MsgBox(StringTable2.chy(643020127), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
                 connection.Close()
                 Exit Sub
             End If
@@ -249,7 +249,7 @@ Module DemandCalculator
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            MsgBox(StringTable2.chy(643020404), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+            MsgBox(StringTable2.chy(643020404), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
             connection.Close()
         End Try
         connection.Close()
@@ -277,7 +277,7 @@ Module DemandCalculator
             If ClimateZoneCount > 0 Then
                 ReDim ClimateZones(ClimateZoneCount)
             Else
-                MsgBox(StringTable2.chy(643020607), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+                MsgBox(StringTable2.chy(643020607), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
                 connection.Close()
                 Exit Sub
             End If
@@ -296,7 +296,7 @@ Module DemandCalculator
             End While
             reader.Close()
         Catch ex As Exception
-            MsgBox(StringTable2.chy(643020776), vbExclamation, ApplicationHost.GetForms().kzr.Text)
+            MsgBox(StringTable2.chy(643020776), vbExclamation, ApplicationHost.GetForms().Hauptform.Text)
             connection.Close()
         End Try
         connection.Close()
@@ -353,7 +353,7 @@ Module DemandCalculator
         branch = MLastgangimport._loadProfiles(profileIndex).branche
         ' Annual hot-water demand is spread over 8760 hours, and daily demand is 24 of those
         ' hours.
-        hotWaterHourly = MLastgangimport._loadProfiles(profileIndex).wwbedarf / 8760
+        hotWaterHourly = MLastgangimport._loadProfiles(profileIndex).WaterDemand / 8760
         hotWaterDaily = hotWaterHourly * 24
 
         If hotWaterHourly > 0 Then
@@ -364,7 +364,7 @@ Module DemandCalculator
             For yearHour = 1 To 8760
                 ' Raw hot water is daily demand times the hour-of-day factor, using index
                 ' (yearHour - 1) Mod 24 + 1, times the generated profile value.
-                hotWater(yearHour) = hotWaterDaily * ProfileLoader.ProfileRecords(1).aon((yearHour - 1) Mod 24 + 1) * ProfileGenerator._profileValues(yearHour)
+                hotWater(yearHour) = hotWaterDaily * ProfileLoader.ProfileRecords(1).Values((yearHour - 1) Mod 24 + 1) * ProfileGenerator._profileValues(yearHour)
                 hotWaterSum = hotWaterSum + hotWater(yearHour)
             Next
             ' This normalises the profile so its year total equals wwbedarf. Example: wwbedarf
@@ -405,10 +405,10 @@ Module DemandCalculator
         heatingBase = heatingBase / 8760
         hourlyDemand = variableDemand / 8760
 
-        logisticA = DatabaseLoader.Profiles(branch).blu(MLastgangimport._loadProfiles(profileIndex).standort_lage).blz
-        logisticB = DatabaseLoader.Profiles(branch).blu(MLastgangimport._loadProfiles(profileIndex).standort_lage).bma
-        logisticC = DatabaseLoader.Profiles(branch).blu(MLastgangimport._loadProfiles(profileIndex).standort_lage).bmb
-        logisticD = DatabaseLoader.Profiles(branch).blu(MLastgangimport._loadProfiles(profileIndex).standort_lage).bmc
+        logisticA = DatabaseLoader.Profiles(branch)._points(MLastgangimport._loadProfiles(profileIndex).standort_lage).FirstValue
+        logisticB = DatabaseLoader.Profiles(branch)._points(MLastgangimport._loadProfiles(profileIndex).standort_lage).SecondValue
+        logisticC = DatabaseLoader.Profiles(branch)._points(MLastgangimport._loadProfiles(profileIndex).standort_lage).ThirdValue
+        logisticD = DatabaseLoader.Profiles(branch)._points(MLastgangimport._loadProfiles(profileIndex).standort_lage).FourthValue
 
         If PostalCodeCount = 0 Then
             Call LoadPostalCodes()
@@ -449,7 +449,7 @@ Module DemandCalculator
             MLastgangimport._loadProfiles(MLastgangimport._loadIndex).vorhanden(Month(currentDate), currentDate.Day, Hour(currentDate), 0) = True
             ' Raw heating demand for the hour is the hourly variable demand times the logistic
             ' temperature factor and the weekday factor. Weekday is counted from Monday = 1.
-            MLastgangimport._loadProfiles(MLastgangimport._loadIndex).werttrytemp(Month(currentDate), currentDate.Day, Hour(currentDate), 0) = hourlyDemand * DatabaseLoader.CalculateLogisticValue(logisticA, logisticB, logisticC, logisticD, temperature) * DatabaseLoader.Profiles(branch).blv(Weekday(currentDate, FirstDayOfWeek.Monday))  'Bedarfsprofil je Stunde
+            MLastgangimport._loadProfiles(MLastgangimport._loadIndex).werttrytemp(Month(currentDate), currentDate.Day, Hour(currentDate), 0) = hourlyDemand * DatabaseLoader.CalculateLogisticValue(logisticA, logisticB, logisticC, logisticD, temperature) * DatabaseLoader.Profiles(branch)._values(Weekday(currentDate, FirstDayOfWeek.Monday))  'Bedarfsprofil je Stunde
             temperatureSum = temperatureSum + temperature
 
             ' daySum collects raw demand only from hours below the building type's heating
@@ -626,7 +626,7 @@ Module DemandCalculator
                 If iteration < 10 And reserve >= excess Then
                     Continue Do
                 End If
-                MsgBox(StringTable2.chy(643020379), vbInformation, ApplicationHost.GetForms().kzr.Text)
+                MsgBox(StringTable2.chy(643020379), vbInformation, ApplicationHost.GetForms().Hauptform.Text)
             End If
             Exit Do
         Loop
@@ -670,7 +670,7 @@ Module DemandCalculator
 
             temperature = HourlyTemperatures(entry)
             MLastgangimport._loadProfiles(MLastgangimport._loadIndex).vorhanden(Month(currentDate), currentDate.Day, Hour(currentDate), 0) = True
-            MLastgangimport._loadProfiles(MLastgangimport._loadIndex).werttrytemp(Month(currentDate), currentDate.Day, Hour(currentDate), 0) = hourlyDemand * DatabaseLoader.CalculateLogisticValue(logisticA, logisticB, logisticC, logisticD, temperature) * DatabaseLoader.Profiles(branch).blv(Weekday(currentDate, FirstDayOfWeek.Monday))
+            MLastgangimport._loadProfiles(MLastgangimport._loadIndex).werttrytemp(Month(currentDate), currentDate.Day, Hour(currentDate), 0) = hourlyDemand * DatabaseLoader.CalculateLogisticValue(logisticA, logisticB, logisticC, logisticD, temperature) * DatabaseLoader.Profiles(branch)._values(Weekday(currentDate, FirstDayOfWeek.Monday))
             temperatureSum = temperatureSum + temperature
 
             ' Unlike heating, daySum here collects every hour of the day, whatever its

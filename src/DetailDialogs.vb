@@ -7,7 +7,7 @@ Module DetailDialogs
 
         Dim fenster As FProjektDatenklein
 
-        fenster = ApplicationHost.GetForms().GetProjectDetailForm()
+        fenster = ApplicationHost.GetForms().FProjektDatenklein
 
         Select Case art
             Case 0
@@ -39,7 +39,7 @@ Module DetailDialogs
     ''' </summary>
     Public Sub HandleDetailChoice(art As Integer)
 
-        With ApplicationHost.GetForms().GetProjectDetailForm()
+        With ApplicationHost.GetForms().FProjektDatenklein
 
             ' 0 only creates a record. -1 and -2 first write the name and location into
             ' ProjectForm.Data, then create the record with different flags. Any other value is

@@ -33,7 +33,7 @@ Partial Class DetailsForm
         Close()
     End Sub
 
-    Private Sub OnFirstListSelectionApplied(sender As Object, e As System.EventArgs)
+    Private Sub OnFirstListSelectionApplied(sender As Object, e As System.EventArgs) Handles ListViewTwo.SelectedIndexChanged
         If ListViewTwo.SelectedItems.Count > 0 Then
             ' The list index becomes a 1-based number, so the first item gives 1. CByte limits the
             ' value to 255, and a larger value would throw.
@@ -41,21 +41,21 @@ Partial Class DetailsForm
         End If
     End Sub
 
-    Private Sub OnSecondListSelectionApplied(sender As Object, e As System.EventArgs)
+    Private Sub OnSecondListSelectionApplied(sender As Object, e As System.EventArgs) Handles ListViewThree.SelectedIndexChanged
         If ListViewThree.SelectedItems.Count > 0 Then
             ChartRenderer.BuildListPriceBarChart(CByte(ListViewThree.SelectedItems(0).Index + 1), ChartFour, ListViewThree)
         End If
     End Sub
 
-    Private Sub OnSettingsClick(sender As Object, e As System.EventArgs)
+    Private Sub OnSettingsClick(sender As Object, e As System.EventArgs) Handles ButtonOne.Click
         ImageFileManager.LoadSavedImage()
         ImageFileManager.ShowSlotOneImage()
         ImageFileManager.ShowSlotThreeImage()
         ImageFileManager.ShowSlotTwoImage()
         ' The three slot images are loaded before the options dialog opens. The report is exported
         ' with 0 only when that dialog returns OK.
-        ApplicationHost.GetForms().ReportOptionsForm.ShowDialog()
-        If ApplicationHost.GetForms().ReportOptionsForm.DialogResult = System.Windows.Forms.DialogResult.OK Then
+        ApplicationHost.GetForms().FBerichtAuswahl.ShowDialog()
+        If ApplicationHost.GetForms().FBerichtAuswahl.DialogResult = System.Windows.Forms.DialogResult.OK Then
             InstallationReportWriter.ExportReport(0)
         End If
     End Sub
@@ -64,20 +64,20 @@ Partial Class DetailsForm
     ''' Shows the option boxes for the second mode and redraws the chart. GetThirdCheck stays hidden
     ''' in this mode as well.
     ''' </summary>
-    Private Sub OnPreviewChecked(sender As Object, e As System.EventArgs)
-        If GetSecondRadio.Checked Then
+    Private Sub OnPreviewChecked(sender As Object, e As System.EventArgs) Handles SecondRadio.CheckedChanged
+        If SecondRadio.Checked Then
             ' Pending window messages are handled before the redraw only when quick mode is off.
             ' In quick mode the chart is built at once.
-            If Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked Then
+            If Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked Then
                 System.Windows.Forms.Application.DoEvents()
             End If
-            GetFirstCheck.Visible = True
-            GetSecondCheck.Visible = True
-            GetThirdCheck.Visible = False
+            FirstCheck.Visible = True
+            SecondCheck.Visible = True
+            ThirdCheck.Visible = False
             CheckBox01.Visible = True
             ' The option boxes' Checked values are passed even while a box is hidden, so a hidden
             ' box still affects the chart with the state it last had.
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
     End Sub
 
@@ -85,32 +85,32 @@ Partial Class DetailsForm
     ''' Hides every option box for the first mode, but their Checked values are still passed to the
     ''' chart.
     ''' </summary>
-    Private Sub OnPreviewUnchecked(sender As Object, e As System.EventArgs)
-        If GetFirstRadio.Checked Then
-            If Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked Then
+    Private Sub OnPreviewUnchecked(sender As Object, e As System.EventArgs) Handles FirstRadio.CheckedChanged
+        If FirstRadio.Checked Then
+            If Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked Then
                 System.Windows.Forms.Application.DoEvents()
             End If
-            GetFirstCheck.Visible = False
-            GetSecondCheck.Visible = False
-            GetThirdCheck.Visible = False
+            FirstCheck.Visible = False
+            SecondCheck.Visible = False
+            ThirdCheck.Visible = False
             CheckBox01.Visible = False
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, False, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
     End Sub
 
-    Private Sub OnApplyAllClick(sender As Object, e As System.EventArgs)
+    Private Sub OnApplyAllClick(sender As Object, e As System.EventArgs) Handles ThirdCombo.SelectedIndexChanged
         ' Nothing is drawn while either combo is still empty.
-        If GetFirstCombo.Items.Count > 0 And GetSecondCombo.Items.Count > 0 Then
+        If FirstCombo.Items.Count > 0 And SecondCombo.Items.Count > 0 Then
             ' The second argument is True for the second and third radio and False for the first.
             ' The last argument is True only for the third radio.
-            If GetSecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            If SecondRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
-            If GetFirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, False, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            If FirstRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
-            If GetThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            If ThirdRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
     End Sub
@@ -118,28 +118,28 @@ Partial Class DetailsForm
     Private Sub OnAboutClick(sender As Object, e As System.EventArgs)
         ' The message appears only when DeleteTempFile returns True. A False result is silent.
         If InstallationReportWriter.DeleteTempFile() Then
-            MsgBox(StringTable2.GetText(643547540), MsgBoxStyle.Information, ApplicationHost.GetForms().MainWindow.Text)
+            MsgBox(StringTable2.GetText(643547540), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform.Text)
         End If
     End Sub
 
-    Private Sub OnComboSelectionChanged(sender As Object, e As System.EventArgs)
+    Private Sub OnComboSelectionChanged(sender As Object, e As System.EventArgs) Handles SecondCombo.SelectedIndexChanged
         Dim selectedMonth, dayNumber As Byte
         Dim combo As System.Windows.Forms.ComboBox
-        If GetFirstCombo.Items.Count > 0 And GetSecondCombo.Items.Count > 0 Then
-            If GetSecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+        If FirstCombo.Items.Count > 0 And SecondCombo.Items.Count > 0 Then
+            If SecondRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
-            If GetFirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, False, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            If FirstRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
-            If GetThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            If ThirdRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
         ' The month combo's index is the month number, because index 0 is the entry for no single
         ' month. If nothing is selected the index is -1 and CByte throws OverflowException.
-        selectedMonth = CByte(GetSecondCombo.SelectedIndex)
-        combo = GetThirdCombo
+        selectedMonth = CByte(SecondCombo.SelectedIndex)
+        combo = ThirdCombo
         ' With no month there are no days to pick, so the day index is reset to 0 before the combo
         ' is hidden, and later chart calls pass 0.
         If selectedMonth = 0 Then
@@ -147,11 +147,11 @@ Partial Class DetailsForm
                 combo.SelectedIndex = 0
             End If
             combo.Visible = False
-            GetThirdLabel.Visible = False
+            ThirdLabel.Visible = False
         Else
             If selectedMonth <> 0 Then
                 combo.Visible = True
-                GetThirdLabel.Visible = True
+                ThirdLabel.Visible = True
                 ' The day list is rebuilt on every month change: one leading entry from the string
                 ' table, then the days 1 to 28 that every month has.
                 combo.Items.Clear()
@@ -180,16 +180,16 @@ Partial Class DetailsForm
         End If
     End Sub
 
-    Private Sub OnRunAllClick(sender As Object, e As System.EventArgs)
-        If GetFirstCombo.Items.Count > 0 And GetSecondCombo.Items.Count > 0 Then
-            If GetSecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+    Private Sub OnRunAllClick(sender As Object, e As System.EventArgs) Handles FirstCombo.SelectedIndexChanged
+        If FirstCombo.Items.Count > 0 And SecondCombo.Items.Count > 0 Then
+            If SecondRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
-            If GetFirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, False, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            If FirstRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
-            If GetThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            If ThirdRadio.Checked Then
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
     End Sub
@@ -198,77 +198,77 @@ Partial Class DetailsForm
     ''' Redraws only in the second and third modes. With the first radio checked the chart is left
     ''' as it is.
     ''' </summary>
-    Private Sub OnOptionOneChecked(sender As Object, e As System.EventArgs)
-        If GetSecondRadio.Checked Then
+    Private Sub OnOptionOneChecked(sender As Object, e As System.EventArgs) Handles FirstCheck.CheckedChanged
+        If SecondRadio.Checked Then
             ' Inside this If, GetSecondRadio.Checked is always True, so this passes the same value
             ' as the other handlers.
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, GetSecondRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
-        If GetThirdRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, GetThirdRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
-        End If
-    End Sub
-
-    Private Sub OnOptionTwoChecked(sender As Object, e As System.EventArgs)
-        If GetSecondRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, GetSecondRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
-        End If
-        If GetThirdRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, GetThirdRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+        If ThirdRadio.Checked Then
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
 
-    Private Sub OnOptionThreeChecked(sender As Object, e As System.EventArgs)
-        If GetSecondRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, GetSecondRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+    Private Sub OnOptionTwoChecked(sender As Object, e As System.EventArgs) Handles SecondCheck.CheckedChanged
+        If SecondRadio.Checked Then
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
-        If GetThirdRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().MainWindow.QuickModeCheckBox.Checked, GetThirdRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+        If ThirdRadio.Checked Then
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
 
-    Private Sub OnCloseClick(sender As Object, e As System.EventArgs)
+    Private Sub OnOptionThreeChecked(sender As Object, e As System.EventArgs) Handles ThirdCheck.CheckedChanged
+        If SecondRadio.Checked Then
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+        End If
+        If ThirdRadio.Checked Then
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.QuickModeCheckBox.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+        End If
+    End Sub
+
+    Private Sub OnCloseClick(sender As Object, e As System.EventArgs) Handles Button04.Click
         ' The project form is shown before the report is exported with 1.
         ProjectForm.ShowProjectForm(False, False)
         InstallationReportWriter.ExportReport(1)
     End Sub
 
-    Private Sub OnOkKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnOkKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles FirstTextBox.KeyPress
         ' Setting KeyChar to Chr(0) drops the keystroke. The current text is passed so the check
         ' can depend on what has already been typed.
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetFirstTextBox.Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), FirstTextBox.Text) Then
             e.KeyChar = Chr(0)
         End If
     End Sub
 
-    Private Sub OnTitleChanged(sender As Object, e As System.EventArgs)
+    Private Sub OnTitleChanged(sender As Object, e As System.EventArgs) Handles FirstTextBox.TextChanged
     End Sub
 
-    Private Sub OnFilterKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetSecondTextBox.Text) Then
+    Private Sub OnFilterKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles SecondTextBox.KeyPress
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), SecondTextBox.Text) Then
             e.KeyChar = Chr(0)
         End If
     End Sub
 
-    Private Sub OnCountChanged(sender As Object, e As System.EventArgs)
+    Private Sub OnCountChanged(sender As Object, e As System.EventArgs) Handles SecondTextBox.TextChanged
     End Sub
 
-    Private Sub OnNumberKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnNumberKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles FourthTextBox.KeyPress
         ' Keys that IsNumericKey rejects are replaced with Chr(0) and dropped.
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then
             e.KeyChar = Chr(0)
         End If
     End Sub
 
-    Private Sub OnStatusChanged(sender As Object, e As System.EventArgs)
+    Private Sub OnStatusChanged(sender As Object, e As System.EventArgs) Handles FourthTextBox.TextChanged
     End Sub
 
-    Private Sub OnAltNumberKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnAltNumberKeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox06.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then
             e.KeyChar = Chr(0)
         End If
     End Sub
 
-    Private Sub OnNoteChanged(sender As Object, e As System.EventArgs)
+    Private Sub OnNoteChanged(sender As Object, e As System.EventArgs) Handles TextBox06.TextChanged
     End Sub
 End Class

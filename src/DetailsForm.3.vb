@@ -1,15 +1,15 @@
 Partial Public Class DetailsForm
     Inherits Form
 
-    Private Sub OnItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetItemList.SelectedItems.Count > 0 Then
+    Private Sub OnItemSelectionChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemList.SelectedIndexChanged
+        If ItemList.SelectedItems.Count > 0 Then
             ' The zero-based list index is passed one-based, so the first item is 1. CByte throws
             ' once the index passes 254.
-            ChartRenderer.BuildSavingsBarChart(CByte(GetItemList.SelectedItems(0).Index + 1))
+            ChartRenderer.BuildSavingsBarChart(CByte(ItemList.SelectedItems(0).Index + 1))
         End If
     End Sub
 
-    Private Sub OnBackClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnBackClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdButton.Click
         ProjectForm.ShowProjectForm(True, False)
         ' The project form is shown before the report is exported.
         InstallationReportWriter.ExportReport(2)
@@ -20,24 +20,24 @@ Partial Public Class DetailsForm
     ''' slot, so both indexes must stay equal.
     ''' </summary>
     Private Sub OnFormClosingSaveLayout(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        ConfigManager.Config.Monitor_lastlocationX(2) = Me.Location.X
-        ConfigManager.Config.Monitor_lastlocationY(2) = Me.Location.Y
-        ConfigManager.Config.Monitor_lastlocationstate(2) = Me.WindowState
-        ConfigManager.Config.Monitor_lastsizeW(2) = Me.Size.Width
-        ConfigManager.Config.Monitor_lastsizeH(2) = Me.Size.Height
+        ConfigManager.Config.FirstValues(2) = Me.Location.X
+        ConfigManager.Config.SecondValues(2) = Me.Location.Y
+        ConfigManager.Config.ThirdValues(2) = Me.WindowState
+        ConfigManager.Config.FourthValues(2) = Me.Size.Width
+        ConfigManager.Config.FifthValues(2) = Me.Size.Height
     End Sub
 
-    Private Sub OnKeyPressFilterFirst(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnKeyPressFilterFirst(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SixthTextBox.KeyPress
         ' The current text is passed along, so whether a key is accepted can depend on what is
         ' already typed. Replacing the key with Chr(0) drops it.
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetSixthTextBox.Text) Then e.KeyChar = Chr(0)
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), SixthTextBox.Text) Then e.KeyChar = Chr(0)
     End Sub
 
     Private Sub OnNoOpClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
     'Enter Nur Ganze Zahlen Reinlassen
-    Private Sub OnDigitKeyPressFirst(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnDigitKeyPressFirst(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles EighthTextBox.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Chr(0)
     End Sub
 
@@ -46,57 +46,57 @@ Partial Public Class DetailsForm
     ''' the value back and forth. An empty box gets the default text before the financing is
     ''' recalculated.
     ''' </summary>
-    Private Sub OnSyncTextFromSecond(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If TextBox07.Text <> TextBox03.Text Then
-            TextBox07.Text = TextBox03.Text
+    Private Sub OnSyncTextFromSecond(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EighthTextBox.TextChanged
+        If TextBox07.Text <> EighthTextBox.Text Then
+            TextBox07.Text = EighthTextBox.Text
         End If
 
-        If TextBox03.Enabled Then
-            If TextBox03.Text = Nothing Then
-                TextBox03.Text = StringTable2.GetText(643547201)
+        If EighthTextBox.Enabled Then
+            If EighthTextBox.Text = Nothing Then
+                EighthTextBox.Text = StringTable2.GetText(643547201)
             End If
             BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
         End If
     End Sub
 
-    Private Sub OnDigitKeyPressSecond(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnDigitKeyPressSecond(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles SeventhTextBox.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Chr(0)
     End Sub
 
-    Private Sub OnSyncTextFromSecondAlt(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If TextBox06.Text <> GetSeventhTextBox.Text Then
-            TextBox06.Text = GetSeventhTextBox.Text
+    Private Sub OnSyncTextFromSecondAlt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SeventhTextBox.TextChanged
+        If TextBox06.Text <> SeventhTextBox.Text Then
+            TextBox06.Text = SeventhTextBox.Text
         End If
 
-        If GetSeventhTextBox.Enabled Then
-            If GetSeventhTextBox.Text = Nothing Then
-                GetSeventhTextBox.Text = StringTable2.GetText(643547201)
+        If SeventhTextBox.Enabled Then
+            If SeventhTextBox.Text = Nothing Then
+                SeventhTextBox.Text = StringTable2.GetText(643547201)
             End If
             BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
         End If
     End Sub
 
-    Private Sub OnBoundedKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox09.Text) Then e.KeyChar = Chr(0)
+    Private Sub OnBoundedKeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox03.KeyPress
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox03.Text) Then e.KeyChar = Chr(0)
     End Sub
 
     ''' <summary>
     ''' Here the financing is recalculated before the text is copied to GetSecondTextBox, the
     ''' reverse of the order in the other pair handlers.
     ''' </summary>
-    Private Sub OnValidateAndCopyText(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If TextBox09.Enabled Then
-            If TextBox09.Text = Nothing Then
-                TextBox09.Text = StringTable2.GetText(643547201)
+    Private Sub OnValidateAndCopyText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox03.TextChanged
+        If TextBox03.Enabled Then
+            If TextBox03.Text = Nothing Then
+                TextBox03.Text = StringTable2.GetText(643547201)
             End If
             BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
         End If
-        If GetSecondTextBox.Text <> TextBox09.Text Then
-            GetSecondTextBox.Text = TextBox09.Text
+        If SecondTextBox.Text <> TextBox03.Text Then
+            SecondTextBox.Text = TextBox03.Text
         End If
     End Sub
 
-    Private Sub OnDigitKeyPressThird(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnDigitKeyPressThird(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox05.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Chr(0)
     End Sub
 
@@ -104,12 +104,12 @@ Partial Public Class DetailsForm
     ''' Unlike the other pairs, an empty TextBox05 is not given the default text before the
     ''' recalculation.
     ''' </summary>
-    Private Sub OnEnabledCopyText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnEnabledCopyText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox05.TextChanged
         If TextBox05.Enabled Then
             BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
         End If
-        If GetFourthTextBox.Text <> TextBox05.Text Then
-            GetFourthTextBox.Text = TextBox05.Text
+        If FourthTextBox.Text <> TextBox05.Text Then
+            FourthTextBox.Text = TextBox05.Text
         End If
     End Sub
 
@@ -117,7 +117,7 @@ Partial Public Class DetailsForm
     ''' The panels and IsSecondOptionSet follow only whether TextBox04 holds the default table text.
     ''' Any other text, including empty, shows them.
     ''' </summary>
-    Private Sub OnToggleVisibilityByText(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnToggleVisibilityByText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox04.TextChanged
         If TextBox04.Text = StringTable2.GetText(643547201) Then
             BoilerPlantReport.IsSecondOptionSet = False
             Panel01.Visible = False
@@ -127,8 +127,8 @@ Partial Public Class DetailsForm
             Panel01.Visible = True
             Panel03.Visible = True
         End If
-        If GetThirdTextBox.Text <> TextBox04.Text Then
-            GetThirdTextBox.Text = TextBox04.Text
+        If ThirdTextBox.Text <> TextBox04.Text Then
+            ThirdTextBox.Text = TextBox04.Text
         End If
     End Sub
 
@@ -136,14 +136,14 @@ Partial Public Class DetailsForm
     ''' Both radios build the same chart, and the last argument tells them apart. CByte throws if
     ''' GetSecondCombo has no selection (-1). An empty GetFirstCombo (-1) is passed as 0.
     ''' </summary>
-    Private Sub OnApplyOptionsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetSecondRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.MainForm.ActiveParameterCheckBox.Checked, GetSecondRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
-                        GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+    Private Sub OnApplyOptionsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox01.CheckedChanged
+        If SecondRadio.Checked Then
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+                        FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
-        If GetThirdRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.MainForm.ActiveParameterCheckBox.Checked, GetSecondRadio.Checked, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
-                        GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+        If ThirdRadio.Checked Then
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+                        FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
 
@@ -151,9 +151,9 @@ Partial Public Class DetailsForm
     ''' For example, "12" and "30" give "42". An empty box, a non-number or an overflow is swallowed
     ''' and leaves GetSeventhTextBox unchanged.
     ''' </summary>
-    Private Sub OnSumTextValues(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSumTextValues(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox01.TextChanged, EighthTextBox.TextChanged
         Try
-            GetSeventhTextBox.Text = CType(TextBox01.Text, Long) + CType(TextBox03.Text, Long)
+            SeventhTextBox.Text = CType(TextBox01.Text, Long) + CType(EighthTextBox.Text, Long)
         Catch ex As Exception
 
         End Try
@@ -164,16 +164,16 @@ Partial Public Class DetailsForm
     ''' <summary>
     ''' OnMouseEnterSetFlag sets the same flag, so merely hovering counts as well as pressing.
     ''' </summary>
-    Private Sub OnMouseDownSetFlag(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnMouseDownSetFlag(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar01.MouseDown
         BoilerPlantReport.IsFirstOptionSet = True
     End Sub
-    Private Sub OnMouseUpNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnMouseUpNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar01.MouseUp
 
     End Sub
-    Private Sub OnMouseEnterSetFlag(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnMouseEnterSetFlag(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar02.MouseDown
         BoilerPlantReport.IsFirstOptionSet = True
     End Sub
-    Private Sub OnMouseLeaveNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnMouseLeaveNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles TrackBar02.MouseUp
 
     End Sub
 
@@ -181,11 +181,11 @@ Partial Public Class DetailsForm
 
     Private Sub OnPlaceholderClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
     End Sub
-    Private Sub OnResetProgressOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnResetProgressOne(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button02.Click
         ' Setting Value to 0 throws unless the track bar's Minimum is 0 or less.
         TrackBar01.Value = 0
     End Sub
-    Private Sub OnResetProgressTwo(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnResetProgressTwo(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button03.Click
         TrackBar02.Value = 0
     End Sub
     Private Sub OnBlankEventOne(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -195,52 +195,52 @@ Partial Public Class DetailsForm
     Private Sub OnBlankEventThree(ByVal sender As Object, ByVal e As System.EventArgs)
     End Sub
 
-    Private Sub OnRefreshStateClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        ExcelExport.RefreshState()
+    Private Sub OnRefreshStateClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SecondButton.Click
+        ExcelExport.ExportDiagrams()
     End Sub
 
-    Private Sub OnApplyPresetClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnApplyPresetClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button05.Click
         ChartExport.SaveChartImage(ChartFive)
     End Sub
 
-    Private Sub OnCopyFirstFromSecond(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnCopyFirstFromSecond(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox08.TextChanged
         If TextBox01.Text <> TextBox08.Text Then
             TextBox01.Text = TextBox08.Text
         End If
     End Sub
-    Private Sub OnCopySecondFromFirst(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnCopySecondFromFirst(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox01.TextChanged
         If TextBox08.Text <> TextBox01.Text Then
             TextBox08.Text = TextBox01.Text
         End If
     End Sub
-    Private Sub OnCopyTextBackward(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If TextBox03.Text <> TextBox07.Text Then
+    Private Sub OnCopyTextBackward(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox07.TextChanged
+        If EighthTextBox.Text <> TextBox07.Text Then
 
-            TextBox03.Text = TextBox07.Text
+            EighthTextBox.Text = TextBox07.Text
         End If
 
     End Sub
-    Private Sub OnDigitKeyPressFourth(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub OnDigitKeyPressFourth(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox07.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Chr(0)
     End Sub
     Private Sub OnBlankClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub OnSyncLabelFromTarget(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GetFifthTextBox.Text <> TextBox02.Text Then
-            GetFifthTextBox.Text = TextBox02.Text
+    Private Sub OnSyncLabelFromTarget(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox02.TextChanged
+        If FifthTextBox.Text <> TextBox02.Text Then
+            FifthTextBox.Text = TextBox02.Text
 
         End If
     End Sub
-    Private Sub OnSyncTargetFromLabel(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If TextBox02.Text <> GetFifthTextBox.Text Then
+    Private Sub OnSyncTargetFromLabel(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FifthTextBox.TextChanged
+        If TextBox02.Text <> FifthTextBox.Text Then
 
-            TextBox02.Text = GetFifthTextBox.Text
+            TextBox02.Text = FifthTextBox.Text
 
         End If
     End Sub
 
-    Private Sub OnSumTextValuesAlt(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSumTextValuesAlt(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox08.TextChanged, TextBox07.TextChanged
         Try
 
             ' Same sum as OnSumTextValues, written into TextBox06 instead. Failures likewise leave
@@ -262,26 +262,26 @@ Partial Public Class DetailsForm
     ''' The first item is selected so the list just shown has a selection. An empty list is shown
     ''' without one.
     ''' </summary>
-    Private Sub OnViewModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Select Case GetPageComboBox.SelectedIndex
+    Private Sub OnViewModeChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PageComboBox.SelectedIndexChanged
+        Select Case PageComboBox.SelectedIndex
             Case 0
-                GetItemsListView.Visible = False
+                ItemsListView.Visible = False
                 ListViewThree.Visible = True
                 If ListViewThree.Items.Count > 0 Then
                     ListViewThree.Items(0).Selected = True
                 End If
             Case 1
                 ListViewThree.Visible = False
-                GetItemsListView.Visible = True
-                If GetItemsListView.Items.Count > 0 Then
-                    GetItemsListView.Items(0).Selected = True
+                ItemsListView.Visible = True
+                If ItemsListView.Items.Count > 0 Then
+                    ItemsListView.Items(0).Selected = True
                 End If
         End Select
     End Sub
 
-    Private Sub OnSelectedItemApply(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetItemsListView.SelectedItems.Count > 0 Then
-            ChartRenderer.BuildListPriceBarChart(CByte(GetItemsListView.SelectedItems(0).Index + 1), ChartFour, GetItemsListView)
+    Private Sub OnSelectedItemApply(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ItemsListView.SelectedIndexChanged
+        If ItemsListView.SelectedItems.Count > 0 Then
+            ChartRenderer.BuildListPriceBarChart(CByte(ItemsListView.SelectedItems(0).Index + 1), ChartFour, ItemsListView)
         End If
     End Sub
 
@@ -289,8 +289,8 @@ Partial Public Class DetailsForm
     ''' The sort flag is stored before the list is rebuilt so the rebuild uses it. Once
     ''' CalculationDone is set, the list is not rebuilt here.
     ''' </summary>
-    Private Sub OnAutoSaveCheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        FormDataStore.Parameters(0).SortEnabled = GetSortCheckBox.Checked
+    Private Sub OnAutoSaveCheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortCheckBox.CheckedChanged
+        FormDataStore.Parameters(0).SortEnabled = SortCheckBox.Checked
         If Not BoilerPlantReport.CalculationDone Then BoilerPlantReport.PopulateCostList(PlantAnalysis._savedCount)
     End Sub
 
@@ -302,13 +302,13 @@ Partial Public Class DetailsForm
     Private Sub OnFormLoadRestoreLayout(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Dim tempo As Point
-            tempo.X = ConfigManager.Config.Monitor_lastlocationX(2)
-            tempo.Y = ConfigManager.Config.Monitor_lastlocationY(2)
+            tempo.X = ConfigManager.Config.FirstValues(2)
+            tempo.Y = ConfigManager.Config.SecondValues(2)
             Me.Location = tempo
 
-            If ConfigManager.Config.Monitor_lastsizeW(2) = 0 Or ConfigManager.Config.Monitor_lastsizeH(2) = 0 Or ConfigManager.Config.Monitor_lastlocationstate(2) = 1 Then
+            If ConfigManager.Config.FourthValues(2) = 0 Or ConfigManager.Config.FifthValues(2) = 0 Or ConfigManager.Config.ThirdValues(2) = 1 Then
                 Me.WindowState = FormWindowState.Maximized
-                If ConfigManager.Config.Monitor_lastlocationstate(2) = 1 Then
+                If ConfigManager.Config.ThirdValues(2) = 1 Then
                     tempo.X = 0
                     tempo.Y = 0
                     Me.Location = tempo
@@ -317,10 +317,10 @@ Partial Public Class DetailsForm
                 Dim tempsize As Size
                 ' Math.Max keeps the window from getting smaller than its designer size. For
                 ' example, a saved width of 600 on a form designed at 800 gives 800.
-                tempsize.Width = Math.Max(ConfigManager.Config.Monitor_lastsizeW(2), Me.Width)
-                tempsize.Height = Math.Max(ConfigManager.Config.Monitor_lastsizeH(2), Me.Height)
+                tempsize.Width = Math.Max(ConfigManager.Config.FourthValues(2), Me.Width)
+                tempsize.Height = Math.Max(ConfigManager.Config.FifthValues(2), Me.Height)
                 Me.Size = tempsize
-                Me.WindowState = ConfigManager.Config.Monitor_lastlocationstate(2)
+                Me.WindowState = ConfigManager.Config.ThirdValues(2)
 
             End If
             ' My.Computer.Screen is the primary screen. With a working area 1920 wide, a saved X
@@ -339,17 +339,17 @@ Partial Public Class DetailsForm
         End Try
 
     End Sub
-    Private Sub OnShowAdvancedOptions(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetThirdRadio.Checked Then
+    Private Sub OnShowAdvancedOptions(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdRadio.CheckedChanged
+        If ThirdRadio.Checked Then
             ' Pending window messages are processed before the chart is rebuilt.
-            If Not My.Forms.MainForm.ActiveParameterCheckBox.Checked Then Application.DoEvents()
-            GetFirstCheck.Visible = True
-            GetSecondCheck.Visible = True
+            If Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked Then Application.DoEvents()
+            FirstCheck.Visible = True
+            SecondCheck.Visible = True
             ' GetThirdCheck is hidden in this mode, but its Checked state is still passed to the
             ' chart.
-            GetThirdCheck.Visible = False
+            ThirdCheck.Visible = False
             CheckBox01.Visible = True
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.MainForm.ActiveParameterCheckBox.Checked, True, CByte(GetFirstCombo.SelectedIndex + 1), CByte(GetSecondCombo.SelectedIndex), GetThirdCombo.SelectedIndex, PlantAnalysis._savedCount, GetFirstCheck.Checked, GetSecondCheck.Checked, GetThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
 
         End If
     End Sub

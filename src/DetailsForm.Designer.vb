@@ -2188,4 +2188,73 @@ Partial Class DetailsForm
         Me.PerformLayout()
 
     End Sub
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    Friend WithEvents LayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents OptionsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents DetailsListView As System.Windows.Forms.ListView
+    Friend WithEvents SelectionGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents FirstButton As System.Windows.Forms.Button
+    Friend WithEvents TabPage As System.Windows.Forms.TabPage
+    Friend WithEvents SummaryGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents SummaryListView As System.Windows.Forms.ListView
+    Friend WithEvents ThirdRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents FirstLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ThirdCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents SecondCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents FirstCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents FirstCheck As System.Windows.Forms.CheckBox
+    Friend WithEvents SecondCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents ThirdLabel As System.Windows.Forms.Label
+    Friend WithEvents RangeLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdCombo As System.Windows.Forms.ComboBox
+    Friend WithEvents ItemsListView As System.Windows.Forms.ListView
+    Friend WithEvents HeaderColumn As System.Windows.Forms.ColumnHeader
+    Friend WithEvents PageComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents StatusLabel As System.Windows.Forms.Label
+    Friend WithEvents CountLabel As System.Windows.Forms.Label
+    Friend WithEvents ThirdButton As System.Windows.Forms.Button
+    Friend WithEvents HintLabel As System.Windows.Forms.Label
+    Friend WithEvents SortCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SecondGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents FifteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventhTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SixteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventeenthLabel As System.Windows.Forms.Label
+    Friend WithEvents EighthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EighteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents NineteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents DetailsTab As System.Windows.Forms.TabPage
+    Friend WithEvents FourteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents SixthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ThirteenthLabel As System.Windows.Forms.Label
+    Friend WithEvents FourthLabel As System.Windows.Forms.Label
+    Friend WithEvents FirstTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ListLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondChart As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents FirstGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents OptionOneRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents ThirdTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents OptionTwoRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents EleventhLabel As System.Windows.Forms.Label
+    Friend WithEvents TenthLabel As System.Windows.Forms.Label
+    Friend WithEvents FifthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TwelfthLabel As System.Windows.Forms.Label
+    Friend WithEvents SeventhLabel As System.Windows.Forms.Label
+    Friend WithEvents FifthLabel As System.Windows.Forms.Label
+    Friend WithEvents SecondTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents FourthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents Label26 As System.Windows.Forms.Label
+    Friend WithEvents EighthLabel As System.Windows.Forms.Label
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents ItemList As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents SecondButton As System.Windows.Forms.Button
 End Class

@@ -9,7 +9,7 @@ Module DetailsModule
         Dim price As Double
         Dim share As Double
         Dim i As Integer
-        With ApplicationHost.GetForms.GetDetailsForm
+        With ApplicationHost.GetForms.FMeineBHKWDetails
             Dim cn As Data.SQLite.SQLiteConnection = New Data.SQLite.SQLiteConnection
             Dim sc As Data.SQLite.SQLiteCommand = New Data.SQLite.SQLiteCommand
             cn.ConnectionString = Utilities2.TimeText
@@ -41,10 +41,10 @@ Module DetailsModule
                     .GetTurnoverShareTextBox.Text = Format(ng.GetDecimal(18) * 100, StringTable2.GetString(643515915))
                     .GetSoldShareTextBox.Text = Format(ng.GetDecimal(19) * 100, StringTable2.GetString(643515915))
                     .GetTaxPanel.Enabled = .GetCheckBox4.Checked
-                    factor = PriceTable.Records(ApplicationHost.GetForms.GetMainForm.GetModeComboBox.SelectedIndex + 1).ConversionFactor
-                    power = CDbl(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text)
-                    price = CDbl(ApplicationHost.GetForms.GetMainForm.GetFilterTextBox.Text)
-                    share = CDbl(ApplicationHost.GetForms.GetMainForm.GetSearchTextBox.Text) / 100
+                    factor = PriceTable.Records(ApplicationHost.GetForms.Hauptform.GetModeComboBox.SelectedIndex + 1).Factor
+                    power = CDbl(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text)
+                    price = CDbl(ApplicationHost.GetForms.Hauptform.GetFilterTextBox.Text)
+                    share = CDbl(ApplicationHost.GetForms.Hauptform.GetSearchTextBox.Text) / 100
                     .GetCheckBox5.Checked = ng.GetBoolean(24)
                     .GetInsulationCheckBox.Checked = ng.GetBoolean(27)
                     .GetLabel50.Text = Format(power, StringTable2.GetString(643486062))
@@ -88,12 +88,12 @@ Module DetailsModule
                         .GetCheckBox5.Enabled = True
                     End If
                     .GetCheckBox7.Checked = ng.GetBoolean(28)
-                    If IsNumeric(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text) Then
-                        If CLng(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text) <= 20 And Year(ApplicationHost.GetForms.GetMainForm.GetDatePicker.Value) < 2021 Then
-                            Select Case Year(FormDataStore.Parameters(0).ReferenceDate)
+                    If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
+                        If CLng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) <= 20 And Year(ApplicationHost.GetForms.Hauptform.GetDatePicker.Value) < 2021 Then
+                            Select Case Year(FormDataStore.Parameters(0).StartDate)
                                 Case Is < 2015
                                     If Not ng.IsDBNull(6) Then
-                                        grant = ng.GetInt32(6) * 0.95 ^ Math.Max(Year(FormDataStore.Parameters(0).ReferenceDate) - 2013, 0)
+                                        grant = ng.GetInt32(6) * 0.95 ^ Math.Max(Year(FormDataStore.Parameters(0).StartDate) - 2013, 0)
                                         .GetGrantTextBox.Text = Format(grant, StringTable2.GetString(643530951))
                                     Else
                                         .GetGrantTextBox.Text = String.Empty
@@ -163,7 +163,7 @@ Module DetailsModule
     End Sub
 
     Public Sub ShowDetails()
-        Dim bh = ApplicationHost.GetForms.GetMainForm
+        Dim bh = ApplicationHost.GetForms.Hauptform
         Dim fwj1 As String()
         If Not (bh.GetHostTextBox.TextLength > 0 AndAlso IsNumeric(bh.GetHostTextBox.Text)) Then
             fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.GetErrorLabel.Text, StringTable2.GetString(643501423), StringResources.NumberExpectedText(FormTextLoader.StepCounter)}
@@ -176,26 +176,26 @@ Module DetailsModule
             MsgBox(String.Concat(fwj1), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
         Else
             Dim de As Integer
-            With ApplicationHost.GetForms.GetDetailsForm
-                .Text = StringResources.MessageTable052(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & ApplicationHost.GetForms.GetMainForm.GetUserTextBox.Text
-                If IsNumeric(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text) Then
-                    .GetLabel11.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).ReferenceDate)), StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Currency)
+            With ApplicationHost.GetForms.FMeineBHKWDetails
+                .Text = StringResources.MessageTable052(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & ApplicationHost.GetForms.Hauptform.GetUserTextBox.Text
+                If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
+                    .GetLabel11.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)), StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 Else
                     .GetLabel11.Text = String.Empty
                 End If
-                If IsNumeric(ApplicationHost.GetForms.GetMainForm.GetFilterTextBox.Text) And IsNumeric(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text) Then
-                    .GetGrantLabel.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateGrant(CSng(ApplicationHost.GetForms.GetMainForm.GetFilterTextBox.Text), Year(FormDataStore.Parameters(0).ReferenceDate), CSng(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text)), String.Empty) & StringTable2.GetString(643480720)
+                If IsNumeric(ApplicationHost.GetForms.Hauptform.GetFilterTextBox.Text) And IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
+                    .GetGrantLabel.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateGrant(CSng(ApplicationHost.GetForms.Hauptform.GetFilterTextBox.Text), Year(FormDataStore.Parameters(0).StartDate), CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text)), String.Empty) & StringTable2.GetString(643480720)
                 Else
                     .GetGrantLabel.Text = String.Empty
                 End If
-                If Year(FormDataStore.Parameters(0).ReferenceDate) > 2014 Then
-                    If IsNumeric(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text) Then
-                        .GetLabel13.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).ReferenceDate)) * 0.25, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Currency)
+                If Year(FormDataStore.Parameters(0).StartDate) > 2014 Then
+                    If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
+                        .GetLabel13.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)) * 0.25, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                     Else
                         .GetLabel13.Text = String.Empty
                     End If
-                    If IsNumeric(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text) Then
-                        .GetLabel16.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.GetMainForm.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).ReferenceDate)) * 0.6, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Currency)
+                    If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
+                        .GetLabel16.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)) * 0.6, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                     Else
                         .GetLabel16.Text = String.Empty
                     End If
@@ -205,7 +205,7 @@ Module DetailsModule
 
                 For de = 1 To ManufacturerList.ManufacturerCount
                     If ManufacturerList.Manufacturers(de).leer = False And Not ManufacturerList.Manufacturers(de).nummer = 37 Then
-                        If ManufacturerList.Manufacturers(de).nummer = 37 Or ManufacturerList.Manufacturers(de).nummer = FormDataStore.State.ManufacturerFilter Or FormDataStore.State.ManufacturerFilter = 0 Then
+                        If ManufacturerList.Manufacturers(de).nummer = 37 Or ManufacturerList.Manufacturers(de).nummer = FormDataStore.State.ManufacturerId Or FormDataStore.State.ManufacturerId = 0 Then
                             .GetComboBox7.Items.Add(ManufacturerList.Manufacturers(de).name(FormTextLoader.StepCounter))
                         End If
                     End If
@@ -215,9 +215,9 @@ Module DetailsModule
                 .GetComboBox7.SelectedIndex = 0
                 LoadDetails()
                 MaintenanceSheet.FillSummaryView()
-                .GetLabel9.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Currency
-                .GetLabel14.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Currency
-                .GetLabel17.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Currency
+                .GetLabel9.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                .GetLabel14.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                .GetLabel17.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
                 .ShowDialog()
             End With
         End If
@@ -227,9 +227,9 @@ Module DetailsModule
         If power > 20.0 Then
             CalculateFee = 0
         ElseIf planYear < 2015 Then
-            CalculateFee = CLng((1500 + Math.Max(Math.Min(power, 4.0) - 1.0, 0.0) * 300 + Math.Max(Math.Min(power, 10.0) - 4.0, 0.0) * 100 + Math.Max(Math.Min(power, 20.0) - 10.0, 0.0) * 50) * (0.95 ^ Math.Max(planYear - 2013, 0)) * CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate))
+            CalculateFee = CLng((1500 + Math.Max(Math.Min(power, 4.0) - 1.0, 0.0) * 300 + Math.Max(Math.Min(power, 10.0) - 4.0, 0.0) * 100 + Math.Max(Math.Min(power, 20.0) - 10.0, 0.0) * 50) * (0.95 ^ Math.Max(planYear - 2013, 0)) * CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price))
         Else
-            CalculateFee = CLng((1900 + Math.Max(Math.Min(power, 4.0) - 1.0, 0.0) * 300 + Math.Max(Math.Min(power, 10.0) - 4.0, 0.0) * 100 + Math.Max(Math.Min(power, 20.0) - 10.0, 0.0) * 10) * CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate))
+            CalculateFee = CLng((1900 + Math.Max(Math.Min(power, 4.0) - 1.0, 0.0) * 300 + Math.Max(Math.Min(power, 10.0) - 4.0, 0.0) * 100 + Math.Max(Math.Min(power, 20.0) - 10.0, 0.0) * 10) * CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price))
         End If
     End Function
 
@@ -245,15 +245,15 @@ Module DetailsModule
 
     Public Sub ShowContact(ByVal manufacturerName As String)
         Dim index As Integer = ManufacturerList.FindManufacturerIndex(manufacturerName)
-        With ApplicationHost.GetForms.GetDetailsForm
+        With ApplicationHost.GetForms.FMeineBHKWDetails
             Select Case index
                 Case 0
                     .GetPanel1.Enabled = True
                 Case Else
                     .GetNameTextBox.Text = CStr(ManufacturerList.Manufacturers(index).name(FormTextLoader.StepCounter))
                     .GetTextBox2.Text = ManufacturerList.Manufacturers(index).strasse
-                    .GetTextBox5.Text = ManufacturerList.Manufacturers(index).plz
-                    .GetTextBox4.Text = ManufacturerList.Manufacturers(index).ort
+                    .GetTextBox5.Text = ManufacturerList.Manufacturers(index).PostalCode
+                    .GetTextBox4.Text = ManufacturerList.Manufacturers(index).City
                     .GetPhoneTextBox.Text = ManufacturerList.Manufacturers(index).telefon
                     .GetTextBox8.Text = ManufacturerList.Manufacturers(index).internet
                     .GetPanel1.Enabled = False
@@ -262,7 +262,7 @@ Module DetailsModule
     End Sub
 
     Public Sub SaveDetails()
-        With ApplicationHost.GetForms.GetDetailsForm
+        With ApplicationHost.GetForms.FMeineBHKWDetails
             Dim nr As Integer
             Dim s1 As Double
             Dim s2 As Double
@@ -295,7 +295,7 @@ Module DetailsModule
                     End If
                 End If
                 If nr > 0 Then
-                    MsgBox(StringResources.StringTable014(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.GetMainForm.Text)
+                    MsgBox(StringResources.StringTable014(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
                     Exit Sub
                 End If
 
@@ -345,7 +345,7 @@ Module DetailsModule
                     End If
                 End If
                 If nr > 0 Then
-                    MsgBox(StringResources.StringTable014(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.GetMainForm.Text)
+                    MsgBox(StringResources.StringTable014(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
                     Exit Sub
                 End If
                 knum = CDbl(.GetPriceLabel.Text)
@@ -357,13 +357,13 @@ Module DetailsModule
                 If s3 > s1 Then nr = nr + 1
                 If s2 > kmz Then nr = nr + 1
                 If s4 > s2 Then nr = nr + 1
-                satz = PriceTable.Records(ApplicationHost.GetForms.GetMainForm.GetModeComboBox.SelectedIndex + 1).ConversionFactor
+                satz = PriceTable.Records(ApplicationHost.GetForms.Hauptform.GetModeComboBox.SelectedIndex + 1).Factor
                 If s2 * satz < s1 Then nr = nr + 1
                 If s4 * satz < s3 Then nr = nr + 1
                 If s2 * satz < s1 + s5 Then nr = nr + 1
                 If s4 * satz < s3 + s6 Then nr = nr + 1
                 If nr > 0 Then
-                    MsgBox(StringResources.StringTable019(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.GetMainForm.Text)
+                    MsgBox(StringResources.StringTable019(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
                     Exit Sub
                 End If
 
@@ -386,7 +386,7 @@ Module DetailsModule
                 ng = sc.ExecuteReader()
                 ng.Close()
 
-                Dim znr As Integer = Year(FormDataStore.Parameters(0).ReferenceDate)
+                Dim znr As Integer = Year(FormDataStore.Parameters(0).StartDate)
                 If znr < 2015 Then
                     If IsNumeric((.GetGrantTextBox.Text)) Then
                         wei = CLng((CLng(.GetGrantTextBox.Text)) * (0.95 ^ (2013 - Year(Now))))

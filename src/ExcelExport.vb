@@ -33,10 +33,10 @@ Module ExcelExport
         Try
             ' These controls stay disabled for the whole export. They are re-enabled on cancel, in
             ' the Catch block and after it, so every exit path restores them.
-            ApplicationHost.GetForms().kxh().__nba81318a7d318990962fea53().Enabled = False
-            ApplicationHost.GetForms().kxh().__nc777ff973eaeaa3a43ecd38b().Enabled = False
-            ApplicationHost.GetForms().kxh().__n23006d090864d2716477937f().Enabled = False
-            ApplicationHost.GetForms().kxh().__n9a67e7ee06dd9fdea78d76fb().Enabled = False
+            ApplicationHost.GetForms().DetailsForm().ButtonOne().Enabled = False
+            ApplicationHost.GetForms().DetailsForm().SecondButton().Enabled = False
+            ApplicationHost.GetForms().DetailsForm().ThirdButton().Enabled = False
+            ApplicationHost.GetForms().DetailsForm().Button04().Enabled = False
 
             ' The dialog reopens until the chosen name passes validation and the file is not
             ' locked; cancelling leaves the routine.
@@ -51,12 +51,12 @@ Module ExcelExport
                     saveDialog.InitialDirectory = InstallationReportWriter.LastExportDirectory
                 End If
 
-                saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.eqj & StringTable2.chy(643495083)
+                saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643495083)
                 If saveDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
-                    ApplicationHost.GetForms().kxh().__nba81318a7d318990962fea53().Enabled = True
-                    ApplicationHost.GetForms().kxh().__nc777ff973eaeaa3a43ecd38b().Enabled = True
-                    ApplicationHost.GetForms().kxh().__n23006d090864d2716477937f().Enabled = True
-                    ApplicationHost.GetForms().kxh().__n9a67e7ee06dd9fdea78d76fb().Enabled = True
+                    ApplicationHost.GetForms().DetailsForm().ButtonOne().Enabled = True
+                    ApplicationHost.GetForms().DetailsForm().SecondButton().Enabled = True
+                    ApplicationHost.GetForms().DetailsForm().ThirdButton().Enabled = True
+                    ApplicationHost.GetForms().DetailsForm().Button04().Enabled = True
                     Exit Sub
                 End If
 
@@ -76,17 +76,17 @@ Module ExcelExport
                 End Try
 
                 If Not saveDialog.ValidateNames Then
-                    MsgBox(StringResources.dnu(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.dnu(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 Else
                     If Not Utilities2.IsFileLocked(fileName) Then
                         Exit Do
                     End If
-                    MsgBox(StringResources.dnv(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.dnv(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 End If
             Loop
 
             'Excel Anwendungsobjekt starten
-            progress = ApplicationHost.GetForms().kxh().__na605f1c4c108dbf2515cb421()
+            progress = ApplicationHost.GetForms().DetailsForm().ProgressBar()
             progress.Visible = True
             progress.Minimum = 0
             ' Maximum must stay at or above the number of increments below, because setting
@@ -96,7 +96,7 @@ Module ExcelExport
             ' profiles, storage and two modules give a Maximum of 17 against at most 15
             ' increments.
             progress.Maximum = 5 + MLastgangimport._loadIndex + 2 + 1 + 1 + 2
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).eta > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).UpperLimit > 0 Then
                 progress.Maximum += 2
             End If
             If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
@@ -124,7 +124,7 @@ Module ExcelExport
 
             ''''''' Werte in Excel einfügen '''''''''''''''
 
-            WriteListView(ApplicationHost.GetForms().kxh().__n1200923cb45b654abc26baa7(), False)
+            WriteListView(ApplicationHost.GetForms().DetailsForm().ListViewThree(), False)
             ' Excel limits sheet names to 31 characters, hence the truncation.
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dnw(FormTextLoader.StepCounter), 31))
             ' Hands the filled scratch sheet to the export workbook, passing its current last
@@ -138,7 +138,7 @@ Module ExcelExport
             System.Threading.Thread.Sleep(50)
 
             If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
-                WriteListView(ApplicationHost.GetForms().kxh().__n7754577f27b23d68444991be(), False)
+                WriteListView(ApplicationHost.GetForms().DetailsForm().ItemsListView(), False)
                 CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dnx(FormTextLoader.StepCounter), 31))
                 bufferSheet.GetType().InvokeMember(StringTable2.chy(643495729), BindingFlags.InvokeMethod, Nothing, bufferSheet, New Object() {CType(CallByName(workbook, StringTable2.chy(643495765), CallType.Get, CallByName(CallByName(workbook, StringTable2.chy(643495765), CallType.Get), StringTable2.chy(643495752), CallType.Get)), Excel.Worksheet)}, Nothing, Nothing, New String() {StringTable2.chy(643495722)})
                 progress.Value += 1
@@ -146,14 +146,14 @@ Module ExcelExport
                 System.Threading.Thread.Sleep(50)
             End If
 
-            WriteListView(ApplicationHost.GetForms().kxh().__nb320ae18ba6e146ba189b1a0(), True)
+            WriteListView(ApplicationHost.GetForms().DetailsForm().ListViewTwo(), True)
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dny(FormTextLoader.StepCounter), 31))
             bufferSheet.GetType().InvokeMember(StringTable2.chy(643495729), BindingFlags.InvokeMethod, Nothing, bufferSheet, New Object() {CType(CallByName(workbook, StringTable2.chy(643495765), CallType.Get, CallByName(CallByName(workbook, StringTable2.chy(643495765), CallType.Get), StringTable2.chy(643495752), CallType.Get)), Excel.Worksheet)}, Nothing, Nothing, New String() {StringTable2.chy(643495722)})
             progress.Value += 1
             Application.DoEvents()
             System.Threading.Thread.Sleep(50)
 
-            WriteListView(ApplicationHost.GetForms().kxh().__nf886cd3443fe3e1ce7ba32b4(), True)
+            WriteListView(ApplicationHost.GetForms().DetailsForm().ItemList(), True)
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dnz(FormTextLoader.StepCounter), 31))
             bufferSheet.GetType().InvokeMember(StringTable2.chy(643495729), BindingFlags.InvokeMethod, Nothing, bufferSheet, New Object() {CType(CallByName(workbook, StringTable2.chy(643495765), CallType.Get, CallByName(CallByName(workbook, StringTable2.chy(643495765), CallType.Get), StringTable2.chy(643495752), CallType.Get)), Excel.Worksheet)}, Nothing, Nothing, New String() {StringTable2.chy(643495722)})
             progress.Value += 1
@@ -230,7 +230,7 @@ Module ExcelExport
             Application.DoEvents()
             System.Threading.Thread.Sleep(50)
 
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).eta > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).UpperLimit > 0 Then
                 ReDim heatingValues.wertexcel(8760)
                 For valueIndex = 1 To 8760
                     heatingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).pufferaktivitaetheizung(0, valueIndex, period)
@@ -259,7 +259,7 @@ Module ExcelExport
                 End If
             Next
 
-            saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.eqj & StringTable2.chy(643495083)
+            saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643495083)
 
             ' The checkbox is cleared before the list is refilled, so the exported table reflects
             ' the unchecked state.
@@ -297,23 +297,23 @@ Module ExcelExport
             ' When no associated executable is found, a different message is shown than for other
             ' failures.
             If Utilities2.GetAssociatedExecutable(fileName) = String.Empty Then
-                MsgBox(StringResources.dok(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                MsgBox(StringResources.dok(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             Else
-                MsgBox(StringResources.dol(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                MsgBox(StringResources.dol(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             End If
-            ApplicationHost.GetForms().kxh().__nba81318a7d318990962fea53().Enabled = True
-            ApplicationHost.GetForms().kxh().__nc777ff973eaeaa3a43ecd38b().Enabled = True
-            ApplicationHost.GetForms().kxh().__n23006d090864d2716477937f().Enabled = True
-            ApplicationHost.GetForms().kxh().__n9a67e7ee06dd9fdea78d76fb().Enabled = True
+            ApplicationHost.GetForms().DetailsForm().ButtonOne().Enabled = True
+            ApplicationHost.GetForms().DetailsForm().SecondButton().Enabled = True
+            ApplicationHost.GetForms().DetailsForm().ThirdButton().Enabled = True
+            ApplicationHost.GetForms().DetailsForm().Button04().Enabled = True
             ' Hides the progress bar on failure; on success it was already hidden before the file
             ' was opened.
-            ApplicationHost.GetForms().kxh().__na605f1c4c108dbf2515cb421().Visible = False
+            ApplicationHost.GetForms().DetailsForm().ProgressBar().Visible = False
         End Try
 
-        ApplicationHost.GetForms().kxh().__nba81318a7d318990962fea53().Enabled = True
-        ApplicationHost.GetForms().kxh().__nc777ff973eaeaa3a43ecd38b().Enabled = True
-        ApplicationHost.GetForms().kxh().__n23006d090864d2716477937f().Enabled = True
-        ApplicationHost.GetForms().kxh().__n9a67e7ee06dd9fdea78d76fb().Enabled = True
+        ApplicationHost.GetForms().DetailsForm().ButtonOne().Enabled = True
+        ApplicationHost.GetForms().DetailsForm().SecondButton().Enabled = True
+        ApplicationHost.GetForms().DetailsForm().ThirdButton().Enabled = True
+        ApplicationHost.GetForms().DetailsForm().Button04().Enabled = True
     End Sub
 
     ''' <summary>
@@ -351,7 +351,7 @@ Module ExcelExport
         For row = 1 To rowCount
             ' Column 0 holds the row label and is never cleaned or converted.
             For col = 1 To lastColumn
-                cells(row, col) = Replace(cells(row, col), StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp, String.Empty)
+                cells(row, col) = Replace(cells(row, col), StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name, String.Empty)
                 ' A row is flagged if any of its cells held the marker, and the flag then applies
                 ' to every cell of that row.
                 If InStr(cells(row, col), StringTable2.chy(643547678)) > 0 Then
@@ -408,7 +408,7 @@ Module ExcelExport
                                             ' CLng rounds halves to the even neighbour, so 2.5 is
                                             ' stored as 2 and 3.5 as 4.
                                             CallByName(CallByName(sheet, StringTable2.chy(643495540), CallType.Get, row + 1, col + 1), StringTable2.chy(643495808), CallType.Let, CLng(CallByName(CallByName(sheet, StringTable2.chy(643495540), CallType.Get, row + 1, col + 1), StringTable2.chy(643495808), CallType.Get)))
-                                            CallByName(CallByName(sheet, StringTable2.chy(643495882), CallType.Get, row + 1, col + 1), StringTable2.chy(643495528), CallType.Let, StringTable2.chy(643495509) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmt & StringTable2.chy(643508132))
+                                            CallByName(CallByName(sheet, StringTable2.chy(643495882), CallType.Get, row + 1, col + 1), StringTable2.chy(643495528), CallType.Let, StringTable2.chy(643495509) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Note & StringTable2.chy(643508132))
                                         End If
                                     Else
                                         CallByName(CallByName(sheet, StringTable2.chy(643495540), CallType.Get, row + 1, col + 1), StringTable2.chy(643495808), CallType.Let, CDbl(CallByName(CallByName(sheet, StringTable2.chy(643495540), CallType.Get, row + 1, col + 1), StringTable2.chy(643495808), CallType.Get)))

@@ -7,15 +7,15 @@ Module ExtraOptions
         Dim aControl() As Control = New Control(0) {}
         Dim i As Integer
         With My.Forms.FFuehrungsarten_weitere
-            FormDataStore.Parameters(0).mbWeitereFahrpreise = .CheckBox1.Checked
+            FormDataStore.Parameters(0).UseDailyLoad = .CheckBox1.Checked
             For i = 1 To 24
                 ' Find also searches nested containers. aControl(0) fails if no control has that
                 ' name.
                 aControl = .Controls.Find("ComboBox" & i, True)
-                FormDataStore.Parameters(0).maiWeitereFahrpreise(i) = CType(aControl(0), ComboBox).SelectedIndex + 1
+                FormDataStore.Parameters(0).OperatingHours(i) = CType(aControl(0), ComboBox).SelectedIndex + 1
             Next
             ' Slot 0 mirrors slot 24.
-            FormDataStore.Parameters(0).maiWeitereFahrpreise(0) = FormDataStore.Parameters(0).maiWeitereFahrpreise(24)
+            FormDataStore.Parameters(0).OperatingHours(0) = FormDataStore.Parameters(0).OperatingHours(24)
             .Hide()
         End With
     End Sub
@@ -34,13 +34,13 @@ Module ExtraOptions
                 Next
             End If
 
-            .CheckBox1.Checked = FormDataStore.Parameters(0).mbWeitereFahrpreise
-            .Panel1.Enabled = FormDataStore.Parameters(0).mbWeitereFahrpreise
+            .CheckBox1.Checked = FormDataStore.Parameters(0).UseDailyLoad
+            .Panel1.Enabled = FormDataStore.Parameters(0).UseDailyLoad
             ' Items must exist before SelectedIndex is set. A stored 0 leaves no selection, and
             ' values above 2 throw.
             For i = 1 To 24
                 aControl = .Controls.Find("ComboBox" & i, True)
-                CType(aControl(0), ComboBox).SelectedIndex = FormDataStore.Parameters(0).maiWeitereFahrpreise(i) - 1
+                CType(aControl(0), ComboBox).SelectedIndex = FormDataStore.Parameters(0).OperatingHours(i) - 1
             Next
             .ShowDialog()
         End With

@@ -63,7 +63,7 @@ Partial Public Class FWaermeSynth
     End Sub
 
     Private Sub OnBranchSelected(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        MSenken.CurrentProfile.nachbaujahr = Not MSenken.CurrentProfile.nachbaujahr
+        MSenken.CurrentProfile.IsNewBuilding = Not MSenken.CurrentProfile.IsNewBuilding
         ' The combo is zero-based and branche one-based: index 0 gives branche 1, no selection
         ' gives 0.
         MSenken.CurrentProfile.branche = GetValueCombo.SelectedIndex + 1

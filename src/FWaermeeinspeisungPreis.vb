@@ -5,7 +5,7 @@ Public Class FWaermeeinspeisungPreis
     End Sub
     Private Sub ValueChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles PriceTrackBar.ValueChanged
         ' Slider runs -50..50, so dividing by 10 gives -5.0 to 5.0; e.g. 25 shows 2.5.
-        ValueLabel.Text = Format(PriceTrackBar.Value / 10, MainModule.FORMATPERCENT)
+        ValueLabel.Text = Format(PriceTrackBar.Value / 10, StringTable2.GetString(643515915))
     End Sub
 
     Private Sub Button43_Click(sender As Object, e As EventArgs) Handles ResetButton.Click
@@ -18,6 +18,10 @@ Public Class FWaermeeinspeisungPreis
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles ApplyButton.Click
+        PriceHelper.ApplyPriceDialog()
+    End Sub
+
+    Private Sub OKButton_Click(sender As Object, e As EventArgs) Handles OKButton.Click
         PriceHelper.ApplyPriceDialog()
     End Sub
 

@@ -3,30 +3,30 @@ Public Class FZuschlag
     '// EVENT //'
     Private Sub OkButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OkButton.Click
         If PercentTextBox.Text = String.Empty Then
-            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().getTitle.Text)
+            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             Exit Sub
         End If
 
         'Wenn nicht numerisch
         If IsNumeric(PercentTextBox.Text) = False Then
-            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().getTitle.Text)
+            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             Exit Sub
         End If
 
         ' The text is converted to a number here, so the numeric check above must come first.
         ' Values of -100 or below are rejected.
         If PercentTextBox.Text <= -100 Then
-            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().getTitle.Text)
+            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             Exit Sub
         End If
 
         If AmountTextBox.Text = String.Empty Then
-            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().getTitle.Text)
+            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             Exit Sub
         End If
 
         If IsNumeric(AmountTextBox.Text) = False Then
-            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().getTitle.Text)
+            MsgBox(StringResources.del(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             Exit Sub
         End If
 

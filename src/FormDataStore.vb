@@ -7,6 +7,13 @@ Module FormDataStore
         Dim StepCountA As Integer
         Dim StepCountB As Integer
         Dim StepCountC As Integer
+        Dim ManufacturerId As Integer
+        Dim SelectionA, SelectionB As Integer
+        Dim RecordId As Integer
+        Dim Credits, Overruns As Integer
+        Dim ActiveId As Integer
+        Dim CategoryCode As Integer
+        Dim OwnerId As Integer
     End Structure
     Public State As RuntimeState
 #Region "Wasserzapfung"
@@ -158,25 +165,59 @@ Module FormDataStore
         Dim HasRangeD As Boolean
         Dim RangeAStart, RangeAEnd, RangeBStart, RangeBEnd, RangeCStart, RangeCEnd As Integer
         Dim WeeklyProfile() As Single
+        Dim BasePriceMode, DemandPriceMode As Integer
+        Dim TariffHigh(), TariffLow() As Double
+        Dim PriceDetailsEnabled As Boolean
+        Dim FirstRate, SecondRate As Double
+        Dim FirstOption, SecondOption As Boolean
+        Dim CustomText As String
+        Dim InterestRate As Double
+        Dim OwnFunds As Long
+        Dim LoanTermMonths As Integer
+        Dim FromYearIndex, ToYearIndex As Integer
+        Dim SortEnabled As Boolean
+        Dim IsPackageTransfer As Boolean
+        Dim RemainingExternalCost As Double
+        Dim SupplyFlag1, SupplyFlag2, SupplyFlag3 As Boolean
+        Dim AllowSubsidyCategory1, AllowSubsidyCategory2 As Boolean
+        Dim PriceIncreaseFactor As Double
+        Dim StorageMode As Integer
+        Dim MaxVariants As Integer
+        Dim TargetPower As Double
+        Dim ObservationYears As Integer
+        Dim ExtraEnabled As Boolean
+        Dim ExtraValues() As Double
+        Dim HeatingCorrection, HotWaterCorrection As Double
+        Dim InterestFactor As Double
+        Dim HasFunding, FundingApproved As Boolean
+        Dim FundingRate As Double
+        Dim ShowGoodie, IsActive As Boolean
+        Dim GoodieValue As Double
+        Dim FeedInShare As Double
+        Dim FeedInYears As Integer
+        Dim ShowConsumption, ShowGeneration As Boolean
+        Dim mdTarifzone As Integer
+        Dim StepSize As Integer
+        Dim Level As Integer
     End Structure
     Public Parameters(0) As SimulationParameters
 #End Region
     Public CurrentYear, SelectedYear, HourOffset As Integer
 #Region "Konfiguration"
     Public Sub LoadFormFields()
-        Dim mainForm As WindowsApplication1.Hauptform = ApplicationHost.GetForms().kzr
+        Dim mainForm As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
         With mainForm
             ' Registerkarte Allgemein
-            If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr Then
+            If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
                 .ChangedTextBox().Text = Format(Parameters(0).FlowTemperature, StringTable2.chy(643499740))
                 .ThirdTextBox().Text = Format(Parameters(0).ReturnTemperature, StringTable2.chy(643499740))
-                .SeventhLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
-                .FifteenthLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
+                .SeventhLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+                .FifteenthLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
             Else
                 .ChangedTextBox().Text = Format(Parameters(0).FlowTemperature * 100, StringTable2.chy(643499764))
                 .ThirdTextBox().Text = Format(Parameters(0).ReturnTemperature * 100, StringTable2.chy(643499764))
-                .SeventhLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
-                .FifteenthLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
+                .SeventhLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+                .FifteenthLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
             End If
             .GetTextBox6().Text = Parameters(0).DhwShare * 100
             Dim cbx As ComboBox = .GetCountryComboBox() 'LF_Groesse
@@ -188,7 +229,7 @@ Module FormDataStore
             cbx.SelectedIndex = Parameters(0).ZoneSelectionA - 1
             cbx = Nothing
             .GetSearchTextBox2().Text = Format(Parameters(0).ZoneTemperaturesA(0), StringTable2.chy(643499731)) ' LF_spez_Last 
-            .GetCountryLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp 'LF_einheit
+            .GetCountryLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name 'LF_einheit
             Dim cbx2 As ComboBox = .GetCityComboBox() ' VF_Groesse
             If cbx2.Items.Count = 0 Then
                 cbx2.Items.Clear()
@@ -198,7 +239,7 @@ Module FormDataStore
             cbx2.SelectedIndex = Parameters(0).ZoneSelectionB - 1
             cbx2 = Nothing
             .GetZipTextBox().Text = Format(Parameters(0).ZoneTemperaturesB(0), StringTable2.chy(643499731)) ' LF_spez_Last 
-            .GetCityLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499714)
+            .GetCityLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499714)
             PriceConfigurator.BuildSummaryText()
             ' Registerkarte 2, Tab-Pages
             .SecondComboBox().Text = Parameters(0).BoilerLevel1 'VGR
@@ -242,21 +283,21 @@ Module FormDataStore
             PriceHelper.UpdatePriceLabel()
             .GetTextBox012().Text = Parameters(0).BaseTariff ' Dauerlast
             If Parameters(0).IsSolarActive And Parameters(0).HasSolarOverride Then
-                ApplicationHost.GetForms().kzr.GetGroupBox01().Enabled = False 'Feiertag_aufteilen
+                ApplicationHost.GetForms().Hauptform.GetGroupBox01().Enabled = False 'Feiertag_aufteilen
             Else
-                ApplicationHost.GetForms().kzr.GetGroupBox01().Enabled = True 'Feiertag_aufteilen
+                ApplicationHost.GetForms().Hauptform.GetGroupBox01().Enabled = True 'Feiertag_aufteilen
             End If
-            ApplicationHost.GetForms().kzr.GetDatePicker().Value = Parameters(0).StartDate 'Startzeitpunkt_DateTimePicker
+            ApplicationHost.GetForms().Hauptform.GetDatePicker().Value = Parameters(0).StartDate 'Startzeitpunkt_DateTimePicker
             .GetSecondCheckBox().Checked = Parameters(0).ShowYearSelector 'wahl_Uebertragung_Langzeitdaten_CheckBox
-            ApplicationHost.GetForms().kzr.GetFirstLabel().Visible = Parameters(0).ShowYearSelector 'langzeitdaten_gruppebox
-            ApplicationHost.GetForms().kzr.GetFirstComboBox().Visible = Parameters(0).ShowYearSelector 'Uebertragung_Langzeitdaten_ComboBox
+            ApplicationHost.GetForms().Hauptform.GetFirstLabel().Visible = Parameters(0).ShowYearSelector 'langzeitdaten_gruppebox
+            ApplicationHost.GetForms().Hauptform.GetFirstComboBox().Visible = Parameters(0).ShowYearSelector 'Uebertragung_Langzeitdaten_ComboBox
             If .GetFirstComboBox().Items.Count = 0 Then
                 For yearValue As Integer = 2002 To Year(Now)
                     .GetFirstComboBox().Items.Add(CStr(yearValue))
                 Next
             End If
             SelectYearItem()
-            ApplicationHost.GetForms().kzr.GetSecondComboBox().SelectedIndex = Parameters(0).StartMonthIndex - 1 'Zeitschrittweite
+            ApplicationHost.GetForms().Hauptform.GetSecondComboBox().SelectedIndex = Parameters(0).StartMonthIndex - 1 'Zeitschrittweite
             DatabaseUpdater.RefreshListView()
             Select Case Parameters(0).HeatingMode  'Winterzeitjahr
                 Case 0
@@ -270,43 +311,43 @@ Module FormDataStore
             .__nfc39e2963a820503b7eedce0().Checked = Parameters(0).EnableStorage
             .GetTextBox1().Text = Parameters(0).StorageCapacity
             .__nffbdaed47bd07a328bde146e().Text = Parameters(0).StorageLossRate * 100
-            If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr Then
-                .GetLabel3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
+            If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
+                .GetLabel3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             Else
-                .GetLabel3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
+                .GetLabel3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             End If
             .GetResetButton().Visible = False
             .DatePicker().Value = Now
             .FilterTextBox().Text = Parameters(0).RunTimeSeconds
-            .FilterLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
+            .FilterLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             .__n84affbf422a0ecd9d0103daf().Checked = Parameters(0).UseGridCharge
             .__ndd2515eafd223e60d0da4d4b().Checked = Parameters(0).UseTariffA
             .GetCheckBox01().Checked = Parameters(0).UseTariffC
             .__n545965fed59125cd97853884().Checked = Parameters(0).UseStorageCharge
             .__n49082e1f233f277cbaf5593c().Checked = Not Parameters(0).InvertMonitoring
             .GetShowHiddenCheckBox().Checked = Parameters(0).UseSummerMode
-            If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr Then
+            If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
                 .GetTextBox04().Text = Format(Parameters(0).MinFlowTemperature, StringTable2.chy(643499700))  'VF_Zp
                 .GetTextBox03().Text = Format(Parameters(0).MaxFlowTemperature, StringTable2.chy(643499700))  'RL_Zp
-                .GetLabel06().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)   'VF_Zp_Einheit
-                .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)    'RL_Zp_Einheit
+                .GetLabel06().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)   'VF_Zp_Einheit
+                .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)    'RL_Zp_Einheit
             Else
                 .GetTextBox04().Text = Format(Parameters(0).MinFlowTemperature * 100, StringTable2.chy(643499700))  'VF_Zp
                 .GetTextBox03().Text = Format(Parameters(0).MaxFlowTemperature * 100, StringTable2.chy(643499700))  'RL_Zp
-                .GetLabel06().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)   'VF_Zp_Einheit
-                .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)    'RL_Zp_Einheit
+                .GetLabel06().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)   'VF_Zp_Einheit
+                .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)    'RL_Zp_Einheit
             End If
             .GetTrackBar01().Value = (Parameters(0).ElectricityFactor - 1) * 1000
             .GetLabel032().Text = Format(.GetTrackBar01().Value / 10, StringTable2.chy(643515915))
             .__n251a1af253622e4b51b40ad9().Checked = Parameters(0).UseTariffB
             DefaultTexts.ApplyText()
-            UpdateControlsForYear(ApplicationHost.GetForms().kzr.GetDatePicker().Value)
+            UpdateControlsForYear(ApplicationHost.GetForms().Hauptform.GetDatePicker().Value)
             HeatPumpGridLoader.LoadOverview()
         End With
     End Sub
     Public Sub ReadFormValues()
         If FormValidation.ValidateInputs(False) Then
-            Dim mainForm As WindowsApplication1.Hauptform = ApplicationHost.GetForms().kzr
+            Dim mainForm As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
             With mainForm
                 ' Registerkarte Allgemein
                 ' TPs
@@ -315,7 +356,7 @@ Module FormDataStore
                 Parameters(0).ZoneTemperaturesA(0) = CSng(.GetSearchTextBox2().Text)
                 Parameters(0).ZoneTemperaturesB(0) = CSng(.GetZipTextBox().Text)
                 'Temp
-                If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr Then
+                If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
                     Parameters(0).FlowTemperature = CSng(.ChangedTextBox().Text)
                     Parameters(0).ReturnTemperature = CSng(.ThirdTextBox().Text)
                 Else
@@ -343,12 +384,12 @@ Module FormDataStore
     End Sub
     Public Sub ReadFormOptions()
         If FormValidation.ValidateOptions(True) Then
-            Parameters(0).EnablePumpA = ApplicationHost.GetForms().kzr.GetCheckBox05().Checked
-            Parameters(0).EnablePumpB = ApplicationHost.GetForms().kzr.GetCheckBox04().Checked
-            Parameters(0).EnablePumpC = ApplicationHost.GetForms().kzr.GetCheckBox03().Checked
-            Parameters(0).EnablePumpD = ApplicationHost.GetForms().kzr.GetCheckBox02().Checked
-            Parameters(0).EnablePumpE = ApplicationHost.GetForms().kzr.GetCheckBox012().Checked
-            With ApplicationHost.GetForms().kzr
+            Parameters(0).EnablePumpA = ApplicationHost.GetForms().Hauptform.GetCheckBox05().Checked
+            Parameters(0).EnablePumpB = ApplicationHost.GetForms().Hauptform.GetCheckBox04().Checked
+            Parameters(0).EnablePumpC = ApplicationHost.GetForms().Hauptform.GetCheckBox03().Checked
+            Parameters(0).EnablePumpD = ApplicationHost.GetForms().Hauptform.GetCheckBox02().Checked
+            Parameters(0).EnablePumpE = ApplicationHost.GetForms().Hauptform.GetCheckBox012().Checked
+            With ApplicationHost.GetForms().Hauptform
                 If .__n04344a8e9772afe99369c833().Checked Then
                     Parameters(0).HeatingMode = 0
                 ElseIf .__nc842c8e78870653ec8b80be8().Checked Then
@@ -361,22 +402,22 @@ Module FormDataStore
                 Parameters(0).StorageCapacity = .GetTextBox1().Text
                 Parameters(0).StorageLossRate = .__nffbdaed47bd07a328bde146e().Text / 100
             End With
-            Parameters(0).StartDate = ApplicationHost.GetForms().kzr.GetDatePicker().Value
-            Parameters(0).StartMonthIndex = ApplicationHost.GetForms().kzr.GetSecondComboBox().SelectedIndex + 1    'Zeitschrittweite
-            SelectedYear = ApplicationHost.GetForms().kzr.GetDatePicker().Value.Year
-            Parameters(0).YearSelection = ApplicationHost.GetForms().kzr.GetFirstComboBox().SelectedItem
-            Parameters(0).ShowYearSelector = ApplicationHost.GetForms().kzr.GetSecondCheckBox().Checked
-            If ApplicationHost.GetForms().kzr.OptionRadioButton().Checked Then
+            Parameters(0).StartDate = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value
+            Parameters(0).StartMonthIndex = ApplicationHost.GetForms().Hauptform.GetSecondComboBox().SelectedIndex + 1    'Zeitschrittweite
+            SelectedYear = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value.Year
+            Parameters(0).YearSelection = ApplicationHost.GetForms().Hauptform.GetFirstComboBox().SelectedItem
+            Parameters(0).ShowYearSelector = ApplicationHost.GetForms().Hauptform.GetSecondCheckBox().Checked
+            If ApplicationHost.GetForms().Hauptform.OptionRadioButton().Checked Then
                 Parameters(0).ScheduleMode = 0
             End If
-            If ApplicationHost.GetForms().kzr.__naff76b8d3673b36713f49258().Checked Then
+            If ApplicationHost.GetForms().Hauptform.__naff76b8d3673b36713f49258().Checked Then
                 Parameters(0).ScheduleMode = 1
             End If
-            If ApplicationHost.GetForms().kzr.GetFirstRadioButton().Checked Then
+            If ApplicationHost.GetForms().Hauptform.GetFirstRadioButton().Checked Then
                 Parameters(0).ScheduleMode = 2
             End If
-            Parameters(0).RunTimeSeconds = ApplicationHost.GetForms().kzr.FilterTextBox().Text
-            Parameters(0).ElectricityFactor = ApplicationHost.GetForms().kzr.GetTrackBar01().Value / 1000 + 1
+            Parameters(0).RunTimeSeconds = ApplicationHost.GetForms().Hauptform.FilterTextBox().Text
+            Parameters(0).ElectricityFactor = ApplicationHost.GetForms().Hauptform.GetTrackBar01().Value / 1000 + 1
             Utilities2.IsLoaded = True
         End If
     End Sub
@@ -392,12 +433,12 @@ Module FormDataStore
         Dim command As New System.Data.SQLite.SQLiteCommand
         Application.DoEvents()
         Utilities2.SetFormStatus(False, False, String.Empty)
-        ApplicationHost.GetForms().kzr.ProgressBar().Visible = True
-        ApplicationHost.GetForms().kzr.ProgressBar().Minimum = 0
-        ApplicationHost.GetForms().kzr.ProgressBar().Maximum = 8
-        ApplicationHost.GetForms().kzr.ProgressBar().Value = 0
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Visible = True
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Minimum = 0
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Maximum = 8
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Value = 0
         ReadFormAll()
-        ApplicationHost.GetForms().kzr.ProgressBar().Value += 1
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
         Dim reader As System.Data.SQLite.SQLiteDataReader
         connection.ConnectionString = Utilities2.TimeText
         Try
@@ -449,20 +490,20 @@ Module FormDataStore
                     StringTable2.chy(643513628) & Parameters(0).EnergyUnitsB &
                     StringTable2.chy(643513604) & Replace(Format(Parameters(0).InsulationFactor, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                     StringTable2.chy(643513847) & Parameters(0).InsulationClass &
-                    StringTable2.chy(643513826) & Utilities2.NormalizeText(ProjectForm.Data.eqi) &
-                    StringTable2.chy(643513801) & Utilities2.NormalizeText(ProjectForm.Data.eqj) &
-                    StringTable2.chy(643513784) & Utilities2.NormalizeText(ProjectForm.Data.eqk) &
-                    StringTable2.chy(643513764) & Utilities2.NormalizeText(ProjectForm.Data.eql) &
-                    StringTable2.chy(643513741) & Utilities2.NormalizeText(ProjectForm.Data.eqm) &
-                    StringTable2.chy(643513469) & Utilities2.NormalizeText(ProjectForm.Data.eqn) &
-                    StringTable2.chy(643513453) & Utilities2.NormalizeText(ProjectForm.Data.eqo) &
-                    StringTable2.chy(643513434) & Utilities2.NormalizeText(ProjectForm.Data.eqp) &
-                    StringTable2.chy(643513414) & Utilities2.NormalizeText(ProjectForm.Data.eqq) &
-                    StringTable2.chy(643513392) & Utilities2.NormalizeText(ProjectForm.Data.eqr) &
-                    StringTable2.chy(643513374) & Utilities2.NormalizeText(ProjectForm.Data.eqs) &
-                    StringTable2.chy(643513345) & Utilities2.NormalizeText(ProjectForm.Data.eqt) &
-                    StringTable2.chy(643513573) & Utilities2.NormalizeText(ProjectForm.Data.equ) &
-                    StringTable2.chy(643513552) & Utilities2.NormalizeText(ProjectForm.Data.eqv) &
+                    StringTable2.chy(643513826) & Utilities2.NormalizeText(ProjectForm.Data.ProjectNumber) &
+                    StringTable2.chy(643513801) & Utilities2.NormalizeText(ProjectForm.Data.Name) &
+                    StringTable2.chy(643513784) & Utilities2.NormalizeText(ProjectForm.Data.Code) &
+                    StringTable2.chy(643513764) & Utilities2.NormalizeText(ProjectForm.Data.[Alias]) &
+                    StringTable2.chy(643513741) & Utilities2.NormalizeText(ProjectForm.Data.Address) &
+                    StringTable2.chy(643513469) & Utilities2.NormalizeText(ProjectForm.Data.Location) &
+                    StringTable2.chy(643513453) & Utilities2.NormalizeText(ProjectForm.Data.Owner) &
+                    StringTable2.chy(643513434) & Utilities2.NormalizeText(ProjectForm.Data.Contact) &
+                    StringTable2.chy(643513414) & Utilities2.NormalizeText(ProjectForm.Data.Phone) &
+                    StringTable2.chy(643513392) & Utilities2.NormalizeText(ProjectForm.Data.Fax) &
+                    StringTable2.chy(643513374) & Utilities2.NormalizeText(ProjectForm.Data.Email) &
+                    StringTable2.chy(643513345) & Utilities2.NormalizeText(ProjectForm.Data.Website) &
+                    StringTable2.chy(643513573) & Utilities2.NormalizeText(ProjectForm.Data.Notes) &
+                    StringTable2.chy(643513552) & Utilities2.NormalizeText(ProjectForm.Data.Remarks) &
                     StringTable2.chy(643513535) & CByte(Parameters(0).EnablePumpA) &
                     StringTable2.chy(643513517) & CByte(Parameters(0).EnablePumpB) &
                     StringTable2.chy(643513507) & CByte(Parameters(0).EnablePumpC) &
@@ -471,7 +512,7 @@ Module FormDataStore
                     StringTable2.chy(643514229) & Format(Parameters(0).StartDate, StringTable2.chy(643514202)) &
                     StringTable2.chy(643514181) & Parameters(0).StartMonthIndex &
                     StringTable2.chy(643514161) & Format(Now, StringTable2.chy(643514136)) &
-                    StringTable2.chy(643514114) & Utilities2.NormalizeText(ProjectForm.Data.eqw) &
+                    StringTable2.chy(643514114) & Utilities2.NormalizeText(ProjectForm.Data.SpareA) &
                     StringTable2.chy(643514347) & CByte(Parameters(0).EnableAux1) &
                     StringTable2.chy(643514313) & 0 &
                     StringTable2.chy(643514285) & CByte(Parameters(0).HasSolarOverride) &
@@ -609,30 +650,30 @@ Module FormDataStore
             State.IsValid = False
             FormValidation.ApplyDisplayState(False)
             ProjectLoader.Release()
-            MsgBox(StringTable2.chy(643509340), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr.Text)
+            MsgBox(StringTable2.chy(643509340), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             MessageBox.Show(ex.Message)
             connection.Close()
         End Try
-        ApplicationHost.GetForms().kzr.ProgressBar().Value += 1
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
         connection.Close()
         SaveResultRows(plantIndex)
         WindowsApplication1.CALDEFEN_Anlagen.SavePlantData(plantIndex)
-        ApplicationHost.GetForms().kzr.ProgressBar().Value += 1
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
         If Not skipDetails Then
             SqliteDataSync.SaveCountsToDatabase(plantIndex)
             HeatStorageService.SaveStorageUnitsToDb(plantIndex)
-            If ConfigManager.Config.anr Then
+            If ConfigManager.Config.FileLoaded Then
                 AppDatabase.WriteSqliteRecord(StringTable2.chy(643509262), CStr(plantIndex), True)
             End If
             ProfileStore.RecalculateProfile(plantIndex)
-            ApplicationHost.GetForms().kzr.ProgressBar().Value += 1
+            ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
             DatabaseUpdater.UpsertRecord(plantIndex)
-            ApplicationHost.GetForms().kzr.ProgressBar().Value += 1
+            ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
             WindowsApplication1.CALDEFEN_Waermepumpe.SavePumpToDatabase(State.ActiveRunId)
         Else
-            ApplicationHost.GetForms().kzr.ProgressBar().Value += 2
+            ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 2
         End If
-        ApplicationHost.GetForms().kzr.ProgressBar().Visible = False
+        ApplicationHost.GetForms().Hauptform.ProgressBar().Visible = False
         ProfileStore.RefreshList(True)
         Utilities2.ResetMainForm()
         Utilities2.IsLoaded = False
@@ -662,27 +703,27 @@ Module FormDataStore
                         With command
                             .CommandText = StringTable2.chy(643509392) & plantIndex &
                                 StringTable2.chy(643509791) & row &
-                                StringTable2.chy(643509791) & PriceTable.Records(row).bbr &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bbt(0), StringTable2.chy(643509776)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bbs, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bbv, StringTable2.chy(643510838)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Math.Abs(CInt(PriceTable.Records(row).bci)) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bck, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bco, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bcp, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bcq, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bcl, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bcm, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bcr, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bct, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509791) & PriceTable.Records(row).bcu &
-                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).bcv) &
-                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).bcw) &
-                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).bcx) &
-                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).bcy) &
-                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).bcz) &
-                                StringTable2.chy(643509791) & PriceTable.Records(row).bcs &
-                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).bdd, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & PriceTable.Records(row).Code &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Prices(0), StringTable2.chy(643509776)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Factor, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).BaseAmount, StringTable2.chy(643510838)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Math.Abs(CInt(PriceTable.Records(row).IsActive)) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).InterestRate, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Minimum, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Maximum, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Typical, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Cost, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Density, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Surcharge, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Tax, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509791) & PriceTable.Records(row).Level &
+                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).IsLocked) &
+                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).IsHidden) &
+                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).IsDefault) &
+                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).IsPreferred) &
+                                StringTable2.chy(643509791) & CByte(PriceTable.Records(row).IsArchived) &
+                                StringTable2.chy(643509791) & PriceTable.Records(row).OptionIndex &
+                                StringTable2.chy(643509791) & Replace(Format(PriceTable.Records(row).Discount, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                                 StringTable2.chy(643510001)
                             reader = command.ExecuteReader()
                             reader.Close()
@@ -690,27 +731,27 @@ Module FormDataStore
                     ElseIf exists Then
                         command.Connection = connection
                         With command
-                            .CommandText = StringTable2.chy(643509992) & PriceTable.Records(row).bbr &
-                                StringTable2.chy(643509944) & Replace(Format(PriceTable.Records(row).bbt(0), StringTable2.chy(643509776)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509917) & Replace(Format(PriceTable.Records(row).bbs, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643509897) & Replace(Format(PriceTable.Records(row).bbv, StringTable2.chy(643510838)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506544) & Math.Abs(CInt(PriceTable.Records(row).bci)) &
-                                StringTable2.chy(643506517) & Replace(Format(PriceTable.Records(row).bck, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506492) & Replace(Format(PriceTable.Records(row).bco, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506469) & Replace(Format(PriceTable.Records(row).bcp, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506450) & Replace(Format(PriceTable.Records(row).bcq, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506673) & Replace(Format(PriceTable.Records(row).bcl, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506652) & Replace(Format(PriceTable.Records(row).bcm, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506625) & Replace(Format(PriceTable.Records(row).bcr, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506603) & Replace(Format(PriceTable.Records(row).bct, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                                StringTable2.chy(643506583) & PriceTable.Records(row).bcu &
-                                StringTable2.chy(643506290) & CByte(PriceTable.Records(row).bcv) &
-                                StringTable2.chy(643506259) & CByte(PriceTable.Records(row).bcw) &
-                                StringTable2.chy(643506217) & CByte(PriceTable.Records(row).bcx) &
-                                StringTable2.chy(643506183) & CByte(PriceTable.Records(row).bcy) &
-                                StringTable2.chy(643506393) & CByte(PriceTable.Records(row).bcz) &
-                                StringTable2.chy(643506366) & PriceTable.Records(row).bcs &
-                                StringTable2.chy(643506339) & Replace(Format(PriceTable.Records(row).bdd, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                            .CommandText = StringTable2.chy(643509992) & PriceTable.Records(row).Code &
+                                StringTable2.chy(643509944) & Replace(Format(PriceTable.Records(row).Prices(0), StringTable2.chy(643509776)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509917) & Replace(Format(PriceTable.Records(row).Factor, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643509897) & Replace(Format(PriceTable.Records(row).BaseAmount, StringTable2.chy(643510838)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506544) & Math.Abs(CInt(PriceTable.Records(row).IsActive)) &
+                                StringTable2.chy(643506517) & Replace(Format(PriceTable.Records(row).InterestRate, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506492) & Replace(Format(PriceTable.Records(row).Minimum, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506469) & Replace(Format(PriceTable.Records(row).Maximum, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506450) & Replace(Format(PriceTable.Records(row).Typical, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506673) & Replace(Format(PriceTable.Records(row).Cost, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506652) & Replace(Format(PriceTable.Records(row).Density, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506625) & Replace(Format(PriceTable.Records(row).Surcharge, StringTable2.chy(643509760)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506603) & Replace(Format(PriceTable.Records(row).Tax, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                                StringTable2.chy(643506583) & PriceTable.Records(row).Level &
+                                StringTable2.chy(643506290) & CByte(PriceTable.Records(row).IsLocked) &
+                                StringTable2.chy(643506259) & CByte(PriceTable.Records(row).IsHidden) &
+                                StringTable2.chy(643506217) & CByte(PriceTable.Records(row).IsDefault) &
+                                StringTable2.chy(643506183) & CByte(PriceTable.Records(row).IsPreferred) &
+                                StringTable2.chy(643506393) & CByte(PriceTable.Records(row).IsArchived) &
+                                StringTable2.chy(643506366) & PriceTable.Records(row).OptionIndex &
+                                StringTable2.chy(643506339) & Replace(Format(PriceTable.Records(row).Discount, StringTable2.chy(643513917)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                                 StringTable2.chy(643506310) & plantIndex & StringTable2.chy(643509417) & row & StringTable2.chy(643501819)
                             reader = command.ExecuteReader()
                             reader.Close()
@@ -721,7 +762,7 @@ Module FormDataStore
                 State.IsValid = False
                 FormValidation.ApplyDisplayState(False)
                 ProjectLoader.Release()
-                MsgBox(StringResources.dgm(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr.Text)
+                MsgBox(StringResources.dgm(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 MessageBox.Show(ex.Message)
                 connection.Close()
             End Try
@@ -794,13 +835,13 @@ Module FormDataStore
                     daysInMonth = 28
             End Select
             For day As Byte = 1 To daysInMonth
-                If month = ApplicationHost.GetForms().kzr.GetDatePicker().Value.Month And day = ApplicationHost.GetForms().kzr.GetDatePicker().Value.Day Then Exit For
+                If month = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value.Month And day = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value.Day Then Exit For
                 HourOffset += 24
             Next
         Next
     End Sub
     Public Sub SelectYearItem()
-        With ApplicationHost.GetForms().kzr
+        With ApplicationHost.GetForms().Hauptform
             If .GetFirstComboBox().Items.Count = 0 Then Exit Sub
             Dim targetYear As Integer
             Dim found As Integer
@@ -823,14 +864,14 @@ Module FormDataStore
     End Sub
     Public Sub UpdateControlsForYear(ByVal startDate As Date)
         If Year(startDate) > 2020 Then
-            ApplicationHost.GetForms().kzr.__n545965fed59125cd97853884().Enabled = False 'Stromkostenzuschlag. Faktor wird abgefragt
-            ApplicationHost.GetForms().kzr.__n49082e1f233f277cbaf5593c().Enabled = False 'Stromkostenentlastung. Faktor wird abgefragt
-            ApplicationHost.GetForms().kzr.GetCheckBox06().Checked = False 'Solaranlagen über 7kWp
-            ApplicationHost.GetForms().kzr.GetCheckBox06().Visible = False 'Solaranlagen über 7kWp
+            ApplicationHost.GetForms().Hauptform.__n545965fed59125cd97853884().Enabled = False 'Stromkostenzuschlag. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.__n49082e1f233f277cbaf5593c().Enabled = False 'Stromkostenentlastung. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.GetCheckBox06().Checked = False 'Solaranlagen über 7kWp
+            ApplicationHost.GetForms().Hauptform.GetCheckBox06().Visible = False 'Solaranlagen über 7kWp
         Else
-            ApplicationHost.GetForms().kzr.__n545965fed59125cd97853884().Enabled = True 'Stromkostenzuschlag. Faktor wird abgefragt
-            ApplicationHost.GetForms().kzr.__n49082e1f233f277cbaf5593c().Enabled = True 'Stromkostenentlastung. Faktor wird abgefragt
-            ApplicationHost.GetForms().kzr.GetCheckBox06().Visible = True 'Solaranlagen über 7kWp
+            ApplicationHost.GetForms().Hauptform.__n545965fed59125cd97853884().Enabled = True 'Stromkostenzuschlag. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.__n49082e1f233f277cbaf5593c().Enabled = True 'Stromkostenentlastung. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.GetCheckBox06().Visible = True 'Solaranlagen über 7kWp
         End If
     End Sub
 End Module

@@ -270,44 +270,44 @@ Partial Module FormTextLoader
         End With
     End Sub
     ''' <summary>
-    ''' Sets the options dialog's two labels and title for the first language. Only Label63 and the
+    ''' Sets the options dialog's label, OK button and title for the first language. Only Label1 and the
     ''' title vary between the languages.
     ''' </summary>
     Public Sub SetOptionsDialogCaptionsPrimary()
         With ApplicationHost.GetForms().OptionsDialog
-            ' Label41 reads entry 643535875 in all five languages, and FProjektdaten's Button1
+            ' OK_Button reads entry 643535875 in all five languages, and FProjektdaten's Button1
             ' reads it in both of its routines. Editing that entry changes every one of these
             ' captions at once.
-            .Label41.Text = StringTable2.GetString(643535875)
-            .Label63.Text = StringTable2.GetString(643391986)
+            .OK_Button.Text = StringTable2.GetString(643535875)
+            .Label1.Text = StringTable2.GetString(643391986)
             .Text = StringTable2.GetString(643532263)
         End With
     End Sub
     Public Sub SetOptionsDialogCaptionsSecondary()
         With ApplicationHost.GetForms().OptionsDialog
-            .Label41.Text = StringTable2.GetString(643535875)
-            .Label63.Text = StringTable2.GetString(643391578)
+            .OK_Button.Text = StringTable2.GetString(643535875)
+            .Label1.Text = StringTable2.GetString(643391578)
             .Text = StringTable2.GetString(643391724)
         End With
     End Sub
     Public Sub SetOptionsDialogCaptionsTertiary()
         With ApplicationHost.GetForms().OptionsDialog
-            .Label41.Text = StringTable2.GetString(643535875)
-            .Label63.Text = StringTable2.GetString(643391687)
+            .OK_Button.Text = StringTable2.GetString(643535875)
+            .Label1.Text = StringTable2.GetString(643391687)
             .Text = StringTable2.GetString(643392441)
         End With
     End Sub
     Public Sub SetOptionsDialogCaptionsQuaternary()
         With ApplicationHost.GetForms().OptionsDialog
-            .Label41.Text = StringTable2.GetString(643535875)
-            .Label63.Text = StringTable2.GetString(643392122)
+            .OK_Button.Text = StringTable2.GetString(643535875)
+            .Label1.Text = StringTable2.GetString(643392122)
             .Text = StringTable2.GetString(643392212)
         End With
     End Sub
     Public Sub SetOptionsDialogCaptionsQuinary()
         With ApplicationHost.GetForms().OptionsDialog
-            .Label41.Text = StringTable2.GetString(643535875)
-            .Label63.Text = StringTable2.GetString(643392167)
+            .OK_Button.Text = StringTable2.GetString(643535875)
+            .Label1.Text = StringTable2.GetString(643392167)
             .Text = StringTable2.GetString(643392946)
         End With
     End Sub

@@ -271,9 +271,9 @@ Partial Module FormTextLoader
         With ApplicationHost.GetForms.FUpdateHinweis
             ' Label1 places the main form caption twice between three fragments. With fragments A,
             ' B, C and caption T the result is A & T & B & T & C.
-            .Label1.Text = StringTable2.GetString(643381145) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643380921) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643377512)
+            .Label1.Text = StringTable2.GetString(643381145) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643380921) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643377512)
             ' Label2 places the caption once between two fragments, giving A & T & B.
-            .Label2.Text = StringTable2.GetString(643377540) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643377395)
+            .Label2.Text = StringTable2.GetString(643377540) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643377395)
             .Button1.Text = StringTable2.GetString(643515761)
             ' Variants 1 and 2 share the title id.
             .Text = StringTable2.GetString(643515716)
@@ -282,8 +282,8 @@ Partial Module FormTextLoader
 
     Public Sub SetUpdateNoticeTextsVariant2()
         With ApplicationHost.GetForms.FUpdateHinweis
-            .Label1.Text = StringTable2.GetString(643377316) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643378125) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643378083)
-            .Label2.Text = StringTable2.GetString(643377876) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643378533)
+            .Label1.Text = StringTable2.GetString(643377316) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643378125) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643378083)
+            .Label2.Text = StringTable2.GetString(643377876) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643378533)
             .Button1.Text = StringTable2.GetString(643378475)
             .Text = StringTable2.GetString(643515716)
         End With
@@ -291,8 +291,8 @@ Partial Module FormTextLoader
 
     Public Sub SetUpdateNoticeTextsVariant3()
         With ApplicationHost.GetForms.FUpdateHinweis
-            .Label1.Text = StringTable2.GetString(643378459) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643378358) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643379021)
-            .Label2.Text = StringTable2.GetString(643378749) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643375472)
+            .Label1.Text = StringTable2.GetString(643378459) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643378358) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643379021)
+            .Label2.Text = StringTable2.GetString(643378749) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643375472)
             .Button1.Text = StringTable2.GetString(643375597)
             .Text = StringTable2.GetString(643375536)
         End With
@@ -313,8 +313,8 @@ Partial Module FormTextLoader
 
     Public Sub SetUpdateNoticeTextsVariant5()
         With ApplicationHost.GetForms.FUpdateHinweis
-            .Label1.Text = StringTable2.GetString(643375787) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643376220) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643376381)
-            .Label2.Text = StringTable2.GetString(643377116) & ApplicationHost.GetForms.MainForm.Text & StringTable2.GetString(643376665)
+            .Label1.Text = StringTable2.GetString(643375787) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643376220) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643376381)
+            .Label2.Text = StringTable2.GetString(643377116) & ApplicationHost.GetForms.Hauptform.Text & StringTable2.GetString(643376665)
             .Button1.Text = StringTable2.GetString(643376804)
             .Text = StringTable2.GetString(643438247)
         End With

@@ -10,9 +10,9 @@ Partial Module FormTextLoader
     ''' </summary>
     Public Sub ApplyAllTextGroups()
         ' SetFormControlTexts, below, is this group's only step for the main form; the other
-        ' groups use SetFormControlTexts2 to SetFormControlTexts5 in the same first position.
+        ' groups call it in the same first position.
         SetFormControlTexts()
-        LoadDetailsLabelsPrimary()
+        LoadDetailsLabelsFirst()
         LoadGeneratorLabels()
         LocalizeGeneratorDetailsPrimary()
         SetGeneratorWeeksTextsFirst()
@@ -62,8 +62,8 @@ Partial Module FormTextLoader
     ''' that ApplyWaermeSynthTexts1 stands where group one calls SetSynthTexts.
     ''' </summary>
     Public Sub ApplyTextGroupTwo()
-        SetFormControlTexts2()
-        LoadDetailsLabelsSecondary()
+        SetFormControlTexts()
+        LoadDetailsLabelsSecond()
         LoadGeneratorLabelsAlternate()
         LocalizeGeneratorDetailsSecondary()
         SetGeneratorWeeksTextsSecond()
@@ -113,7 +113,7 @@ Partial Module FormTextLoader
     ''' SetReportSelectionTexts*.
     ''' </summary>
     Public Sub ApplyTextGroupThree()
-        SetFormControlTexts3()
+        SetFormControlTexts()
         LoadDetailsLabelsFirst()
         LocalizeGeneratorFormPrimary()
         LocalizeGeneratorDetailsTertiary()
@@ -162,7 +162,7 @@ Partial Module FormTextLoader
     ''' names. SetProjektdatenCaptionsPrimary takes the place of SetProjektdatenLabels*.
     ''' </summary>
     Public Sub ApplyTextGroupFour()
-        SetFormControlTexts4()
+        SetFormControlTexts()
         LoadDetailsLabelsSecond()
         LocalizeGeneratorFormSecondary()
         LocalizeGeneratorDetailsQuaternary()
@@ -212,7 +212,7 @@ Partial Module FormTextLoader
     ''' LocalizeLastWorkdays step runs.
     ''' </summary>
     Public Sub ApplyTextGroupFive()
-        SetFormControlTexts5()
+        SetFormControlTexts()
         LoadDetailsLabelsThird()
         LocalizeGeneratorFormTertiary()
         SetGeneratorDetailsTexts()
@@ -267,7 +267,7 @@ Partial Module FormTextLoader
         ' The variable is typed as Hauptform, so every control name below is bound at compile
         ' time. Renaming or removing a control on that form breaks this method when it is built,
         ' not when it runs.
-        Dim frmWP_Ultimate As WindowsApplication1.Hauptform = ApplicationHost.GetForms().MainForm
+        Dim frmWP_Ultimate As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
         'Form Control Zuweisung
         frmWP_Ultimate.StatusLabel.Text = StringTable2.GetString(643530273)
         ' Several ids below are shared by more than one control. Changing a table entry changes

@@ -8,7 +8,7 @@ Module FormValidation
 		With mainForm
 			' Returns True while the stored state is active, with the group box locked; otherwise
 			' returns False, unlocks it and buffers the state message.
-			If FormDataStore.State.IsActive Then
+			If FormDataStore.State.IsValid Then
 				.ThirdLabel.Visible = True
 				.ClearButton.Visible = True
 				.GetButton5.Visible = True
@@ -315,7 +315,7 @@ Module FormValidation
 		missingCount = missingCount + 1
 		' Passes when at least one of the six checkboxes is ticked or the first parameter set
 		' already has its option set.
-		If Not mainForm.GetCheckBox05.Checked And Not mainForm.GetCheckBox04.Checked And Not mainForm.GetCheckBox03.Checked And Not mainForm.GetCheckBox02.Checked And Not mainForm.GetCheckBox022.Checked And Not mainForm.GetCheckBox012.Checked And Not FormDataStore.Parameters(0).OptionSet Then
+		If Not mainForm.GetCheckBox05.Checked And Not mainForm.GetCheckBox04.Checked And Not mainForm.GetCheckBox03.Checked And Not mainForm.GetCheckBox02.Checked And Not mainForm.GetCheckBox022.Checked And Not mainForm.GetCheckBox012.Checked And Not FormDataStore.Parameters(0).EnablePumpF Then
 			Call FormValidation.StoreError(StringResources.NoOptionMessage(FormTextLoader.StepCounter))
 		Else
 			missingCount = missingCount - 1

@@ -102,7 +102,7 @@ Module GeneratorPanel
         ' difference is put on slider s, even when s is ticked, so the sum is 1000 afterwards.
         ' Example: with every hour ticked and a sum of 1010, hour s loses 10.
         If totett <> 1000 Then
-            ApplicationHost.GetForms().FLastgangGeneratorDetails.DefaultFocusControl.Focus()
+            ApplicationHost.GetForms().FLastgangGeneratorDetails.LabelTwentyThree.Focus()
             dTemp(s) = dTemp(s) - (totett - 1000)
 
             ctrol = ApplicationHost.GetForms().FLastgangGeneratorDetails.Controls.Find(StringTable2.GetText(643471083) & s, True)
@@ -235,7 +235,7 @@ Module GeneratorPanel
                     Next
                     myMax = Math.Ceiling(myMax / 100) * 100
 
-                    .NameTextBox.Text = obj.Name
+                    .OutputTextBox.Text = obj.Name
                     .SettingCheckBox9.Checked = obj.FlagC
 
                     For i = 1 To 24
@@ -280,9 +280,9 @@ Module GeneratorPanel
             ApplyEnabledStates()
             ' Add, Save and Edit on the list form are disabled whenever a profile is loaded,
             ' including the hidden loads made during renaming.
-            ApplicationHost.GetForms().Load_generators.myAddNewGeneratorProfile.Enabled = False
-            ApplicationHost.GetForms().Load_generators.mySaveGeneratorProfile.Enabled = False
-            ApplicationHost.GetForms().Load_generators.myEditGeneratorProfile.Enabled = False
+            ApplicationHost.GetForms().FLastgangGenerator.Button2.Enabled = False
+            ApplicationHost.GetForms().FLastgangGenerator.Button1.Enabled = False
+            ApplicationHost.GetForms().FLastgangGenerator.Button52.Enabled = False
             If show = True Then
                 .ShowDialog()
             End If
@@ -315,7 +315,7 @@ Module GeneratorPanel
 
         With ApplicationHost.GetForms().FLastgangGeneratorDetails
 
-            ne.Name = .NameTextBox.Text
+            ne.Name = .OutputTextBox.Text
             ne.FlagC = .SettingCheckBox9.Checked
 
             '
@@ -360,9 +360,9 @@ Module GeneratorPanel
             ' The check runs after all flags are read but before any value or the session is
             ' touched. A rejected save therefore changes nothing.
             If Apped = False Then
-                MsgBox(StringResources.SelectDayMessage(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Form1.Text)
+                MsgBox(StringResources.SelectDayMessage(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             ElseIf Apvv = False Then
-                MsgBox(StringResources.SelectMonthMessage(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Form1.Text)
+                MsgBox(StringResources.SelectMonthMessage(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             Else
 
                 '
@@ -386,20 +386,20 @@ Module GeneratorPanel
 
 
                 ne.Amount = .InputTextBox.Text
-                ne.Name = .NameTextBox.Text
+                ne.Name = .OutputTextBox.Text
 
 
                 Select Case se
                     Case -1, 0
                         ' The count is raised first and the array resized to it. The new profile
                         ' lands at the new last index, and slot 0 stays unused.
-                        Scheduler._session.ProfileCount = Scheduler._session.ProfileCount + 1
-                        ReDim Preserve Scheduler._session.Profiles(Scheduler._session.ProfileCount)
+                        Scheduler._session.RuleGroupCount = Scheduler._session.RuleGroupCount + 1
+                        ReDim Preserve Scheduler._session.Groups(Scheduler._session.RuleGroupCount)
 
-                        Scheduler._session.Profiles(Scheduler._session.ProfileCount) = ne
+                        Scheduler._session.Groups(Scheduler._session.RuleGroupCount) = ne
 
                     Case Else
-                        Scheduler._session.Profiles(se) = ne
+                        Scheduler._session.Groups(se) = ne
                 End Select
 
                 ' RefreshSettingsList rebuilds both lists and reruns GenerateCombinations, so the
@@ -495,7 +495,7 @@ Module GeneratorPanel
             End If
 
             ' While auto-naming is on, the name is overwritten on every call.
-            .NameTextBox.Text = se1 & se2
+            .OutputTextBox.Text = se1 & se2
         End With
     End Sub
 
@@ -506,19 +506,19 @@ Module GeneratorPanel
     Public Sub RemoveSetting(ByVal se As Integer)
         Dim p As Integer
 
-        If MsgBox(StringResources.DeletePromptStart(FormTextLoader.StepCounter) & StringTable2.GetText(643470996) & Scheduler._session.Profiles(se).Name & StringTable2.GetText(643470984) & StringResources.DeletePromptEnd(FormTextLoader.StepCounter), _
-                  MsgBoxStyle.YesNo Or MsgBoxStyle.Question, ApplicationHost.GetForms().Form1.Text) = MsgBoxResult.No Then
+        If MsgBox(StringResources.DeletePromptStart(FormTextLoader.StepCounter) & StringTable2.GetText(643470996) & Scheduler._session.Groups(se).Name & StringTable2.GetText(643470984) & StringResources.DeletePromptEnd(FormTextLoader.StepCounter), _
+                  MsgBoxStyle.YesNo Or MsgBoxStyle.Question, ApplicationHost.GetForms().Hauptform.Text) = MsgBoxResult.No Then
             Exit Sub
         End If
 
         ' When se is the last profile, nothing needs moving and the shrink alone removes it.
-        If se < Scheduler._session.ProfileCount Then
-            For p = se To Scheduler._session.ProfileCount - 1
-                Scheduler._session.Profiles(p) = Scheduler._session.Profiles(p + 1)
+        If se < Scheduler._session.RuleGroupCount Then
+            For p = se To Scheduler._session.RuleGroupCount - 1
+                Scheduler._session.Groups(p) = Scheduler._session.Groups(p + 1)
             Next
         End If
-        Scheduler._session.ProfileCount = Scheduler._session.ProfileCount - 1
-        ReDim Preserve Scheduler._session.Profiles(Scheduler._session.ProfileCount)
+        Scheduler._session.RuleGroupCount = Scheduler._session.RuleGroupCount - 1
+        ReDim Preserve Scheduler._session.Groups(Scheduler._session.RuleGroupCount)
         RefreshSettingsList()
     End Sub
 
@@ -542,11 +542,11 @@ Module GeneratorPanel
         Dim used As Boolean
 
         ' The added list is rebuilt from nothing on every call.
-        Scheduler._session.AddedCount = 0
-        ReDim Scheduler._session.AddedProfiles(0)
+        Scheduler._session.ReservedCounter = 0
+        ReDim Scheduler._session.RuleGroups(0)
 
-        For p = 1 To Scheduler._session.ProfileCount
-            With Scheduler._session.Profiles(p)
+        For p = 1 To Scheduler._session.RuleGroupCount
+            With Scheduler._session.Groups(p)
                 For monthNo = 1 To 12
                     For dayNo = 1 To 7
                         If .Flags(dayNo) And .MonthFlags(monthNo) Then
@@ -576,9 +576,9 @@ Module GeneratorPanel
                 Next
             Next
             If used = False Then
-                Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                     ' Flags gets nine slots here so day types 8 and 9 can be marked. They are
                     ' moved into FlagA and FlagB and Flags is cut back at the end.
                     ReDim .Flags(9)
@@ -608,9 +608,9 @@ Module GeneratorPanel
                     Next
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 1 To 5
@@ -639,9 +639,9 @@ Module GeneratorPanel
                     Next
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 6 To 7
@@ -669,9 +669,9 @@ Module GeneratorPanel
                     If covered(dayNo, monthNo) Then used = True
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         .Flags(dayNo) = True
@@ -712,9 +712,9 @@ Module GeneratorPanel
                     Next
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 1 To 9
@@ -744,9 +744,9 @@ Module GeneratorPanel
                     Next
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 1 To 5
@@ -776,9 +776,9 @@ Module GeneratorPanel
                     Next
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 6 To 7
@@ -809,9 +809,9 @@ Module GeneratorPanel
                         If covered(dayNo, quarters(group, n)) Then used = True
                     Next
                     If used = False Then
-                        Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                        ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                        With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                        Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                        ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                        With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                             ReDim .Flags(9)
                             ReDim .MonthFlags(12)
                             .Flags(dayNo) = True
@@ -836,9 +836,9 @@ Module GeneratorPanel
                     If covered(dayNo, monthNo) Then used = True
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 1 To 9
@@ -862,9 +862,9 @@ Module GeneratorPanel
                     If covered(dayNo, monthNo) Then used = True
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 1 To 5
@@ -888,9 +888,9 @@ Module GeneratorPanel
                     If covered(dayNo, monthNo) Then used = True
                 Next
                 If used = False Then
-                    Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                    ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                    With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                    Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                    ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                    With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                         ReDim .Flags(9)
                         ReDim .MonthFlags(12)
                         For dayNo = 6 To 7
@@ -912,9 +912,9 @@ Module GeneratorPanel
                 For dayNo = 1 To 9
                     If IsFullyCovered(covered) Then Exit For
                     If covered(dayNo, monthNo) = False Then
-                        Scheduler._session.AddedCount = Scheduler._session.AddedCount + 1
-                        ReDim Preserve Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
-                        With Scheduler._session.AddedProfiles(Scheduler._session.AddedCount)
+                        Scheduler._session.ReservedCounter = Scheduler._session.ReservedCounter + 1
+                        ReDim Preserve Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
+                        With Scheduler._session.RuleGroups(Scheduler._session.ReservedCounter)
                             ReDim .Flags(9)
                             ReDim .MonthFlags(12)
                             .Flags(dayNo) = True
@@ -929,10 +929,10 @@ Module GeneratorPanel
         '
         ' fill in the added profiles
         '
-        For p = 1 To Scheduler._session.AddedCount
+        For p = 1 To Scheduler._session.ReservedCounter
             ' FlagA and FlagB are taken from Flags(8) and Flags(9) before ReDim Preserve cuts
             ' Flags to indices 0 to 7, which discards those two slots.
-            With Scheduler._session.AddedProfiles(p)
+            With Scheduler._session.RuleGroups(p)
                 If .Flags(8) Then
                     .FlagA = True
                 End If
@@ -944,7 +944,7 @@ Module GeneratorPanel
                 ' DescribeSettings reads Flags(1 to 7), FlagA and FlagB, so it must run after the
                 ' lines above. FlagC True is the same auto-naming flag that SettingCheckBox9
                 ' shows.
-                .Name = DescribeSettings(Scheduler._session.AddedProfiles(p))
+                .Name = DescribeSettings(Scheduler._session.RuleGroups(p))
                 .GroupId = -1
                 ReDim .Values(24)
                 ReDim .ValueFlags(24)
@@ -954,7 +954,7 @@ Module GeneratorPanel
                 ' With no saved profile, the default shape is 16 hours at 0.042 and 8 at 0.041.
                 ' That sums to 1.0 and matches the 42/41 slider defaults. Otherwise the shape of
                 ' the last saved profile is used.
-                If Scheduler._session.ProfileCount = 0 Then
+                If Scheduler._session.RuleGroupCount = 0 Then
                     For n = 1 To 16
                         .Values(n) = 0.042
                     Next
@@ -964,7 +964,7 @@ Module GeneratorPanel
                 Else
                     ' Array assignment shares the last saved profile's Values array rather than
                     ' copying it. A write through either profile changes both.
-                    .Values = Scheduler._session.Profiles(Scheduler._session.ProfileCount).Values
+                    .Values = Scheduler._session.Groups(Scheduler._session.RuleGroupCount).Values
                 End If
                 .Amount = 300
             End With
@@ -1048,7 +1048,7 @@ Module GeneratorPanel
     Public Sub RefreshSettingsList()
 
         Dim se As Integer
-        With ApplicationHost.GetForms().Load_generators.lblLoad_given_name
+        With ApplicationHost.GetForms().FLastgangGenerator.ListView3
 
             .Clear()
             .Columns.Clear()
@@ -1064,26 +1064,26 @@ Module GeneratorPanel
             .Columns(0).TextAlign = HorizontalAlignment.Left
             .Columns(1).TextAlign = HorizontalAlignment.Left
 
-            For se = 1 To Scheduler._session.ProfileCount
+            For se = 1 To Scheduler._session.RuleGroupCount
                 ' The text tables are indexed by FormTextLoader.StepCounter. When it differs from
                 ' LanguageIndex, auto-named profiles are loaded into the hidden details form and
                 ' renamed from the current tables. This overwrites whatever the details form held.
-                If Scheduler._session.LanguageIndex <> FormTextLoader.StepCounter And Scheduler._session.Profiles(se).FlagC = True Then
-                    ShowSettings(Scheduler._session.Profiles(se), se, False)
+                If Scheduler._session.ModeCount <> FormTextLoader.StepCounter And Scheduler._session.Groups(se).FlagC = True Then
+                    ShowSettings(Scheduler._session.Groups(se), se, False)
                     UpdateOutputText()
-                    Scheduler._session.Profiles(se).Name = ApplicationHost.GetForms().FLastgangGeneratorDetails.NameTextBox.Text
+                    Scheduler._session.Groups(se).Name = ApplicationHost.GetForms().FLastgangGeneratorDetails.OutputTextBox.Text
                 End If
-                ' The item text is the profile's index in Scheduler._session.Profiles.
+                ' The item text is the profile's index in Scheduler._session.Groups.
                 With .Items.Add(se)
-                    .SubItems.Add(Scheduler._session.Profiles(se).Name)
+                    .SubItems.Add(Scheduler._session.Groups(se).Name)
                 End With
             Next
 
             .Columns(0).Width = -2
             .Columns(1).Width = -2
 
-            ApplicationHost.GetForms().Load_generators.myAddNewGeneratorProfile.Enabled = False
-            ApplicationHost.GetForms().Load_generators.mySaveGeneratorProfile.Enabled = False
+            ApplicationHost.GetForms().FLastgangGenerator.Button2.Enabled = False
+            ApplicationHost.GetForms().FLastgangGenerator.Button1.Enabled = False
             RefreshResultList()
             Scheduler.UpdateStatus()
 
@@ -1099,7 +1099,7 @@ Module GeneratorPanel
         Dim se As Integer
 
         GenerateCombinations()
-        With ApplicationHost.GetForms().Load_generators.lblLoad_added_to_selected_generator
+        With ApplicationHost.GetForms().FLastgangGenerator.ListView22
 
             .Clear()
             .Columns.Clear()
@@ -1115,21 +1115,21 @@ Module GeneratorPanel
             .Columns(0).TextAlign = HorizontalAlignment.Left
             .Columns(1).TextAlign = HorizontalAlignment.Left
 
-            For se = 1 To Scheduler._session.AddedCount
+            For se = 1 To Scheduler._session.ReservedCounter
                 With .Items.Add(se)
-                    .SubItems.Add(Scheduler._session.AddedProfiles(se).Name)
+                    .SubItems.Add(Scheduler._session.RuleGroups(se).Name)
                 End With
             Next
 
             .Columns(0).Width = -2
             .Columns(1).Width = -2
 
-            ApplicationHost.GetForms().Load_generators.myEditGeneratorProfile.Enabled = False
+            ApplicationHost.GetForms().FLastgangGenerator.Button52.Enabled = False
 
-            If (ApplicationHost.GetForms().Load_generators.lblLoad_added_to_selected_generator.Items.Count > 0) Then
-                ApplicationHost.GetForms().Load_generators.myLoadAddedGeneratorProfile.Enabled = True
+            If (ApplicationHost.GetForms().FLastgangGenerator.ListView22.Items.Count > 0) Then
+                ApplicationHost.GetForms().FLastgangGenerator.Button5.Enabled = True
             Else
-                ApplicationHost.GetForms().Load_generators.myLoadAddedGeneratorProfile.Enabled = False
+                ApplicationHost.GetForms().FLastgangGenerator.Button5.Enabled = False
 
             End If
 
@@ -1155,9 +1155,9 @@ Module GeneratorPanel
         ' CaptionLabel.Text holds the edited profile's index, set by ShowSettings; 0 for a new
         ' profile excludes nothing. Text that does not convert to an Integer throws here.
         pro = ApplicationHost.GetForms().FLastgangGeneratorDetails.CaptionLabel.Text
-        For tal = 1 To Scheduler._session.ProfileCount
+        For tal = 1 To Scheduler._session.RuleGroupCount
             If tal <> pro Then
-                With Scheduler._session.Profiles(tal)
+                With Scheduler._session.Groups(tal)
                     For n = 1 To 12
                         For i = 1 To 7
                             If .Flags(i) And .MonthFlags(n) Then

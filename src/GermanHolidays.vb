@@ -270,37 +270,37 @@ Partial Module GermanHolidays
         GetRegionName = String.Empty
         Select Case DerTag
             Case Region.BadenWuerttemberg
-                GetRegionName = DatabaseLoader.Items(1).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(1)._labels(FormTextLoader.StepCounter)
             Case Region.Bayern
-                GetRegionName = DatabaseLoader.Items(2).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(2)._labels(FormTextLoader.StepCounter)
             Case Region.Berlin
-                GetRegionName = DatabaseLoader.Items(3).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(3)._labels(FormTextLoader.StepCounter)
             Case Region.Brandenburg
-                GetRegionName = DatabaseLoader.Items(4).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(4)._labels(FormTextLoader.StepCounter)
             Case Region.Bremen
-                GetRegionName = DatabaseLoader.Items(5).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(5)._labels(FormTextLoader.StepCounter)
             Case Region.Hamburg
-                GetRegionName = DatabaseLoader.Items(6).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(6)._labels(FormTextLoader.StepCounter)
             Case Region.Hessen
-                GetRegionName = DatabaseLoader.Items(7).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(7)._labels(FormTextLoader.StepCounter)
             Case Region.MecklenburgVorpommern
-                GetRegionName = DatabaseLoader.Items(8).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(8)._labels(FormTextLoader.StepCounter)
             Case Region.Niedersachsen
-                GetRegionName = DatabaseLoader.Items(9).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(9)._labels(FormTextLoader.StepCounter)
             Case Region.NordrheinWestfalen
-                GetRegionName = DatabaseLoader.Items(10).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(10)._labels(FormTextLoader.StepCounter)
             Case Region.RheinlandPfalz
-                GetRegionName = DatabaseLoader.Items(11).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(11)._labels(FormTextLoader.StepCounter)
             Case Region.Saarland
-                GetRegionName = DatabaseLoader.Items(12).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(12)._labels(FormTextLoader.StepCounter)
             Case Region.Sachsen
-                GetRegionName = DatabaseLoader.Items(13).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(13)._labels(FormTextLoader.StepCounter)
             Case Region.SachsenAnhalt
-                GetRegionName = DatabaseLoader.Items(14).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(14)._labels(FormTextLoader.StepCounter)
             Case Region.SchleswigHolstein
-                GetRegionName = DatabaseLoader.Items(15).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(15)._labels(FormTextLoader.StepCounter)
             Case Region.Thueringen
-                GetRegionName = DatabaseLoader.Items(16).Names(FormTextLoader.StepCounter)
+                GetRegionName = DatabaseLoader.Items(16)._labels(FormTextLoader.StepCounter)
         End Select
         GetRegionName = GetRegionName
     End Function

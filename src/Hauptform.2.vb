@@ -16,11 +16,11 @@ Partial Public Class Hauptform
         If Not MySqlHelper.IsConnected Then
             ' The prompt appears only when there is no MySQL connection. With a connection, the
             ' form closes without asking.
-            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.MessageText & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
+            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.Name & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
                 Case MsgBoxResult.Yes
                     ' A ProjectId of 0 means nothing is written, yet Yes still lets the form
                     ' close.
-                    If FormDataStore.State.ProjectId <> 0 Then FormDataStore.SaveInputsToDatabase(FormDataStore.State.ProjectId, False)
+                    If FormDataStore.State.ActiveRunId <> 0 Then FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
                     e.Cancel = False
                 Case MsgBoxResult.No
                     e.Cancel = False
@@ -33,15 +33,15 @@ Partial Public Class Hauptform
         ' profile state, the window layout and the hint counts are written on every close attempt.
         DatabaseSettings.SaveSettings()
 
-        ProfileStore.SetActiveState(FormDataStore.State.ProjectId, True)
+        ProfileStore.SetActiveState(FormDataStore.State.ActiveRunId, True)
 
         'Werte speichern (Position und Grösse) und Datei abspeichern 
-        ConfigManager.Config.WindowLeft(1) = Me.Location.X
-        ConfigManager.Config.WindowTop(1) = Me.Location.Y
+        ConfigManager.Config.FirstValues(1) = Me.Location.X
+        ConfigManager.Config.SecondValues(1) = Me.Location.Y
         ' The window state is stored as its enum value, and the load code compares it against 1.
-        ConfigManager.Config.WindowMode(1) = Me.WindowState
-        ConfigManager.Config.WindowWidth(1) = Me.Size.Width
-        ConfigManager.Config.WindowHeight(1) = Me.Size.Height
+        ConfigManager.Config.ThirdValues(1) = Me.WindowState
+        ConfigManager.Config.FourthValues(1) = Me.Size.Width
+        ConfigManager.Config.FifthValues(1) = Me.Size.Height
         ConfigManager.SaveConfig()
 
         HintStore.UpdateHintViewCounts()
@@ -67,14 +67,14 @@ Partial Public Class Hauptform
         Dim windowPosition As Point
         Dim windowSize As Size
         Try
-            windowPosition.X = ConfigManager.Config.WindowLeft(1)
-            windowPosition.Y = ConfigManager.Config.WindowTop(1)
+            windowPosition.X = ConfigManager.Config.FirstValues(1)
+            windowPosition.Y = ConfigManager.Config.SecondValues(1)
             Me.Location = windowPosition
             ' A stored width or height of 0 counts as no saved size and falls back to maximized. A
             ' stored mode of 1 also maximizes, and the origin is forced to 0,0.
-            If ConfigManager.Config.WindowWidth(1) = 0 Or ConfigManager.Config.WindowHeight(1) = 0 Or ConfigManager.Config.WindowMode(1) = 1 Then
+            If ConfigManager.Config.FourthValues(1) = 0 Or ConfigManager.Config.FifthValues(1) = 0 Or ConfigManager.Config.ThirdValues(1) = 1 Then
                 Me.WindowState = FormWindowState.Maximized
-                If ConfigManager.Config.WindowMode(1) = 1 Then
+                If ConfigManager.Config.ThirdValues(1) = 1 Then
                     windowPosition.X = 0
                     windowPosition.Y = 0
                     Me.Location = windowPosition
@@ -82,10 +82,10 @@ Partial Public Class Hauptform
             Else
                 ' The saved size never shrinks the form below its current size. For example, a
                 ' saved width of 800 with a current width of 1024 gives 1024.
-                windowSize.Width = Math.Max(ConfigManager.Config.WindowWidth(1), Me.Width)
-                windowSize.Height = Math.Max(ConfigManager.Config.WindowHeight(1), Me.Height)
+                windowSize.Width = Math.Max(ConfigManager.Config.FourthValues(1), Me.Width)
+                windowSize.Height = Math.Max(ConfigManager.Config.FifthValues(1), Me.Height)
                 Me.Size = windowSize
-                Me.WindowState = ConfigManager.Config.WindowMode(1)
+                Me.WindowState = ConfigManager.Config.ThirdValues(1)
             End If
             'Falls keiner Bildschirm
             If windowPosition.X > (ApplicationHost.GetProject().Screen.WorkingArea.Width - 100) Or windowPosition.X < 0 Then windowPosition.X = 0
@@ -171,7 +171,7 @@ Partial Public Class Hauptform
         ' modally.
         PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not GetInvertCheckBox.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
         BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
-        ApplicationHost.GetForms().PlantDetailsDialog.ShowDialog()
+        ApplicationHost.GetForms().DetailsForm.ShowDialog()
     End Sub
 
     Private Sub OpenHelpLink(sender As Object, e As System.EventArgs)
@@ -338,7 +338,7 @@ Partial Public Class Hauptform
             PlantAnalysis._savedCount = CInt(GetSelectionListView.SelectedItems(0).SubItems(0).Text)
             PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not GetInvertCheckBox.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
             BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
-            ApplicationHost.GetForms().PlantDetailsDialog.ShowDialog()
+            ApplicationHost.GetForms().DetailsForm.ShowDialog()
         End If
     End Sub
 

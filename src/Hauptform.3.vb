@@ -50,7 +50,7 @@ Partial Public Class Hauptform
     ''' per form instance.
     ''' </summary>
     Private Sub ExportIfAllowed(sender As Object, e As EventArgs) Handles Me.Shown
-        If ConfigManager.Config.ShowHintsOnStart Then
+        If ConfigManager.Config.ShowMessages Then
             HintStore.ShowHint(True, False)
         End If
     End Sub
@@ -325,8 +325,8 @@ Partial Public Class Hauptform
 
     Private Sub ApplyCurrentConfigValue(sender As Object, e As EventArgs)
         ' A CurrentId of 0 skips saving.
-        If Not (FormDataStore.State.CurrentId = 0) Then
-            FormDataStore.SaveInputsToDatabase(FormDataStore.State.CurrentId, False)
+        If Not (FormDataStore.State.ActiveRunId = 0) Then
+            FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
         End If
     End Sub
 
@@ -349,9 +349,9 @@ Partial Public Class Hauptform
             ' Yes saves and then unloads. No unloads without saving. Cancel leaves the loaded
             ' data as it is and does not open the dialog. When nothing is loaded, the dialog
             ' opens straight away.
-            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.ProjectName & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
+            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.Name & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
                 Case MsgBoxResult.Yes
-                    FormDataStore.SaveInputsToDatabase(FormDataStore.State.CurrentId, False)
+                    FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
                     Utilities2.IsLoaded = False
                 Case MsgBoxResult.No
                     Utilities2.IsLoaded = False
@@ -365,14 +365,14 @@ Partial Public Class Hauptform
 
     Private Sub ReportPendingError(sender As Object, e As EventArgs)
         ' Id -1 opens the dialog with the current project name and note filled in.
-        DetailDialogs.ShowDetailDialog(-1, StringResources.StringTable075(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & ProjectForm.Data.ProjectName, ProjectForm.Data.ProjectNote)
+        DetailDialogs.ShowDetailDialog(-1, StringResources.StringTable075(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & ProjectForm.Data.Name, ProjectForm.Data.Location)
     End Sub
 
     Private Sub ConfirmAndResetState(sender As Object, e As EventArgs)
         If Utilities2.IsLoaded Then
-            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.ProjectName & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
+            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.Name & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Text)
                 Case MsgBoxResult.Yes
-                    FormDataStore.SaveInputsToDatabase(FormDataStore.State.CurrentId, False)
+                    FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
                     Utilities2.IsLoaded = False
                 Case MsgBoxResult.No
                     Utilities2.IsLoaded = False
@@ -435,7 +435,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub LoadConfigDetails(sender As Object, e As EventArgs)
-        DatabaseExport.ExportTableToFile(FormDataStore.State.CurrentId, ProjectForm.Data.ProjectName)
+        DatabaseExport.ExportTableToFile(FormDataStore.State.ActiveRunId, ProjectForm.Data.Name)
     End Sub
 
     Private Sub ShowItemInfo(sender As Object, e As EventArgs)
@@ -557,7 +557,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ShowViewSettings(sender As Object, e As EventArgs)
-        DetailsModule.ShowView()
+        DetailsModule.ShowDetails()
     End Sub
 
     Private Sub SortByComboSelection(sender As Object, e As EventArgs)
@@ -649,7 +649,7 @@ Partial Public Class Hauptform
         ' style number, 0 to 3.
         If GetMenuItem03().Checked Then
             GetIconPictureBox().Image = AppResources.GetBitmap46()
-            DatabaseSettings.Settings.IconStyle = 0
+            DatabaseSettings.Settings.SelectedOption = 0
         End If
     End Sub
 
@@ -666,7 +666,7 @@ Partial Public Class Hauptform
     Private Sub ShowIconStyleOne(sender As Object, e As EventArgs)
         If GetIconStyleMenuItem1().Checked Then
             GetIconPictureBox().Image = AppResources.GetBitmap34()
-            DatabaseSettings.Settings.IconStyle = 1
+            DatabaseSettings.Settings.SelectedOption = 1
         End If
     End Sub
 
@@ -686,7 +686,7 @@ Partial Public Class Hauptform
     Private Sub ShowIconStyleTwo(sender As Object, e As EventArgs)
         If GetIconStyleMenuItem2().Checked Then
             GetIconPictureBox().Image = AppResources.GetBitmap76()
-            DatabaseSettings.Settings.IconStyle = 2
+            DatabaseSettings.Settings.SelectedOption = 2
         End If
     End Sub
 
@@ -704,7 +704,7 @@ Partial Public Class Hauptform
     Private Sub ShowIconStyleThree(sender As Object, e As EventArgs)
         If GetMenuItem08().Checked Then
             GetIconPictureBox().Image = AppResources.GetBitmap65()
-            DatabaseSettings.Settings.IconStyle = 3
+            DatabaseSettings.Settings.SelectedOption = 3
         End If
     End Sub
 

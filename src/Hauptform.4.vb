@@ -21,7 +21,7 @@ Partial Public Class Hauptform
         ' here. DisableImageModeA then writes the picture and UseFirstImage for MenuItem02.
         If GetMenuItem01().Checked Then
             GetPictureBox1().Image = AppResources.GetBitmap02()
-            DatabaseSettings.Settings.UseFirstImage = True
+            DatabaseSettings.Settings.IsAlternate = True
         End If
     End Sub
 
@@ -37,7 +37,7 @@ Partial Public Class Hauptform
     Private Sub DisableImageModeA(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If GetMenuItem02().Checked Then
             GetPictureBox1().Image = AppResources.GetBitmap33()
-            DatabaseSettings.Settings.UseFirstImage = False
+            DatabaseSettings.Settings.IsAlternate = False
         End If
     End Sub
 
@@ -155,7 +155,7 @@ Partial Public Class Hauptform
         ' number only while its own item is checked.
         If GetMenuItem09().Checked Then
             GetPictureBox2().Image = AppResources.GetBitmap43()
-            DatabaseSettings.Settings.ImageStyle = 4
+            DatabaseSettings.Settings.SelectedOption = 4
         End If
     End Sub
 
@@ -300,7 +300,7 @@ Partial Public Class Hauptform
     Private Sub SetAokFlagFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The flag mirrors the menu check every time this runs, so both True and False are
         ' written.
-        ConfigManager.Config.ExportEnabled = GetExportMenuItem().Checked
+        ConfigManager.Config.ShowMessages = GetExportMenuItem().Checked
     End Sub
 
     Private Sub LoadConfigWithFlags(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -360,7 +360,7 @@ Partial Public Class Hauptform
     Private Sub EnableImageModeFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If GetStatusMenuItem().Checked Then
             GetPictureBox2().Image = AppResources.GetBitmap72()
-            DatabaseSettings.Settings.ImageStyle = 5
+            DatabaseSettings.Settings.SelectedOption = 5
         End If
     End Sub
 

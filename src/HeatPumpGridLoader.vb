@@ -19,7 +19,7 @@ Module HeatPumpGridLoader
 
         listsReady = False
 
-        Dim hf As Hauptform = ApplicationHost.GetForms().MainForm()
+        Dim hf As Hauptform = ApplicationHost.GetForms().Hauptform()
 
         With hf.GetMainGrid()
             ResetManufacturerCounts()
@@ -114,7 +114,7 @@ Module HeatPumpGridLoader
 
         If art = 1 Or art = 0 Then
 
-            Dim hf As Hauptform = ApplicationHost.GetForms().MainForm()
+            Dim hf As Hauptform = ApplicationHost.GetForms().Hauptform()
 
             'auswahl  = ausgewählte Zeile
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
@@ -129,7 +129,7 @@ Module HeatPumpGridLoader
                     If .IsSelected And Not .vorlage Then
                         ' Column 0 stores j, the index into PumpList; the copy routines read it
                         ' back from Cells(0).
-                        ApplicationHost.GetForms().MainForm().GetSecondGrid().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
+                        ApplicationHost.GetForms().Hauptform().GetSecondGrid().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
                     End If
                 End With    'PumpList(j)
             Next j
@@ -154,7 +154,7 @@ Module HeatPumpGridLoader
 
         If art = 2 Or art = 0 Then
 
-            Dim hf As Hauptform = ApplicationHost.GetForms().MainForm()
+            Dim hf As Hauptform = ApplicationHost.GetForms().Hauptform()
 
             '1. Auswahlerfassung
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
@@ -164,7 +164,7 @@ Module HeatPumpGridLoader
             For j = 1 To CALDEFEN_Waermepumpe.PumpCount
                 With CALDEFEN_Waermepumpe.PumpList(j)
                     If .IsSelected And .vorlage Then
-                        ApplicationHost.GetForms().MainForm().GridView().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
+                        ApplicationHost.GetForms().Hauptform().GridView().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
                     End If
                 End With    'PumpList(j)
             Next j
@@ -193,7 +193,7 @@ Module HeatPumpGridLoader
 
         If art = 3 Or (art = 0 And plantListChanged) Then
 
-            Dim hf As Hauptform = ApplicationHost.GetForms().MainForm()
+            Dim hf As Hauptform = ApplicationHost.GetForms().Hauptform()
             Dim vertikal As Integer
 
             'auswahl  = ausgewählte Zeile
@@ -211,7 +211,7 @@ Module HeatPumpGridLoader
                     ' Only plants that passed the filters and have projektnummer = -1 are shown.
                     If .gewaehlt And .projektnummer = -1 Then
 
-                        ApplicationHost.GetForms().MainForm().GetThirdGrid().Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
+                        ApplicationHost.GetForms().Hauptform().GetThirdGrid().Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
 
                     End If
                 End With    'HeatPumps(j)
@@ -241,7 +241,7 @@ Module HeatPumpGridLoader
         ' Without listsReady the call changes nothing, not even plantListChanged.
         If listsReady Then
 
-            With ApplicationHost.GetForms().MainForm()
+            With ApplicationHost.GetForms().Hauptform()
 
                 For j = 0 To .GetMainGrid().Rows.Count - 1
                     ' Column 0 holds the manufacturer index, not the row position, because the
@@ -340,7 +340,7 @@ Module HeatPumpGridLoader
 
             Next j
 
-            With ApplicationHost.GetForms().MainForm()
+            With ApplicationHost.GetForms().Hauptform()
                 For i = 0 To .GetMainGrid().Rows.Count - 1
                     ' Column 3 gets the fresh count, looked up through column 0.
                     .GetMainGrid()(3, i).Value = ManufacturerList.Manufacturers(.GetMainGrid()(0, i).Value).anzahleintraegeaktuell
@@ -356,7 +356,7 @@ Module HeatPumpGridLoader
     End Sub
     Public Sub SetAllSelected(ByVal u As Boolean)
 
-        With ApplicationHost.GetForms().MainForm().GetMainGrid()
+        With ApplicationHost.GetForms().Hauptform().GetMainGrid()
 
             ' While listsReady is False, any ApplyFilters call made as the checkboxes change
             ' returns at once. One full pass follows at the end.
@@ -468,7 +468,7 @@ Module HeatPumpGridLoader
 
         Dim i As Integer
 
-        With ApplicationHost.GetForms().MainForm()
+        With ApplicationHost.GetForms().Hauptform()
             ' Requires a selected row, since SelectedRows(0) throws when none is selected.
             ' GridView lists templates, so this turns a template into a single module.
             i = .GridView().SelectedRows(0).Cells(0).Value
@@ -490,7 +490,7 @@ Module HeatPumpGridLoader
 
         Dim i As Integer
 
-        With ApplicationHost.GetForms().MainForm()
+        With ApplicationHost.GetForms().Hauptform()
             ' Same precondition. GetSecondGrid lists single modules, so this turns a single module
             ' into a template.
             i = .GetSecondGrid().SelectedRows(0).Cells(0).Value

@@ -21,7 +21,7 @@ Module HeatStorageService
     ''' factor. Value 300 gives 1302.34 and 1200 gives 2604.68, each times the factor.
     ''' </summary>
     Function CalcHeatExchangeFactor(ByVal value As Double) As Double
-        CalcHeatExchangeFactor = (value / 300) ^ (1 / 2) * 1302.34 * CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencyFactor)
+        CalcHeatExchangeFactor = (value / 300) ^ (1 / 2) * 1302.34 * CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price)
     End Function
     ''' <summary>
     ''' For example, value 240 and tb 65 give 10*45/45 = 10. tb 20 gives 0, and tb below 20 gives a
@@ -105,7 +105,7 @@ Module HeatStorageService
 
         Dim lvi As ListView
 
-        lvi = ApplicationHost.GetForms().GetMainForm().GetListView1()
+        lvi = ApplicationHost.GetForms().Hauptform().GetListView1()
         ' A full rebuild clears columns and items, while refreshOnly keeps the columns and
         ' replaces only the rows.
         If refreshOnly = False Then
@@ -150,9 +150,9 @@ Module HeatStorageService
             lvi.Items(i - 1).SubItems.Add(FormDataStore.Parameters(0).ZoneModels(i).Location)
 
             ' Volume is shown with the selected catalog's currency symbol.
-            lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).Volume, "###,###,##0") & " " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
-            lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).Diameter, "##,500"))
-            lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).Insulation, "##,500"))
+            lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).Volume, "###,###,##0") & " " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+            lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).Diameter, "###,###,##0"))
+            lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).Insulation, "###,###,##0"))
             lvi.Items(i - 1).SubItems.Add(Format(FormDataStore.Parameters(0).ZoneModels(i).HeatLoss, "##0.00"))
 
         Next
@@ -223,6 +223,7 @@ Module HeatStorageService
         Dim HourlyTemperatures() As Double
         Dim HeatingTemperature As Double
         Dim WaterTemperature As Double
+        Dim IsLumpSum As Boolean
     End Structure
 
     Public Sub SaveStorageUnitsToDb(ByVal id As Integer)
@@ -332,7 +333,7 @@ Module HeatStorageService
 
     Public Sub RemoveStorageUnit(ByVal index As Integer)
 
-        If MsgBox(String.Concat(StringTable.TextTable420(FormTextLoader.StepCounter), ChrW(13) + ChrW(10), FormDataStore.Parameters(0).ZoneModels(index).Name, " >>> ", StringResources.MessageTable050(FormTextLoader.StepCounter)), vbYesNo, ApplicationHost.GetForms().GetMainForm().Text) = vbNo Then
+        If MsgBox(String.Concat(StringTable.TextTable420(FormTextLoader.StepCounter), ChrW(13) + ChrW(10), FormDataStore.Parameters(0).ZoneModels(index).Name, " >>> ", StringResources.MessageTable050(FormTextLoader.StepCounter)), vbYesNo, ApplicationHost.GetForms().Hauptform().Text) = vbNo Then
             Exit Sub
         End If
 
@@ -353,7 +354,7 @@ Module HeatStorageService
 
         Dim fwa As FWaermespeicher
 
-        fwa = ApplicationHost.GetForms().GetStorageForm()
+        fwa = ApplicationHost.GetForms().FWaermespeicher
         ' The index travels in Label31 so SaveStorageEditorValues knows whether to add (0) or
         ' overwrite that unit.
         fwa.GetLabel31().Text = index
@@ -366,7 +367,7 @@ Module HeatStorageService
                 fwa.GetTextBox2().Text = StringTable2.GetString(643467148)
                 fwa.GetTextBox3().Text = StringTable2.GetString(643495103)
                 fwa.GetTextBox7().Text = Format(1500, "###,###,##0")
-                fwa.GetLabel8().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
+                fwa.GetLabel8().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
                 fwa.GetTextBox4().Text = Format(500, "###,###,##0")
                 fwa.GetTextBox6().Text = Format(160, "###,###,##0")
                 fwa.GetTextBox15().Text = Format(340, "###,###,##0")
@@ -379,10 +380,10 @@ Module HeatStorageService
                 fwa.GetTextBox2().Text = FormDataStore.Parameters(0).ZoneModels(index).Description
                 fwa.GetTextBox3().Text = FormDataStore.Parameters(0).ZoneModels(index).Location
                 fwa.GetTextBox7().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Volume, "###,###,##0")
-                fwa.GetLabel8().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
-                fwa.GetTextBox4().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Diameter, "##,500")
-                fwa.GetTextBox6().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Insulation, "##,500")
-                fwa.GetTextBox15().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Height, "##,500")
+                fwa.GetLabel8().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                fwa.GetTextBox4().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Diameter, "###,###,##0")
+                fwa.GetTextBox6().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Insulation, "###,###,##0")
+                fwa.GetTextBox15().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).Height, "###,###,##0")
                 fwa.GetTextBox5().Text = Format(FormDataStore.Parameters(0).ZoneModels(index).HeatLoss, "#,##0.00")
         End Select
         fwa.ShowDialog()
@@ -398,7 +399,7 @@ Module HeatStorageService
 
 
         Try
-            fwa = ApplicationHost.GetForms().GetStorageForm()
+            fwa = ApplicationHost.GetForms().FWaermespeicher
 
             z = fwa.GetLabel31().Text
             ' Index 0 appends a new slot at the end and fills it.
@@ -428,7 +429,7 @@ Module HeatStorageService
             fwa.Hide()
             fwa = Nothing
         Catch
-            MsgBox(StringResources.MessageTable225(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().GetMainForm().Text)
+            MsgBox(StringResources.MessageTable225(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
 
 
         End Try
@@ -442,17 +443,17 @@ Module HeatStorageService
         Dim b As Integer
         ' TextBox15 is TextBox4 minus TextBox6, left blank when either is non-numeric or the
         ' difference is negative. For example, 500 and 160 give 340.
-        If IsNumeric(ApplicationHost.GetForms().GetStorageForm().GetTextBox4().Text) And IsNumeric(ApplicationHost.GetForms().GetStorageForm().GetTextBox6().Text) Then
-            a = ApplicationHost.GetForms().GetStorageForm().GetTextBox4().Text
-            b = ApplicationHost.GetForms().GetStorageForm().GetTextBox6().Text
+        If IsNumeric(ApplicationHost.GetForms().FWaermespeicher.GetTextBox4().Text) And IsNumeric(ApplicationHost.GetForms().FWaermespeicher.GetTextBox6().Text) Then
+            a = ApplicationHost.GetForms().FWaermespeicher.GetTextBox4().Text
+            b = ApplicationHost.GetForms().FWaermespeicher.GetTextBox6().Text
 
             If a - b < 0 Then
-                ApplicationHost.GetForms().GetStorageForm().GetTextBox15().Text = ""
+                ApplicationHost.GetForms().FWaermespeicher.GetTextBox15().Text = ""
             Else
-                ApplicationHost.GetForms().GetStorageForm().GetTextBox15().Text = Format(a - b, "##,500")
+                ApplicationHost.GetForms().FWaermespeicher.GetTextBox15().Text = Format(a - b, "###,###,##0")
             End If
         Else
-            ApplicationHost.GetForms().GetStorageForm().GetTextBox15().Text = ""
+            ApplicationHost.GetForms().FWaermespeicher.GetTextBox15().Text = ""
         End If
 
     End Sub
@@ -492,8 +493,8 @@ Module HeatStorageService
         For i = 1 To DemandCalculator.PostalCodeCount
             ' Matched on the first two characters of ResultPath. If several entries match, the
             ' last one wins, and autt stays 0 when none does.
-            If DemandCalculator.PostalCodes(i).Code = Left(FormDataStore.Parameters(0).ResultPath, 2) Then
-                autt = DemandCalculator.PostalCodes(i).ClimateZone
+            If DemandCalculator.PostalCodes(i).PostalPrefix = Left(FormDataStore.Parameters(0).ResultPath, 2) Then
+                autt = DemandCalculator.PostalCodes(i).RegionCode
             End If
         Next
         nr = 0
@@ -501,8 +502,8 @@ Module HeatStorageService
         For i = 1 To DemandCalculator.ClimateZoneCount
             ' Only scenario 0 is used. Each matching zone loads its profile, so the last match
             ' determines HourlyLoads.
-            If DemandCalculator.ClimateZones(i).ClimateZone = autt And DemandCalculator.ClimateZones(i).Scenario = nr Then
-                DemandCalculator.LoadLoadProfile(DemandCalculator.ClimateZones(i).ProfileId)
+            If DemandCalculator.ClimateZones(i).RegionCodeValue = autt And DemandCalculator.ClimateZones(i).Season = nr Then
+                DemandCalculator.LoadLoadProfile(DemandCalculator.ClimateZones(i).LoadProfileId)
 
             End If
         Next i
@@ -511,7 +512,7 @@ Module HeatStorageService
         ' Series are indexed by hour 1..8760, and slot 0 is left unused.
         ReDim FormDataStore.Parameters(0).ResultSeriesA(8760)
         For i = 1 To 8760
-            FormDataStore.Parameters(0).ResultSeriesA(i) = DemandCalculator.HourlyLoads(i).OutdoorTemperature
+            FormDataStore.Parameters(0).ResultSeriesA(i) = DemandCalculator.HourlyLoads(i).Load
         Next
 
         'Heizgrenze
@@ -521,7 +522,7 @@ Module HeatStorageService
             ' Heating supply curve: 20 at 20 °C outdoor, rising (ZoneLoad-20)/40 per kelvin
             ' colder, so it reaches ZoneLoad at -20 °C. It never goes below 25. For example,
             ' ZoneLoad 55 and outdoor 0 give 20+20*0.875 = 37.5.
-            FormDataStore.Parameters(0).ResultSeriesB(i) = Math.Min(FormDataStore.Parameters(0).ZoneLoad, 20 + (20 - DemandCalculator.HourlyLoads(i).OutdoorTemperature) * ((FormDataStore.Parameters(0).ZoneLoad - 20) / 40))
+            FormDataStore.Parameters(0).ResultSeriesB(i) = Math.Min(FormDataStore.Parameters(0).ZoneLoad, 20 + (20 - DemandCalculator.HourlyLoads(i).Load) * ((FormDataStore.Parameters(0).ZoneLoad - 20) / 40))
             FormDataStore.Parameters(0).ResultSeriesB(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesB(i), 25)
             ' E is 80 % of the supply value, at least 20. UpdateHeatStorageLayers counts only tank
             ' heat above it, so these series must be built before that runs. For example, 37.5
@@ -531,14 +532,14 @@ Module HeatStorageService
         ReDim FormDataStore.Parameters(0).ResultSeriesC(8760)
         ReDim FormDataStore.Parameters(0).ResultSeriesF(8760)
         For i = 1 To 8760
-            FormDataStore.Parameters(0).ResultSeriesC(i) = Math.Min(FormDataStore.Parameters(0).ZoneLoss, 20 + (20 - DemandCalculator.HourlyLoads(i).OutdoorTemperature) * ((FormDataStore.Parameters(0).ZoneLoss - 20) / 40))
+            FormDataStore.Parameters(0).ResultSeriesC(i) = Math.Min(FormDataStore.Parameters(0).ZoneLoss, 20 + (20 - DemandCalculator.HourlyLoads(i).Load) * ((FormDataStore.Parameters(0).ZoneLoss - 20) / 40))
             FormDataStore.Parameters(0).ResultSeriesC(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesC(i), 25)
             FormDataStore.Parameters(0).ResultSeriesF(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesC(i) * 0.8, 20)
         Next
         ReDim FormDataStore.Parameters(0).ResultSeriesD(8760)
         ReDim FormDataStore.Parameters(0).ResultSeriesG(8760)
         For i = 1 To 8760
-            FormDataStore.Parameters(0).ResultSeriesD(i) = Math.Min(FormDataStore.Parameters(0).ZoneGain, 20 + (20 - DemandCalculator.HourlyLoads(i).OutdoorTemperature) * ((FormDataStore.Parameters(0).ZoneGain - 20) / 40))
+            FormDataStore.Parameters(0).ResultSeriesD(i) = Math.Min(FormDataStore.Parameters(0).ZoneGain, 20 + (20 - DemandCalculator.HourlyLoads(i).Load) * ((FormDataStore.Parameters(0).ZoneGain - 20) / 40))
             FormDataStore.Parameters(0).ResultSeriesD(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesD(i), 25)
             FormDataStore.Parameters(0).ResultSeriesG(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesD(i) * 0.8, 20)
         Next
@@ -548,7 +549,7 @@ Module HeatStorageService
         ReDim FormDataStore.Parameters(0).ResultSeriesH(8760)
         ReDim FormDataStore.Parameters(0).ResultSeriesI(8760)
         For i = 1 To 8760
-            FormDataStore.Parameters(0).ResultSeriesH(i) = Math.Min(FormDataStore.Parameters(0).ZoneSupply, 18 - (35 - DemandCalculator.HourlyLoads(i).OutdoorTemperature))
+            FormDataStore.Parameters(0).ResultSeriesH(i) = Math.Min(FormDataStore.Parameters(0).ZoneSupply, 18 - (35 - DemandCalculator.HourlyLoads(i).Load))
             FormDataStore.Parameters(0).ResultSeriesH(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesH(i), 7)
             FormDataStore.Parameters(0).ResultSeriesI(i) = Math.Max(FormDataStore.Parameters(0).ResultSeriesH(i) * 1.2, 7)
         Next

@@ -33,7 +33,7 @@ Module HeatingActions
     Exit Sub
 
 Fehler:
-    MsgBox(StringTable2.GetText(643493443), MsgBoxStyle.Critical, ApplicationHost.GetForms.MainForm.Text)
+    MsgBox(StringTable2.GetText(643493443), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
   End Sub
 
   Public Sub LoadHeatingDetails()
@@ -96,10 +96,10 @@ Fehler:
     MSenken.CurrentProfile.heiz_detail_spitzlast_abso = 0.0
     MSenken.CurrentProfile.heiz_detail_grundlast_proz = 0
     ' The four shares come from the building-type entry selected by gebaeudeart.
-    MSenken.CurrentProfile.heiz_detail_anteil_ht = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).ShareHighTemp
-    MSenken.CurrentProfile.heiz_detail_anteil_mt = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).ShareMidTemp
-    MSenken.CurrentProfile.heiz_detail_anteil_nt = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).ShareLowTemp
-    MSenken.CurrentProfile.heiz_detail_anteil_strom = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).ShareElectric
+    MSenken.CurrentProfile.heiz_detail_anteil_ht = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).HeatingShare
+    MSenken.CurrentProfile.heiz_detail_anteil_mt = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).HotWaterShare
+    MSenken.CurrentProfile.heiz_detail_anteil_nt = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).CoolingShare
+    MSenken.CurrentProfile.heiz_detail_anteil_strom = DemandCalculator.BuildingTypes(MSenken.CurrentProfile.gebaeudeart).VentilationShare
 
     BuildHeatingSummary()
   End Sub

@@ -90,7 +90,7 @@ Module HintStore
       leser.Close()
       verbindung.Close()
     Catch ex As Exception
-      MsgBox(StringTable2.GetText(643489892), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.MainForm.Text)
+      MsgBox(StringTable2.GetText(643489892), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
       verbindung.Close()
     End Try
 
@@ -129,7 +129,7 @@ Module HintStore
       leser.Close()
     Catch ex As Exception
       MessageBox.Show(ex.Message)
-      MsgBox(StringTable2.GetText(643489810), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.MainForm.Text)
+      MsgBox(StringTable2.GetText(643489810), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
       verbindung.Close()
     End Try
 
@@ -172,7 +172,7 @@ Module HintStore
     ' reset question is asked at most once.
     If gefunden = 0 Then
       If importieren = True Then
-        If MsgBox(StringResources.ResetHintsQuestion(FormTextLoader.StepCounter), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, ApplicationHost.GetForms.MainForm.Text) = MsgBoxResult.Yes Then
+        If MsgBox(StringResources.ResetHintsQuestion(FormTextLoader.StepCounter), MsgBoxStyle.Question Or MsgBoxStyle.YesNo, ApplicationHost.GetForms.Hauptform.Text) = MsgBoxResult.Yes Then
           ResetHintStatistics()
           ShowHint(True, False)
         End If
@@ -257,7 +257,7 @@ Module HintStore
         Next
         verbindung.Close()
       Catch ex As Exception
-        MsgBox(StringTable2.GetText(643489971), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.MainForm.Text)
+        MsgBox(StringTable2.GetText(643489971), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
         verbindung.Close()
       End Try
       verbindung.Close()
@@ -305,7 +305,7 @@ Module HintStore
       Next
     Catch ex As Exception
       MessageBox.Show(ex.Message)
-      MsgBox(StringTable2.GetText(643490767), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.MainForm.Text)
+      MsgBox(StringTable2.GetText(643490767), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
       verbindung.Close()
     End Try
 
@@ -333,7 +333,7 @@ Module HintStore
       Next
     Catch ex As Exception
       MessageBox.Show(ex.Message)
-      MsgBox(StringTable2.GetText(643490709), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.MainForm.Text)
+      MsgBox(StringTable2.GetText(643490709), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
       verbindung.Close()
     End Try
     verbindung.Close()

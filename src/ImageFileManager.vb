@@ -36,11 +36,11 @@ Friend Module ImageFileManager
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
                 'Выводим сообщение о том, что файл не был выбран
-                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().Hauptform.Text)
                 'Если условие не выполнено
             ElseIf Not InstallationReportWriter.CanLoadImage(fpath) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'Во всех остальных случаях
             Else
                 'Пробуем выполнить следующий участок кода
@@ -50,13 +50,13 @@ Friend Module ImageFileManager
                     ' Each form gets its own Bitmap so the main picture shows both on the cover
                     ' form and on the report images form.
                     ApplicationHost.GetForms().CoverForm.pictureBox132.Image = New Bitmap(fileStream)
-                    ApplicationHost.GetForms().ReportImagesForm.pictureBox49.Image = New Bitmap(fileStream)
+                    ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail1.Image = New Bitmap(fileStream)
                     'Освобождаем память
                     fileStream.Close()
                     'Если выполнение пошло не так
                 Catch
                     'Выводим сообщение о том, что не удалось открыть файл
-                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
                     LoadSavedImage()
                     'Прерываем выполнение
@@ -69,7 +69,7 @@ Friend Module ImageFileManager
                     'Если выполнение пошло не так
                 Catch ex As Exception
                     'Выводим сообщение об ошибке
-                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 End Try
             End If
         End With
@@ -86,7 +86,7 @@ Friend Module ImageFileManager
             'Если условие не выполнено
             If Not InstallationReportWriter.CanLoadImage(basePath & "\Graphics\layer1.gp1") Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'если условие выполнено
             Else
                 'Открываем его в picturebox
@@ -94,7 +94,7 @@ Friend Module ImageFileManager
                 ' BaseDirectory ends with a backslash, so the path reads like
                 ' "C:\App\\Graphics\layer1.gp1"; Windows accepts the doubled separator.
                 ApplicationHost.GetForms().CoverForm.pictureBox132.Image = New Bitmap(fileStream)
-                ApplicationHost.GetForms().ReportImagesForm.pictureBox49.Image = New Bitmap(fileStream)
+                ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail1.Image = New Bitmap(fileStream)
 
                 'Освобождаем память
                 fileStream.Close()
@@ -105,28 +105,28 @@ Friend Module ImageFileManager
             ApplicationHost.GetForms().CoverForm.pictureBox132.Image = Nothing
             ' Both boxes are cleared together so the two forms stay in step when no main picture
             ' is saved.
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox49.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail1.Image = Nothing
         End If
     End Sub
 
     'Проверяем слой 2
     Public Sub ShowSlotOneImage()
         'Если файл существует
-        If System.IO.File.Exists(DataFolder + FormDataStore.Parameters(0).SlotOneImage) Then
+        If System.IO.File.Exists(DataFolder + FormDataStore.Parameters(0).LabelA) Then
             'Если условие не выполнено
-            If Not InstallationReportWriter.CanLoadImage(DataFolder + FormDataStore.Parameters(0).SlotOneImage) Then
+            If Not InstallationReportWriter.CanLoadImage(DataFolder + FormDataStore.Parameters(0).LabelA) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'если условие выполнено
             Else
                 'Открываем его в picturebox
-                Dim fileStream As New System.IO.FileStream(DataFolder + CStr(FormDataStore.Parameters(0).SlotOneImage), System.IO.FileMode.Open)
+                Dim fileStream As New System.IO.FileStream(DataFolder + CStr(FormDataStore.Parameters(0).LabelA), System.IO.FileMode.Open)
                 ' The delete button is enabled only once a stored file has loaded. An empty slot
                 ' name makes the path the folder itself, which File.Exists reports as false, so
                 ' that case clears the box and disables the button.
-                ApplicationHost.GetForms().ReportImagesForm.pictureBox56.Image = New Bitmap(fileStream)
+                ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail2.Image = New Bitmap(fileStream)
                 'Активируем кнопку удаления
-                ApplicationHost.GetForms().ReportImagesForm.DeleteSlotOneButton.Enabled = True
+                ApplicationHost.GetForms().FBerichtAuswahl.ActionButton5.Enabled = True
 
                 'Освобождаем память
                 fileStream.Close()
@@ -134,9 +134,9 @@ Friend Module ImageFileManager
             'Если файл не существует
         Else
             'Очищаем picturebox
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox56.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail2.Image = Nothing
             'Деактивируем кнопку удаления
-            ApplicationHost.GetForms().ReportImagesForm.DeleteSlotOneButton.Enabled = False
+            ApplicationHost.GetForms().FBerichtAuswahl.ActionButton5.Enabled = False
         End If
     End Sub
 
@@ -169,11 +169,11 @@ Friend Module ImageFileManager
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
                 'Выводим сообщение о том, что файл не был выбран
-                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().Hauptform.Text)
                 'Если условие не выполнено
             ElseIf Not InstallationReportWriter.CanLoadImage(fpath) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'Во всех остальных случаях
             Else
                 'Пробуем выполнить следующий участок кода
@@ -182,16 +182,16 @@ Friend Module ImageFileManager
                     Dim fileStream As New System.IO.FileStream(fpath, System.IO.FileMode.Open)
                     ' If this load throws, the catch below returns before the copy, so nothing is
                     ' stored and the slot keeps its earlier name.
-                    ApplicationHost.GetForms().ReportImagesForm.pictureBox56.Image = New Bitmap(fileStream)
+                    ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail2.Image = New Bitmap(fileStream)
                     'Активируем кнопку удаления
-                    ApplicationHost.GetForms().ReportImagesForm.DeleteSlotOneButton.Enabled = True
+                    ApplicationHost.GetForms().FBerichtAuswahl.ActionButton5.Enabled = True
 
                     'Освобождаем память
                     fileStream.Close()
                     'Если выполнение пошло не так
                 Catch
                     'Выводим сообщение о том, что не удалось открыть файл
-                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
                     LoadSavedImage()
                     'Прерываем выполнение
@@ -206,12 +206,12 @@ Friend Module ImageFileManager
                     End If
 
                     'Сохраняем название файла
-                    FormDataStore.Parameters(0).SlotOneImage = spath
+                    FormDataStore.Parameters(0).LabelA = spath
 
                     'Если выполнение пошло не так
                 Catch ex As Exception
                     'Выводим сообщение об ошибке
-                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 End Try
             End If
         End With
@@ -220,7 +220,7 @@ Friend Module ImageFileManager
     'Очищаем слой 2
     Public Sub DeleteSlotOneImage()
         'Если подтверждение удаления получен отрицательный ответ
-        If MsgBox(StringResources.ConfirmDeleteSlotOne(FormTextLoader.StepCounter), vbYesNo + vbQuestion, ApplicationHost.GetForms().MainForm.Text) = vbNo Then
+        If MsgBox(StringResources.ConfirmDeleteSlotOne(FormTextLoader.StepCounter), vbYesNo + vbQuestion, ApplicationHost.GetForms().Hauptform.Text) = vbNo Then
             'Прерываем выполнение
             Return
         End If
@@ -229,18 +229,18 @@ Friend Module ImageFileManager
             ' File.Delete does not throw when the file is already gone, so the slot is still
             ' cleared in that case. Deleting first means a failed delete leaves the name and the
             ' picture in place.
-            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).SlotOneImage)
+            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelA)
             ' Clearing the name makes ShowSlotOneImage treat the slot as empty on the next start.
-            FormDataStore.Parameters(0).SlotOneImage = String.Empty
+            FormDataStore.Parameters(0).LabelA = String.Empty
 
             ' Box and button are reset only after the delete succeeds, keeping the view in line
             ' with the folder.
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox56.Image = Nothing
-            ApplicationHost.GetForms().ReportImagesForm.DeleteSlotOneButton.Enabled = False
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail2.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.ActionButton5.Enabled = False
             'Если выполнение пошло не так
         Catch ex As Exception
             'Выводим сообщение об ошибке
-            MsgBox(StringResources.FileDeleteError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+            MsgBox(StringResources.FileDeleteError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
         End Try
     End Sub
 
@@ -248,19 +248,19 @@ Friend Module ImageFileManager
     'Проверяем слой 3
     Public Sub ShowSlotTwoImage()
         'Если файл существует
-        If System.IO.File.Exists(DataFolder + FormDataStore.Parameters(0).SlotTwoImage) Then
+        If System.IO.File.Exists(DataFolder + FormDataStore.Parameters(0).LabelB) Then
             'Если условие не выполнено
-            If Not InstallationReportWriter.CanLoadImage(DataFolder + FormDataStore.Parameters(0).SlotTwoImage) Then
+            If Not InstallationReportWriter.CanLoadImage(DataFolder + FormDataStore.Parameters(0).LabelB) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'если условие выполнено
             Else
                 'Открываем его в picturebox
-                Dim fileStream As New System.IO.FileStream(DataFolder + CStr(FormDataStore.Parameters(0).SlotTwoImage), System.IO.FileMode.Open)
+                Dim fileStream As New System.IO.FileStream(DataFolder + CStr(FormDataStore.Parameters(0).LabelB), System.IO.FileMode.Open)
                 ' The delete button is enabled only once the stored file for slot two has loaded.
-                ApplicationHost.GetForms().ReportImagesForm.pictureBox57.Image = New Bitmap(fileStream)
+                ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail3.Image = New Bitmap(fileStream)
                 'Активируем кнопку удаления
-                ApplicationHost.GetForms().ReportImagesForm.DeleteSlotTwoButton.Enabled = True
+                ApplicationHost.GetForms().FBerichtAuswahl.ActionButton6.Enabled = True
 
                 'Освобождаем память
                 fileStream.Close()
@@ -268,9 +268,9 @@ Friend Module ImageFileManager
             'Если файл не существует
         Else
             'Очищаем picturebox
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox57.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail3.Image = Nothing
             'Деактивируем кнопку удаления
-            ApplicationHost.GetForms().ReportImagesForm.DeleteSlotTwoButton.Enabled = False
+            ApplicationHost.GetForms().FBerichtAuswahl.ActionButton6.Enabled = False
         End If
     End Sub
 
@@ -302,11 +302,11 @@ Friend Module ImageFileManager
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
                 'Выводим сообщение о том, что файл не был выбран
-                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().Hauptform.Text)
                 'Если условие не выполнено
             ElseIf Not InstallationReportWriter.CanLoadImage(fpath) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'Во всех остальных случаях
             Else
                 'Пробуем выполнить следующий участок кода
@@ -315,16 +315,16 @@ Friend Module ImageFileManager
                     Dim fileStream As New System.IO.FileStream(fpath, System.IO.FileMode.Open)
                     ' If this load throws, the catch below returns before the copy, so the slot
                     ' keeps its earlier name.
-                    ApplicationHost.GetForms().ReportImagesForm.pictureBox57.Image = New Bitmap(fileStream)
+                    ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail3.Image = New Bitmap(fileStream)
                     'Активируем кнопку удаления
-                    ApplicationHost.GetForms().ReportImagesForm.DeleteSlotTwoButton.Enabled = True
+                    ApplicationHost.GetForms().FBerichtAuswahl.ActionButton6.Enabled = True
 
                     'Освобождаем память
                     fileStream.Close()
                     'Если выполнение пошло не так
                 Catch
                     'Выводим сообщение о том, что не удалось открыть файл
-                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
                     LoadSavedImage()
                     'Прерываем выполнение
@@ -339,12 +339,12 @@ Friend Module ImageFileManager
                     End If
 
                     'Сохраняем название файла
-                    FormDataStore.Parameters(0).SlotTwoImage = spath
+                    FormDataStore.Parameters(0).LabelB = spath
 
                     'Если выполнение пошло не так
                 Catch ex As Exception
                     'Выводим сообщение об ошибке
-                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 End Try
             End If
         End With
@@ -356,7 +356,7 @@ Friend Module ImageFileManager
     Public Sub DeleteSlotTwoImage()
 
         'Если подтверждение удаления получен отрицательный ответ
-        If MsgBox(StringResources.ConfirmDeleteSlotTwo(FormTextLoader.StepCounter), vbYesNo + vbQuestion, ApplicationHost.GetForms().MainForm.Text) = vbNo Then
+        If MsgBox(StringResources.ConfirmDeleteSlotTwo(FormTextLoader.StepCounter), vbYesNo + vbQuestion, ApplicationHost.GetForms().Hauptform.Text) = vbNo Then
             'Прерываем выполнение
             Return
         End If
@@ -364,36 +364,36 @@ Friend Module ImageFileManager
         Try
             ' A missing file does not throw here, so the slot is still cleared; a failed delete
             ' leaves the name and the picture unchanged.
-            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).SlotTwoImage)
-            FormDataStore.Parameters(0).SlotTwoImage = String.Empty
+            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelB)
+            FormDataStore.Parameters(0).LabelB = String.Empty
 
             ' Reached only after the delete and the name reset both succeed.
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox57.Image = Nothing
-            ApplicationHost.GetForms().ReportImagesForm.DeleteSlotTwoButton.Enabled = False
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail3.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.ActionButton6.Enabled = False
             'Если выполнение пошло не так
         Catch ex As Exception
             'Выводим сообщение об ошибке
-            MsgBox(StringResources.FileDeleteError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+            MsgBox(StringResources.FileDeleteError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
         End Try
     End Sub
 
     'Проверяем слой 4
     Public Sub ShowSlotThreeImage()
         'Если файл существует
-        If System.IO.File.Exists(DataFolder + FormDataStore.Parameters(0).SlotThreeImage) Then
+        If System.IO.File.Exists(DataFolder + FormDataStore.Parameters(0).LabelC) Then
             'Если условие не выполнено
-            If Not InstallationReportWriter.CanLoadImage(DataFolder + FormDataStore.Parameters(0).SlotThreeImage) Then
+            If Not InstallationReportWriter.CanLoadImage(DataFolder + FormDataStore.Parameters(0).LabelC) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'если условие выполнено
             Else
                 'Открываем его в picturebox
-                Dim fileStream As New System.IO.FileStream(DataFolder + CStr(FormDataStore.Parameters(0).SlotThreeImage), System.IO.FileMode.Open)
+                Dim fileStream As New System.IO.FileStream(DataFolder + CStr(FormDataStore.Parameters(0).LabelC), System.IO.FileMode.Open)
                 ' The delete button is enabled only once the stored file for slot three has
                 ' loaded.
-                ApplicationHost.GetForms().ReportImagesForm.pictureBox59.Image = New Bitmap(fileStream)
+                ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail4.Image = New Bitmap(fileStream)
                 'Активируем кнопку удаления
-                ApplicationHost.GetForms().ReportImagesForm.DeleteSlotThreeButton.Enabled = True
+                ApplicationHost.GetForms().FBerichtAuswahl.ActionButton8.Enabled = True
 
                 'Освобождаем память
                 fileStream.Close()
@@ -401,9 +401,9 @@ Friend Module ImageFileManager
             'Если файл не существует
         Else
             'Очищаем picturebox
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox59.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail4.Image = Nothing
             'Деактивируем кнопку удаления
-            ApplicationHost.GetForms().ReportImagesForm.DeleteSlotThreeButton.Enabled = False
+            ApplicationHost.GetForms().FBerichtAuswahl.ActionButton8.Enabled = False
         End If
     End Sub
 
@@ -437,11 +437,11 @@ Friend Module ImageFileManager
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
                 'Выводим сообщение о том, что файл не был выбран
-                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.FileNotSelected(FormTextLoader.StepCounter), vbInformation, ApplicationHost.GetForms().Hauptform.Text)
                 'Если условие не выполнено
             ElseIf Not InstallationReportWriter.CanLoadImage(fpath) Then
                 'Выводим сообщение о неподходящем типе файла
-                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.InvalidFileType(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 'Во всех остальных случаях
             Else
                 'Пробуем выполнить следующий участок кода
@@ -450,16 +450,16 @@ Friend Module ImageFileManager
                     Dim fileStream As New System.IO.FileStream(fpath, System.IO.FileMode.Open)
                     ' If this load throws, the catch below returns before the copy, so the slot
                     ' keeps its earlier name.
-                    ApplicationHost.GetForms().ReportImagesForm.pictureBox59.Image = New Bitmap(fileStream)
+                    ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail4.Image = New Bitmap(fileStream)
                     'Активируем кнопку удаления
-                    ApplicationHost.GetForms().ReportImagesForm.DeleteSlotThreeButton.Enabled = True
+                    ApplicationHost.GetForms().FBerichtAuswahl.ActionButton8.Enabled = True
 
                     'Освобождаем память
                     fileStream.Close()
                     'Если выполнение пошло не так
                 Catch
                     'Выводим сообщение о том, что не удалось открыть файл
-                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
                     LoadSavedImage()
                     'Прерываем выполнение
@@ -474,12 +474,12 @@ Friend Module ImageFileManager
                     End If
 
                     'Сохраняем название файла
-                    FormDataStore.Parameters(0).SlotThreeImage = spath
+                    FormDataStore.Parameters(0).LabelC = spath
 
                     'Если выполнение пошло не так
                 Catch ex As Exception
                     'Выводим сообщение об ошибке
-                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.FileSaveError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                 End Try
             End If
         End With
@@ -488,7 +488,7 @@ Friend Module ImageFileManager
     'Очищаем слой 4
     Public Sub DeleteSlotThreeImage()
         'Если подтверждение удаления получен отрицательный ответ
-        If MsgBox(StringResources.ConfirmDeleteSlotThree(FormTextLoader.StepCounter), vbYesNo + vbQuestion, ApplicationHost.GetForms().MainForm.Text) = vbNo Then
+        If MsgBox(StringResources.ConfirmDeleteSlotThree(FormTextLoader.StepCounter), vbYesNo + vbQuestion, ApplicationHost.GetForms().Hauptform.Text) = vbNo Then
             'Прерываем выполнение
             Return
         End If
@@ -496,19 +496,19 @@ Friend Module ImageFileManager
         Try
             ' A missing file does not throw here, so the slot is still cleared; a failed delete
             ' leaves the name and the picture unchanged.
-            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).SlotThreeImage)
+            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelC)
             ' Clearing the name makes ShowSlotThreeImage treat the slot as empty on the next
             ' start.
-            FormDataStore.Parameters(0).SlotThreeImage = String.Empty
+            FormDataStore.Parameters(0).LabelC = String.Empty
 
             ' Reached only after the delete and the name reset both succeed, so the view matches
             ' the folder.
-            ApplicationHost.GetForms().ReportImagesForm.pictureBox59.Image = Nothing
-            ApplicationHost.GetForms().ReportImagesForm.DeleteSlotThreeButton.Enabled = False
+            ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail4.Image = Nothing
+            ApplicationHost.GetForms().FBerichtAuswahl.ActionButton8.Enabled = False
             'Если выполнение пошло не так
         Catch ex As Exception
             'Выводим сообщение об ошибке
-            MsgBox(StringResources.FileDeleteError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().MainForm.Text)
+            MsgBox(StringResources.FileDeleteError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
         End Try
     End Sub
 End Module

@@ -63,7 +63,7 @@ Partial Module InstallationReportWriter
         doc.Add(New Paragraph(StringTable2.chy(643529776)))
 
         ' Three rows of two cells each. Every row pairs a project image with a block of text,
-        ' taken from cbi, cbk and cbj in that order.
+        ' taken from LabelA, LabelC and LabelB in that order.
         Dim rows As Integer = 3
         columns = 2
         table = New PdfPTable(columns)
@@ -75,12 +75,12 @@ Partial Module InstallationReportWriter
                         ' fileExists is recomputed for each row and controls that row's layout.
                         ' When the image file is absent, the text block spans both columns and its
                         ' lines are centred instead of left aligned.
-                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbi)
+                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelA)
                         Select Case j
                             Case 1
                                 If fileExists Then
-                                    If CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbi) Then
-                                        Dim picture As Image = iTextSharp.text.Image.GetInstance(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbi)
+                                    If CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelA) Then
+                                        Dim picture As Image = iTextSharp.text.Image.GetInstance(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelA)
                                         Dim cell1 As New PdfPCell()
                                         cell1.FixedHeight = 200
                                         cell1.Image = picture
@@ -107,10 +107,10 @@ Partial Module InstallationReportWriter
                                 ReDim matrix(innerRows, innerColumns)
                                 matrix(1, 1) = StringTable.TextTable203(StringTable.TableVersion).ToUpper
                                 matrix(2, 1) = StringTable2.chy(643529776)
-                                matrix(3, 1) = ProjectForm.Data.eqj
-                                matrix(4, 1) = ProjectForm.Data.eqr
-                                matrix(5, 1) = ProjectForm.Data.eqk + StringTable2.chy(643529776) + ProjectForm.Data.eql
-                                matrix(6, 1) = ProjectForm.Data.eqm + StringTable2.chy(643529776) + ProjectForm.Data.eqn
+                                matrix(3, 1) = ProjectForm.Data.Name
+                                matrix(4, 1) = ProjectForm.Data.Fax
+                                matrix(5, 1) = ProjectForm.Data.Code + StringTable2.chy(643529776) + ProjectForm.Data.[Alias]
+                                matrix(6, 1) = ProjectForm.Data.Address + StringTable2.chy(643529776) + ProjectForm.Data.Location
 
                                 For m = 1 To innerRows
                                     For n2 As Integer = 1 To innerColumns
@@ -156,7 +156,7 @@ Partial Module InstallationReportWriter
                                 table.AddCell(cell2)
                         End Select
                     Case 2
-                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbk)
+                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC)
                         Select Case j
                             Case 1
                                 Dim table3 As New PdfPTable(1)
@@ -215,16 +215,16 @@ Partial Module InstallationReportWriter
                                 cell2.HorizontalAlignment = Element.ALIGN_CENTER
                                 cell2.VerticalAlignment = Element.ALIGN_MIDDLE
                                 ' An empty image name also makes the text block span both columns.
-                                If FormDataStore.Parameters(0).cbk = String.Empty Then
+                                If FormDataStore.Parameters(0).LabelC = String.Empty Then
                                     cell2.Colspan = 2
                                 End If
                                 table.AddCell(cell2)
                             Case 2
                                 ' In this row the image sits on the right, so the picture and text
                                 ' positions alternate down the page: left, right, left.
-                                If System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbk) Then
-                                    If CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbk) Then
-                                        Dim picture As Image = iTextSharp.text.Image.GetInstance(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbk)
+                                If System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC) Then
+                                    If CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC) Then
+                                        Dim picture As Image = iTextSharp.text.Image.GetInstance(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC)
                                         Dim cell1 As New PdfPCell()
                                         cell1.FixedHeight = 200
                                         cell1.Image = picture
@@ -242,12 +242,12 @@ Partial Module InstallationReportWriter
                                 End If
                         End Select
                     Case 3
-                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbj)
+                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB)
                         Select Case j
                             Case 1
-                                If System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbj) Then
-                                    If CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbj) Then
-                                        Dim picture As Image = iTextSharp.text.Image.GetInstance(ImageFileManager.DataFolder + FormDataStore.Parameters(0).cbj)
+                                If System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB) Then
+                                    If CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB) Then
+                                        Dim picture As Image = iTextSharp.text.Image.GetInstance(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB)
                                         Dim cell1 As New PdfPCell()
                                         cell1.FixedHeight = 200
                                         cell1.Image = picture
@@ -274,9 +274,9 @@ Partial Module InstallationReportWriter
                                 Dim mdk As Integer = PlantAnalysis._savedCount
                                 matrix(1, 1) = StringTable.TextTable204(StringTable.TableVersion).ToUpper
                                 matrix(2, 1) = StringTable2.chy(643529776)
-                                matrix(3, 1) = ProjectForm.Data.eqo
-                                matrix(4, 1) = StringTable.TextTable205(StringTable.TableVersion) + StringTable2.chy(643507085) + ProjectForm.Data.eqp
-                                matrix(5, 1) = StringTable.TextTable157(StringTable.TableVersion) + StringTable2.chy(643507085) + ProjectForm.Data.eqq
+                                matrix(3, 1) = ProjectForm.Data.Owner
+                                matrix(4, 1) = StringTable.TextTable205(StringTable.TableVersion) + StringTable2.chy(643507085) + ProjectForm.Data.Contact
+                                matrix(5, 1) = StringTable.TextTable157(StringTable.TableVersion) + StringTable2.chy(643507085) + ProjectForm.Data.Phone
 
                                 For m = 1 To innerRows
                                     For n2 As Integer = 1 To innerColumns

@@ -96,8 +96,8 @@ Partial Module InstallationReportWriter
         End If
         ' Row 1 of nec holds the column headings, so list item i lands in row i + 2 (see Items(c -
         ' 2)). An empty list still gives the one heading row.
-        Dim zei As Integer = ApplicationHost.GetForms().OverviewForm.OverviewList.Items.Count + 1 'eine zeile mehr für die überschrift
-        k1 = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count
+        Dim zei As Integer = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items.Count + 1 'eine zeile mehr für die überschrift
+        k1 = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count
 
         Dim spa As Integer
 
@@ -106,7 +106,7 @@ Partial Module InstallationReportWriter
         ' page) and " - II" marks more than 23 (two more pages).
         If k1 <= 12 Then
             dokument.Add(New Paragraph((StringTable.TextTable219(StringTable.TableVersion) & " " & StringTable.TextTable121(StringTable.TableVersion) & " " & SectionNumber & " " & N).ToUpper, New iTextSharp.text.Font(RegularFont, HeaderFontSize, 0, iTextSharp.text.BaseColor.BLACK)))
-            spa = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count
+            spa = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count
         ElseIf k1 <= 23 Then
             dokument.Add(New Paragraph((StringTable.TextTable219(StringTable.TableVersion) & " " & StringTable.TextTable121(StringTable.TableVersion) & " " & SectionNumber & " " & N & " - I").ToUpper, New iTextSharp.text.Font(RegularFont, HeaderFontSize, 0, iTextSharp.text.BaseColor.BLACK)))
             spa = 12
@@ -122,17 +122,17 @@ Partial Module InstallationReportWriter
 
 
                 If c = 1 Then
-                    nec(1, b) = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns(b - 1).Text
+                    nec(1, b) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns(b - 1).Text
                 Else
                     Select Case b
                         Case 1
-                            nec(c, b) = ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).Text
+                            nec(c, b) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).Text
                         Case Else
                             ' In a ListView, SubItems(0) is the item text itself, so SubItems(b -
                             ' 1) belongs to column b. For rows with fewer subitems the entry stays
                             ' unset.
-                            If ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).SubItems.Count >= b Then
-                                nec(c, b) = ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).SubItems(b - 1).Text
+                            If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).SubItems.Count >= b Then
+                                nec(c, b) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).SubItems(b - 1).Text
                             End If
                     End Select
                 End If
@@ -194,7 +194,7 @@ Partial Module InstallationReportWriter
         dokument.Add(tab)
 
         ' ende
-        If ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count > 12 Then
+        If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count > 12 Then
             '################################################################ page setzen
             CurrentPage = CurrentPage + 1 'pagezähler um ein erhöhen
             ' Starts the second page. Logo, lines and texts must be set again here, since the new
@@ -248,7 +248,7 @@ Partial Module InstallationReportWriter
             dokument.Add(New Paragraph(" "))
 
             ' FORTSETZUNG means this is the last page; FORTSETZUNG1 means a third page follows.
-            If ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count <= 23 Then
+            If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count <= 23 Then
 
                 dokument.Add(New Paragraph((StringTable.TextTable219(StringTable.TableVersion) & " " & StringTable.TextTable121(StringTable.TableVersion) & " " & SectionNumber & " " & N & " FORTSETZUNG").ToUpper, New iTextSharp.text.Font(RegularFont, HeaderFontSize, 0, iTextSharp.text.BaseColor.BLACK)))
             Else
@@ -260,7 +260,7 @@ Partial Module InstallationReportWriter
             ' remaining column count plus one for the label, capped at 12. Example: 20 columns
             ' give 20 - 12 + 1 = 9 table columns (label and columns 13 to 20). 30 columns give 19,
             ' which is capped to 12.
-            spa = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count - 12 + 1
+            spa = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count - 12 + 1
             spa = Math.Min(spa, 12)
             dokument.Add(New Paragraph(" "))
             ' ReDim without Preserve empties nec, so cells not filled below stay unset.
@@ -276,15 +276,15 @@ Partial Module InstallationReportWriter
                         ' The heading for b = 12 is skipped, so the label column heading stays
                         ' empty, as on the first page.
                         If b > 12 Then
-                            nec(1, b - 11) = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns(b - 1).Text
+                            nec(1, b - 11) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns(b - 1).Text
                         End If
                     Else
                         Select Case b
                             Case 12
-                                nec(c, b - 11) = ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).Text
+                                nec(c, b - 11) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).Text
                             Case Else
-                                If ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).SubItems.Count >= b Then
-                                    nec(c, b - 11) = ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).SubItems(b - 1).Text
+                                If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).SubItems.Count >= b Then
+                                    nec(c, b - 11) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).SubItems(b - 1).Text
                                 End If
                         End Select
                     End If
@@ -342,7 +342,7 @@ Partial Module InstallationReportWriter
 
         End If
 
-        If ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count > 23 Then
+        If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count > 23 Then
             '################################################################ page setzen
             CurrentPage = CurrentPage + 1 'pagezähler um ein erhöhen
             ' Starts the third page, used only for more than 23 columns, again with the full page
@@ -396,27 +396,27 @@ Partial Module InstallationReportWriter
 
             ' The third page shows every column from 24 on, plus the row label, with no cap.
             ' Example: 30 columns give 30 - 23 + 1 = 8 table columns (label and columns 24 to 30).
-            spa = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count - 23 + 1
+            spa = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count - 23 + 1
 
             dokument.Add(New Paragraph(" "))
             ReDim nec(zei, spa)
             For c = 1 To zei
                 ' b = 23 is the slot for the row label, and b - 22 maps list column 24 to table
                 ' column 2.
-                For b = 23 To ApplicationHost.GetForms().OverviewForm.OverviewList.Columns.Count
+                For b = 23 To ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns.Count
 
 
                     If c = 1 Then
                         If b > 23 Then
-                            nec(1, b - 22) = ApplicationHost.GetForms().OverviewForm.OverviewList.Columns(b - 1).Text
+                            nec(1, b - 22) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Columns(b - 1).Text
                         End If
                     Else
                         Select Case b
                             Case 23
-                                nec(c, b - 22) = ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).Text
+                                nec(c, b - 22) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).Text
                             Case Else
-                                If ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).SubItems.Count >= b Then
-                                    nec(c, b - 22) = ApplicationHost.GetForms().OverviewForm.OverviewList.Items(c - 2).SubItems(b - 1).Text
+                                If ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).SubItems.Count >= b Then
+                                    nec(c, b - 22) = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items(c - 2).SubItems(b - 1).Text
                                 End If
                         End Select
                     End If

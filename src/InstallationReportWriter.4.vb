@@ -85,14 +85,14 @@ Partial Module InstallationReportWriter
 
         ' The chart and the table are built only when the entries list has rows. Otherwise only
         ' the note below is added.
-        If Not ApplicationHost.GetForms().EntriesForm().EntriesListView().Items.Count = 0 Then
-            If ApplicationHost.GetForms().EntriesForm().EntriesChart().Visible = True Then
+        If Not ApplicationHost.GetForms().DetailsForm().ListViewOne().Items.Count = 0 Then
+            If ApplicationHost.GetForms().DetailsForm().ChartTwo().Visible = True Then
 
 
                 Dim oChart As New Chart
                 Dim oMemoryStream As New MemoryStream
                 ' The size and font changes below apply to oChart, not to the chart on screen.
-                ApplicationHost.GetForms().EntriesForm().EntriesChart().Serializer.Save(oMemoryStream)
+                ApplicationHost.GetForms().DetailsForm().ChartTwo().Serializer.Save(oMemoryStream)
                 oChart.Serializer.Load(oMemoryStream)
 
                 With oChart
@@ -139,10 +139,10 @@ Partial Module InstallationReportWriter
             End If
             doc.Add(New Paragraph(StringTable2.chy(643529776)))
             ' One extra row holds the column headers. List item k goes to row k + 2.
-            Dim Anzahl_Reihen As Integer = ApplicationHost.GetForms().EntriesForm().EntriesListView().Items.Count + 1
+            Dim Anzahl_Reihen As Integer = ApplicationHost.GetForms().DetailsForm().ListViewOne().Items.Count + 1
             ' List column 0 is never printed; table column y shows list column y. For 5 columns
             ' and 3 items, this gives 4 table columns, 4 rows and a 5 x 5 array.
-            Dim Anzahl_Spalten As Integer = ApplicationHost.GetForms().EntriesForm().EntriesListView().Columns.Count - 1
+            Dim Anzahl_Spalten As Integer = ApplicationHost.GetForms().DetailsForm().ListViewOne().Columns.Count - 1
             ' VB array bounds are upper bounds, so row 0 and column 0 stay unused and all loops
             ' start at 1.
             Dim string_array(Anzahl_Reihen, Anzahl_Spalten) As String
@@ -150,11 +150,11 @@ Partial Module InstallationReportWriter
             For x = 1 To (Anzahl_Reihen)
                 For y = 1 To Anzahl_Spalten
                     If x = 1 Then
-                        string_array(1, y) = ApplicationHost.GetForms().EntriesForm().EntriesListView().Columns(y).Text
+                        string_array(1, y) = ApplicationHost.GetForms().DetailsForm().ListViewOne().Columns(y).Text
                     Else
                         ' Items with fewer subitems leave their cells Nothing.
-                        If ApplicationHost.GetForms().EntriesForm().EntriesListView().Items(x - 2).SubItems.Count >= (y) + 1 Then
-                            string_array(x, y) = ApplicationHost.GetForms().EntriesForm().EntriesListView().Items(x - 2).SubItems(y).Text
+                        If ApplicationHost.GetForms().DetailsForm().ListViewOne().Items(x - 2).SubItems.Count >= (y) + 1 Then
+                            string_array(x, y) = ApplicationHost.GetForms().DetailsForm().ListViewOne().Items(x - 2).SubItems(y).Text
 
                         End If
                     End If
@@ -301,8 +301,8 @@ Partial Module InstallationReportWriter
         doc.Add(New Paragraph(StringTable.TextTable217(StringTable.TableVersion).ToUpper, New Font(RegularFont, HeaderFontSize, Font.NORMAL, BaseColor.BLACK)))
 
         ' This uses the details list and adds no chart. A value of 1 means the list has no rows.
-        Dim Anzahl_Reihen As Integer = ApplicationHost.GetForms().EntriesForm().DetailsListView().Items.Count + 1
-        Dim Anzahl_Spalten As Integer = ApplicationHost.GetForms().EntriesForm().DetailsListView().Columns.Count - 1
+        Dim Anzahl_Reihen As Integer = ApplicationHost.GetForms().DetailsForm().ListViewFour().Items.Count + 1
+        Dim Anzahl_Spalten As Integer = ApplicationHost.GetForms().DetailsForm().ListViewFour().Columns.Count - 1
 
         If Anzahl_Reihen > 1 Then
             doc.Add(New Paragraph(StringTable2.chy(643529776)))
@@ -311,10 +311,10 @@ Partial Module InstallationReportWriter
             For x = 1 To (Anzahl_Reihen)
                 For y = 1 To Anzahl_Spalten
                     If x = 1 Then
-                        string_array(1, y) = ApplicationHost.GetForms().EntriesForm().DetailsListView().Columns(y).Text
+                        string_array(1, y) = ApplicationHost.GetForms().DetailsForm().ListViewFour().Columns(y).Text
                     Else
-                        If ApplicationHost.GetForms().EntriesForm().DetailsListView().Items(x - 2).SubItems.Count >= (y) + 1 Then
-                            string_array(x, y) = ApplicationHost.GetForms().EntriesForm().DetailsListView().Items(x - 2).SubItems(y).Text
+                        If ApplicationHost.GetForms().DetailsForm().ListViewFour().Items(x - 2).SubItems.Count >= (y) + 1 Then
+                            string_array(x, y) = ApplicationHost.GetForms().DetailsForm().ListViewFour().Items(x - 2).SubItems(y).Text
 
                         End If
                     End If

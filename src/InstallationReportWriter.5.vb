@@ -140,7 +140,7 @@ Partial Module InstallationReportWriter
         fg1(1, 1) = StringTable.TextTable130(StringTable.TableVersion) : fg1(1, 2) = StringTable2.chy(643529776) : fg1(1, 3) = StringTable2.chy(643529776)
         fg1(2, 1) = StringTable.TextTable092(StringTable.TableVersion) : fg1(2, 2) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).hersteller.name : fg1(2, 3) = StringTable2.chy(643529776)
         fg1(3, 1) = StringTable.TextTable064(StringTable.TableVersion) : fg1(3, 2) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name : fg1(3, 3) = StringTable2.chy(643529776)
-        fg1(4, 1) = StringTable.TextTable065(StringTable.TableVersion) : fg1(4, 2) = PriceTable.Records(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).art).bbq(StringTable.TableVersion) : fg1(4, 3) = StringTable2.chy(643529776)
+        fg1(4, 1) = StringTable.TextTable065(StringTable.TableVersion) : fg1(4, 2) = PriceTable.Records(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).art).Names(StringTable.TableVersion) : fg1(4, 3) = StringTable2.chy(643529776)
         fg1(5, 1) = StringResources.MessageTable076(FormTextLoader.StepCounter) & StringTable.TextTable131(StringTable.TableVersion) : fg1(5, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).coleistung, StringTable2.chy(643535509)) & StringTable2.chy(643507841) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).eer, StringTable2.chy(643512411)) : fg1(5, 3) = StringTable2.chy(643529776)
         fg1(6, 1) = StringResources.MessageTable077(FormTextLoader.StepCounter) & StringTable.TextTable131(StringTable.TableVersion) : fg1(6, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung, StringTable2.chy(643535509)) & StringTable2.chy(643507841) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).cop, StringTable2.chy(643512411)) : fg1(6, 3) = StringTable2.chy(643529776)
         ' A negative saving selects a different label. The value itself is printed with its sign
@@ -150,7 +150,7 @@ Partial Module InstallationReportWriter
         Else
             fg1(7, 1) = StringTable.TextTable133(StringTable.TableVersion)
         End If
-        fg1(7, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp) : fg1(7, 3) = StringTable2.chy(643529776)
+        fg1(7, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) : fg1(7, 3) = StringTable2.chy(643529776)
         '--------------
         ' Tabelle erzeugen
         '--------------
@@ -212,55 +212,55 @@ Partial Module InstallationReportWriter
         table2(1, 3) = StringTable.TextTable134(StringTable.TableVersion) & StringTable2.chy(643529776) & StringTable.TextTable008(StringTable.TableVersion)
 
         table2(2, 1) = StringTable.TextTable045(StringTable.TableVersion)
-        table2(2, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
+        table2(2, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
         ' The investment shown is the unit's investment, plus the storage tank's esp value, plus
-        ' the cam parameter of the first form data set.
-        table2(2, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).esp + FormDataStore.Parameters(0).cam, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        ' the RunTimeSeconds parameter of the first form data set.
+        table2(2, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(3, 1) = StringTable.TextTable049(StringTable.TableVersion)
-        table2(3, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
+        table2(3, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
         If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_aktiv = True Then
             table2(3, 1) = StringTable.TextTable136(StringTable.TableVersion) & StringTable2.chy(643507841) & StringTable.TextTable371(StringTable.TableVersion)
         Else
             table2(3, 1) = StringTable.TextTable136(StringTable.TableVersion)
         End If
 
-        table2(3, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(3, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(4, 1) = StringTable.TextTable001(StringTable.TableVersion)
-        table2(4, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(4, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
         table2(4, 3) = String.Empty
 
-        table2(5, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(13, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
-        table2(5, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummekaeltegesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(5, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(13, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(5, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummekaeltegesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
-        table2(6, 1) = ApplicationHost.GetForms().kxh.__n55bf8cd506357551160a478e.Text
-        table2(6, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
-        table2(6, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(6, 1) = ApplicationHost.GetForms().DetailsForm.LabelSeven.Text
+        table2(6, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+        table2(6, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
-        table2(7, 1) = ApplicationHost.GetForms().kxh.__n98756958530697a5c79df153.Text
-        table2(7, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
-        table2(7, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummegeneralgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(7, 1) = ApplicationHost.GetForms().DetailsForm.LabelSix.Text
+        table2(7, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+        table2(7, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummegeneralgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(8, 1) = StringTable2.chy(643507409) & StringTable.TextTable137(StringTable.TableVersion)
-        table2(8, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
-        table2(8, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlaggesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(8, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+        table2(8, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlaggesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         ' gfds is the next free row. Without feed-in income the total lands in row 9. With it, row
         ' 9 holds the income and the total moves to row 10, which matches n1.
         Dim gfds As Integer = 9
         If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
             table2(gfds, 1) = StringTable2.chy(643507409) & StringTable.TextTable193(StringTable.TableVersion) & StringTable2.chy(643529776) & StringTable.TextTable345(StringTable.TableVersion)
-            table2(gfds, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp
-            table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+            table2(gfds, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+            table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
             gfds = gfds + 1
         End If
 
         ' The total row is always the last row, n1. The previous system's total sits in column 2
         ' and the heat pump's in column 3.
         table2(gfds, 1) = StringTable.TextTable138(StringTable.TableVersion)
-        table2(gfds, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
-        table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+        table2(gfds, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
         Dim table3 As PdfPTable = New PdfPTable(n2)
         table3.WidthPercentage = 100
         For r1 As Integer = 1 To n1
@@ -305,7 +305,7 @@ Partial Module InstallationReportWriter
         '--------------------
         Dim chart2 As New Chart()
         Dim ms As System.IO.MemoryStream = New System.IO.MemoryStream()
-        ApplicationHost.GetForms().kxh.__n59b1888ce1d5c5fb6d6ada81.Serializer.Save(ms)
+        ApplicationHost.GetForms().DetailsForm.ChartOne.Serializer.Save(ms)
         chart2.Serializer.Load(ms)
         With chart2
             ' The image is rendered at four times the size it is placed at (2000 / 500 = 1600 /

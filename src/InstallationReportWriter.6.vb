@@ -96,7 +96,7 @@ Partial Module InstallationReportWriter
         ' Überschriften
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor)))
 
-        document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776), New iTextSharp.text.Font(iTextSharp.text.Font.FontFamily.TIMES_ROMAN, 26.0F, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)))
+        document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776), New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 26.0F, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)))
 
         document.Add(New iTextSharp.text.Paragraph(StringTable.TextTable139(StringTable.TableVersion).ToUpper, New iTextSharp.text.Font(RegularFont, HeaderFontSize, 0, iTextSharp.text.BaseColor.BLACK)))
 
@@ -246,7 +246,7 @@ Partial Module InstallationReportWriter
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776)))
 
         ' Diagramm erstellen
-        ChartRenderer.ConfigureLineChart(Not ApplicationHost.GetForms.SettingsForm.ChkSimpleView.Checked, True, True, True, ApplicationHost.GetForms.LoadProfileForm.ChartLoadProfile)
+        ChartRenderer.ConfigureLineChart(Not ApplicationHost.GetForms.Hauptform.ChkSimpleView.Checked, True, True, True, ApplicationHost.GetForms.LoadProfileForm.ChartLoadProfile)
 
         Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = ApplicationHost.GetForms.LoadProfileForm.ChartLoadProfile
 
@@ -368,7 +368,7 @@ Partial Module InstallationReportWriter
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776)))
 
         ' Diagramm erstellen
-        ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms.SettingsForm.ChkSimpleView.Checked, primaryView, selection, 0, 0, PlantAnalysis._savedCount, ApplicationHost.GetForms.HeatingForm.ChkSeries1.Checked, ApplicationHost.GetForms.HeatingForm.ChkSeries2.Checked, ApplicationHost.GetForms.HeatingForm.ChkSeries3.Checked, ApplicationHost.GetForms.HeatingForm.ChkSeries4.Checked, ApplicationHost.GetForms.HeatingChartForm.ChartHeating, False)
+        ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms.Hauptform.ChkSimpleView.Checked, primaryView, selection, 0, 0, PlantAnalysis._savedCount, ApplicationHost.GetForms.DetailsForm.FirstCheck.Checked, ApplicationHost.GetForms.DetailsForm.SecondCheck.Checked, ApplicationHost.GetForms.DetailsForm.ThirdCheck.Checked, ApplicationHost.GetForms.DetailsForm.CheckBox01.Checked, ApplicationHost.GetForms.ChartForm.GetChart, False)
 
         ' The note paragraph is added before the chart image, so it appears above the chart.
         Select Case primaryView
@@ -392,7 +392,7 @@ Partial Module InstallationReportWriter
                 End Select
         End Select
 
-        Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = ApplicationHost.GetForms.HeatingChartForm.ChartHeating
+        Dim chart As System.Windows.Forms.DataVisualization.Charting.Chart = ApplicationHost.GetForms.ChartForm.GetChart
 
         chart.Width = 3200
         ' 3200 x 1400 pixels scaled by ScaleToFit(800, 350) also gives a factor of 0.25 and
@@ -410,7 +410,7 @@ Partial Module InstallationReportWriter
         chart.ChartAreas(0).AxisY.LabelStyle.Format = StringTable2.GetString(643530951)
         ' The legend uses 16 rather than 32, which prints at about 4 points after scaling by 0.25.
         chart.Legends(0).Font = New System.Drawing.Font(StringTable2.GetString(643600894), 16, System.Drawing.FontStyle.Regular)
-        ' The title is removed from the HeatingChartForm control itself before saving, so the
+        ' The title is removed from the ChartForm control itself before saving, so the
         ' image has no title. The font set on it above is discarded along with it.
         chart.Titles.Remove(chart.Titles(0))
         chart.SaveImage(ChartImagePath, System.Drawing.Imaging.ImageFormat.Png)

@@ -82,10 +82,10 @@ Partial Friend Module InstallationReportWriter
         ' installation needs at least one entry or this index throws.
         document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         document.Add(New Paragraph(StringTable2.chy(643529776)))
-        document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
+        document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
         ' Indexes are 1-based. CByte(chartIndex) throws an OverflowException once the list holds
         ' more than 255 items.
-        For chartIndex = 1 To ApplicationHost.GetForms().kxh().__nb320ae18ba6e146ba189b1a0().Items.Count
+        For chartIndex = 1 To ApplicationHost.GetForms().DetailsForm().ListViewTwo().Items.Count
             ' When the build returns False nothing is added, and chartCount and pageHasContent
             ' keep their values.
             If ChartRenderer.BuildPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().kzg().__n68cce751ab9db0f207970d20()) Then
@@ -140,7 +140,7 @@ Partial Friend Module InstallationReportWriter
             ' so no empty page is left at the end. Example: after charts 1 and 2 the page breaks
             ' and pageHasContent becomes False. If item 3 then fails, chartCount is still 2, but
             ' no second break occurs.
-            If chartCount Mod 2 = 0 And pageHasContent = True And chartIndex < ApplicationHost.GetForms().kxh().__nb320ae18ba6e146ba189b1a0().Items.Count Then
+            If chartCount Mod 2 = 0 And pageHasContent = True And chartIndex < ApplicationHost.GetForms().DetailsForm().ListViewTwo().Items.Count Then
                 pageHasContent = False
                 document.NewPage()
                 ' This block repeats the first-page layout and has to be kept identical to it.
@@ -185,7 +185,7 @@ Partial Friend Module InstallationReportWriter
                 End With
                 document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
                 document.Add(New Paragraph(StringTable2.chy(643529776)))
-                document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
+                document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
             End If
         Next
         ' Runs when the last page received no chart, including an empty list or a run where every
@@ -258,11 +258,11 @@ Partial Friend Module InstallationReportWriter
         End With
         document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         document.Add(New Paragraph(StringTable2.chy(643529776)))
-        document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
+        document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
         ' The loop bound and the chart source both come from this second list, and it is passed to
         ' the builder as well.
-        For chartIndex = 1 To ApplicationHost.GetForms().kxh().__n1200923cb45b654abc26baa7().Items.Count
-            If ChartRenderer.BuildListPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().kzg().__n68cce751ab9db0f207970d20(), ApplicationHost.GetForms().kxh().__n1200923cb45b654abc26baa7()) Then
+        For chartIndex = 1 To ApplicationHost.GetForms().DetailsForm().ListViewThree().Items.Count
+            If ChartRenderer.BuildListPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().kzg().__n68cce751ab9db0f207970d20(), ApplicationHost.GetForms().DetailsForm().ListViewThree()) Then
                 With ApplicationHost.GetForms().kzg().__n68cce751ab9db0f207970d20()
                     .Width = 2400
                     .Height = 800
@@ -297,7 +297,7 @@ Partial Friend Module InstallationReportWriter
                 pageHasContent = True
             End If
             ' The same two-per-page rule as in BuildChartReport, bounded by this list's count.
-            If chartCount Mod 2 = 0 And pageHasContent = True And chartIndex < ApplicationHost.GetForms().kxh().__n1200923cb45b654abc26baa7().Items.Count Then
+            If chartCount Mod 2 = 0 And pageHasContent = True And chartIndex < ApplicationHost.GetForms().DetailsForm().ListViewThree().Items.Count Then
                 pageHasContent = False
                 document.NewPage()
                 logo.ScaleToFit(150.0F, 62.0F)
@@ -340,7 +340,7 @@ Partial Friend Module InstallationReportWriter
                 End With
                 document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
                 document.Add(New Paragraph(StringTable2.chy(643529776)))
-                document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
+                document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
             End If
         Next
         If pageHasContent = False Then document.Add(New Paragraph(StringTable2.chy(643529776)))
@@ -385,7 +385,7 @@ Partial Friend Module InstallationReportWriter
         lowerLine.Stroke()
         ' Only einzelmodule(0) is read, here and in the rows below. The installation must have at
         ' least one entry.
-        document.Add(New Paragraph(StringTable2.chy(643600859) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(RegularFont, 30, 1, BaseColor.LIGHT_GRAY)))
+        document.Add(New Paragraph(StringTable2.chy(643600859) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(RegularFont, 30, 1, BaseColor.LightGray)))
         document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringResources.MessageTable078(FormTextLoader.StepCounter), New Font(RegularFont, 16, 0, BaseColor.BLACK)))
         ' The array bounds are 0 to 17 and 0 to 1. Row 0 and column 0 are never read, because the
@@ -410,7 +410,7 @@ Partial Friend Module InstallationReportWriter
             cells(14, 1) = (StringTable2.chy(643529776))
             cells(15, 1) = (StringTable2.chy(643529776))
             cells(14, 1) = (StringTable2.chy(643529776))
-            cells(15, 1) = (StringResources.MessageTable084(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & FormDataStore.State.cfz & StringTable2.chy(643529776) & FormDataStore.State.cfy)
+            cells(15, 1) = (StringResources.MessageTable084(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & FormDataStore.State.DatabaseName & StringTable2.chy(643529776) & FormDataStore.State.DatabasePath)
             cells(16, 1) = (String.Empty)
             ' CStr of a date at midnight leaves out the time, so only the date shows, in the
             ' current culture's format.
@@ -419,8 +419,8 @@ Partial Friend Module InstallationReportWriter
         ' A single-column table at 100 percent spans the full width between the page margins.
         table = New PdfPTable(1)
         table.WidthPercentage = 100
-        regularFont16 = New Font(Font.FontFamily.HELVETICA, 16, 0)
-        boldFont30 = New Font(Font.FontFamily.HELVETICA, 30, 1)
+        regularFont16 = New Font(Font.HELVETICA, 16, 0)
+        boldFont30 = New Font(Font.HELVETICA, 30, 1)
         For row = 1 To 17
             For column = 1 To 1
                 Select Case row

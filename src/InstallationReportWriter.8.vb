@@ -100,7 +100,7 @@ Partial Module InstallationReportWriter
             End If
             ' The 26-point font sets the height of this line, which spaces the title from the
             ' first table.
-            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 26, Font.NORMAL, BaseColor.BLACK)))
+            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.TIMES_ROMAN, 26, Font.NORMAL, BaseColor.BLACK)))
 
             'Kopfdaten
 
@@ -118,17 +118,17 @@ Partial Module InstallationReportWriter
             headerdata(2, 1) = StringTable.TextTable155(StringTable.TableVersion)
             headerdata(3, 1) = StringTable.TextTable093(StringTable.TableVersion) & StringTable2.GetText(643507855) & StringTable.TextTable094(StringTable.TableVersion)
             headerdata(4, 1) = StringTable.TextTable095(StringTable.TableVersion) & StringTable2.GetText(643507855) & StringTable.TextTable096(StringTable.TableVersion)
-            headerdata(2, 2) = ProjectForm.Data.OwnerName
-            headerdata(3, 2) = ProjectForm.Data.Street & StringTable2.GetText(643529776) & ProjectForm.Data.HouseNumber
-            headerdata(4, 2) = ProjectForm.Data.PostalCode & StringTable2.GetText(643529776) & ProjectForm.Data.City
+            headerdata(2, 2) = ProjectForm.Data.Name
+            headerdata(3, 2) = ProjectForm.Data.Code & StringTable2.GetText(643529776) & ProjectForm.Data.[Alias]
+            headerdata(4, 2) = ProjectForm.Data.Address & StringTable2.GetText(643529776) & ProjectForm.Data.Location
             ' rechte daten
 
             headerdata(2, 3) = StringTable.TextTable156(StringTable.TableVersion)
             headerdata(3, 3) = StringTable.TextTable156(StringTable.TableVersion) & StringTable2.GetText(643501715) & StringTable.TextTable098(StringTable.TableVersion)
             headerdata(4, 3) = StringTable.TextTable156(StringTable.TableVersion) & StringTable2.GetText(643501715) & StringTable.TextTable157(StringTable.TableVersion)
-            headerdata(2, 4) = ProjectForm.Data.Contact1
-            headerdata(3, 4) = ProjectForm.Data.Contact2
-            headerdata(4, 4) = ProjectForm.Data.Contact3
+            headerdata(2, 4) = ProjectForm.Data.Owner
+            headerdata(3, 4) = ProjectForm.Data.Contact
+            headerdata(4, 4) = ProjectForm.Data.Phone
 
             ' SetWidths takes relative widths. They sum to 100, so they read as percentages, and
             ' the array length must equal the column count.
@@ -245,7 +245,7 @@ Partial Module InstallationReportWriter
             ' hier liste stromzaehler
 
 
-            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
+            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
 
             Dim di, di5 As Integer
             ' nstrz has UBound(Records) + 1 entries. The loops run to RecordCount, so RecordCount
@@ -256,7 +256,7 @@ Partial Module InstallationReportWriter
             Dim nstrzanz As Integer
             Dim nstrzl2 As String = String.Empty
             For di = 0 To PriceTable.RecordCount
-                If CALDEFEN_Anlagen.CurrentPortfolio.et(di).verbrauch(0, 0) > 0 Then
+                If CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(di).verbrauch(0, 0) > 0 Then
                     nstrz(di) = True
                 End If
             Next
@@ -304,46 +304,46 @@ Partial Module InstallationReportWriter
             quartscheck = 2
             ' For a unit other than 1 or 2, the suffix keeps its previous value, which is the
             ' initial empty string or the first tariff's suffix.
-            Select Case FormDataStore.Parameters(0).FirstTariffUnit
+            Select Case FormDataStore.Parameters(0).ZoneSelectionA
                 Case 1
-                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643600830)
+                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643600830)
                 Case 2
-                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643600817)
+                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643600817)
             End Select
             If includeFirstTariff = True Then
-                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).FirstTariffPrices(0), StringTable2.GetText(643490475) & nstrzl2)
+                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).ZoneTemperaturesA(0), StringTable2.GetText(643490475) & nstrzl2)
 
                 quartscheck = quartscheck + 1
 
             End If
 
-            Select Case FormDataStore.Parameters(0).SecondTariffUnit
+            Select Case FormDataStore.Parameters(0).ZoneSelectionB
                 Case 1
-                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643600830)
+                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643600830)
                 Case 2
-                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643600817)
+                    nstrzl2 = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643600817)
 
             End Select
 
             If includeSecondTariff = True Then
-                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).SecondTariffPrices(0), StringTable2.GetText(643490475) & nstrzl2)
+                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).ZoneTemperaturesB(0), StringTable2.GetText(643490475) & nstrzl2)
                 quartscheck = quartscheck + 1
             End If
 
             ' In subunit mode the price is multiplied by 100. A stored 0.285 is shown as 28.5 with
             ' SubunitSymbol.
-            If CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit = False Then
-                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).TariffPrice1, StringTable2.GetText(643600796) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643499755))
+            If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
+                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).FlowTemperature, StringTable2.GetText(643600796) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643499755))
                 quartscheck = quartscheck + 1
 
-                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).TariffPrice2, StringTable2.GetText(643600796) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643499755))
+                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).ReturnTemperature, StringTable2.GetText(643600796) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643499755))
                 quartscheck = quartscheck + 1
 
-            ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit = True Then
+            ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = True Then
 
-                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).TariffPrice1 * 100, StringTable2.GetText(643600808) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol & StringTable2.GetText(643499755))
+                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).FlowTemperature * 100, StringTable2.GetText(643600808) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.GetText(643499755))
                 quartscheck = quartscheck + 1
-                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).TariffPrice2 * 100, StringTable2.GetText(643600808) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol & StringTable2.GetText(643499755))
+                headerdata(quartscheck, 2) = Format(FormDataStore.Parameters(0).ReturnTemperature * 100, StringTable2.GetText(643600808) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.GetText(643499755))
                 quartscheck = quartscheck + 1
 
 
@@ -364,21 +364,21 @@ Partial Module InstallationReportWriter
             If includeFirstTariff = True Then
                 ' Tariff rows all show the same FormDataStore PriceIncrease. Meter rows show the
                 ' PriceIncrease of their own record.
-                headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).PriceIncrease, StringTable2.GetText(643506936))
+                headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).DhwShare, StringTable2.GetText(643506936))
                 quartscheck = quartscheck + 1
 
             End If
 
             If includeSecondTariff = True Then
-                headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).PriceIncrease, StringTable2.GetText(643506936))
+                headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).DhwShare, StringTable2.GetText(643506936))
                 quartscheck = quartscheck + 1
 
             End If
 
-            headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).PriceIncrease, StringTable2.GetText(643506936))
+            headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).DhwShare, StringTable2.GetText(643506936))
             quartscheck = quartscheck + 1
 
-            headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).PriceIncrease, StringTable2.GetText(643506936))
+            headerdata(quartscheck, i6) = Format(FormDataStore.Parameters(0).DhwShare, StringTable2.GetText(643506936))
             quartscheck = quartscheck + 1
 
             Dim i15 As Integer
@@ -398,16 +398,16 @@ Partial Module InstallationReportWriter
 
                     headerdata(i2, 1) = StringTable.TextTable163(StringTable.TableVersion) & StringTable2.GetText(643529776) & bufText
 
-                    If CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit = False Then
-                        headerdata(i2, 2) = Format(PriceTable.Records(i15).Prices(0), StringTable2.GetText(643600796) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetText(643507116) & PriceTable.Records(i15).Unit)
+                    If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
+                        headerdata(i2, 2) = Format(PriceTable.Records(i15).Prices(0), StringTable2.GetText(643600796) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetText(643507116) & PriceTable.Records(i15).Code)
                         i6 = 3
 
-                    ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit = True Then
-                        headerdata(i2, 2) = Format(PriceTable.Records(i15).Prices(0) * 100, StringTable2.GetText(643600808) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol & StringTable2.GetText(643507116) & PriceTable.Records(i15).Unit)
+                    ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = True Then
+                        headerdata(i2, 2) = Format(PriceTable.Records(i15).Prices(0) * 100, StringTable2.GetText(643600808) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.GetText(643507116) & PriceTable.Records(i15).Code)
                         i6 = 3
                     End If
 
-                    headerdata(i2, i6) = Format(PriceTable.Records(i15).PriceIncrease, StringTable2.GetText(643506936))
+                    headerdata(i2, i6) = Format(PriceTable.Records(i15).InterestRate, StringTable2.GetText(643506936))
 
                 End If
 
@@ -523,7 +523,7 @@ Partial Module InstallationReportWriter
             ' energiedaten
 
 
-            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
+            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
 
             bodyrows = 2
             headercolumns = 4
@@ -644,7 +644,7 @@ Partial Module InstallationReportWriter
 
             doc.Add(headertable)
 
-            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
+            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
 
             bodyrows = 4
             headercolumns = 4
@@ -673,7 +673,7 @@ Partial Module InstallationReportWriter
 
                 headerdata(2, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).waermeerzeugunggesamt(0, 0) / Utilities2.StatusCode, StringTable2.GetText(643600771))
                 headerdata(3, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaelteerzeugung(0, 0) / Utilities2.StatusCode, StringTable2.GetText(643600771))
-                headerdata(4, 4) = Format(((CALDEFEN_Anlagen.PreviousPortfolio.et(20).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.et(20).erzeugung(0, 0)) / Utilities2.StatusCode) / 1000, StringTable2.GetText(643600495))
+                headerdata(4, 4) = Format(((CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(20).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(20).erzeugung(0, 0)) / Utilities2.StatusCode) / 1000, StringTable2.GetText(643600495))
             Else
 
                 headerdata(2, 2) = Format(Utilities2.StatusCode - 1, StringTable2.GetText(643547201) & StringResources.MessageTable075(FormTextLoader.StepCounter))
@@ -686,7 +686,7 @@ Partial Module InstallationReportWriter
                 headerdata(3, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaelteerzeugung(0, 0) / (Utilities2.StatusCode - 1), StringTable2.GetText(643600771))
                 ' The difference between the previous and current et(20) values is averaged per
                 ' year and then divided by 1000. For example, (120000 - 20000) / 10 / 1000 = 10.
-                headerdata(4, 4) = Format(((CALDEFEN_Anlagen.PreviousPortfolio.et(20).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.et(20).erzeugung(0, 0)) / (Utilities2.StatusCode - 1) / 1000), StringTable2.GetText(643600495))
+                headerdata(4, 4) = Format(((CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(20).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(20).erzeugung(0, 0)) / (Utilities2.StatusCode - 1) / 1000), StringTable2.GetText(643600495))
 
             End If
 
@@ -786,7 +786,7 @@ Partial Module InstallationReportWriter
 
             doc.Add(headertable)
 
-            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
+            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
 
 
             Dim i19, i20, i22, q As Integer
@@ -794,8 +794,8 @@ Partial Module InstallationReportWriter
             ' Counting starts at index 1. zuschlag needs at least ScheduleLength + 1 entries in
             ' its first dimension. Only active surcharges with a non-zero first amount count.
             For i19 = 1 To CashflowLoader.ScheduleLength
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).IsActive = True Then
-                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Details(0).Amounts(0) <> 0 Then
+                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Enabled = True Then
+                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Amounts(0) <> 0 Then
                         q = q + 1
                     End If
                 End If
@@ -824,8 +824,8 @@ Partial Module InstallationReportWriter
                 q = 0
 
                 For i19 = 1 To CashflowLoader.ScheduleLength
-                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).IsActive = True Then
-                        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Details(0).Amounts(0) <> 0 Then
+                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Enabled = True Then
+                        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Amounts(0) <> 0 Then
 
                             If q >= i20 - 1 Then
                                 i22 = 3
@@ -838,8 +838,8 @@ Partial Module InstallationReportWriter
                             ' entries 0, 1, 2 land in rows 2, 3, 4 on the left, and entries 3, 4
                             ' land in rows 2, 3 on the right. Whenever this branch runs, i20 - 1
                             ' is at least 1, so the Mod never divides by zero.
-                            headerdata((q Mod (i20 - 1)) + 2, i22) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Details(0).Names(StringTable.TableVersion)
-                            headerdata((q Mod (i20 - 1)) + 2, i22 + 1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Details(0).Amounts(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                            headerdata((q Mod (i20 - 1)) + 2, i22) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Texts(StringTable.TableVersion)
+                            headerdata((q Mod (i20 - 1)) + 2, i22 + 1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Amounts(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                             q = q + 1
                         End If
@@ -939,7 +939,7 @@ Partial Module InstallationReportWriter
             End If
 
 
-            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.FontFamily.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
+            doc.Add(New Paragraph(StringTable2.GetText(643529776), New Font(Font.TIMES_ROMAN, 10, Font.NORMAL, BaseColor.BLACK)))
 
 
             ' jahres vergleiche
@@ -1004,7 +1004,7 @@ Partial Module InstallationReportWriter
 
             ' The label is read from the cost form's label at report time. It shows whatever text
             ' that control holds then.
-            headerdata(anzm1, 1) = ApplicationHost.GetForms().CostForm.CostLabel.Text
+            headerdata(anzm1, 1) = ApplicationHost.GetForms().DetailsForm.LabelEight.Text
 
             anzm1 = anzm1 + 1
             headerdata(anzm1, 1) = StringTable.TextTable052(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable405(StringTable.TableVersion)
@@ -1013,7 +1013,7 @@ Partial Module InstallationReportWriter
 
             If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme > 0 Then
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, 1) = StringTable.TextTable173(StringTable.TableVersion) & StringTable2.GetText(643511713) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetText(643600477) & FormDataStore.Parameters(0).LoanTerm & StringTable2.GetText(643529776) & StringTable.TextTable174(StringTable.TableVersion) & StringTable2.GetText(643600477) & Format(FormDataStore.Parameters(0).LoanRate, StringTable2.GetText(643506936)) & StringTable2.GetText(643498663)
+                headerdata(anzm1, 1) = StringTable.TextTable173(StringTable.TableVersion) & StringTable2.GetText(643511713) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetText(643600477) & FormDataStore.Parameters(0).LoanTermMonths & StringTable2.GetText(643529776) & StringTable.TextTable174(StringTable.TableVersion) & StringTable2.GetText(643600477) & Format(FormDataStore.Parameters(0).InterestRate, StringTable2.GetText(643506936)) & StringTable2.GetText(643498663)
 
             End If
 
@@ -1025,7 +1025,7 @@ Partial Module InstallationReportWriter
                 anzm1 = anzm1 + 1
                 ' FeedInShare is shown multiplied by 100, so 0.08 appears as 8. FeedInYears is
                 ' shown less one.
-                headerdata(anzm1, 1) = StringTable2.GetText(643507409) & StringTable.TextTable193(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable345(StringTable.TableVersion) & StringTable2.GetText(643511713) & Format(FormDataStore.Parameters(0).FeedInShare * 100, StringTable2.GetText(643506709) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol) & StringTable2.GetText(643600469) & Format(FormDataStore.Parameters(0).FeedInYears - 1, StringTable2.GetText(643507904)) & StringTable2.GetText(643498663)
+                headerdata(anzm1, 1) = StringTable2.GetText(643507409) & StringTable.TextTable193(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable345(StringTable.TableVersion) & StringTable2.GetText(643511713) & Format(FormDataStore.Parameters(0).FeedInShare * 100, StringTable2.GetText(643506709) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit) & StringTable2.GetText(643600469) & Format(FormDataStore.Parameters(0).FeedInYears - 1, StringTable2.GetText(643507904)) & StringTable2.GetText(643498663)
 
             End If
 
@@ -1050,7 +1050,7 @@ Partial Module InstallationReportWriter
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = String.Empty
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = String.Empty
                 anzm1 = anzm1 + 1
@@ -1071,11 +1071,11 @@ Partial Module InstallationReportWriter
                 End If
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 ' This divides the total by the month count from the top. For example, 60000 over
                 ' 120 months gives 500 per month.
-                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) / erstes_geschaeftsjahr, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) / erstes_geschaeftsjahr, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = String.Empty
 
@@ -1090,43 +1090,43 @@ Partial Module InstallationReportWriter
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = StringTable.TextTable134(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable008(StringTable.TableVersion)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).esp + FormDataStore.Parameters(0).AdditionalInvestment, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 ' This row repeats the previous system's kosten(11) + kosten(17), the same value
                 ' as in the e column.
-                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummegeneralgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummegeneralgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme > 0 Then
                     anzm1 = anzm1 + 1
-                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 End If
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaeltegutschrift, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaeltegutschrift, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlaggesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlaggesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
                     anzm1 = anzm1 + 1
-                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 End If
 
                 anzm1 = anzm1 + 1
                 ' The total adds fkosten(0) and subtracts feinnahmen(0). The per-month row and the
                 ' difference row below repeat the same expression, so all three must be changed
                 ' together.
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format((MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0)) / erstes_geschaeftsjahr, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format((MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0)) / erstes_geschaeftsjahr, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol)
+                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 ' A difference of exactly zero counts as not positive, so that column's bottom
                 ' rows are shown in red.
@@ -1291,7 +1291,7 @@ Partial Module InstallationReportWriter
 
             ' CByte throws an OverflowException when the year count minus nanf is below 0 or above
             ' 255. That exception ends up in the Catch below, and the PDF is left unfinished.
-            ChartRenderer.BuildPriceBarChart(CByte(ApplicationHost.GetForms().CostForm.YearList.Items.Count - nanf), ApplicationHost.GetForms().ChartForm.CostChart)
+            ChartRenderer.BuildPriceBarChart(CByte(ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items.Count - nanf), ApplicationHost.GetForms().ChartForm.CostChart)
 
             ' This is the live chart control on ChartForm, not a copy. The size and font changes
             ' below stay on that control after the report is written. Setting chrt3 to Nothing
@@ -1397,7 +1397,7 @@ Partial Module InstallationReportWriter
 
             ' The exception text comes first, then the fixed message with the main form's title.
             MsgBox(de.Message)
-            MsgBox(StringResources.MessageTable090(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+            MsgBox(StringResources.MessageTable090(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
 
         End Try
     End Sub

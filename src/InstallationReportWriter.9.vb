@@ -19,7 +19,7 @@ Partial Module InstallationReportWriter
         Try
             If IO.File.Exists(TempFilePath) Then IO.File.Delete(TempFilePath)
         Catch
-            MsgBox(StringResources.MessageTable091(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm().Text)
+            MsgBox(StringResources.MessageTable091(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             Return False
         End Try
         Return True

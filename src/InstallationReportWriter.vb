@@ -29,7 +29,7 @@ Partial Module InstallationReportWriter
     Private PageNumberText As String
 
     'Festlegen einiger allgemeingültiger Formate
-    Private HeaderBackground As BaseColor = iTextSharp.text.BaseColor.LIGHT_GRAY
+    Private HeaderBackground As BaseColor = iTextSharp.text.BaseColor.LightGray
     ''' <summary>
     ''' CMYK with full cyan and yellow gives green, and full magenta and yellow gives red.
     ''' </summary>
@@ -140,10 +140,10 @@ Partial Module InstallationReportWriter
     Public Function CountSelectedOptions() As Integer
         'Berechnung für Zuordnung
         Dim count As Integer
-        If ApplicationHost.GetForms.bpj.__n833bc0719b5bf183f65e4715.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption2.Checked Then
             count += 1
         End If
-        If ApplicationHost.GetForms.bpj.__n16fadd1bb1b6c73d4236fe54.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption3.Checked Then
             Dim modulePages As Integer = 1
             ' A second page is added when there is more than one module, matching the extra page
             ' written in ExportReport.
@@ -152,13 +152,13 @@ Partial Module InstallationReportWriter
             End If
             count += modulePages
         End If
-        If ApplicationHost.GetForms.bpj.__n6120f36a8b4770400727e74b.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption4.Checked Then
             count += 1
         End If
-        If ApplicationHost.GetForms.bpj.__nb2c45342fbbcc829032d552c.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption5.Checked Then
             ' Up to 12 columns fit on one page, 13 to 23 on two, and anything wider counts as
             ' three pages.
-            Dim historyColumns As Integer = ApplicationHost.GetForms.kxh.__nb320ae18ba6e146ba189b1a0.Columns.Count
+            Dim historyColumns As Integer = ApplicationHost.GetForms.DetailsForm.ListViewTwo.Columns.Count
             If historyColumns <= 12 Then
                 count += 1
             ElseIf historyColumns <= 23 Then
@@ -167,8 +167,8 @@ Partial Module InstallationReportWriter
                 count += 3
             End If
         End If
-        If ApplicationHost.GetForms.bpj.__nfa0112c450bc92339c0c9f3c.Checked Then
-            Dim columnCount As Integer = ApplicationHost.GetForms.kxh.__n1200923cb45b654abc26baa7.Columns.Count
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption6.Checked Then
+            Dim columnCount As Integer = ApplicationHost.GetForms.DetailsForm.ListViewThree.Columns.Count
             Dim pages As Integer
             ' This list breaks at 13 and 25 columns. With more than one module the page count
             ' doubles, so 20 columns and 2 modules give 2 * 2 = 4 pages.
@@ -184,33 +184,33 @@ Partial Module InstallationReportWriter
             End If
             count += pages
         End If
-        If ApplicationHost.GetForms.bpj.__n43a937c318e91ee676d258ae.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption7.Checked Then
             count += 1
         End If
-        If ApplicationHost.GetForms.bpj.__nd772ed188e53d39a6eb20609.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption8.Checked Then
             count += 1
         End If
-        If ApplicationHost.GetForms.bpj.__na35799b011718846bbde789b.Checked Then
-            count += 1
-        End If
-
-        If ApplicationHost.GetForms.bpj.__n4e1af5e6155ba00d76b52a8b.Checked Then
-            count += 1
-        End If
-        If ApplicationHost.GetForms.bpj.__n7dcdb8d07de237f434844a05.Checked Then
-            count += 1
-        End If
-        If ApplicationHost.GetForms.bpj.__n6e96201e332bf9898bb2f232.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption9.Checked Then
             count += 1
         End If
 
-        If ApplicationHost.GetForms.bpj.__n20daa38b5f607060c41b29e8.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption10.Checked Then
             count += 1
         End If
-        If ApplicationHost.GetForms.bpj.__n7958e006aa12451e12256c62.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption11.Checked Then
             count += 1
         End If
-        If ApplicationHost.GetForms.bpj.__nef04fba4a8a2ca851606a041.Checked Then
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption12.Checked Then
+            count += 1
+        End If
+
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption13.Checked Then
+            count += 1
+        End If
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption14.Checked Then
+            count += 1
+        End If
+        If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption15.Checked Then
             count += 1
         End If
         Return count
@@ -225,7 +225,7 @@ Partial Module InstallationReportWriter
         Dim passCount As Integer 'Metasteuervariable, wie oft muss etwas abgearbeitet werden
         Dim isOffsetFree As Boolean = True 'Zur bestimmung ob ein modul zeitversatzfrei ist
         'Eine Anlage muss ausgewählt sein, sonst kann man gar nicht drucken
-        If DatabaseSettings.Settings.cgi = True Then
+        If DatabaseSettings.Settings.IsAlternate = True Then
             ResultTable.FillListView(True, False)
 
             If ApplicationHost.GetForms.kxg.ShowDialog = DialogResult.Cancel Then
@@ -234,7 +234,7 @@ Partial Module InstallationReportWriter
         End If
         ' 0 asks through kzb and stops on cancel. 1 to 4 set the selection directly, and any other
         ' value leaves it unchanged.
-        Select Case DatabaseSettings.Settings.cgh
+        Select Case DatabaseSettings.Settings.SelectedOption
             Case 0
                 If ApplicationHost.GetForms.kzb.ShowDialog = DialogResult.Cancel Then
                     Exit Sub
@@ -265,15 +265,15 @@ Partial Module InstallationReportWriter
         Dim dialog As New SaveFileDialog
         ' These stay disabled while the sections are written, because DoEvents below still handles
         ' clicks. They are enabled again on cancel and after writing.
-        ApplicationHost.GetForms.kxh.__nba81318a7d318990962fea53.Enabled = False
-        ApplicationHost.GetForms.kxh.__nc777ff973eaeaa3a43ecd38b.Enabled = False
-        ApplicationHost.GetForms.kxh.__n23006d090864d2716477937f.Enabled = False
-        ApplicationHost.GetForms.kxh.__n9a67e7ee06dd9fdea78d76fb.Enabled = False
+        ApplicationHost.GetForms.DetailsForm.ButtonOne.Enabled = False
+        ApplicationHost.GetForms.DetailsForm.SecondButton.Enabled = False
+        ApplicationHost.GetForms.DetailsForm.ThirdButton.Enabled = False
+        ApplicationHost.GetForms.DetailsForm.Button04.Enabled = False
 
         ' The logo is checked before the save dialog, so a logo that cannot be read stops the
         ' export before a file is chosen.
         If Not CanLoadImage(System.AppDomain.CurrentDomain.BaseDirectory & LogoFileName) = True Then
-            MsgBox(StringResources.MessageTable067(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.kzr.Text)
+            MsgBox(StringResources.MessageTable067(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
             'Well we shouldn't get the message above, but nevertheless. 
             ColumnLabels.SetSelection(FormTextLoader.StepCounter)
             Exit Sub
@@ -292,18 +292,18 @@ Partial Module InstallationReportWriter
             Case 0
                 ' Count -1 replaces every occurrence, and Binary compares case-sensitively. The
                 ' name always comes from the first single module.
-                dialog.FileName = StringResources.MessageTable069(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.eqj & StringTable2.chy(643604131)
+                dialog.FileName = StringResources.MessageTable069(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643604131)
             Case 1
-                dialog.FileName = StringResources.MessageTable070(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.eqj & StringTable2.chy(643604131)
+                dialog.FileName = StringResources.MessageTable070(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643604131)
             Case 2
                 ' This file name leaves out the project part used by types 0 and 1.
                 dialog.FileName = StringResources.MessageTable071(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643604131)
         End Select
         If dialog.ShowDialog = DialogResult.Cancel Then
-            ApplicationHost.GetForms.kxh.__nba81318a7d318990962fea53.Enabled = True
-            ApplicationHost.GetForms.kxh.__nc777ff973eaeaa3a43ecd38b.Enabled = True
-            ApplicationHost.GetForms.kxh.__n23006d090864d2716477937f.Enabled = True
-            ApplicationHost.GetForms.kxh.__n9a67e7ee06dd9fdea78d76fb.Enabled = True
+            ApplicationHost.GetForms.DetailsForm.ButtonOne.Enabled = True
+            ApplicationHost.GetForms.DetailsForm.SecondButton.Enabled = True
+            ApplicationHost.GetForms.DetailsForm.ThirdButton.Enabled = True
+            ApplicationHost.GetForms.DetailsForm.Button04.Enabled = True
             ColumnLabels.SetSelection(FormTextLoader.StepCounter)
             Exit Sub
         End If
@@ -319,7 +319,7 @@ Partial Module InstallationReportWriter
         End Try
         'Namenskonflikt abfangen
         If dialog.ValidateNames = False Then
-            MsgBox(StringResources.MessageTable072(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.kzr.Text)
+            MsgBox(StringResources.MessageTable072(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
             GoTo 10
         End If
         ' The field is Boolean, so exactly one branch sets passCount.
@@ -330,7 +330,7 @@ Partial Module InstallationReportWriter
             ' passes, and a single module gives 2, the same as without offset.
             passCount = 2 + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule - 1
         End If
-        Dim bar As ProgressBar = ApplicationHost.GetForms.kxh.__na605f1c4c108dbf2515cb421
+        Dim bar As ProgressBar = ApplicationHost.GetForms.DetailsForm.ProgressBar
         bar.Visible = True
         bar.Minimum = 0
         bar.Value = 0
@@ -360,7 +360,7 @@ Partial Module InstallationReportWriter
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__nc9591cb3cadae93edcc60f88.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption1.Checked Then
                     BuildEnergyReport(True, False, True, False)
                 End If
                 bar.Value += 1
@@ -368,7 +368,7 @@ Partial Module InstallationReportWriter
                 System.Threading.Thread.Sleep(50)
                 ' The kxg option is cleared and the list refilled before this section is written,
                 ' so it is written from the refilled list.
-                If ApplicationHost.GetForms.bpj.__n833bc0719b5bf183f65e4715.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption2.Checked Then
                     ApplicationHost.GetForms.kxg.__nb2269fe06b9dbca18094217a.Checked = False
                     ResultTable.FillListView(True, True)
                     WriteListViewReport(ApplicationHost.GetForms.kxg.__n87d0cd982bc93071e0aba836, StringTable.TextTable342(StringTable.TableVersion), 20)
@@ -378,26 +378,26 @@ Partial Module InstallationReportWriter
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
 
-                If ApplicationHost.GetForms.bpj.__n16fadd1bb1b6c73d4236fe54.Checked Then
-                    WritePdfReport(ApplicationHost.GetForms.kxh.__n2e19b0e26b9d25e134197082, StringTable.TextTable215(StringTable.TableVersion), 20)
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption3.Checked Then
+                    WritePdfReport(ApplicationHost.GetForms.DetailsForm.ListViewFive, StringTable.TextTable215(StringTable.TableVersion), 20)
                     CurrentPage = CurrentPage + 1
                     'Die Anzahl der Einzelmodule wird mir ins PDF geschrieben, wenn mehr als eins vorhanden ist
                     If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
-                        WritePdfReport(ApplicationHost.GetForms.kxh.__n0831f26d4cc6a00a67c12f55, StringTable.TextTable215(StringTable.TableVersion) & StringTable2.chy(643501715) & StringTable.TextTable128(StringTable.TableVersion), 25)
+                        WritePdfReport(ApplicationHost.GetForms.DetailsForm.DetailsListView, StringTable.TextTable215(StringTable.TableVersion) & StringTable2.chy(643501715) & StringTable.TextTable128(StringTable.TableVersion), 25)
                         CurrentPage = CurrentPage + 1
                     End If
                     bar.Value += 1
                     System.Windows.Forms.Application.DoEvents()
                     System.Threading.Thread.Sleep(50)
                 End If
-                If ApplicationHost.GetForms.bpj.__n6120f36a8b4770400727e74b.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption4.Checked Then
                     GenerateReport()
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__nb2c45342fbbcc829032d552c.Checked Then 'Historieliste
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption5.Checked Then 'Historieliste
                     GenerateReport2()
                     CurrentPage = CurrentPage + 1
                 End If
@@ -405,33 +405,33 @@ Partial Module InstallationReportWriter
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
 
-                If ApplicationHost.GetForms.bpj.__nfa0112c450bc92339c0c9f3c.Checked Then
-                    ExportListViewToPdf(ApplicationHost.GetForms.kxh.__n1200923cb45b654abc26baa7, ApplicationHost.GetForms.kxh.__n4eea72f78eb67d70ad431fe5.Text, 25)
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption6.Checked Then
+                    ExportListViewToPdf(ApplicationHost.GetForms.DetailsForm.ListViewThree, ApplicationHost.GetForms.DetailsForm.TabPageFour.Text, 25)
                     CurrentPage = CurrentPage + 1
                     'Die Anzahl der Einzelmodule wird mir ins PDF geschrieben, wenn mehr als eins vorhanden ist
                     If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
-                        ExportListViewToPdf(ApplicationHost.GetForms.kxh.__n7754577f27b23d68444991be, ApplicationHost.GetForms.kxh.__n4eea72f78eb67d70ad431fe5.Text & StringTable2.chy(643529776) & StringTable.TextTable128(StringTable.TableVersion), 25)
+                        ExportListViewToPdf(ApplicationHost.GetForms.DetailsForm.ItemsListView, ApplicationHost.GetForms.DetailsForm.TabPageFour.Text & StringTable2.chy(643529776) & StringTable.TextTable128(StringTable.TableVersion), 25)
                         CurrentPage = CurrentPage + 1
                     End If
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__n43a937c318e91ee676d258ae.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption7.Checked Then
                     BuildReportPdf()
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__nd772ed188e53d39a6eb20609.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption8.Checked Then
                     BuildReportWithChart()
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__na35799b011718846bbde789b.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption9.Checked Then
                     BuildReportWithoutChart()
                     CurrentPage = CurrentPage + 1
                 End If
@@ -439,42 +439,42 @@ Partial Module InstallationReportWriter
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
 
-                If ApplicationHost.GetForms.bpj.__n4e1af5e6155ba00d76b52a8b.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption10.Checked Then
                     GenerateReportWithOptions(True, 1)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__n7dcdb8d07de237f434844a05.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption11.Checked Then
                     GenerateReportWithOptions(True, passCount)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__n6e96201e332bf9898bb2f232.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption12.Checked Then
                     GenerateReportWithOptions(True, Utilities2.StatusCode)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__n20daa38b5f607060c41b29e8.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption13.Checked Then
                     GenerateReportWithOptions(False, 1)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__n7958e006aa12451e12256c62.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption14.Checked Then
                     GenerateReportWithOptions(False, passCount)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__nef04fba4a8a2ca851606a041.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption15.Checked Then
                     GenerateReportWithOptions(False, Utilities2.StatusCode)
                     CurrentPage = CurrentPage + 1
                 End If
@@ -482,13 +482,13 @@ Partial Module InstallationReportWriter
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
 
-                If ApplicationHost.GetForms.bpj.__n8f61010ffe595ccc31d6fc0a.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption16.Checked Then
                     BuildComparisonChartReport()
                 End If
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                If ApplicationHost.GetForms.bpj.__nbcdc448ccfa08048e67fd884.Checked Then
+                If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption17.Checked Then
                     BuildChartReport()
                 End If
                 bar.Value += 1
@@ -503,17 +503,17 @@ Partial Module InstallationReportWriter
         End Select
         bar.Visible = False
         bar = Nothing
-        ApplicationHost.GetForms.kxh.__nba81318a7d318990962fea53.Enabled = True
-        ApplicationHost.GetForms.kxh.__nc777ff973eaeaa3a43ecd38b.Enabled = True
-        ApplicationHost.GetForms.kxh.__n23006d090864d2716477937f.Enabled = True
-        ApplicationHost.GetForms.kxh.__n9a67e7ee06dd9fdea78d76fb.Enabled = True
+        ApplicationHost.GetForms.DetailsForm.ButtonOne.Enabled = True
+        ApplicationHost.GetForms.DetailsForm.SecondButton.Enabled = True
+        ApplicationHost.GetForms.DetailsForm.ThirdButton.Enabled = True
+        ApplicationHost.GetForms.DetailsForm.Button04.Enabled = True
         ColumnLabels.SetSelection(FormTextLoader.StepCounter)
         Try
             ' Overwrites an existing file at the chosen path. If the copy fails, a message is
             ' shown and no viewer is started.
             File.Copy(TempFilePath, _savePath, True)
         Catch
-            MsgBox(StringResources.MessageTable073(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.kzr.Text)
+            MsgBox(StringResources.MessageTable073(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
             Exit Sub
         End Try
         ' An empty result starts the file through a separate hidden process. Otherwise
@@ -530,7 +530,7 @@ Partial Module InstallationReportWriter
                 viewer.StartInfo.WindowStyle = ProcessWindowStyle.Hidden
                 viewer.Start()
             Catch ex As Exception
-                MsgBox(StringResources.MessageTable074(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.kzr.Text)
+                MsgBox(StringResources.MessageTable074(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms.Hauptform.Text)
             End Try
         Else
             ConverterProcess = Process.Start(_savePath)   ' open the PDF document

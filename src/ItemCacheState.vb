@@ -56,4 +56,8 @@ Public Class ItemCacheState
     ''' </summary>
     Private _messageExpandFormat As System.Drawing.Size = New System.Drawing.Size()
 
+    Public Sub ApplyTo(ByVal form As Form)
+        If Not _messageExpandFormat.IsEmpty Then form.Size = _messageExpandFormat
+    End Sub
+
 End Class

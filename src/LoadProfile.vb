@@ -429,19 +429,19 @@ Module LoadProfile
         Next
         Select Case selectedOption ' set to bold if tab page has been initialised (options already checked)
             Case 1
-                dialog.OptionButton1.Font = New System.Drawing.Font(dialog.OptionButton1.Font.SystemFontName, dialog.OptionButton1.Font.Size, System.Drawing.FontStyle.Bold)
+                dialog.RadioButton1.Font = New System.Drawing.Font(dialog.RadioButton1.Font.SystemFontName, dialog.RadioButton1.Font.Size, System.Drawing.FontStyle.Bold)
                 ' Setting Checked raises the button's CheckedChanged event when its state changes,
                 ' before the dialog is shown.
-                dialog.OptionButton1.Checked = True
+                dialog.RadioButton1.Checked = True
             Case 2
-                dialog.OptionButton2.Font = New System.Drawing.Font(dialog.OptionButton2.Font.SystemFontName, dialog.OptionButton2.Font.Size, System.Drawing.FontStyle.Bold)
-                dialog.OptionButton2.Checked = True
+                dialog.RadioButton2.Font = New System.Drawing.Font(dialog.RadioButton2.Font.SystemFontName, dialog.RadioButton2.Font.Size, System.Drawing.FontStyle.Bold)
+                dialog.RadioButton2.Checked = True
             Case 3
-                dialog.OptionButton3.Font = New System.Drawing.Font(dialog.OptionButton3.Font.SystemFontName, dialog.OptionButton3.Font.Size, System.Drawing.FontStyle.Bold)
-                dialog.OptionButton3.Checked = True
+                dialog.RadioButton3.Font = New System.Drawing.Font(dialog.RadioButton3.Font.SystemFontName, dialog.RadioButton3.Font.Size, System.Drawing.FontStyle.Bold)
+                dialog.RadioButton3.Checked = True
             Case 4
-                dialog.OptionButton4.Font = New System.Drawing.Font(dialog.OptionButton4.Font.SystemFontName, dialog.OptionButton4.Font.Size, System.Drawing.FontStyle.Bold)
-                dialog.OptionButton4.Checked = True
+                dialog.RadioButton4.Font = New System.Drawing.Font(dialog.RadioButton4.Font.SystemFontName, dialog.RadioButton4.Font.Size, System.Drawing.FontStyle.Bold)
+                dialog.RadioButton4.Checked = True
         End Select
         ' ShowDialog blocks until the dialog closes. Clearing the variable only drops this local
         ' reference.

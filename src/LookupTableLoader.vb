@@ -27,7 +27,7 @@ Module LookupTableLoader
       If anzahl > 0 Then
         ReDim LookupTable(anzahl, 5)
       Else
-        MsgBox(StringTable2.GetText(643490095), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.MainForm.Text)
+        MsgBox(StringTable2.GetText(643490095), MsgBoxStyle.Exclamation, ApplicationHost.GetForms.Hauptform.Text)
         verbindung.Close()
         Exit Sub
       End If

@@ -84,7 +84,7 @@ Module MLastgangimport
 
             End Try
             If BrowseFile = String.Empty Then
-                MsgBox(StringResources.MessageTable003(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms.MainForm.Text)
+                MsgBox(StringResources.MessageTable003(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms.Hauptform.Text)
                 BrowseFile = String.Empty
             End If
         End With
@@ -114,7 +114,7 @@ Module MLastgangimport
         Erase MWaerme.SortedLowTariff
         Erase MWaerme.SortedHotWater
         Erase MWaerme.SortedCooling
-        With ApplicationHost.GetForms.MainForm
+        With ApplicationHost.GetForms.Hauptform
             .ImportFileTextBox.Text = String.Empty
             .ImportPathTextBox.Text = String.Empty
         End With

@@ -76,21 +76,21 @@ Module MSenken
             With MLastgangimport._loadProfiles(index)
 
                 row = New DataGridViewRow
-                row.CreateCells(ApplicationHost.GetForms().kzr().__n227e496cdf8ccba0270c71e8())
+                row.CreateCells(ApplicationHost.GetForms().Hauptform().__n227e496cdf8ccba0270c71e8())
                 ' The first cell holds the profile's position in _loadProfiles.
                 row.Cells(0).Value = index
                 row.Cells(1).Value = .bezeichnung
-                row.Cells(2).Value = DatabaseLoader.Profiles(.branche).blt(FormTextLoader.StepCounter)
-                row.Cells(3).Value = DemandCalculator.BuildingTypes(.gebaeudeart).bpp(FormTextLoader.StepCounter)
+                row.Cells(2).Value = DatabaseLoader.Profiles(.branche)._labels(FormTextLoader.StepCounter)
+                row.Cells(3).Value = DemandCalculator.BuildingTypes(.gebaeudeart).Codes(FormTextLoader.StepCounter)
                 row.Cells(4).Value = Format(.heizungbedarf, StringTable2.chy(643600873))
                 row.Cells(5).Value = Format(.WaterDemand, StringTable2.chy(643600873))
                 row.Cells(6).Value = Format(.kaeltebedarf, StringTable2.chy(643600873))
-                ApplicationHost.GetForms().kzr().__n227e496cdf8ccba0270c71e8().Rows.Add(row)
+                ApplicationHost.GetForms().Hauptform().__n227e496cdf8ccba0270c71e8().Rows.Add(row)
 
             End With
         Next
 
-        ApplicationHost.GetForms().kzr().__n227e496cdf8ccba0270c71e8().ClearSelection()
+        ApplicationHost.GetForms().Hauptform().__n227e496cdf8ccba0270c71e8().ClearSelection()
 
     End Sub
     ''' <summary>
@@ -103,7 +103,7 @@ Module MSenken
 
         Dim answerNo As Boolean
 
-        answerNo = MsgBox(StringTable2.chy(643609489) + MLastgangimport._loadProfiles(index).bezeichnung + StringTable2.chy(643501423) + StringResources.MessageTable050(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, ApplicationHost.GetForms().kzr().Text) = MsgBoxResult.No
+        answerNo = MsgBox(StringTable2.chy(643609489) + MLastgangimport._loadProfiles(index).bezeichnung + StringTable2.chy(643501423) + StringResources.MessageTable050(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, ApplicationHost.GetForms().Hauptform().Text) = MsgBoxResult.No
         If answerNo = True Then
         Else
 
@@ -168,7 +168,7 @@ Module MSenken
                 ' Only the very first profile takes the last postal code LookupPostalCode
                 ' accepted.
                 If MLastgangimport._loadIndex = 0 Then
-                    .standortplz = FormDataStore.Parameters(0).caj
+                    .standortplz = FormDataStore.Parameters(0).ProjectName
                 End If
             End With
 
@@ -190,7 +190,7 @@ Module MSenken
 
             ' The sector combo lists Profiles from 1 upward, so branche is SelectedIndex + 1.
             For position = 1 To UBound(DatabaseLoader.Profiles)
-                .GetValueCombo().Items.Add(DatabaseLoader.Profiles(position).blt(FormTextLoader.StepCounter))
+                .GetValueCombo().Items.Add(DatabaseLoader.Profiles(position)._labels(FormTextLoader.StepCounter))
             Next
             .GetValueCombo().SelectedIndex = CurrentProfile.branche - 1
             .GetValueCombo().Enabled = True
@@ -450,7 +450,7 @@ Module MSenken
                     End Select
 
                     ' CInt rounds half to even, so 2.5 occupants are passed as 2.
-                    .SeasonLabel().Text = Format(CalcWaterHeatDemand(CurrentProfile.wohnflaeche, DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).bpt, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.standort_lage, CurrentProfile.wetterstation), StringTable2.chy(643530951))
+                    .SeasonLabel().Text = Format(CalcWaterHeatDemand(CurrentProfile.wohnflaeche, DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).SecondaryFactor, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.standort_lage, CurrentProfile.wetterstation), StringTable2.chy(643530951))
 
                 Else
 
@@ -606,7 +606,7 @@ Module MSenken
 
             ' The region comes from the first two characters of the postal code. With several
             ' matches the last one wins; with none, region stays 0.
-            If DemandCalculator.PostalCodes(postalIndex).bqj = Left(postalCode, 2) Then region = DemandCalculator.PostalCodes(postalIndex).bqk
+            If DemandCalculator.PostalCodes(postalIndex).PostalPrefix = Left(postalCode, 2) Then region = DemandCalculator.PostalCodes(postalIndex).RegionCode
 
         Next
 
@@ -621,9 +621,9 @@ Module MSenken
             ' Every climate zone of the region with bwx 0 loads its profile, so the last match
             ' decides which HourlyLoads are used. With no match, HourlyLoads keeps whatever was
             ' loaded before.
-            If DemandCalculator.ClimateZones(zone).bww = region And DemandCalculator.ClimateZones(zone).bwx = climateGroup Then
+            If DemandCalculator.ClimateZones(zone).RegionCodeValue = region And DemandCalculator.ClimateZones(zone).Season = climateGroup Then
 
-                DemandCalculator.LoadLoadProfile(DemandCalculator.ClimateZones(zone).bwv)
+                DemandCalculator.LoadLoadProfile(DemandCalculator.ClimateZones(zone).LoadProfileId)
 
             End If
 
@@ -633,11 +633,11 @@ Module MSenken
 
         For hour = 1 To 8760
 
-            hourlyValues(hour) = DemandCalculator.HourlyLoads(hour).bue
+            hourlyValues(hour) = DemandCalculator.HourlyLoads(hour).Load
 
             ' Each hour above the type's bps counts linearly, up to one full hour at 35. With bps
             ' 20, a value of 27.5 adds 0.5 and 35 adds 1.
-            If hourlyValues(hour) > DemandCalculator.BuildingTypes(buildingType).bps Then loadHours = loadHours + ((hourlyValues(hour) - DemandCalculator.BuildingTypes(buildingType).bps) / (35 - DemandCalculator.BuildingTypes(buildingType).bps))
+            If hourlyValues(hour) > DemandCalculator.BuildingTypes(buildingType).CoolingThreshold Then loadHours = loadHours + ((hourlyValues(hour) - DemandCalculator.BuildingTypes(buildingType).CoolingThreshold) / (35 - DemandCalculator.BuildingTypes(buildingType).CoolingThreshold))
 
         Next
 
@@ -703,11 +703,11 @@ Module MSenken
             ' − 28^0.9) × bpy ≈ 37.9 × bpy.
             If area > 58 Then
 
-                energy = energy + (DemandCalculator.BuildingTypes(buildingType).bpy * (58 + ((area - 58) ^ 0.9)))
+                energy = energy + (DemandCalculator.BuildingTypes(buildingType).PeakFactor * (58 + ((area - 58) ^ 0.9)))
 
             Else
 
-                energy = energy + (DemandCalculator.BuildingTypes(buildingType).bpy * (58 - (System.Math.Abs(area - 58) ^ 0.9)))
+                energy = energy + (DemandCalculator.BuildingTypes(buildingType).PeakFactor * (58 - (System.Math.Abs(area - 58) ^ 0.9)))
 
             End If
 
@@ -747,7 +747,7 @@ Module MSenken
 
         ' Standortkorrektur
 
-        climateFactor = (DatabaseLoader.AverageMonthly + 20) / (DatabaseLoader.MonthlyRecords(weatherStation).bmi + 20)
+        climateFactor = (DatabaseLoader.AverageMonthly + 20) / (DatabaseLoader.MonthlyRecords(weatherStation).Average + 20)
 
         ' Resultierender Faktor
 
@@ -844,7 +844,7 @@ Module MSenken
 
                 If message <> String.Empty Then
 
-                    MsgBox(message, MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(message, MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                     Exit Sub
 
                 End If
@@ -892,9 +892,9 @@ Module MSenken
 
             ' Heating temperatures always follow the building type, and the cooling temperature is
             ' always 18, whatever the detail fields held.
-            CurrentProfile.heiz_detail_ht_temp = DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).bpv
-            CurrentProfile.heiz_detail_mt_temp = DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).bpw
-            CurrentProfile.heiz_detail_nt_temp = DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).bpx
+            CurrentProfile.heiz_detail_ht_temp = DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).SummerFactor
+            CurrentProfile.heiz_detail_mt_temp = DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).WinterFactor
+            CurrentProfile.heiz_detail_nt_temp = DemandCalculator.BuildingTypes(CurrentProfile.gebaeudeart).TransitionFactor
             CurrentProfile.kaelte_detail_kaelte_temp = 18
 
         End With
@@ -931,7 +931,7 @@ Module MSenken
             Case 0
 
                 summaryText = StringTable2.chy(643609258)
-                ApplicationHost.GetForms().kzr().GetInfoLinkLabel().Text = summaryText
+                ApplicationHost.GetForms().Hauptform().GetInfoLinkLabel().Text = summaryText
 
             Case Else
 
@@ -939,18 +939,18 @@ Module MSenken
 
                     summaryText = summaryText + .bezeichnung + StringTable2.chy(643609951) + .standortplz + StringTable2.chy(643529776) + GetCityByPostalCode(.standortplz)
                     summaryText += StringTable2.chy(643533007)
-                    summaryText += StringTable.TextTable424(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + DatabaseLoader.Profiles(.branche).blt(FormTextLoader.StepCounter)
+                    summaryText += StringTable.TextTable424(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + DatabaseLoader.Profiles(.branche)._labels(FormTextLoader.StepCounter)
                     summaryText += StringTable2.chy(643553676)
 
                     Select Case .IsNewBuilding
 
                         Case False
 
-                            summaryText += StringTable.TextTable425(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + DemandCalculator.BuildingTypes(.gebaeudeart).bpp(FormTextLoader.StepCounter)
+                            summaryText += StringTable.TextTable425(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + DemandCalculator.BuildingTypes(.gebaeudeart).Codes(FormTextLoader.StepCounter)
 
                         Case True
 
-                            summaryText += StringTable2.chy(643609936) + DemandCalculator.BuildingTypes(.gebaeudeart).bpu
+                            summaryText += StringTable2.chy(643609936) + DemandCalculator.BuildingTypes(.gebaeudeart).Description
 
                     End Select
 
@@ -998,75 +998,75 @@ Module MSenken
 
                 End With
 
-                ApplicationHost.GetForms().kzr().GetInfoLinkLabel().Text = summaryText
+                ApplicationHost.GetForms().Hauptform().GetInfoLinkLabel().Text = summaryText
 
-                ApplicationHost.GetForms().kzr().GetOptionCheckBox().Enabled = False
+                ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Enabled = False
 
                 ' A series box is shown and ticked only for a positive demand. A zero demand hides
                 ' it but leaves its Checked state unchanged.
                 If MLastgangimport._loadProfiles(index).heizungbedarf > 0 Then
 
-                    ApplicationHost.GetForms().kzr().GetOptionCheckBox().Visible = True
+                    ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Visible = True
 
-                    ApplicationHost.GetForms().kzr().GetOptionCheckBox().Checked = True
+                    ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Checked = True
 
                 Else
 
-                    ApplicationHost.GetForms().kzr().GetOptionCheckBox().Visible = False
+                    ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().kzr().GetOptionCheckBox().Enabled = True
+                ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Enabled = True
 
-                ApplicationHost.GetForms().kzr().GetCheckBox4().Enabled = False
+                ApplicationHost.GetForms().Hauptform().GetCheckBox4().Enabled = False
 
                 If MLastgangimport._loadProfiles(index).WaterDemand > 0 Then
 
-                    ApplicationHost.GetForms().kzr().GetCheckBox4().Visible = True
+                    ApplicationHost.GetForms().Hauptform().GetCheckBox4().Visible = True
 
-                    ApplicationHost.GetForms().kzr().GetCheckBox4().Checked = True
+                    ApplicationHost.GetForms().Hauptform().GetCheckBox4().Checked = True
 
                 Else
 
-                    ApplicationHost.GetForms().kzr().GetCheckBox4().Visible = False
+                    ApplicationHost.GetForms().Hauptform().GetCheckBox4().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().kzr().GetCheckBox4().Enabled = True
+                ApplicationHost.GetForms().Hauptform().GetCheckBox4().Enabled = True
 
-                ApplicationHost.GetForms().kzr().GetFirstCheckBox().Enabled = False
+                ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Enabled = False
 
                 If MLastgangimport._loadProfiles(index).kaeltebedarf > 0 Then
 
-                    ApplicationHost.GetForms().kzr().GetFirstCheckBox().Visible = True
+                    ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Visible = True
 
-                    ApplicationHost.GetForms().kzr().GetFirstCheckBox().Checked = True
+                    ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Checked = True
 
                 Else
 
-                    ApplicationHost.GetForms().kzr().GetFirstCheckBox().Visible = False
+                    ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().kzr().GetFirstCheckBox().Enabled = True
+                ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Enabled = True
 
 
-                ApplicationHost.GetForms().kzr().__naad3c2b7129c827add06c9eb().Enabled = False
+                ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Enabled = False
 
                 ' This box is shown only while at least one series is ticked.
-                If ApplicationHost.GetForms().kzr().GetOptionCheckBox().Checked Or ApplicationHost.GetForms().kzr().GetCheckBox4().Checked Or ApplicationHost.GetForms().kzr().GetFirstCheckBox().Checked Then
+                If ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Checked Or ApplicationHost.GetForms().Hauptform().GetCheckBox4().Checked Or ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Checked Then
 
-                    ApplicationHost.GetForms().kzr().__naad3c2b7129c827add06c9eb().Visible = True
+                    ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Visible = True
 
                 Else
 
-                    ApplicationHost.GetForms().kzr().__naad3c2b7129c827add06c9eb().Visible = False
+                    ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().kzr().__naad3c2b7129c827add06c9eb().Enabled = True
+                ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Enabled = True
 
-                ChartRenderer.ConfigureLineChart(Not (ApplicationHost.GetForms().kzr().__naad3c2b7129c827add06c9eb().Checked), ApplicationHost.GetForms().kzr().GetOptionCheckBox().Checked, ApplicationHost.GetForms().kzr().GetCheckBox4().Checked, ApplicationHost.GetForms().kzr().GetFirstCheckBox().Checked, ApplicationHost.GetForms().kzr().__na616a9aa1aad50ac6c24fecd())
+                ChartRenderer.ConfigureLineChart(Not (ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Checked), ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Checked, ApplicationHost.GetForms().Hauptform().GetCheckBox4().Checked, ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Checked, ApplicationHost.GetForms().Hauptform().__na616a9aa1aad50ac6c24fecd())
 
         End Select
 
@@ -1080,7 +1080,7 @@ Module MSenken
 
         Dim position As Integer
 
-        With ApplicationHost.GetForms().kzr().GetSecondaryListView()
+        With ApplicationHost.GetForms().Hauptform().GetSecondaryListView()
 
             .Clear()
             .Columns.Clear()
@@ -1117,7 +1117,7 @@ Module MSenken
 
         End With
 
-        With ApplicationHost.GetForms().kzr().GetSecondListView()
+        With ApplicationHost.GetForms().Hauptform().GetSecondListView()
 
             .Clear()
             .Columns.Clear()
@@ -1153,7 +1153,7 @@ Module MSenken
 
         End With
 
-        With ApplicationHost.GetForms().kzr().GetItemListView()
+        With ApplicationHost.GetForms().Hauptform().GetItemListView()
 
             .Clear()
             .Columns.Clear()
@@ -1231,7 +1231,7 @@ Module MSenken
 
                     For position = 1 To DemandCalculator.BuildingTypeCount
 
-                        .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).bpp(FormTextLoader.StepCounter))
+                        .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).Codes(FormTextLoader.StepCounter))
 
                     Next
 
@@ -1239,7 +1239,7 @@ Module MSenken
 
                     For position = 1 To DemandCalculator.BuildingTypeCount
 
-                        .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).bpu)
+                        .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).Description)
 
                     Next
 
@@ -1258,15 +1258,15 @@ Module MSenken
 
                         For position = 1 To DemandCalculator.BuildingTypeCount
 
-                            If DemandCalculator.BuildingTypes(position).bpq = True Then
+                            If DemandCalculator.BuildingTypes(position).IsDefault = True Then
 
                                 If CurrentProfile.IsNewBuilding = False Then
 
-                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).bpp(FormTextLoader.StepCounter))
+                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).Codes(FormTextLoader.StepCounter))
 
                                 ElseIf CurrentProfile.IsNewBuilding = True Then
 
-                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).bpu)
+                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).Description)
 
                                 End If
 
@@ -1278,15 +1278,15 @@ Module MSenken
 
                         For position = 1 To DemandCalculator.BuildingTypeCount
 
-                            If DemandCalculator.BuildingTypes(position).bpq = False Then
+                            If DemandCalculator.BuildingTypes(position).IsDefault = False Then
 
                                 If CurrentProfile.IsNewBuilding = False Then
 
-                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).bpp(FormTextLoader.StepCounter))
+                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).Codes(FormTextLoader.StepCounter))
 
                                 ElseIf CurrentProfile.IsNewBuilding = True Then
 
-                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).bpu)
+                                    .MethodCombo().Items.Add(DemandCalculator.BuildingTypes(position).Description)
 
                                 End If
 
@@ -1415,11 +1415,11 @@ Module MSenken
 
             reader.Close()
 
-            ApplicationHost.GetForms().kzm().GetDurationUnitLabel().Text = DatabaseLoader.MonthlyRecords(stationIndex).bme
-            ApplicationHost.GetForms().kzm().__nfaa6e924dcaed02916631f4e().SelectedItem = DatabaseLoader.MonthlyRecords(stationIndex).bme
+            ApplicationHost.GetForms().kzm().GetDurationUnitLabel().Text = DatabaseLoader.MonthlyRecords(stationIndex).Name
+            ApplicationHost.GetForms().kzm().__nfaa6e924dcaed02916631f4e().SelectedItem = DatabaseLoader.MonthlyRecords(stationIndex).Name
 
             ' The accepted code becomes the default for the first new profile.
-            FormDataStore.Parameters(0).caj = postalCode
+            FormDataStore.Parameters(0).ProjectName = postalCode
 
         Catch ex As Exception
 
@@ -1529,7 +1529,7 @@ Module MSenken
 
             MWaerme.AccumulateHourlyLoads()
 
-            With ApplicationHost.GetForms().kzr()
+            With ApplicationHost.GetForms().Hauptform()
 
                 .GetOptionCheckBox().Enabled = False
 

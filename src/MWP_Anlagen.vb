@@ -512,7 +512,7 @@ Module MWP_Anlagen
 
                         .name = CALDEFEN_Waermepumpe.PumpList(pumpIndex).name
                         .hersteller = CALDEFEN_Waermepumpe.PumpList(pumpIndex).hersteller
-                        .art = CALDEFEN_Waermepumpe.PumpList(pumpIndex).art
+                        .art = CALDEFEN_Waermepumpe.PumpList(pumpIndex).Kind
                         .macht_warmwasser = CALDEFEN_Waermepumpe.PumpList(pumpIndex).macht_warmwasser
                         .macht_ht = CALDEFEN_Waermepumpe.PumpList(pumpIndex).macht_ht
                         .heiz_atempmin = CALDEFEN_Waermepumpe.PumpList(pumpIndex).heiz_atempmin
@@ -530,11 +530,11 @@ Module MWP_Anlagen
                         .heizstableistung = CALDEFEN_Waermepumpe.PumpList(pumpIndex).heizstableistung
                         .modulierbarbis = CALDEFEN_Waermepumpe.PumpList(pumpIndex).modulierbarbis
                         .thleistung = CALDEFEN_Waermepumpe.PumpList(pumpIndex).thleistung
-                        .cop = CALDEFEN_Waermepumpe.PumpList(pumpIndex).cop
+                        .cop = CALDEFEN_Waermepumpe.PumpList(pumpIndex).CoefficientOfPerformance
                         .coleistung = CALDEFEN_Waermepumpe.PumpList(pumpIndex).coleistung
-                        .eer = CALDEFEN_Waermepumpe.PumpList(pumpIndex).eer
+                        .eer = CALDEFEN_Waermepumpe.PumpList(pumpIndex).CoolingEfficiency
                         .wanzahlmess = CALDEFEN_Waermepumpe.PumpList(pumpIndex).wanzahlmess
-                        .kanzahlmess = CALDEFEN_Waermepumpe.PumpList(pumpIndex).kanzahlmess
+                        .kanzahlmess = CALDEFEN_Waermepumpe.PumpList(pumpIndex).CoolingMeasurementCount
                         ' Arrays are reference types, so wmess, kmess and the detail arrays are
                         ' shared with PumpList, not copied. Changing a point through either side
                         ' changes both.
@@ -647,7 +647,7 @@ annicomm:
     Public Function CalculateHeatOutput(ByVal plantIndex As Long, ByVal moduleIndex As Integer, ByVal timeStep As Integer, ByVal period As Integer, ByVal flowTemperature As Double, ByVal hotWater As Boolean) As Double
         Dim distances() As Double
         ReDim distances(HeatPumps(plantIndex).einzelmodule(moduleIndex).wanzahlmess)
-        Dim outsideTemperature As Double = FormDataStore.Parameters(0).cfd(timeStep)
+        Dim outsideTemperature As Double = FormDataStore.Parameters(0).ResultSeriesA(timeStep)
 
         If Not hotWater Then
             If outsideTemperature > HeatPumps(plantIndex).einzelmodule(moduleIndex).heiz_atempmax Then
@@ -719,7 +719,7 @@ annicomm:
 
         Dim distances() As Double
         ReDim distances(HeatPumps(plantIndex).einzelmodule(moduleIndex).wanzahlmess)
-        Dim outsideTemperature As Double = FormDataStore.Parameters(0).cfd(timeStep)
+        Dim outsideTemperature As Double = FormDataStore.Parameters(0).ResultSeriesA(timeStep)
 
 
 
@@ -782,7 +782,7 @@ annicomm:
 
         Dim distances() As Double
         ReDim distances(HeatPumps(plantIndex).einzelmodule(moduleIndex).kanzahlmess)
-        Dim outsideTemperature As Double = FormDataStore.Parameters(0).cfd(timeStep)
+        Dim outsideTemperature As Double = FormDataStore.Parameters(0).ResultSeriesA(timeStep)
 
 
         If outsideTemperature > HeatPumps(plantIndex).einzelmodule(moduleIndex).co_atempmax Then
@@ -831,7 +831,7 @@ annicomm:
 
         Dim distances() As Double
         ReDim distances(HeatPumps(plantIndex).einzelmodule(moduleIndex).kanzahlmess)
-        Dim outsideTemperature As Double = FormDataStore.Parameters(0).cfd(timeStep)
+        Dim outsideTemperature As Double = FormDataStore.Parameters(0).ResultSeriesA(timeStep)
 
         If HeatPumps(plantIndex).einzelmodule(moduleIndex).tempmess_eer(outsideTemperature * 10 + 500, flowTemperature * 10) > 0 Then
             Return HeatPumps(plantIndex).einzelmodule(moduleIndex).tempmess_eer(outsideTemperature * 10 + 500, flowTemperature * 10)

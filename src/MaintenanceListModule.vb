@@ -59,7 +59,7 @@ Module MaintenanceListModule
                     ' For example, 100 stored with a site rate of 0.5 and a selected rate of 2.0
                     ' loads as 400. The step is skipped when both sites match, so those values
                     ' keep their stored digits.
-                    CostItems(index).kosten(0) *= CatalogLoader.Entries(CatalogLoader.SelectedIndex).waehrungskurs / CatalogLoader.Entries(siteId).waehrungskurs
+                    CostItems(index).kosten(0) *= CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price / CatalogLoader.Entries(siteId).Price
                 End If
 
                 'bez
@@ -129,7 +129,7 @@ Module MaintenanceListModule
                     ' Same conversion as for the cost items: the cost is multiplied by
                     ' rate(selected) / rate(own site). It is skipped when the row belongs to the
                     ' selected site.
-                    HourItems(index).kosten(0) *= CatalogLoader.Entries(CatalogLoader.SelectedIndex).waehrungskurs / CatalogLoader.Entries(siteId).waehrungskurs
+                    HourItems(index).kosten(0) *= CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price / CatalogLoader.Entries(siteId).Price
                 End If
 
                 'bez
@@ -190,10 +190,10 @@ Module MaintenanceListModule
                 list.Items.Add(CostItems(i).bezeichnung)
                 ' The currency mode chooses between two format strings, and the site's currency
                 ' text is appended to either one.
-                If CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrungsmodus = False Then
-                    list.Items(list.Items.Count - 1).SubItems.Add(Format(CostItems(i).kosten(0), getactcurr_noabk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrung))
-                ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrungsmodus = True Then
-                    list.Items(list.Items.Count - 1).SubItems.Add(Format(CostItems(i).kosten(0), getactcurr_abk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrung))
+                If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
+                    list.Items(list.Items.Count - 1).SubItems.Add(Format(CostItems(i).kosten(0), getactcurr_noabk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
+                ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = True Then
+                    list.Items(list.Items.Count - 1).SubItems.Add(Format(CostItems(i).kosten(0), getactcurr_abk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 End If
                 list.Items(list.Items.Count - 1).SubItems.Add(i)
                 If ModuleCount > 1 Then
@@ -221,7 +221,7 @@ Module MaintenanceListModule
             list = Nothing
         End If
         ' The total is written even when the list is empty. It then shows 0.
-        TotalLabel.Text = StringResources.TotalPrefix(FormTextLoader.StepCounter) & Format(CalculateListTotal(1), getactcurr_abk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrung)
+        TotalLabel.Text = StringResources.TotalPrefix(FormTextLoader.StepCounter) & Format(CalculateListTotal(1), getactcurr_abk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
         ListReady = True
     End Sub
 
@@ -291,10 +291,10 @@ Module MaintenanceListModule
                 End Select
 
                 list.Items(list.Items.Count - 1).SubItems.Add(Format(HourItems(i).ausfalldauer, StringTable2.GetString(643491192)))
-                If CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrungsmodus = False Then
-                    list.Items(list.Items.Count - 1).SubItems.Add(Format(HourItems(i).kosten(0), StringTable2.GetString(643491159) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrung))
-                ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrungsmodus = True Then
-                    list.Items(list.Items.Count - 1).SubItems.Add(Format(HourItems(i).kosten(0), StringTable2.GetString(643491176) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrung))
+                If CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = False Then
+                    list.Items(list.Items.Count - 1).SubItems.Add(Format(HourItems(i).kosten(0), StringTable2.GetString(643491159) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
+                ElseIf CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive = True Then
+                    list.Items(list.Items.Count - 1).SubItems.Add(Format(HourItems(i).kosten(0), StringTable2.GetString(643491176) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 End If
                 list.Items(list.Items.Count - 1).SubItems.Add(i)
 
@@ -446,7 +446,7 @@ Module MaintenanceListModule
                 form.pnlEndHours.Enabled = form.chkEndHours.Checked
                 form.pnlEndValue.Enabled = form.chkEndValue.Checked
 
-                form.txtMode.Text = "1"
+                form.txtMode.Text = "2"
             End If
             form.txtDescription.SelectAll()
             ' ShowDialog is modal, so this call returns only after the form is hidden or closed.
@@ -537,11 +537,11 @@ Module MaintenanceListModule
                         duration = CLng(CDbl(form.txtDuration.Text))
                     Else
                         abbruch = True
-                        MsgBox(StringResources.ErrorDuration(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                        MsgBox(StringResources.ErrorDuration(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                     End If
                 Else
                     abbruch = True
-                    MsgBox(StringResources.ErrorDuration(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.ErrorDuration(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 End If
             End If
 
@@ -553,7 +553,7 @@ Module MaintenanceListModule
                     ' still the entered value, in years for kind 3, because the conversion to
                     ' hours comes later.
                     If HourItems(index).ausfalldauer * 10 > duration And form.cboKind.SelectedIndex <> 2 Then 'wenn mehr als 10% ausfall und kein neubaumodul -> nachfragen
-                        If MsgBox(StringResources.DowntimeQuestion1(FormTextLoader.StepCounter) & vbCrLf & Format(duration, "0") & vbCrLf & StringResources.DowntimeQuestion2(FormTextLoader.StepCounter) & vbCrLf & Format(HourItems(index).ausfalldauer, "0") & vbCrLf & StringResources.DowntimeQuestion3(FormTextLoader.StepCounter), MsgBoxStyle.Question + MsgBoxStyle.YesNo, ApplicationHost.GetForms().MainForm.Text) = MsgBoxResult.No Then
+                        If MsgBox(StringResources.DowntimeQuestion1(FormTextLoader.StepCounter) & vbCrLf & Format(duration, "0") & vbCrLf & StringResources.DowntimeQuestion2(FormTextLoader.StepCounter) & vbCrLf & Format(HourItems(index).ausfalldauer, "0") & vbCrLf & StringResources.DowntimeQuestion3(FormTextLoader.StepCounter), MsgBoxStyle.Question + MsgBoxStyle.YesNo, ApplicationHost.GetForms().Hauptform.Text) = MsgBoxResult.No Then
                             If isNew Then
                                 ' Answering No drops the slot appended for a new entry and leaves
                                 ' the dialog open.
@@ -565,7 +565,7 @@ Module MaintenanceListModule
                     End If
                 Else
                     abbruch = True
-                    MsgBox(StringResources.ErrorDowntime(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.ErrorDowntime(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 End If
             End If
             If IsNumeric(form.txtCost.Text) Then
@@ -573,7 +573,7 @@ Module MaintenanceListModule
                 HourItems(index).kosten(0) = CDbl(form.txtCost.Text)
             Else
                 abbruch = True
-                MsgBox(StringResources.ErrorCost(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringResources.ErrorCost(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             End If
 
             HourItems(index).beendet_bh_aktiv = form.chkEndHours.Checked
@@ -582,7 +582,7 @@ Module MaintenanceListModule
                     HourItems(index).beendet_bh_wert = CInt(form.txtEndHours.Text)
                 Else
                     abbruch = True
-                    MsgBox(StringResources.ErrorEndHours(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.ErrorEndHours(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 End If
             End If
             HourItems(index).beendet_j_aktiv = form.chkEndValue.Checked
@@ -591,7 +591,7 @@ Module MaintenanceListModule
                     HourItems(index).beendet_j_wert = CDbl(form.txtEndValue.Text)
                 Else
                     abbruch = True
-                    MsgBox(StringResources.ErrorEndValue(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.ErrorEndValue(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 End If
             End If
             'laufzeit
@@ -608,7 +608,7 @@ Module MaintenanceListModule
                 ' Rejects durations that are still below one hour after the year conversion.
                 If HourItems(index).stunden < 1 Then
                     abbruch = True
-                    MsgBox(StringResources.ErrorDuration(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                    MsgBox(StringResources.ErrorDuration(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 End If
             End If
             'übernahme
@@ -655,7 +655,7 @@ Module MaintenanceListModule
             CostItems(index).kosten(0) = CDbl(form.txtCost.Text)
         Else
             abort = True
-            MsgBox(StringResources.ErrorCost(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+            MsgBox(StringResources.ErrorCost(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
         End If
 
         'pruefen
@@ -863,7 +863,7 @@ Module MaintenanceListModule
                 Case 1 'wartung
                     ' Only the cost list shows a total, so only this case refreshes the label.
                     CostItems(index).aktiviert = isChecked
-                    lbl.Text = StringResources.TotalPrefix(FormTextLoader.StepCounter) & Format(CalculateListTotal(1), getactcurr_abk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).be_waehrung)
+                    lbl.Text = StringResources.TotalPrefix(FormTextLoader.StepCounter) & Format(CalculateListTotal(1), getactcurr_abk & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 Case 2
                     HourItems(index).aktiviert = isChecked
             End Select

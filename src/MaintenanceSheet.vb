@@ -31,28 +31,28 @@ Module MaintenanceSheet
     Sub FillDetailsView(ByVal aktion As Boolean)
         Dim ursprung_typ As Integer
         If aktion = False Then
-            kopie_str_laengen = ReadSelectedKeys(ApplicationHost.GetForms().Form1.lv_Anlagen)
-            kopie_str_id = ReadSelectedIndexes(ApplicationHost.GetForms().Form1.lv_Anlagen)
+            kopie_str_laengen = ReadSelectedKeys(ApplicationHost.GetForms().Hauptform.GetDetailListView())
+            kopie_str_id = ReadSelectedIndexes(ApplicationHost.GetForms().Hauptform.GetDetailListView())
             Dim s As Integer = 1
             For i = s To UBound(kopie_str_id)
                 If i = 1 Then
                     ursprung_typ = PlantRecordStore.Records(kopie_str_id(i)).TypeIndex
                 Else
                     If PlantRecordStore.Records(kopie_str_id(i)).TypeIndex <> ursprung_typ Then
-                        MsgBox(StringResources.MsgTypeMismatch(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Form1.Text)
+                        MsgBox(StringResources.MsgTypeMismatch(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                         Exit Sub
                     End If
                 End If
             Next
             For i = s To UBound(kopie_str_id)
                 If PlantRecordStore.Records(kopie_str_id(i)).RevisionLevel > 1 Then
-                    MsgBox(StringResources.MsgAlreadyCombined(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Form1.Text)
+                    MsgBox(StringResources.MsgAlreadyCombined(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                     Exit Sub
                 End If
             Next
         End If
 
-        Dim lv As ListView = ApplicationHost.GetForms().Form3.lv_kopieren
+        Dim lv As ListView = ApplicationHost.GetForms().FGesamtanlagePrio.ListView1
         lv.Clear()
         If lv.Columns.Count = 0 Then
             lv.Columns.Clear()
@@ -83,7 +83,7 @@ Module MaintenanceSheet
             lv.Items(lv.Items.Count - 1).SubItems.Add(Format(PlantRecordStore.Records(kopie_str_id(i)).SecondMeasure, StringTable2.GetText(643488106)))
             lv.Items(lv.Items.Count - 1).SubItems.Add(Format(PlantRecordStore.Records(kopie_str_id(i)).FirstPercent, StringTable2.GetText(643492303)))
             lv.Items(lv.Items.Count - 1).SubItems.Add(Format(PlantRecordStore.Records(kopie_str_id(i)).SecondPercent, StringTable2.GetText(643492303)))
-            lv.Items(lv.Items.Count - 1).SubItems.Add(Format(PlantRecordStore.Records(kopie_str_id(i)).RatioValue, StringTable2.GetText(643492303)))
+            lv.Items(lv.Items.Count - 1).SubItems.Add(Format(PlantRecordStore.Records(kopie_str_id(i)).SharePercent, StringTable2.GetText(643492303)))
             lv.Items(lv.Items.Count - 1).SubItems.Add(PlantRecordStore.Records(kopie_str_id(i)).Description)
             lv.Items(lv.Items.Count - 1).SubItems.Add(kopie_str_laengen(i))
         Next
@@ -115,7 +115,7 @@ Module MaintenanceSheet
         End If
         lv = Nothing
         If aktion = False Then
-            ApplicationHost.GetForms().Form3.ShowDialog()
+            ApplicationHost.GetForms().FGesamtanlagePrio.ShowDialog()
         End If
 
 
@@ -178,7 +178,7 @@ Module MaintenanceSheet
                         .FirstPercent = Convert.ToSingle(stminireader.GetDecimal(6) / 100)
                         .SecondPercent = Convert.ToSingle(stminireader.GetDecimal(7) / 100)
 
-                        .RatioValue = Convert.ToSingle(stminireader.GetDecimal(14))
+                        .SharePercent = Convert.ToSingle(stminireader.GetDecimal(14))
                         .Description = stminireader.GetString(15)
                         .RemarkOne = stminireader.GetString(18)
                         .RemarkTwo = stminireader.GetString(19)
@@ -299,7 +299,7 @@ Module MaintenanceSheet
                     gesamt.Name = gesamt.Name & .Name & StringTable2.GetText(643498895)
                 End If
                 If .TypeIndex <> gesamt.TypeIndex Then
-                    MsgBox(StringResources.MsgCombineTypeMismatch(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Form1.Text)
+                    MsgBox(StringResources.MsgCombineTypeMismatch(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                     Exit Sub
                 End If
                 If .Description <> gesamt.Description Then
@@ -314,7 +314,7 @@ Module MaintenanceSheet
                     summe_t += .SecondMeasure / .SecondPercent
                 End If
                 gesamt.CategoryCode = FormDataStore.State.CategoryCode
-                min_wert = Math.Min(min_wert, .SecondMeasure * .RatioValue)
+                min_wert = Math.Min(min_wert, .SecondMeasure * .SharePercent)
             End With
         Next
         If summe_k > 0 Then
@@ -327,7 +327,7 @@ Module MaintenanceSheet
         Else
             gesamt.SecondPercent = 0
         End If
-        gesamt.RatioValue = CSng(min_wert / gesamt.SecondMeasure)
+        gesamt.SharePercent = CSng(min_wert / gesamt.SecondMeasure)
         If unterschiedlich Then
             gesamt.GroupId = 37
             gesamt.Description = CStr(ManufacturerList.Manufacturers(37).name(FormTextLoader.StepCounter))
@@ -388,7 +388,7 @@ Module MaintenanceSheet
                 Replace(0, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                 0 & StringTable2.GetText(643497360) &
                 gesamt.CategoryCode & StringTable2.GetText(643497360) &
-                Replace(gesamt.RatioValue, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
+                Replace(gesamt.SharePercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                 gesamt.Description & StringTable2.GetText(643497360) &
                 CStr(gebuehr_2013) & StringTable2.GetText(643497360) &
                 CStr(zuschuss_2013) & StringTable2.GetText(643497360) &
@@ -431,7 +431,7 @@ Module MaintenanceSheet
                         Replace(.FirstPercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                         Replace(.SecondPercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                         0 & StringTable2.GetText(643497360) &
-                        Replace(.RatioValue, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
+                        Replace(.SharePercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                         .Name & StringTable2.GetText(643497360) &
                         CByte(.FlagOne) & StringTable2.GetText(643497360) &
                         str_leistung(iniobjektnr) & StringTable2.GetText(643493286)
@@ -481,32 +481,32 @@ Module MaintenanceSheet
         End Try
 
 
-        If ApplicationHost.GetForms().Form1.cb_varianten.SelectedIndex = 1 Then
+        If ApplicationHost.GetForms().Hauptform.GetPeriodComboBox().SelectedIndex = 1 Then
             PlantRecordStore.LoadEntries(1)
             PlantRecordStore.RefreshListView()
         Else
-            ApplicationHost.GetForms().Form1.cb_varianten.SelectedIndex = 1
+            ApplicationHost.GetForms().Hauptform.GetPeriodComboBox().SelectedIndex = 1
         End If
-        MsgBox(StringResources.MsgCombinedPrefix(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & gesamt.Name & StringTable2.GetText(643501423) & StringResources.MsgCombinedSuffix(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Form1.Text)
+        MsgBox(StringResources.MsgCombinedPrefix(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & gesamt.Name & StringTable2.GetText(643501423) & StringResources.MsgCombinedSuffix(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform.Text)
 
     End Sub
 
 
     Sub ConfirmAndProcessSelected()
         Dim kopie_ziel_fkts As String = String.Empty
-        Dim ursprung_fkt_id_neu() As Long = ReadSelectedKeys(ApplicationHost.GetForms().Form1.lv_Anlagen)
-        Dim ziel_fkt_id_neu() As Long = ReadSelectedIndexes(ApplicationHost.GetForms().Form1.lv_Anlagen)
+        Dim ursprung_fkt_id_neu() As Long = ReadSelectedKeys(ApplicationHost.GetForms().Hauptform.GetDetailListView())
+        Dim ziel_fkt_id_neu() As Long = ReadSelectedIndexes(ApplicationHost.GetForms().Hauptform.GetDetailListView())
 
         For i = 1 To UBound(ziel_fkt_id_neu)
             kopie_ziel_fkts = kopie_ziel_fkts & StringTable2.GetText(643553676) & PlantRecordStore.Records(ziel_fkt_id_neu(i)).Name
         Next
-        If MsgBox(StringResources.MsgConfirmDelete(FormTextLoader.StepCounter) & kopie_ziel_fkts, MsgBoxStyle.YesNo, ApplicationHost.GetForms().Form1.Text) = MsgBoxResult.Yes Then
+        If MsgBox(StringResources.MsgConfirmDelete(FormTextLoader.StepCounter) & kopie_ziel_fkts, MsgBoxStyle.YesNo, ApplicationHost.GetForms().Hauptform.Text) = MsgBoxResult.Yes Then
         Else : Exit Sub
         End If
         For i = 1 To UBound(ursprung_fkt_id_neu)
             PlantRecordStore.DeleteEntry(ursprung_fkt_id_neu(i), False)
         Next
-        MsgBox(StringResources.MsgDeleted(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Form1.Text)
+        MsgBox(StringResources.MsgDeleted(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform.Text)
     End Sub
 
 #End Region
@@ -516,7 +516,7 @@ Module MaintenanceSheet
     Sub FillSummaryView()
         '1.daten holen
         LoadSummaries()
-        Dim lv As ListView = ApplicationHost.GetForms().Form2.lv_module
+        Dim lv As ListView = ApplicationHost.GetForms().FMeineBHKWDetails.ListView1
         lv.Clear()
         If lv.Columns.Count = 0 Then
             lv.Columns.Clear()
@@ -571,7 +571,7 @@ Module MaintenanceSheet
         Dim z As Integer
         Dim kon As New SQLiteConnection
         Dim com As New SQLiteCommand
-        ApplicationHost.GetForms().Form2.chk_module.Checked = False
+        ApplicationHost.GetForms().FMeineBHKWDetails.chk_module.Checked = False
         kon.ConnectionString = Utilities2.TimeText
         Try
             kon.Open()
@@ -600,9 +600,9 @@ Module MaintenanceSheet
                         .FlagA = ucminireader.GetBoolean(6)
                         .CountC = ucminireader.GetInt32(7)
                         If .CountC > 0 Then
-                            ApplicationHost.GetForms().Form2.chk_module.Checked = True
+                            ApplicationHost.GetForms().FMeineBHKWDetails.chk_module.Checked = True
                         End If
-                        ApplicationHost.GetForms().Form2.btn_module.Enabled = True
+                        ApplicationHost.GetForms().FMeineBHKWDetails.btn_module.Enabled = True
 
                     End With
 
@@ -617,11 +617,11 @@ Module MaintenanceSheet
                     .LoadB(0) = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).SecondMeasure
                     .EnergyA = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).FirstPercent
                     .EnergyB = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).SecondPercent
-                    .ValueF = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).RatioValue
+                    .ValueF = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).SharePercent
                     .Label = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).Name
                     .FlagA = PlantRecordStore.Records(PlantRecordStore.SelectedIndex).FlagOne
-                    ApplicationHost.GetForms().Form2.chk_module.Checked = False
-                    ApplicationHost.GetForms().Form2.btn_module.Enabled = False
+                    ApplicationHost.GetForms().FMeineBHKWDetails.chk_module.Checked = False
+                    ApplicationHost.GetForms().FMeineBHKWDetails.btn_module.Enabled = False
                 End With
             End If
         Catch ex As Exception

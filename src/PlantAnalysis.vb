@@ -36,8 +36,8 @@ Module PlantAnalysis
             ' et(17) generation for the hour.
             For unit = 1 To CALDEFEN_Anlagen.CurrentPortfolio.anzahlanlagen
                 If CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).gruppe = 1 Then
-                    MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).et(11).erzeugung(year, hour)
-                    MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).et(17).erzeugung(year, hour)
+                    MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).EnergyFlows(11).erzeugung(year, hour)
+                    MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).EnergyFlows(17).erzeugung(year, hour)
                 End If
             Next
         Next
@@ -123,7 +123,7 @@ Module PlantAnalysis
     ''' </summary>
     Public Sub ReadCheckedItems()
         Dim i As Integer
-        With ApplicationHost.GetForms().GetHauptform().GetListView2()
+        With ApplicationHost.GetForms().Hauptform().GetListView2()
             For i = 1 To .Items.Count
                 PriceTable.Records(i).IsChecked = .Items(i - 1).Checked
             Next
@@ -165,9 +165,9 @@ Module PlantAnalysis
             ' Plants with projektnummer -1 are skipped when either box is checked.
             If Not MWP_Anlagen.PartTypes(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art).beruecksichtigt _
                 OrElse Not ManufacturerList.Manufacturers(MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer).beruecksichtigt _
-                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().GetHauptform().GetTemplatesCheckBox().Checked AndAlso MWP_Anlagen.HeatPumps(i).vorlage) _
-                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().GetHauptform().GetProjectsCheckBox().Checked AndAlso Not MWP_Anlagen.HeatPumps(i).vorlage) _
-                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer = -1 AndAlso (ApplicationHost.GetForms().GetHauptform().GetProjectsCheckBox().Checked Or ApplicationHost.GetForms().GetHauptform().GetTemplatesCheckBox().Checked)) Then
+                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().Hauptform().GetTemplatesCheckBox().Checked AndAlso MWP_Anlagen.HeatPumps(i).vorlage) _
+                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().Hauptform().GetProjectsCheckBox().Checked AndAlso Not MWP_Anlagen.HeatPumps(i).vorlage) _
+                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer = -1 AndAlso (ApplicationHost.GetForms().Hauptform().GetProjectsCheckBox().Checked Or ApplicationHost.GetForms().Hauptform().GetTemplatesCheckBox().Checked)) Then
                 MWP_Anlagen.HeatPumps(i).zurberechnung = False
                 remaining -= 1
             ElseIf MWP_Anlagen.HeatPumps(i).bereitsberechnet Then
@@ -176,10 +176,10 @@ Module PlantAnalysis
                 ' CheckBox5 a deckungsanteilkaelte of at least 1.
                 If MWP_Anlagen.HeatPumps(i).liste_betriebsstundenschnitt > 0 Then
                     MWP_Anlagen.HeatPumps(i).gewaehlt = True
-                    If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().GetHauptform().GetCheckBox42().Checked Then
+                    If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox42().Checked Then
                         MWP_Anlagen.HeatPumps(i).gewaehlt = False
                     End If
-                    If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().GetHauptform().GetCheckBox5().Checked Then
+                    If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox5().Checked Then
                         MWP_Anlagen.HeatPumps(i).gewaehlt = False
                     End If
                 End If
@@ -223,14 +223,14 @@ Module PlantAnalysis
             If remaining = 0 Then Exit Sub
 
             _calculating = True
-            ApplicationHost.GetForms().GetHauptform().GetGroupBox32().Enabled = False
+            ApplicationHost.GetForms().Hauptform().GetGroupBox32().Enabled = False
             Utilities2.SetFormStatus(False, False, String.Empty)
-            ApplicationHost.GetForms().GetHauptform().ProgressBar().Visible = True
-            ApplicationHost.GetForms().GetHauptform().ProgressBar().Minimum = 0
+            ApplicationHost.GetForms().Hauptform().ProgressBar().Visible = True
+            ApplicationHost.GetForms().Hauptform().ProgressBar().Minimum = 0
             ' Maximum and Value both scale by Utilities2.StatusCode, so the bar advances one plant
             ' step at a time.
-            ApplicationHost.GetForms().GetHauptform().ProgressBar().Maximum = remaining * Utilities2.StatusCode
-            ApplicationHost.GetForms().GetHauptform().ProgressBar().Value = 0
+            ApplicationHost.GetForms().Hauptform().ProgressBar().Maximum = remaining * Utilities2.StatusCode
+            ApplicationHost.GetForms().Hauptform().ProgressBar().Value = 0
             ' The first estimate assumes one second per plant, until a measured average replaces
             ' it.
             remainingSeconds = remaining * 1
@@ -240,31 +240,31 @@ Module PlantAnalysis
                 ' Checking RadioButton1 stops the loop before the next plant; DoEvents below lets
                 ' that click be handled during the run. Plants not reached keep bereitsberechnet
                 ' unset, so the next run simulates them.
-                If ApplicationHost.GetForms().GetHauptform().GetRadioButton1().Checked Then Exit For
+                If ApplicationHost.GetForms().Hauptform().GetRadioButton1().Checked Then Exit For
                 If MWP_Anlagen.HeatPumps(i).zurberechnung Then
                     calculated += 1
-                    ApplicationHost.GetForms().GetHauptform().GetTextBox12().Text = StringResources.TextCalculating(FormTextLoader.StepCounter) & calculated & StringTable2.GetString(643507116) & remaining & StringTable2.GetString(643553676) & StringResources.TextHeatPump(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name & StringResources.TextManufacturer(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.name & StringTable2.GetString(643507108) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).thleistung & StringTable2.GetString(643507102) & StringResources.TextRemaining(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & remainingSeconds \ 60 & StringTable2.GetString(643529776) & StringResources.TextMinutes(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & remainingSeconds Mod 60 & StringTable2.GetString(643529776) & StringResources.TextSeconds(FormTextLoader.StepCounter)
-                    ApplicationHost.GetForms().GetHauptform().ProgressBar().ToolTipText = StringResources.TextProgress(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & calculated & StringTable2.GetString(643507116) & remaining & StringResources.TextCurrent(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name
+                    ApplicationHost.GetForms().Hauptform().GetTextBox12().Text = StringResources.TextCalculating(FormTextLoader.StepCounter) & calculated & StringTable2.GetString(643507116) & remaining & StringTable2.GetString(643553676) & StringResources.TextHeatPump(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name & StringResources.TextManufacturer(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.name & StringTable2.GetString(643507108) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).thleistung & StringTable2.GetString(643507102) & StringResources.TextRemaining(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & remainingSeconds \ 60 & StringTable2.GetString(643529776) & StringResources.TextMinutes(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & remainingSeconds Mod 60 & StringTable2.GetString(643529776) & StringResources.TextSeconds(FormTextLoader.StepCounter)
+                    ApplicationHost.GetForms().Hauptform().ProgressBar().ToolTipText = StringResources.TextProgress(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & calculated & StringTable2.GetString(643507116) & remaining & StringResources.TextCurrent(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name
                     Application.DoEvents()
-                    PlantEnergyCalculator.SimulateAnnualBalance(i, Not ApplicationHost.GetForms().GetHauptform().GetSimplifiedCheckBox().Checked, True, MWP_Anlagen.HeatPumps(i).fuehrungsart)
+                    PlantEnergyCalculator.SimulateAnnualBalance(i, Not ApplicationHost.GetForms().Hauptform().GetSimplifiedCheckBox().Checked, True, MWP_Anlagen.HeatPumps(i).fuehrungsart)
 
                     ' The counts in subitem 1 of ListView2 (row art - 1) and ListView1 (the row
                     ' whose subitem 2 equals the manufacturer number) drop by one per finished
                     ' plant. Both must hold integer text for CInt.
-                    ApplicationHost.GetForms().GetHauptform().GetListView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().GetHauptform().GetListView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text) - 1)
-                    For row = 1 To ApplicationHost.GetForms().GetHauptform().GetListView1().Items.Count
-                        If CInt(ApplicationHost.GetForms().GetHauptform().GetListView1().Items(row - 1).SubItems(2).Text) = MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer Then
-                            ApplicationHost.GetForms().GetHauptform().GetListView1().Items(row - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().GetHauptform().GetListView1().Items(row - 1).SubItems(1).Text) - 1)
+                    ApplicationHost.GetForms().Hauptform().GetListView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().GetListView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text) - 1)
+                    For row = 1 To ApplicationHost.GetForms().Hauptform().GetListView1().Items.Count
+                        If CInt(ApplicationHost.GetForms().Hauptform().GetListView1().Items(row - 1).SubItems(2).Text) = MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer Then
+                            ApplicationHost.GetForms().Hauptform().GetListView1().Items(row - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().GetListView1().Items(row - 1).SubItems(1).Text) - 1)
                             Exit For
                         End If
                     Next
 
                     If MWP_Anlagen.HeatPumps(i).liste_betriebsstundenschnitt > 0 Then
                         MWP_Anlagen.HeatPumps(i).gewaehlt = True
-                        If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().GetHauptform().GetCheckBox42().Checked Then
+                        If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox42().Checked Then
                             MWP_Anlagen.HeatPumps(i).gewaehlt = False
                         End If
-                        If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().GetHauptform().GetCheckBox5().Checked Then
+                        If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox5().Checked Then
                             MWP_Anlagen.HeatPumps(i).gewaehlt = False
                         End If
                     End If
@@ -281,7 +281,7 @@ Module PlantAnalysis
                         End If
                     End If
 
-                    ApplicationHost.GetForms().GetHauptform().ProgressBar().Value = calculated * Utilities2.StatusCode
+                    ApplicationHost.GetForms().Hauptform().ProgressBar().Value = calculated * Utilities2.StatusCode
                     endTime = Now
                     ' DateDiff counts whole seconds. Example: 30 s after 3 of 10 plants gives 10 s
                     ' per plant and 70 s left, shown as 1 minute 10 seconds.
@@ -293,13 +293,13 @@ Module PlantAnalysis
 
             ' Restores the form once the loop ends, whether it ran to the end or was stopped by
             ' RadioButton1.
-            ApplicationHost.GetForms().GetHauptform().GetTextBox12().Text = LookupTableLoader.LookupTable(5, FormTextLoader.StepCounter)
-            ApplicationHost.GetForms().GetHauptform().ProgressBar().Visible = False
+            ApplicationHost.GetForms().Hauptform().GetTextBox12().Text = LookupTableLoader.LookupTable(5, FormTextLoader.StepCounter)
+            ApplicationHost.GetForms().Hauptform().ProgressBar().Visible = False
             ManufacturerList.RecalculateUnitCounts()
             AnlagenView.FillAnlagenListView()
             ManufacturerList.FillListView()
             Utilities2.ResetMainForm()
-            ApplicationHost.GetForms().GetHauptform().GetGroupBox32().Enabled = True
+            ApplicationHost.GetForms().Hauptform().GetGroupBox32().Enabled = True
             _calculating = False
         End If
     End Sub
@@ -313,11 +313,11 @@ Module PlantAnalysis
         Dim count As Integer
         ' The sorter is detached while rows are added, so the list is not re-sorted on every
         ' insert.
-        ApplicationHost.GetForms().GetHauptform().GetSelectionListView().ListViewItemSorter = Nothing
+        ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = Nothing
         _sorter = Nothing
         Dim column As Integer
         Dim i As Integer
-        With ApplicationHost.GetForms().GetHauptform().GetSelectionListView()
+        With ApplicationHost.GetForms().Hauptform().GetSelectionListView()
             ' ListView.Clear removes the columns as well as the items, so the header below is
             ' rebuilt on every call and follows the current wertkaelte.
             .Clear()
@@ -392,9 +392,9 @@ Module PlantAnalysis
                     .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).einzelmodule(0).coleistung * 1000, StringTable2.GetString(643506760)))
                     .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).gesamtjahresnutzungsgradgesamt, StringTable2.GetString(643506746)))
                     .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).gesamtjahresnutzungsgradgesamt * 1000, StringTable2.GetString(643506760)))
-                    .Items(count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(i).fuehrungsart).Texts(FormTextLoader.StepCounter))
-                    .Items(count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(i).fuehrungsart).Texts(FormTextLoader.StepCounter))
-                    .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).ersparnis, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                    .Items(count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(i).fuehrungsart).Labels(FormTextLoader.StepCounter))
+                    .Items(count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(i).fuehrungsart).Labels(FormTextLoader.StepCounter))
+                    .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).ersparnis, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                     ' Adding 500000000 keeps the key non-negative for savings above -500000000
                     ' while keeping their order. Example: savings of -200 give 499999800000.
                     .Items(count - 1).SubItems.Add(Format((MWP_Anlagen.HeatPumps(i).ersparnis + 500000000.0) * 1000, StringTable2.GetString(643506760)))
@@ -423,8 +423,8 @@ Module PlantAnalysis
                     End If
                     ' Switch-ons are shown per year, as liste_einschaltvorgaenge divided by
                     ' OperatingYears.
-                    .Items(count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(i).liste_einschaltvorgaenge / FormDataStore.Parameters(0).OperatingYears, StringTable2.GetString(643506924)))
-                    .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).liste_einschaltvorgaenge / FormDataStore.Parameters(0).OperatingYears * 1000, StringTable2.GetString(643506760)))
+                    .Items(count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(i).liste_einschaltvorgaenge / FormDataStore.Parameters(0).ObservationYears, StringTable2.GetString(643506924)))
+                    .Items(count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(i).liste_einschaltvorgaenge / FormDataStore.Parameters(0).ObservationYears * 1000, StringTable2.GetString(643506760)))
                     .Items(count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(i).bivalenzpunkt(0), StringTable2.GetString(643506910)))
                     ' Shifting by 100 and scaling by 10 keeps keys non-negative for values above
                     ' -100. Example: -15 gives 850.
@@ -537,12 +537,12 @@ Module PlantAnalysis
             .EndUpdate()
 
             _sorter = New ListViewItemSorter()
-            ApplicationHost.GetForms().GetHauptform().GetSelectionListView().ListViewItemSorter = _sorter
+            ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = _sorter
             ' 16 is the savings column. SortByColumn turns it into key column 17 and starts it
             ' descending.
             SortByColumn(16, True)
-            ApplicationHost.GetForms().GetHauptform().GetConfirmButton().Enabled = False
-            ApplicationHost.GetForms().GetHauptform().HelpButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().GetConfirmButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().HelpButton().Enabled = False
         End With
     End Sub
 
@@ -571,7 +571,7 @@ Module PlantAnalysis
                     _sorter.SetSortOrder(SortOrder.Descending)
             End Select
         End If
-        ApplicationHost.GetForms().GetHauptform().GetSelectionListView().Sort()
+        ApplicationHost.GetForms().Hauptform().GetSelectionListView().Sort()
     End Sub
 
     ''' <summary>
@@ -580,10 +580,10 @@ Module PlantAnalysis
     ''' appended. Every call re-sorts by savings, replacing any order the user chose.
     ''' </summary>
     Public Sub AddResultRow(ByVal plantIndex As Integer)
-        ApplicationHost.GetForms().GetHauptform().GetSelectionListView().ListViewItemSorter = Nothing
+        ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = Nothing
         _sorter = Nothing
         Dim column As Integer
-        With ApplicationHost.GetForms().GetHauptform().GetSelectionListView()
+        With ApplicationHost.GetForms().Hauptform().GetSelectionListView()
             .BeginUpdate()
             .Items.Add(CStr(MWP_Anlagen.HeatPumps(plantIndex).nummer))
             .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).nummer, StringTable2.GetString(643506796)))
@@ -599,9 +599,9 @@ Module PlantAnalysis
             .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(0).coleistung * 1000, StringTable2.GetString(643506760)))
             .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).gesamtjahresnutzungsgradgesamt, StringTable2.GetString(643506746)))
             .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).gesamtjahresnutzungsgradgesamt * 1000, StringTable2.GetString(643506760)))
-            .Items(.Items.Count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(plantIndex).fuehrungsart).Texts(FormTextLoader.StepCounter))
-            .Items(.Items.Count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(plantIndex).fuehrungsart).Texts(FormTextLoader.StepCounter))
-            .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).ersparnis, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+            .Items(.Items.Count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(plantIndex).fuehrungsart).Labels(FormTextLoader.StepCounter))
+            .Items(.Items.Count - 1).SubItems.Add(ControlDefaults.ControlInfos(MWP_Anlagen.HeatPumps(plantIndex).fuehrungsart).Labels(FormTextLoader.StepCounter))
+            .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).ersparnis, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
             .Items(.Items.Count - 1).SubItems.Add(Format((MWP_Anlagen.HeatPumps(plantIndex).ersparnis + 500000000.0) * 1000, StringTable2.GetString(643506760)))
             If MWP_Anlagen.HeatPumps(plantIndex).amortisation = 0 Then
                 .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).amortisation, StringResources.FormatNoPayback(FormTextLoader.StepCounter)))
@@ -624,8 +624,8 @@ Module PlantAnalysis
                 .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).deckungsanteilkaelte(0), StringTable2.GetString(643506936)))
                 .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).deckungsanteilkaelte(0) * 1000, StringTable2.GetString(643506760)))
             End If
-            .Items(.Items.Count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(plantIndex).liste_einschaltvorgaenge / FormDataStore.Parameters(0).OperatingYears, StringTable2.GetString(643506924)))
-            .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).liste_einschaltvorgaenge / FormDataStore.Parameters(0).OperatingYears * 1000, StringTable2.GetString(643506760)))
+            .Items(.Items.Count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(plantIndex).liste_einschaltvorgaenge / FormDataStore.Parameters(0).ObservationYears, StringTable2.GetString(643506924)))
+            .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).liste_einschaltvorgaenge / FormDataStore.Parameters(0).ObservationYears * 1000, StringTable2.GetString(643506760)))
             .Items(.Items.Count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(plantIndex).bivalenzpunkt(0), StringTable2.GetString(643506910)))
             .Items(.Items.Count - 1).SubItems.Add(Format((MWP_Anlagen.HeatPumps(plantIndex).bivalenzpunkt(0) + 100) * 10, StringTable2.GetString(643506760)))
             .Items(.Items.Count - 1).SubItems.Add(Chr(216) & StringTable2.GetString(643529776) & Format(MWP_Anlagen.HeatPumps(plantIndex).abschaltpunkt(0), StringTable2.GetString(643506910)))
@@ -732,15 +732,15 @@ Module PlantAnalysis
             .EndUpdate()
 
             _sorter = New ListViewItemSorter()
-            ApplicationHost.GetForms().GetHauptform().GetSelectionListView().ListViewItemSorter = _sorter
+            ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = _sorter
             SortByColumn(16, True)
-            ApplicationHost.GetForms().GetHauptform().GetConfirmButton().Enabled = False
-            ApplicationHost.GetForms().GetHauptform().HelpButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().GetConfirmButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().HelpButton().Enabled = False
         End With
     End Sub
 
     Public Function GetDefaultTab() As Byte
-        With ApplicationHost.GetForms().GetHauptform()
+        With ApplicationHost.GetForms().Hauptform()
             GetDefaultTab = 1
         End With
     End Function
@@ -758,22 +758,22 @@ Module PlantAnalysis
         Dim copyIndex As Long
         Dim mode As Integer
 
-        If FormDataStore.Parameters(0).ControlMode1 Then
+        If FormDataStore.Parameters(0).EnablePumpA Then
             modeCount += 1
         End If
-        If FormDataStore.Parameters(0).ControlMode2 Then
+        If FormDataStore.Parameters(0).EnablePumpB Then
             modeCount += 1
         End If
-        If FormDataStore.Parameters(0).ControlMode3 Then
+        If FormDataStore.Parameters(0).EnablePumpC Then
             modeCount += 1
         End If
-        If FormDataStore.Parameters(0).ControlMode4 Then
+        If FormDataStore.Parameters(0).EnablePumpD Then
             modeCount += 1
         End If
-        If FormDataStore.Parameters(0).ControlMode5 Then
+        If FormDataStore.Parameters(0).EnablePumpE Then
             modeCount += 1
         End If
-        If FormDataStore.Parameters(0).ControlMode6 Then
+        If FormDataStore.Parameters(0).EnablePumpF Then
             modeCount += 1
         End If
 
@@ -784,17 +784,17 @@ Module PlantAnalysis
         For mode = 1 To ControlDefaults.ControlCount
             Select Case mode
                 Case 1
-                    If Not FormDataStore.Parameters(0).ControlMode1 Then Continue For
+                    If Not FormDataStore.Parameters(0).EnablePumpA Then Continue For
                 Case 2
-                    If Not FormDataStore.Parameters(0).ControlMode2 Then Continue For
+                    If Not FormDataStore.Parameters(0).EnablePumpB Then Continue For
                 Case 3
-                    If Not FormDataStore.Parameters(0).ControlMode3 Then Continue For
+                    If Not FormDataStore.Parameters(0).EnablePumpC Then Continue For
                 Case 4
-                    If Not FormDataStore.Parameters(0).ControlMode4 Then Continue For
+                    If Not FormDataStore.Parameters(0).EnablePumpD Then Continue For
                 Case 5
-                    If Not FormDataStore.Parameters(0).ControlMode5 Then Continue For
+                    If Not FormDataStore.Parameters(0).EnablePumpE Then Continue For
                 Case 6
-                    If Not FormDataStore.Parameters(0).ControlMode6 Then Continue For
+                    If Not FormDataStore.Parameters(0).EnablePumpF Then Continue For
             End Select
 
             ' target Mod originalCount walks the original slots 1 to originalCount again for every
@@ -879,7 +879,7 @@ Module PlantAnalysis
                             ' Converts from the row's currency by multiplying by the selected rate
                             ' over the row's rate. Example: 100 at rate 1.0 with a selected rate
                             ' of 1.1 gives 110.
-                            MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).investdetail(counts(m)).kosten(year) *= CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate / CatalogLoader.Entries(currencyIndex).ExchangeRate)
+                            MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).investdetail(counts(m)).kosten(year) *= CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price / CatalogLoader.Entries(currencyIndex).Price)
                         End If
                         MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).investdetail(counts(m)).kosten(0) += MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).investdetail(counts(m)).kosten(year)
                         MWP_Anlagen.HeatPumps(CInt(plantIndex)).kosteninvest(year) += MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).investdetail(counts(m)).kosten(year)
@@ -952,7 +952,7 @@ Module PlantAnalysis
                     ReDim MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).wartungdetail(counts(m)).kosten(Utilities2.StatusCode)
                     MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).wartungdetail(counts(m)).kosten(0) = reader.GetDouble(2)
                     If Not CatalogLoader.SelectedIndex = currencyIndex Then
-                        MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).wartungdetail(counts(m)).kosten(0) *= CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate / CatalogLoader.Entries(currencyIndex).ExchangeRate)
+                        MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).wartungdetail(counts(m)).kosten(0) *= CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price / CatalogLoader.Entries(currencyIndex).Price)
                     End If
                     If Not reader.IsDBNull(3) Then
                         MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).wartungdetail(counts(m)).bezeichnung = reader.GetString(3)
@@ -1021,7 +1021,7 @@ Module PlantAnalysis
                     ReDim MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).generaldetail(counts(m)).kosten(Utilities2.StatusCode)
                     MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).generaldetail(counts(m)).kosten(0) = reader.GetDouble(2)
                     If Not CatalogLoader.SelectedIndex = currencyIndex Then
-                        MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).generaldetail(counts(m)).kosten(0) *= CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate / CatalogLoader.Entries(currencyIndex).ExchangeRate)
+                        MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).generaldetail(counts(m)).kosten(0) *= CDbl(CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price / CatalogLoader.Entries(currencyIndex).Price)
                     End If
                     If Not reader.IsDBNull(3) Then
                         MWP_Anlagen.HeatPumps(CInt(plantIndex)).einzelmodule(m).generaldetail(counts(m)).bezeichnung = reader.GetString(3)
@@ -1085,7 +1085,7 @@ Module PlantAnalysis
                 ' more start. This is in addition to any off-to-on change in the same hour.
                 For hour = 1 To 8760
                     If MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(m).eingeschaltet(CInt(hour), year) Then
-                        If MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(m).teilbetrieb(CInt(hour), year) / FormDataStore.Parameters(0).HourlyCapacity(CInt(hour)) < MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(m).modulierbarbis Then
+                        If MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(m).teilbetrieb(CInt(hour), year) / FormDataStore.Parameters(0).WeeklyProfile(CInt(hour)) < MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(m).modulierbarbis Then
                             MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(m).einschaltvorgaenge(year) += 1
                         End If
                     End If
@@ -1221,7 +1221,7 @@ Module PlantAnalysis
     ''' </summary>
     Public Function CalculateInvestCost(ByVal power As Double) As Decimal
         Dim baseCost As Decimal = CDec(3500 + (power * 1000) ^ 0.91)
-        Return Math.Round(baseCost, 2) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+        Return Math.Round(baseCost, 2) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
     End Function
 
     ''' <summary>
@@ -1230,7 +1230,7 @@ Module PlantAnalysis
     ''' </summary>
     Public Function CalculateMaintenanceCost(ByVal power As Double) As Decimal
         Dim baseCost As Decimal = CDec(100 + (power * 2.5) ^ 0.91)
-        Return Math.Round(baseCost, 2) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+        Return Math.Round(baseCost, 2) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
     End Function
 
     ''' <summary>

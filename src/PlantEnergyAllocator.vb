@@ -93,14 +93,14 @@ Module PlantEnergyAllocator
 
                                         .EnergyFlows(EU.wa).erzeugung(monat, konzept) += z * .basiskessel.warmwasser_leistung
                                         ' CO2 and cost follow fuel input, not heat output: z times
-                                        ' full-hour fuel use times the fuel's bbx or bbu(monat).
+                                        ' full-hour fuel use times the fuel's Reserve or Shares(monat).
                                         ' basiskessel.brennstoff indexes both PriceTable.Records
                                         ' and EnergyFlows, so carrier numbers must match price
                                         ' records.
-                                        .EnergyFlows(EU.co2).erzeugung(monat, konzept) += z * .basiskessel.warmwasser_brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).bbx
+                                        .EnergyFlows(EU.co2).erzeugung(monat, konzept) += z * .basiskessel.warmwasser_brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).Reserve
                                         .EnergyFlows(.basiskessel.brennstoff).verbrauch(monat, konzept) += z * .basiskessel.warmwasser_brennstoffeinsatzvollestunde
                                         .teilbetrieb(konzept, monat) += z
-                                        psx = z * .basiskessel.warmwasser_brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).bbu(monat)
+                                        psx = z * .basiskessel.warmwasser_brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).Shares(monat)
                                         .kosten(kk.harbeit, monat, konzept) += psx
                                         .EnergyFlows(EU.wa).aufwandkosten(monat, konzept) += psx
                                         waermesaldoww -= z * .basiskessel.warmwasser_leistung
@@ -150,10 +150,10 @@ Module PlantEnergyAllocator
                                         End If
 
                                         .EnergyFlows(EU.wh).erzeugung(monat, konzept) += z * .basiskessel.leistung
-                                        .EnergyFlows(EU.co2).erzeugung(monat, konzept) += z * .basiskessel.brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).bbx
+                                        .EnergyFlows(EU.co2).erzeugung(monat, konzept) += z * .basiskessel.brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).Reserve
                                         .EnergyFlows(.basiskessel.brennstoff).verbrauch(monat, konzept) += z * .basiskessel.brennstoffeinsatzvollestunde
                                         .teilbetrieb(konzept, monat) += z
-                                        psx = z * .basiskessel.brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).bbu(monat)
+                                        psx = z * .basiskessel.brennstoffeinsatzvollestunde * PriceTable.Records(.basiskessel.brennstoff).Shares(monat)
                                         .kosten(kk.harbeit, monat, konzept) += psx
                                         .EnergyFlows(EU.wh).aufwandkosten(monat, konzept) += psx
                                         waermesaldoheizung -= z * .basiskessel.leistung
@@ -206,22 +206,22 @@ Module PlantEnergyAllocator
                                         ' full operating electric power, and an active but idle
                                         ' boiler draws standby power. The CO2 factor always comes
                                         ' from Parameters(0), the price from Parameters(monat):
-                                        ' byj when the hour's aoq flag is set, otherwise byk.
+                                        ' ActiveFlowTemperature when the hour's aoq flag is set, otherwise ActiveReturnTemperature.
                                         If .teilbetrieb(konzept, monat) > 0 Then  'Pumpenansatz: Annahme: 8760 Stunden +
                                             .EnergyFlows(EU.el).verbrauch(monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb
-                                            .EnergyFlows(EU.co2).erzeugung(monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb * FormDataStore.Parameters(0).bzt
-                                            If LoadProfile.HourlyData(konzept, monat).aoq Then
-                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb * FormDataStore.Parameters(monat).byj
+                                            .EnergyFlows(EU.co2).erzeugung(monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb * FormDataStore.Parameters(0).PeakPower
+                                            If LoadProfile.HourlyData(konzept, monat).IsActive Then
+                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb * FormDataStore.Parameters(monat).ActiveFlowTemperature
                                             Else
-                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb * FormDataStore.Parameters(monat).byk
+                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestrombetrieb * FormDataStore.Parameters(monat).ActiveReturnTemperature
                                             End If
                                         Else
                                             .EnergyFlows(EU.el).verbrauch(monat, konzept) += .basiskessel.leistungsaufnahmestromstandby
-                                            .EnergyFlows(EU.co2).erzeugung(monat, konzept) += .basiskessel.leistungsaufnahmestromstandby * FormDataStore.Parameters(0).bzt
-                                            If LoadProfile.HourlyData(konzept, monat).aoq Then
-                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestromstandby * FormDataStore.Parameters(monat).byj
+                                            .EnergyFlows(EU.co2).erzeugung(monat, konzept) += .basiskessel.leistungsaufnahmestromstandby * FormDataStore.Parameters(0).PeakPower
+                                            If LoadProfile.HourlyData(konzept, monat).IsActive Then
+                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestromstandby * FormDataStore.Parameters(monat).ActiveFlowTemperature
                                             Else
-                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestromstandby * FormDataStore.Parameters(monat).byk
+                                                .kosten(kk.fupreis, monat, konzept) += .basiskessel.leistungsaufnahmestromstandby * FormDataStore.Parameters(monat).ActiveReturnTemperature
                                             End If
                                         End If
                                     End If

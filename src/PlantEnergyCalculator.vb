@@ -168,18 +168,18 @@ nachber:
             For u = 1 To CashflowLoader.ScheduleLength
                 With HeatPumps(e).zuschlag(u, z)
                     .Enabled = True
-                    .Count = CashflowLoader.Schedule(u, 1).ItemCount
+                    .Count = CashflowLoader.Schedule(u, 1).TrancheCount
                     ReDim .Items(.Count)
                     ' An entry is disabled when it has no items, when its category or funding kind
-                    ' is not allowed, or when the module's thleistung is not above MinOutput or
-                    ' exceeds MaxOutput. Example: MinOutput 10 and MaxOutput 50 admit outputs
+                    ' is not allowed, or when the module's thleistung is not above YieldB or
+                    ' exceeds Yield. Example: YieldB 10 and Yield 50 admit outputs
                     ' above 10 up to 50.
                     If .Count = 0 Then .Enabled = False
                     If CashflowLoader.Records(u).Category = 1 And FormDataStore.Parameters(0).AllowSubsidyCategory1 = False Then .Enabled = False
                     If CashflowLoader.Schedule(u, 1).FundingKind = 1 And ac Then .Enabled = False
                     If CashflowLoader.Schedule(u, 1).FundingKind = 2 And FormDataStore.Parameters(0).AllowSubsidyCategory2 = False Then .Enabled = False
-                    If CashflowLoader.Schedule(u, 1).MinOutput >= HeatPumps(e).einzelmodule(z).thleistung Then .Enabled = False
-                    If CashflowLoader.Schedule(u, 1).MaxOutput < HeatPumps(e).einzelmodule(z).thleistung Then .Enabled = False
+                    If CashflowLoader.Schedule(u, 1).YieldB >= HeatPumps(e).einzelmodule(z).thleistung Then .Enabled = False
+                    If CashflowLoader.Schedule(u, 1).Yield < HeatPumps(e).einzelmodule(z).thleistung Then .Enabled = False
                     For i = 1 To .Count
                         ReDim .Items(i).Amounts(Utilities2.StatusCode)
                     Next i
@@ -187,24 +187,24 @@ nachber:
                         ReDim .Items(item).Amounts(Utilities2.StatusCode)
                         If .Enabled Then
                             If HeatPumps(e).zeitversatz_vorhanden = False Then
-                                .Items(item).Texts = CashflowLoader.Schedule(u, 1).Positions(item).Descriptions
+                                .Items(item).Texts = CashflowLoader.Schedule(u, 1).Tranches(item).Lines
                             ElseIf HeatPumps(e).zeitversatz_vorhanden = True Then
                                 ReDim .Items(item).Texts(5)
                                 For helfer = 1 To 5
                                     If CashflowLoader.Records(u).KeepOriginalText = False Then
                                         ' With delayed modules, each text gets a text-table suffix
                                         ' and the module number, unless KeepOriginalText is set.
-                                        .Items(item).Texts(helfer) = CashflowLoader.Schedule(u, 1).Positions(item).Descriptions(helfer) & " " & StringTable.TextTable051(FormTextLoader.StepCounter) & " " & z
+                                        .Items(item).Texts(helfer) = CashflowLoader.Schedule(u, 1).Tranches(item).Lines(helfer) & " " & StringTable.TextTable051(FormTextLoader.StepCounter) & " " & z
                                     ElseIf CashflowLoader.Records(u).KeepOriginalText Then
-                                        .Items(item).Texts = CashflowLoader.Schedule(u, 1).Positions(item).Descriptions
+                                        .Items(item).Texts = CashflowLoader.Schedule(u, 1).Tranches(item).Lines
                                     End If
                                 Next helfer
                             End If
                             ReDim .Items(item).TextsC(5)
                             ReDim .Items(item).TextsB(5)
                             For p = 1 To 5
-                                .Items(item).TextsB(p) = CashflowLoader.Schedule(u, 1).Positions(item).ModuleNotes(p, z)
-                                .Items(item).TextsC(p) = CashflowLoader.Schedule(u, 1).Positions(item).Units(p)
+                                .Items(item).TextsB(p) = CashflowLoader.Schedule(u, 1).Tranches(item).Grid(p, z)
+                                .Items(item).TextsC(p) = CashflowLoader.Schedule(u, 1).Tranches(item).Notes(p)
                             Next p
                         End If
                     Next item
@@ -242,7 +242,7 @@ nachber:
                     For x = 0 To ah
                         ReDim HeatPumps(e).zuschlag(u, 0).Items(x).Texts(5)
                         For p = 1 To 5
-                            HeatPumps(e).zuschlag(u, 0).Items(x).Texts(p) = CashflowLoader.Schedule(u, 1).Positions(x).Descriptions(p)
+                            HeatPumps(e).zuschlag(u, 0).Items(x).Texts(p) = CashflowLoader.Schedule(u, 1).Tranches(x).Lines(p)
                         Next p
                         For bu = 1 To Utilities2.StatusCode
                             ReDim HeatPumps(e).zuschlag(u, 0).Items(x).Amounts(bu)
@@ -261,19 +261,19 @@ nachber:
             HeatPumps(e).anzahlwaermespeicher = FormDataStore.Parameters(0).StorageCount
             ReDim HeatPumps(e).waermespeicher(HeatPumps(e).anzahlwaermespeicher)
             For i = 1 To FormDataStore.Parameters(0).StorageCount
-                HeatPumps(e).waermespeicher(i).Name = FormDataStore.Parameters(0).StorageUnits(i).Name
-                HeatPumps(e).waermespeicher(i).Volume = FormDataStore.Parameters(0).StorageUnits(i).Volume
-                HeatPumps(e).waermespeicher(i).Diameter = FormDataStore.Parameters(0).StorageUnits(i).Diameter
-                HeatPumps(e).waermespeicher(i).Height = FormDataStore.Parameters(0).StorageUnits(i).Height
-                HeatPumps(e).waermespeicher(i).Insulation = FormDataStore.Parameters(0).StorageUnits(i).Insulation
-                HeatPumps(e).waermespeicher(i).HeatingTemperature = FormDataStore.Parameters(0).StorageUnits(i).HeatingTemperature
-                HeatPumps(e).waermespeicher(i).WaterTemperature = FormDataStore.Parameters(0).StorageUnits(i).WaterTemperature
+                HeatPumps(e).waermespeicher(i).Name = FormDataStore.Parameters(0).ZoneModels(i).Name
+                HeatPumps(e).waermespeicher(i).Volume = FormDataStore.Parameters(0).ZoneModels(i).Volume
+                HeatPumps(e).waermespeicher(i).Diameter = FormDataStore.Parameters(0).ZoneModels(i).Diameter
+                HeatPumps(e).waermespeicher(i).Height = FormDataStore.Parameters(0).ZoneModels(i).Height
+                HeatPumps(e).waermespeicher(i).Insulation = FormDataStore.Parameters(0).ZoneModels(i).Insulation
+                HeatPumps(e).waermespeicher(i).HeatingTemperature = FormDataStore.Parameters(0).ZoneModels(i).HeatingTemperature
+                HeatPumps(e).waermespeicher(i).WaterTemperature = FormDataStore.Parameters(0).ZoneModels(i).WaterTemperature
                 ' Example: HeatingTemperature 60 gives Material 40, and WaterTemperature 55 gives
                 ' Connection 15.
                 HeatPumps(e).waermespeicher(i).Material = CInt(HeatPumps(e).waermespeicher(i).HeatingTemperature - 20)
                 HeatPumps(e).waermespeicher(i).Connection = CInt(HeatPumps(e).waermespeicher(i).WaterTemperature - 40)
-                HeatPumps(e).waermespeicher(i).HeatLoss = FormDataStore.Parameters(0).StorageUnits(i).HeatLoss
-                HeatPumps(e).waermespeicher(i).Location = FormDataStore.Parameters(0).StorageUnits(i).Location
+                HeatPumps(e).waermespeicher(i).HeatLoss = FormDataStore.Parameters(0).ZoneModels(i).HeatLoss
+                HeatPumps(e).waermespeicher(i).Location = FormDataStore.Parameters(0).ZoneModels(i).Location
                 With HeatPumps(e).waermespeicher(i)
                     .IsEnabled = False
                     .ReturnTemperature = HeatStorageService.ScaleFlowValue(.Height, False, .Material)
@@ -335,12 +335,12 @@ nachber:
                         ' and rate 0.3 give 12000.
                         betrag = HeatPumps(e).kosteninvest(0)
                         If Not CashflowLoader.Schedule(u, 1).IsRelative Then
-                            betrag = CashflowLoader.Schedule(u, 1).Positions(1).Rates(0)
+                            betrag = CashflowLoader.Schedule(u, 1).Tranches(1).Factors(0)
                         ElseIf CashflowLoader.Schedule(u, 1).IsRelative = True Then
                             If CashflowLoader.Schedule(u, 1).MaxEligibleCost > 0 Then
                                 betrag = Math.Min(CashflowLoader.Schedule(u, 1).MaxEligibleCost, betrag)
                             End If
-                            betrag *= CashflowLoader.Schedule(u, 1).Positions(1).Rates(0)
+                            betrag *= CashflowLoader.Schedule(u, 1).Tranches(1).Factors(0)
                         End If
                         ' The amount goes into year z - ae + 1: year 1 without delayed modules,
                         ' year z with them. Items(0) mirrors item 1, and Amounts(0) holds the
@@ -357,7 +357,7 @@ nachber:
                             Next p
                         ElseIf CashflowLoader.Schedule(u, 1).IsRelative = True Then
                             For p = 1 To 5
-                                HeatPumps(e).zuschlag(u, z).Items(1).TextsB(p) = Format(CashflowLoader.Schedule(u, 1).Positions(1).Rates(0), StringTable2.GetText(643530957)) & StringTable2.GetText(643507284) & Format(betrag / CashflowLoader.Schedule(u, 1).Positions(1).Rates(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencyFormat)
+                                HeatPumps(e).zuschlag(u, z).Items(1).TextsB(p) = Format(CashflowLoader.Schedule(u, 1).Tranches(1).Factors(0), StringTable2.GetText(643530957)) & StringTable2.GetText(643507284) & Format(betrag / CashflowLoader.Schedule(u, 1).Tranches(1).Factors(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                             Next p
                         End If
                     End If
@@ -371,7 +371,7 @@ nachber:
             HeatPumps(e).ersparnis -= HeatPumps(e).kosteninvest(0)
         End If
         HeatPumps(e).ersparnis -= HeatPumps(e).waermespeicher(0).Volume
-        HeatPumps(e).ersparnis -= FormDataStore.Parameters(0).AdditionalInvestment
+        HeatPumps(e).ersparnis -= FormDataStore.Parameters(0).RunTimeSeconds
         For z = 0 To HeatPumps(e).anzahleinzelmodule
             For i = 1 To HeatPumps(e).einzelmodule(z).anzahlwartung
                 ReDim HeatPumps(e).einzelmodule(z).wartungdetail(i).kostenjahr(Utilities2.StatusCode)
@@ -424,7 +424,7 @@ nachber:
             Next bh
         Next z
         ReDim HeatPumps(e).waermeeinspeisung(8760, Utilities2.StatusCode)
-        HeatPumps(e).kosteninvest_overall = HeatPumps(e).kosteninvest(0) + HeatPumps(e).waermespeicher(0).Volume + FormDataStore.Parameters(0).AdditionalInvestment
+        HeatPumps(e).kosteninvest_overall = HeatPumps(e).kosteninvest(0) + HeatPumps(e).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds
         If HeatPumps(e).stromerzeuger_aktiv Then ReDim HeatPumps(e).stromerzeuger_map(8760, Utilities2.StatusCode)
         For z = 0 To HeatPumps(e).anzahleinzelmodule
             For o = 1 To HeatPumps(e).einzelmodule(z).anzahlwartung
@@ -434,7 +434,7 @@ nachber:
         Next z
         ReDim HeatPumps(e).summebereitschaftsverlusteheizung(HeatPumps(e).anzahlwaermespeicher, Utilities2.StatusCode)
         ReDim HeatPumps(e).summebereitschaftsverlusteww(HeatPumps(e).anzahlwaermespeicher, Utilities2.StatusCode)
-        Dim summen_tempmess As Double = Math.Max(FormDataStore.Parameters(0).HighTemperature, FormDataStore.Parameters(0).HotWaterTemperature)
+        Dim summen_tempmess As Double = Math.Max(FormDataStore.Parameters(0).ZoneLoad, FormDataStore.Parameters(0).ZoneDemand)
         For z = 1 To HeatPumps(e).anzahleinzelmodule
             ' The index is (aussentemp × 10 + 500, innentemp × 10): aussentemp -7.5 and innentemp
             ' 35 give (425, 350). Outdoor values must lie between -50 and 50, and indoor values
@@ -448,7 +448,7 @@ nachber:
                 End With
             Next o
         Next z
-        summen_tempmess = FormDataStore.Parameters(0).CoolingTemperature
+        summen_tempmess = FormDataStore.Parameters(0).ZoneSupply
         For z = 1 To HeatPumps(e).anzahleinzelmodule
             ' Cooling uses the same mapping, with CoolingTemperature as the upper indoor bound.
             ReDim HeatPumps(e).einzelmodule(z).tempmess_co(1000, summen_tempmess * 10)
@@ -489,11 +489,11 @@ nachber:
                 ' A module serves a level only when that level's temperature lies within the
                 ' module's range. High temperature also needs macht_ht, hot water needs
                 ' macht_warmwasser, and cooling needs coleistung above 0.
-                If .macht_ht And FormDataStore.Parameters(0).HighTemperature <= .heiz_itempmax And FormDataStore.Parameters(0).HighTemperature >= .heiz_itempmin Then .ht_aktiv = True Else .ht_aktiv = False
-                If FormDataStore.Parameters(0).MediumTemperature <= .heiz_itempmax And FormDataStore.Parameters(0).MediumTemperature >= .heiz_itempmin Then .mt_aktiv = True Else .mt_aktiv = False
-                If FormDataStore.Parameters(0).LowTemperature <= .heiz_itempmax And FormDataStore.Parameters(0).LowTemperature >= .heiz_itempmin Then .nt_aktiv = True Else .nt_aktiv = False
-                If .macht_warmwasser And FormDataStore.Parameters(0).HotWaterTemperature <= .ww_itempmax And FormDataStore.Parameters(0).HotWaterTemperature >= .ww_itempmin Then .ww_aktiv = True Else .ww_aktiv = False
-                If .coleistung > 0 And FormDataStore.Parameters(0).CoolingTemperature <= .co_itempmax And FormDataStore.Parameters(0).CoolingTemperature >= .co_itempmin Then .co_aktiv = True Else .co_aktiv = False
+                If .macht_ht And FormDataStore.Parameters(0).ZoneLoad <= .heiz_itempmax And FormDataStore.Parameters(0).ZoneLoad >= .heiz_itempmin Then .ht_aktiv = True Else .ht_aktiv = False
+                If FormDataStore.Parameters(0).ZoneLoss <= .heiz_itempmax And FormDataStore.Parameters(0).ZoneLoss >= .heiz_itempmin Then .mt_aktiv = True Else .mt_aktiv = False
+                If FormDataStore.Parameters(0).ZoneGain <= .heiz_itempmax And FormDataStore.Parameters(0).ZoneGain >= .heiz_itempmin Then .nt_aktiv = True Else .nt_aktiv = False
+                If .macht_warmwasser And FormDataStore.Parameters(0).ZoneDemand <= .ww_itempmax And FormDataStore.Parameters(0).ZoneDemand >= .ww_itempmin Then .ww_aktiv = True Else .ww_aktiv = False
+                If .coleistung > 0 And FormDataStore.Parameters(0).ZoneSupply <= .co_itempmax And FormDataStore.Parameters(0).ZoneSupply >= .co_itempmin Then .co_aktiv = True Else .co_aktiv = False
                 ReDim .wmessgridleist(UBound(temps), UBound(sollaus))
                 ReDim .wmessgridcop(UBound(temps), UBound(sollaus))
                 ' Each measurement fills the grid point whose outdoor and indoor temperatures
@@ -790,8 +790,8 @@ naechstermesswert:
                         ' and one for the heating rod. Each delivery uses up the share delivered /
                         ' capacity of what is left.
                         For m = 1 To HeatPumps(e).anzahleinzelmodule
-                            .einzelmodule(m).reststunde = FormDataStore.Parameters(0).HourlyAvailability(h)
-                            .einzelmodule(m).reststundeheizstab = FormDataStore.Parameters(0).HourlyAvailability(h)
+                            .einzelmodule(m).reststunde = FormDataStore.Parameters(0).WeeklyProfile(h)
+                            .einzelmodule(m).reststundeheizstab = FormDataStore.Parameters(0).WeeklyProfile(h)
                             ' reststunde and reststundeheizstab both start at this hour's
                             ' availability. This branch therefore only takes hours with zero
                             ' availability, and in those hours no module runs.
@@ -804,7 +804,7 @@ naechstermesswert:
                                 ' Once the outdoor temperature is below abschaltpunkt the module
                                 ' loop ends, so none of the remaining modules serves this hour
                                 ' either.
-                                If FormDataStore.Parameters(0).OutdoorTemperatures(h) < HeatPumps(e).abschaltpunkt(yr) Then Exit For
+                                If FormDataStore.Parameters(0).ResultSeriesA(h) < HeatPumps(e).abschaltpunkt(yr) Then Exit For
                                 ReDim heatingShares(2)
                                 ReDim hotWaterShares(2)
                                 ReDim coolingShares(2)
@@ -814,9 +814,9 @@ naechstermesswert:
                                 If .waermesaldoww(h, yr) > 0 Then
                                     demandWw = .waermesaldoww(h, yr)
                                     If .einzelmodule(m).ww_aktiv And demandWw > 0 And .einzelmodule(m).reststunde > 0 Then
-                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).HotWaterTemperature, True)
+                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).ZoneDemand, True)
                                         If capacity > 0 Then
-                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).HotWaterTemperature)
+                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).ZoneDemand)
                                             If capacity < demandWw Then
                                                 delivered = capacity
                                             Else
@@ -845,8 +845,8 @@ naechstermesswert:
                                         If .einzelmodule(m).ww_aktiv And demandWw > 0 And .einzelmodule(m).reststundeheizstab > 0 Then
                                             capacity = .einzelmodule(m).reststundeheizstab * .einzelmodule(m).heizstableistung
                                             efficiency = 1
-                                            If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).bivalenzpunkt(yr) Then
-                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                            If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).bivalenzpunkt(yr) Then
+                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                             End If
                                             If capacity < demandWw Then
                                                 delivered = capacity
@@ -865,9 +865,9 @@ naechstermesswert:
                                 If .waermesaldont(h, yr) > 0 Then
                                     demandNt = .waermesaldont(h, yr)
                                     If .einzelmodule(m).nt_aktiv And demandNt > 0 And .einzelmodule(m).reststunde > 0 Then
-                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).HourlyLowTemperature(h), False)
+                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesD(h), False)
                                         If capacity > 0 Then
-                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).HourlyLowTemperature(h))
+                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesD(h))
                                             If capacity < demandNt Then
                                                 delivered = capacity
                                             Else
@@ -886,8 +886,8 @@ naechstermesswert:
                                         If .einzelmodule(m).nt_aktiv And demandNt > 0 And .einzelmodule(m).reststundeheizstab > 0 Then
                                             capacity = .einzelmodule(m).reststundeheizstab * .einzelmodule(m).heizstableistung
                                             efficiency = 1
-                                            If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).bivalenzpunkt(yr) Then
-                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                            If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).bivalenzpunkt(yr) Then
+                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                             End If
                                             If capacity < demandNt Then
                                                 delivered = capacity
@@ -906,9 +906,9 @@ naechstermesswert:
                                 If .waermesaldomt(h, yr) > 0 Then
                                     demandMt = .waermesaldomt(h, yr)
                                     If .einzelmodule(m).mt_aktiv And demandMt > 0 And .einzelmodule(m).reststunde > 0 Then
-                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).HourlyMediumTemperature(h), False)
+                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesC(h), False)
                                         If capacity > 0 Then
-                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).HourlyMediumTemperature(h))
+                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesC(h))
                                             If capacity < demandMt Then
                                                 delivered = capacity
                                             Else
@@ -927,8 +927,8 @@ naechstermesswert:
                                         If .einzelmodule(m).mt_aktiv And demandMt > 0 And .einzelmodule(m).reststundeheizstab > 0 Then
                                             capacity = .einzelmodule(m).reststundeheizstab * .einzelmodule(m).heizstableistung
                                             efficiency = 1
-                                            If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).bivalenzpunkt(yr) Then
-                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                            If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).bivalenzpunkt(yr) Then
+                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                             End If
                                             If capacity < demandMt Then
                                                 delivered = capacity
@@ -947,9 +947,9 @@ naechstermesswert:
                                 If .waermesaldoht(h, yr) > 0 Then
                                     demandHt = .waermesaldoht(h, yr)
                                     If .einzelmodule(m).ht_aktiv And demandHt > 0 And .einzelmodule(m).reststunde > 0 Then
-                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).HourlyHighTemperature(h), False)
+                                        capacity = .einzelmodule(m).reststunde * CalculateHeatOutput(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesB(h), False)
                                         If capacity > 0 Then
-                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).HourlyHighTemperature(h))
+                                            efficiency = CalculateCop(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesB(h))
                                             If capacity < demandHt Then
                                                 delivered = capacity
                                             Else
@@ -968,8 +968,8 @@ naechstermesswert:
                                         If .einzelmodule(m).ht_aktiv And demandHt > 0 And .einzelmodule(m).reststundeheizstab > 0 Then
                                             capacity = .einzelmodule(m).reststundeheizstab * .einzelmodule(m).heizstableistung
                                             efficiency = 1
-                                            If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).bivalenzpunkt(yr) Then
-                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                            If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).bivalenzpunkt(yr) Then
+                                                HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                             End If
                                             If capacity < demandHt Then
                                                 delivered = capacity
@@ -988,9 +988,9 @@ naechstermesswert:
                                 If .waermesaldokaelte(h, yr) > 0 Then
                                     demandCold = .waermesaldokaelte(h, yr)
                                     If .einzelmodule(m).co_aktiv And demandCold > 0 And .einzelmodule(m).reststunde > 0 Then
-                                        capacity = .einzelmodule(m).reststunde * CalculateCoolingOutput(e, m, h, yr, FormDataStore.Parameters(0).HourlyCoolingTemperature(h))
+                                        capacity = .einzelmodule(m).reststunde * CalculateCoolingOutput(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesH(h))
                                         If capacity > 0 Then
-                                            efficiency = CalculateEerValue(e, m, h, yr, FormDataStore.Parameters(0).HourlyCoolingTemperature(h))
+                                            efficiency = CalculateEerValue(e, m, h, yr, FormDataStore.Parameters(0).ResultSeriesH(h))
                                             If capacity < demandCold Then
                                                 delivered = capacity
                                             Else
@@ -1016,7 +1016,7 @@ naechstermesswert:
                                     ' (reststunde below the hour's availability) or ran the full
                                     ' available time in the previous hour. For h = 1 the previous
                                     ' value is index 0 of teilbetrieb.
-                                    If .einzelmodule(m).ww_aktiv And .einzelmodule(m).reststunde > 0 And (.einzelmodule(m).reststunde < FormDataStore.Parameters(0).HourlyAvailability(h) Or .einzelmodule(m).teilbetrieb(h - 1, yr) = FormDataStore.Parameters(0).HourlyAvailability(h - 1)) Then
+                                    If .einzelmodule(m).ww_aktiv And .einzelmodule(m).reststunde > 0 And (.einzelmodule(m).reststunde < FormDataStore.Parameters(0).WeeklyProfile(h) Or .einzelmodule(m).teilbetrieb(h - 1, yr) = FormDataStore.Parameters(0).WeeklyProfile(h - 1)) Then
                                         targetTemp = Math.Min(.waermespeicher(s).WaterTemperature, .einzelmodule(m).ww_itempmax)
                                         ' The charge room is the temperature gap times 1.163 times
                                         ' Insulation / 1000, never negative. Example: target 55,
@@ -1046,7 +1046,7 @@ naechstermesswert:
                         With HeatPumps(e)
                             For m = 1 To HeatPumps(e).anzahleinzelmodule
                                 For s = 1 To HeatPumps(e).anzahlwaermespeicher
-                                    If .einzelmodule(m).reststunde > 0 And (.einzelmodule(m).reststunde < FormDataStore.Parameters(0).HourlyAvailability(h) Or .einzelmodule(m).teilbetrieb(h - 1, yr) = FormDataStore.Parameters(0).HourlyAvailability(h - 1)) Then
+                                    If .einzelmodule(m).reststunde > 0 And (.einzelmodule(m).reststunde < FormDataStore.Parameters(0).WeeklyProfile(h) Or .einzelmodule(m).teilbetrieb(h - 1, yr) = FormDataStore.Parameters(0).WeeklyProfile(h - 1)) Then
                                         targetTemp = Math.Min(.waermespeicher(s).HeatingTemperature, .einzelmodule(m).heiz_itempmax)
                                         ' The heating charge uses Height in the same way, with the
                                         ' target capped at heiz_itempmax.
@@ -1088,15 +1088,15 @@ naechstermesswert:
                 ' that temperature. In this routine the points are only raised, and a higher
                 ' abschaltpunkt stops dispatch in later, colder hours.
                 If controlMode > 2 Then
-                    If HeatPumps(e).waermesaldogesamt(h, yr) > 0 And HeatPumps(e).abschaltpunkt(yr) < FormDataStore.Parameters(0).OutdoorTemperatures(h) Then
+                    If HeatPumps(e).waermesaldogesamt(h, yr) > 0 And HeatPumps(e).abschaltpunkt(yr) < FormDataStore.Parameters(0).ResultSeriesA(h) Then
                         Select Case controlMode
                             Case 3, 4
-                                If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).bivalenzpunkt(yr) Then
-                                    HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).bivalenzpunkt(yr) Then
+                                    HeatPumps(e).bivalenzpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                 End If
                             Case 5
-                                If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).abschaltpunkt(yr) Then
-                                    HeatPumps(e).abschaltpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).abschaltpunkt(yr) Then
+                                    HeatPumps(e).abschaltpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                     HeatPumps(e).bivalenzpunkt(yr) = HeatPumps(e).abschaltpunkt(yr)
                                 End If
                         End Select
@@ -1111,7 +1111,7 @@ naechstermesswert:
                         ' Running time is the available share of the hour less what is still
                         ' unused. Availability 1 with reststunde 0.25 gives 0.75; availability 0.5
                         ' with reststunde 0.5 gives 0.
-                        .einzelmodule(m).teilbetrieb(h, yr) = 1 - .einzelmodule(m).reststunde - (1 - FormDataStore.Parameters(0).HourlyAvailability(h))
+                        .einzelmodule(m).teilbetrieb(h, yr) = 1 - .einzelmodule(m).reststunde - (1 - FormDataStore.Parameters(0).WeeklyProfile(h))
                         If .einzelmodule(m).leistungsregelung = 2 Then
                             ' Both conditions together mean HourlyAvailability(h) is above 0,
                             ' which the division below needs.
@@ -1121,25 +1121,25 @@ naechstermesswert:
                                 ' the module runs longer at its lowest degree. With loadRatio at
                                 ' or above modulierbarbis, the module runs the whole available
                                 ' hour at degree loadRatio.
-                                loadRatio = .einzelmodule(m).teilbetrieb(h, yr) / FormDataStore.Parameters(0).HourlyAvailability(h)
+                                loadRatio = .einzelmodule(m).teilbetrieb(h, yr) / FormDataStore.Parameters(0).WeeklyProfile(h)
                                 modulationDegree = Math.Max(.einzelmodule(m).modulierbarbis, loadRatio)
-                                .einzelmodule(m).teilbetrieb(h, yr) = FormDataStore.Parameters(0).HourlyAvailability(h) * loadRatio / modulationDegree
+                                .einzelmodule(m).teilbetrieb(h, yr) = FormDataStore.Parameters(0).WeeklyProfile(h) * loadRatio / modulationDegree
                                 ' The factor is interpolated linearly between outdoor temperatures
                                 ' -20, -10, 0, 10 and 20, using ModulationFactors(1) to (5).
                                 ' Outside that range the end value holds. Example: at 5 the factor
                                 ' is ModulationFactors(3) plus half the step to
                                 ' ModulationFactors(4).
-                                Select Case FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                Select Case FormDataStore.Parameters(0).ResultSeriesA(h)
                                     Case Is >= 20
                                         modulationFactor = ModulationFactors(5)
                                     Case Is > 10
-                                        modulationFactor = ModulationFactors(4) + (ModulationFactors(5) - ModulationFactors(4)) * (FormDataStore.Parameters(0).OutdoorTemperatures(h) - 10) / 10
+                                        modulationFactor = ModulationFactors(4) + (ModulationFactors(5) - ModulationFactors(4)) * (FormDataStore.Parameters(0).ResultSeriesA(h) - 10) / 10
                                     Case Is > 0
-                                        modulationFactor = ModulationFactors(3) + (ModulationFactors(4) - ModulationFactors(3)) * FormDataStore.Parameters(0).OutdoorTemperatures(h) / 10
+                                        modulationFactor = ModulationFactors(3) + (ModulationFactors(4) - ModulationFactors(3)) * FormDataStore.Parameters(0).ResultSeriesA(h) / 10
                                     Case Is > -10
-                                        modulationFactor = ModulationFactors(2) + (ModulationFactors(3) - ModulationFactors(2)) * (10 + FormDataStore.Parameters(0).OutdoorTemperatures(h)) / 10
+                                        modulationFactor = ModulationFactors(2) + (ModulationFactors(3) - ModulationFactors(2)) * (10 + FormDataStore.Parameters(0).ResultSeriesA(h)) / 10
                                     Case Is > -20
-                                        modulationFactor = ModulationFactors(1) + (ModulationFactors(2) - ModulationFactors(1)) * (20 + FormDataStore.Parameters(0).OutdoorTemperatures(h)) / 10
+                                        modulationFactor = ModulationFactors(1) + (ModulationFactors(2) - ModulationFactors(1)) * (20 + FormDataStore.Parameters(0).ResultSeriesA(h)) / 10
                                     Case Is <= -20
                                         modulationFactor = ModulationFactors(1)
                                 End Select
@@ -1155,17 +1155,17 @@ naechstermesswert:
                                 ' ModulationFactorsAlternate is divided out on top of the first.
                                 ' It is 1 at degree 1 and reaches the full factor at degree 0.2.
                                 If modulationDegree < 0.6 Then
-                                    Select Case FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                                    Select Case FormDataStore.Parameters(0).ResultSeriesA(h)
                                         Case Is >= 20
                                             modulationFactor = ModulationFactorsAlternate(5)
                                         Case Is > 10
-                                            modulationFactor = ModulationFactorsAlternate(4) + (ModulationFactorsAlternate(5) - ModulationFactorsAlternate(4)) * (FormDataStore.Parameters(0).OutdoorTemperatures(h) - 10) / 10
+                                            modulationFactor = ModulationFactorsAlternate(4) + (ModulationFactorsAlternate(5) - ModulationFactorsAlternate(4)) * (FormDataStore.Parameters(0).ResultSeriesA(h) - 10) / 10
                                         Case Is > 0
-                                            modulationFactor = ModulationFactorsAlternate(3) + (ModulationFactorsAlternate(4) - ModulationFactorsAlternate(3)) * FormDataStore.Parameters(0).OutdoorTemperatures(h) / 10
+                                            modulationFactor = ModulationFactorsAlternate(3) + (ModulationFactorsAlternate(4) - ModulationFactorsAlternate(3)) * FormDataStore.Parameters(0).ResultSeriesA(h) / 10
                                         Case Is > -10
-                                            modulationFactor = ModulationFactorsAlternate(2) + (ModulationFactorsAlternate(3) - ModulationFactorsAlternate(2)) * (10 + FormDataStore.Parameters(0).OutdoorTemperatures(h)) / 10
+                                            modulationFactor = ModulationFactorsAlternate(2) + (ModulationFactorsAlternate(3) - ModulationFactorsAlternate(2)) * (10 + FormDataStore.Parameters(0).ResultSeriesA(h)) / 10
                                         Case Is > -20
-                                            modulationFactor = ModulationFactorsAlternate(1) + (ModulationFactorsAlternate(2) - ModulationFactorsAlternate(1)) * (20 + FormDataStore.Parameters(0).OutdoorTemperatures(h)) / 10
+                                            modulationFactor = ModulationFactorsAlternate(1) + (ModulationFactorsAlternate(2) - ModulationFactorsAlternate(1)) * (20 + FormDataStore.Parameters(0).ResultSeriesA(h)) / 10
                                         Case Is <= -20
                                             modulationFactor = ModulationFactorsAlternate(1)
                                     End Select
@@ -1244,7 +1244,7 @@ naechstermesswert:
                                     ' Counting kinds: 1 counts running hours of any length, 2 heat
                                     ' produced, 3 and 5 hours the module is active whether it runs
                                     ' or not, and 4 fractional running time.
-                                    Select Case HeatPumps(e).einzelmodule(m).wartungdetail(maintenanceIndex).art
+                                    Select Case HeatPumps(e).einzelmodule(m).wartungdetail(maintenanceIndex).Kind
                                         Case 1
                                             If HeatPumps(e).einzelmodule(m).teilbetrieb(h, yr) > 0 Then
                                                 HeatPumps(e).einzelmodule(m).wartungzaehlerdetails(maintenanceIndex) -= 1
@@ -1288,17 +1288,17 @@ naechstermesswert:
                     ' average specific cost of et(11) and et(17) in PreviousPortfolio. Only
                     ' heating hours without cooling and without rest demand on either count. When
                     ' the pump costs more, abschaltpunkt rises to the outdoor temperature.
-                    If HeatPumps(e).einzelmodule(0).waermeerzeugunggesamt(h, yr) > 0 And HeatPumps(e).einzelmodule(0).kaelteerzeugung(h, yr) = 0 And PreviousPortfolio.et(11).restbedarfe(yr, h) = 0 And PreviousPortfolio.et(17).restbedarfe(yr, h) = 0 Then
-                        If LoadProfile.HourlyData(h, yr).IsHighTariff Then
-                            specificCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).HighTariffPrice / HeatPumps(e).einzelmodule(0).waermeerzeugunggesamt(h, yr)
+                    If HeatPumps(e).einzelmodule(0).waermeerzeugunggesamt(h, yr) > 0 And HeatPumps(e).einzelmodule(0).kaelteerzeugung(h, yr) = 0 And PreviousPortfolio.EnergyFlows(11).restbedarfe(yr, h) = 0 And PreviousPortfolio.EnergyFlows(17).restbedarfe(yr, h) = 0 Then
+                        If LoadProfile.HourlyData(h, yr).IsActive Then
+                            specificCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).ActiveFlowTemperature / HeatPumps(e).einzelmodule(0).waermeerzeugunggesamt(h, yr)
                         Else
-                            specificCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).LowTariffPrice / HeatPumps(e).einzelmodule(0).waermeerzeugunggesamt(h, yr)
+                            specificCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).ActiveReturnTemperature / HeatPumps(e).einzelmodule(0).waermeerzeugunggesamt(h, yr)
                         End If
                         ' This guard keeps the divisor of the average cost above zero.
-                        If PreviousPortfolio.et(11).erzeugung(yr, h) + PreviousPortfolio.et(17).erzeugung(yr, h) > 0 Then
-                            If specificCost > (PreviousPortfolio.et(11).aufwandkosten(yr, h) + PreviousPortfolio.et(17).aufwandkosten(yr, h)) / (PreviousPortfolio.et(11).erzeugung(yr, h) + PreviousPortfolio.et(17).erzeugung(yr, h)) Then
-                                If FormDataStore.Parameters(0).OutdoorTemperatures(h) > HeatPumps(e).abschaltpunkt(yr) Then
-                                    HeatPumps(e).abschaltpunkt(yr) = FormDataStore.Parameters(0).OutdoorTemperatures(h)
+                        If PreviousPortfolio.EnergyFlows(11).erzeugung(yr, h) + PreviousPortfolio.EnergyFlows(17).erzeugung(yr, h) > 0 Then
+                            If specificCost > (PreviousPortfolio.EnergyFlows(11).aufwandkosten(yr, h) + PreviousPortfolio.EnergyFlows(17).aufwandkosten(yr, h)) / (PreviousPortfolio.EnergyFlows(11).erzeugung(yr, h) + PreviousPortfolio.EnergyFlows(17).erzeugung(yr, h)) Then
+                                If FormDataStore.Parameters(0).ResultSeriesA(h) > HeatPumps(e).abschaltpunkt(yr) Then
+                                    HeatPumps(e).abschaltpunkt(yr) = FormDataStore.Parameters(0).ResultSeriesA(h)
                                     If controlMode = 5 Then
                                         HeatPumps(e).bivalenzpunkt(yr) = HeatPumps(e).abschaltpunkt(yr)
                                     End If
@@ -1320,19 +1320,19 @@ naechstermesswert:
             ' The tariff inputs are copied into the working fields each year before pricing. The
             ' charge modes come from Parameters(0) and hold for all years; the prices are per
             ' year. Index 0 of the price arrays is not copied.
-            FormDataStore.Parameters(0).BasePriceMode = FormDataStore.Parameters(0).BasePriceModeInput
-            FormDataStore.Parameters(0).DemandPriceMode = FormDataStore.Parameters(0).DemandPriceModeInput
-            ReDim FormDataStore.Parameters(yr).BasePrices(UBound(FormDataStore.Parameters(yr).BasePricesInput))
-            For priceIndex = 1 To UBound(FormDataStore.Parameters(yr).BasePricesInput)
+            FormDataStore.Parameters(0).BasePriceMode = FormDataStore.Parameters(0).IterationCount
+            FormDataStore.Parameters(0).DemandPriceMode = FormDataStore.Parameters(0).RepetitionCount
+            ReDim FormDataStore.Parameters(yr).ZoneTemperaturesA(UBound(FormDataStore.Parameters(yr).CoefficientsA))
+            For priceIndex = 1 To UBound(FormDataStore.Parameters(yr).CoefficientsA)
                 ' CSng keeps the price in Single precision.
-                FormDataStore.Parameters(yr).BasePrices(priceIndex) = CSng(FormDataStore.Parameters(yr).BasePricesInput(priceIndex))
+                FormDataStore.Parameters(yr).ZoneTemperaturesA(priceIndex) = CSng(FormDataStore.Parameters(yr).CoefficientsA(priceIndex))
             Next priceIndex
-            ReDim FormDataStore.Parameters(yr).DemandPrices(UBound(FormDataStore.Parameters(yr).DemandPricesInput))
-            For priceIndex = 1 To UBound(FormDataStore.Parameters(yr).DemandPricesInput)
-                FormDataStore.Parameters(yr).DemandPrices(priceIndex) = CSng(FormDataStore.Parameters(yr).DemandPricesInput(priceIndex))
+            ReDim FormDataStore.Parameters(yr).ZoneTemperaturesB(UBound(FormDataStore.Parameters(yr).CoefficientsB))
+            For priceIndex = 1 To UBound(FormDataStore.Parameters(yr).CoefficientsB)
+                FormDataStore.Parameters(yr).ZoneTemperaturesB(priceIndex) = CSng(FormDataStore.Parameters(yr).CoefficientsB(priceIndex))
             Next priceIndex
-            FormDataStore.Parameters(yr).HighTariffPrice = FormDataStore.Parameters(yr).HighTariffInput
-            FormDataStore.Parameters(yr).LowTariffPrice = FormDataStore.Parameters(yr).LowTariffInput
+            FormDataStore.Parameters(yr).ActiveFlowTemperature = FormDataStore.Parameters(yr).ActiveFlowTemperature
+            FormDataStore.Parameters(yr).ActiveReturnTemperature = FormDataStore.Parameters(yr).ActiveReturnTemperature
             For h = 1 To 8760
                 ' Year 1 prices only hours from HourOffset on. In the last year, hours from
                 ' HourOffset on carry no energy cost. They only jump to ApplyCharges at h = 8760
@@ -1359,11 +1359,11 @@ naechstermesswert:
                 ' An hour in which module 1 is not active adds neither energy cost nor any base or
                 ' demand charge falling on it.
                 If Not HeatPumps(e).einzelmodule(1).aktiv(h, yr) Then Continue For
-                If LoadProfile.HourlyData(h, yr).IsHighTariff Then
-                    hourCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).HighTariffPrice
+                If LoadProfile.HourlyData(h, yr).IsActive Then
+                    hourCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).ActiveFlowTemperature
                     HeatPumps(e).kostensummestromfremd_hochtarif(yr) += hourCost
                 Else
-                    hourCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).LowTariffPrice
+                    hourCost = HeatPumps(e).einzelmodule(0).stromfremdeinsatz(h, yr) * FormDataStore.Parameters(yr).ActiveReturnTemperature
                     HeatPumps(e).kostensummestromfremd_niedertarif(yr) += hourCost
                 End If
                 HeatPumps(e).kostensummestromfremd_arbeitspreis(yr) += hourCost
@@ -1375,20 +1375,20 @@ naechstermesswert:
 ApplyCharges:
                 Select Case FormDataStore.Parameters(0).BasePriceMode
                     Case 1
-                        If FormDataStore.Parameters(yr).BasePrices(1) > 0 Then
+                        If FormDataStore.Parameters(yr).ZoneTemperaturesA(1) > 0 Then
                             If h = 8760 Then
-                                hourCost += FormDataStore.Parameters(yr).BasePrices(1)
+                                hourCost += FormDataStore.Parameters(yr).ZoneTemperaturesA(1)
                                 ' The annual base price is set once, at hour 8760. Monthly mode
                                 ' adds each month's price at its end hour.
-                                HeatPumps(e).kostensummestromfremd_grundpreis(yr) = FormDataStore.Parameters(yr).BasePrices(1)
+                                HeatPumps(e).kostensummestromfremd_grundpreis(yr) = FormDataStore.Parameters(yr).ZoneTemperaturesA(1)
                             End If
                         End If
                     Case 2
                         For monthIndex = 1 To 12
-                            If FormDataStore.Parameters(yr).BasePrices(monthIndex) > 0 Then
+                            If FormDataStore.Parameters(yr).ZoneTemperaturesA(monthIndex) > 0 Then
                                 If h = Utilities2.GetMonthEndHour(monthIndex) Then
-                                    hourCost += FormDataStore.Parameters(yr).BasePrices(monthIndex)
-                                    HeatPumps(e).kostensummestromfremd_grundpreis(yr) += FormDataStore.Parameters(yr).BasePrices(monthIndex)
+                                    hourCost += FormDataStore.Parameters(yr).ZoneTemperaturesA(monthIndex)
+                                    HeatPumps(e).kostensummestromfremd_grundpreis(yr) += FormDataStore.Parameters(yr).ZoneTemperaturesA(monthIndex)
                                     Exit For
                                 End If
                             End If
@@ -1396,22 +1396,22 @@ ApplyCharges:
                 End Select
                 Select Case FormDataStore.Parameters(0).DemandPriceMode
                     Case 1
-                        If FormDataStore.Parameters(yr).DemandPrices(1) > 0 Then
+                        If FormDataStore.Parameters(yr).ZoneTemperaturesB(1) > 0 Then
                             If h = 8760 Then
                                 ' The demand charge is price times peak: price 10 and peak 25 give
                                 ' 250.
-                                hourCost += FormDataStore.Parameters(yr).DemandPrices(1) * peakDemand
-                                HeatPumps(e).kostensummestromfremd_leistungspreis(yr) = FormDataStore.Parameters(yr).DemandPrices(1) * peakDemand
+                                hourCost += FormDataStore.Parameters(yr).ZoneTemperaturesB(1) * peakDemand
+                                HeatPumps(e).kostensummestromfremd_leistungspreis(yr) = FormDataStore.Parameters(yr).ZoneTemperaturesB(1) * peakDemand
                                 HeatPumps(e).strom_jahrespitze_real(yr) = peakDemand
                                 peakDemand = 0
                             End If
                         End If
                     Case 2
                         For monthIndex = 1 To 12
-                            If FormDataStore.Parameters(yr).DemandPrices(monthIndex) > 0 Then
+                            If FormDataStore.Parameters(yr).ZoneTemperaturesB(monthIndex) > 0 Then
                                 If h = Utilities2.GetMonthEndHour(monthIndex) Then
-                                    hourCost += FormDataStore.Parameters(yr).DemandPrices(monthIndex) * peakDemand
-                                    HeatPumps(e).kostensummestromfremd_leistungspreis(yr) += FormDataStore.Parameters(yr).DemandPrices(monthIndex) * peakDemand
+                                    hourCost += FormDataStore.Parameters(yr).ZoneTemperaturesB(monthIndex) * peakDemand
+                                    HeatPumps(e).kostensummestromfremd_leistungspreis(yr) += FormDataStore.Parameters(yr).ZoneTemperaturesB(monthIndex) * peakDemand
                                     ' strom_jahrespitze_real keeps the largest monthly peak that
                                     ' was charged.
                                     If peakDemand > HeatPumps(e).strom_jahrespitze_real(yr) Then
@@ -1436,7 +1436,7 @@ ApplyCharges:
             For portfolioIndex = 1 To CurrentPortfolio.anzahlanlagen
                 If CurrentPortfolio.anlagen(portfolioIndex).input(4).aktiv Then
                     For h = 1 To 8760
-                        If CurrentPortfolio.et(4).verbrauch(0, 0) > 0 Then
+                        If CurrentPortfolio.EnergyFlows(4).verbrauch(0, 0) > 0 Then
                             GoTo RevokeSubsidies
                         End If
                     Next h
@@ -1490,7 +1490,7 @@ CheckAmortisation:
             End If
             If listMode Then
                 ' The progress bar moves one step per simulated year.
-                ApplicationHost.GetForms().MainForm().CalculationProgress().Value += 1
+                ApplicationHost.GetForms().Hauptform().CalculationProgress().Value += 1
             End If
         Next yr
         For m = 0 To HeatPumps(e).anzahleinzelmodule

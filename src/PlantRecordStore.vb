@@ -280,7 +280,7 @@ Module PlantRecordStore
 
                 message = String.Empty
                 If Not fee2013 = oldFee2013 Then
-                    message = message & StringResources.BaseFee2013Caption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(fee2013, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldFee2013, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643498663)
+                    message = message & StringResources.BaseFee2013Caption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(fee2013, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldFee2013, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643498663)
                     message &= StringTable2.GetString(643553676)
                 End If
                 If Not grant2013 = oldGrant2013 Then
@@ -288,7 +288,7 @@ Module PlantRecordStore
                     message &= StringTable2.GetString(643553676)
                 End If
                 If Not fee2015 = oldFee2015 Then
-                    message = message & StringResources.BaseFee2015Caption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(fee2015, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldFee2015, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643498663)
+                    message = message & StringResources.BaseFee2015Caption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(fee2015, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldFee2015, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643498663)
                     message &= StringTable2.GetString(643553676)
                 End If
                 If Not grant2015 = oldGrant2015 Then
@@ -296,11 +296,11 @@ Module PlantRecordStore
                     message &= StringTable2.GetString(643553676)
                 End If
                 If Not bonus = oldBonus Then
-                    message = message & StringResources.BonusCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(bonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldBonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643498663)
+                    message = message & StringResources.BonusCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(bonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldBonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643498663)
                     message &= StringTable2.GetString(643553676)
                 End If
                 If Not extraBonus = oldExtraBonus Then
-                    message = message & StringResources.ExtraBonusCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(extraBonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldExtraBonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol) & StringTable2.GetString(643498663)
+                    message = message & StringResources.ExtraBonusCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(extraBonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643499403) & StringResources.PreviousValueCaption(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & Format(oldExtraBonus, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetString(643498663)
                     message &= StringTable2.GetString(643553676)
                 End If
 
@@ -486,13 +486,13 @@ Module PlantRecordStore
                 .Items(.Items.Count - 1).SubItems.Add(Records(i).Name)
                 ' TypeIndex is used directly as an index into PriceTable.Records, so it must be a
                 ' valid index there.
-                .Items(.Items.Count - 1).SubItems.Add(PriceTable.Records(Records(i).TypeIndex).Titles(StringTable.TableVersion))
+                .Items(.Items.Count - 1).SubItems.Add(PriceTable.Records(Records(i).TypeIndex).Names(StringTable.TableVersion))
                 .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).FirstMeasure, StringTable2.GetString(643507753)))
                 .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).SecondMeasure, StringTable2.GetString(643507753)))
                 .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).FirstPercent, StringTable2.GetString(643489475)))
                 .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).SecondPercent, StringTable2.GetString(643489475)))
                 .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).SharePercent, StringTable2.GetString(643489475)))
-                .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).Quantity, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol))
+                .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).Quantity, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                 ' The division is floating-point, so a Total or Base of 0 gives a non-finite value
                 ' instead of an exception. The column has width 0.
                 .Items(.Items.Count - 1).SubItems.Add(Format(Records(i).Factor / Records(i).Total * 100, StringTable2.GetString(643489454)))
@@ -502,7 +502,7 @@ Module PlantRecordStore
                 Else
                     ' CategoryCode 0 means no profile. Any other code must be found by
                     ' ProfileStore.FindIndexById.
-                    .Items(.Items.Count - 1).SubItems.Add(ProfileStore.Records(ProfileStore.FindIndexById(Records(i).CategoryCode)).Title)
+                    .Items(.Items.Count - 1).SubItems.Add(ProfileStore.Records(ProfileStore.FindIndexById(Records(i).CategoryCode)).Name)
                 End If
                 .Items(.Items.Count - 1).SubItems.Add(CStr(Records(i).CategoryCode))
                 .Items(.Items.Count - 1).SubItems.Add(Records(i).Description)
@@ -590,7 +590,7 @@ Module PlantRecordStore
 
             .GetModeComboBox().Items.Clear()
             For i = 1 To UBound(PriceTable.Records)
-                .GetModeComboBox().Items.Add(PriceTable.Records(i).Titles(StringTable.TableVersion))
+                .GetModeComboBox().Items.Add(PriceTable.Records(i).Names(StringTable.TableVersion))
             Next
 
             For i = 1 To UBound(Records)
@@ -599,7 +599,7 @@ Module PlantRecordStore
                 If .GetDetailListView().SelectedItems(0).Text = CStr(Records(i).EntryId) Then
                     .GetUserTextBox().Text = Records(i).Name
                     .GetTextBox01().Text = Records(i).Description
-                    .GetModeComboBox().Text = PriceTable.Records(Records(i).TypeIndex).Titles(StringTable.TableVersion)
+                    .GetModeComboBox().Text = PriceTable.Records(Records(i).TypeIndex).Names(StringTable.TableVersion)
                     .GetHostTextBox().Text = Format(Records(i).FirstMeasure, StringTable2.GetString(643486062))
                     .GetFilterTextBox().Text = Format(Records(i).SecondMeasure, StringTable2.GetString(643486062))
                     .GetPortTextBox().Text = Format(Records(i).FirstPercent * 100, StringTable2.GetString(643507242))
@@ -647,7 +647,7 @@ Module PlantRecordStore
             ' The combo box order follows PriceTable.Records from index 1. ValidateAndSave depends
             ' on this when it uses SelectedIndex + 1.
             For i = 1 To UBound(PriceTable.Records)
-                .GetModeComboBox().Items.Add(PriceTable.Records(i).Titles(StringTable.TableVersion))
+                .GetModeComboBox().Items.Add(PriceTable.Records(i).Names(StringTable.TableVersion))
             Next
             .GetUserTextBox().Text = String.Empty
             .GetTextBox01().Text = String.Empty
@@ -771,9 +771,9 @@ Module PlantRecordStore
             ' reloaded.
             Select Case mode
                 Case 1
-                    SaveEntryWithChecks(CInt(CurrentId), .GetUserTextBox().Text, PriceTable.Records(.GetModeComboBox().SelectedIndex + 1).TypeId, CDec(.GetHostTextBox().Text), CDec(.GetFilterTextBox().Text), CDec(.GetPortTextBox().Text), CDec(.GetSearchTextBox().Text), 0, 0, 0, 0, 0, groupId, CSng(.GetShareTextBox().Text), .GetTextBox01().Text)
+                    SaveEntryWithChecks(CInt(CurrentId), .GetUserTextBox().Text, PriceTable.Records(.GetModeComboBox().SelectedIndex + 1).Id, CDec(.GetHostTextBox().Text), CDec(.GetFilterTextBox().Text), CDec(.GetPortTextBox().Text), CDec(.GetSearchTextBox().Text), 0, 0, 0, 0, 0, groupId, CSng(.GetShareTextBox().Text), .GetTextBox01().Text)
                 Case 2
-                    SaveEntryWithChecks(CInt(CurrentId), .GetUserTextBox().Text, PriceTable.Records(.GetModeComboBox().SelectedIndex + 1).TypeId, CDec(.GetHostTextBox().Text), CDec(.GetFilterTextBox().Text), CDec(.GetPortTextBox().Text), CDec(.GetSearchTextBox().Text), 0, 0, 0, 0, 0, groupId, CSng(.GetShareTextBox().Text), .GetTextBox01().Text)
+                    SaveEntryWithChecks(CInt(CurrentId), .GetUserTextBox().Text, PriceTable.Records(.GetModeComboBox().SelectedIndex + 1).Id, CDec(.GetHostTextBox().Text), CDec(.GetFilterTextBox().Text), CDec(.GetPortTextBox().Text), CDec(.GetSearchTextBox().Text), 0, 0, 0, 0, 0, groupId, CSng(.GetShareTextBox().Text), .GetTextBox01().Text)
                 Case 3
                     DeleteEntry(CInt(Hauptform.GetDetailListView().SelectedItems(0).Text), True)
             End Select

@@ -17,45 +17,45 @@ Module PriceConfigurator
 			txt = txt & StringResources.SummaryTitle(FormTextLoader.StepCounter) & ": "
 
 			' A zero or negative price is left out of the summary.
-			If FormDataStore.Parameters(0).BasePrices(0) > 0 Then
-				Select Case FormDataStore.Parameters(0).BasePriceUnit
+			If FormDataStore.Parameters(0).ZoneTemperaturesA(0) > 0 Then
+				Select Case FormDataStore.Parameters(0).ZoneSelectionA
 					Case 1
-						txt = txt & StringResources.BasePriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).BasePrices(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText)
+						txt = txt & StringResources.BasePriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).ZoneTemperaturesA(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 					Case 2
-						txt = txt & StringResources.BasePriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).BasePrices(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " " & ColumnLabels.SecondUnits(FormTextLoader.StepCounter) & " ")
+						txt = txt & StringResources.BasePriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).ZoneTemperaturesA(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " " & ColumnLabels.SecondUnits(FormTextLoader.StepCounter) & " ")
 				End Select
 				txt = txt & vbCrLf
 			End If
-			If FormDataStore.Parameters(0).ConsumptionPrices(0) > 0 Then
-				Select Case FormDataStore.Parameters(0).ConsumptionPriceUnit
+			If FormDataStore.Parameters(0).ZoneTemperaturesB(0) > 0 Then
+				Select Case FormDataStore.Parameters(0).ZoneSelectionB
 					Case 1
-						txt = txt & StringResources.ConsumptionPriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).ConsumptionPrices(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & "kg")
+						txt = txt & StringResources.ConsumptionPriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).ZoneTemperaturesB(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & "kg")
 					Case 2
-						txt = txt & StringResources.ConsumptionPriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).ConsumptionPrices(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " " & ColumnLabels.SecondUnits(FormTextLoader.StepCounter) & " ")
+						txt = txt & StringResources.ConsumptionPriceLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).ZoneTemperaturesB(0), "n2 " & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " " & ColumnLabels.SecondUnits(FormTextLoader.StepCounter) & " ")
 				End Select
 				txt = txt & vbCrLf
 			End If
 			' Equal rates produce one combined line, different rates produce two lines.
 			If FormDataStore.Parameters(0).FirstRate = FormDataStore.Parameters(0).SecondRate Then
-				Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsPercentScaled
+				Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
 					Case False
-						txt = txt & StringResources.RateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " %")
+						txt = txt & StringResources.RateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " %")
 					Case wert
 						' With IsPercentScaled the rates are stored as fractions and multiplied by
 						' 100 for display, so 0.19 shows as 19. SaveConfigDialog divides by 100,
 						' and both sides must stay in step.
-						txt = txt & StringResources.RateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate * 100, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).AlternateUnitText & " %")
+						txt = txt & StringResources.RateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate * 100, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & " %")
 				End Select
 			Else
-				Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsPercentScaled
+				Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
 					Case False
-						txt = txt & StringResources.FirstRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " %")
+						txt = txt & StringResources.FirstRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " %")
 						txt = txt & vbCrLf
-						txt = txt & StringResources.SecondRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).SecondRate, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " %")
+						txt = txt & StringResources.SecondRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).SecondRate, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " %")
 					Case wert
-						txt = txt & StringResources.FirstRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate * 100, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).AlternateUnitText & " %")
+						txt = txt & StringResources.FirstRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).FirstRate * 100, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & " %")
 						txt = txt & vbCrLf
-						txt = txt & StringResources.SecondRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).SecondRate * 100, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).AlternateUnitText & " %")
+						txt = txt & StringResources.SecondRateLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).SecondRate * 100, "n" & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & " %")
 				End Select
 			End If
 		End If
@@ -66,7 +66,7 @@ Module PriceConfigurator
 			txt = txt & StringResources.EfficiencyLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).EfficiencyFactor, "n1")
 		End If
 
-		ApplicationHost.GetForms().GetHauptform().GetLabel03().Text = txt
+		ApplicationHost.GetForms().Hauptform().GetLabel03().Text = txt
 	End Sub
 
 	''' <summary>
@@ -75,7 +75,7 @@ Module PriceConfigurator
 	Public Sub ShowConfigDialog()
 		Dim wert As Boolean = True
 
-		With ApplicationHost.GetForms().GetFStrompreisNeu()
+		With ApplicationHost.GetForms().FStrompreisNeu
 			.GetPriceDetailsCheckBox().Checked = FormDataStore.Parameters(0).PriceDetailsEnabled
 
 			With .GetBasePriceUnitComboBox()
@@ -88,10 +88,10 @@ Module PriceConfigurator
 				End If
 				' Units are stored 1-based and the combo box is 0-based, so unit 1 selects index
 				' 0. SaveConfigDialog adds 1 back.
-				.SelectedIndex = FormDataStore.Parameters(0).BasePriceUnit - 1
+				.SelectedIndex = FormDataStore.Parameters(0).ZoneSelectionA - 1
 			End With
-			.GetBasePriceTextBox().Text = Format(FormDataStore.Parameters(0).BasePrices(0), "n2")
-			.GetBasePriceUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText
+			.GetBasePriceTextBox().Text = Format(FormDataStore.Parameters(0).ZoneTemperaturesA(0), "n2")
+			.GetBasePriceUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 
 			With .GetConsumptionPriceUnitComboBox()
 				If .Items.Count = 0 Then
@@ -99,22 +99,22 @@ Module PriceConfigurator
 					.Items.Add(ColumnLabels.FirstUnits(FormTextLoader.StepCounter))
 					.Items.Add(ColumnLabels.SecondUnits(FormTextLoader.StepCounter))
 				End If
-				.SelectedIndex = FormDataStore.Parameters(0).ConsumptionPriceUnit - 1
+				.SelectedIndex = FormDataStore.Parameters(0).ZoneSelectionB - 1
 			End With
-			.GetConsumptionPriceTextBox().Text = Format(FormDataStore.Parameters(0).ConsumptionPrices(0), "n2")
-			.GetConsumptionPriceUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & "kg"
+			.GetConsumptionPriceTextBox().Text = Format(FormDataStore.Parameters(0).ZoneTemperaturesB(0), "n2")
+			.GetConsumptionPriceUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & "kg"
 
-			Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsPercentScaled
+			Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
 				Case False
 					.GetFirstRateTextBox().Text = Format(FormDataStore.Parameters(0).FirstRate, "n")
 					.GetSecondRateTextBox().Text = Format(FormDataStore.Parameters(0).SecondRate, "n")
-					.GetFirstRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " %"
-					.GetSecondRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitText & " %"
+					.GetFirstRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " %"
+					.GetSecondRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & " %"
 				Case wert
 					.GetFirstRateTextBox().Text = Format(FormDataStore.Parameters(0).FirstRate * 100, "n")
 					.GetSecondRateTextBox().Text = Format(FormDataStore.Parameters(0).SecondRate * 100, "n")
-					.GetFirstRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).AlternateUnitText & " %"
-					.GetSecondRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).AlternateUnitText & " %"
+					.GetFirstRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & " %"
+					.GetSecondRateUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & " %"
 			End Select
 
 			.GetFirstOptionCheckBox().Checked = FormDataStore.Parameters(0).FirstOption
@@ -122,7 +122,7 @@ Module PriceConfigurator
 			.GetEfficiencyTextBox().Text = Format(FormDataStore.Parameters(0).EfficiencyFactor, "n1")
 			' Capacity is stored divided by 1000 and shown multiplied by 1000 with no decimals, so
 			' 1.5 shows as 1500 with the culture's group separator.
-			.GetCapacityTextBox().Text = Format(FormDataStore.Parameters(0).Capacity * 1000, "n0")
+			.GetCapacityTextBox().Text = Format(FormDataStore.Parameters(0).UsageUnitsA * 1000, "n0")
 
 			.GetPriceDetailsPanel().Enabled = .GetPriceDetailsCheckBox().Checked
 
@@ -133,7 +133,7 @@ Module PriceConfigurator
 			' Controls "__nba1" to "__nba6" are searched in all child controls. Each name must
 			' exist and be a ComboBox.
 			For i As Integer = 1 To 6
-				ctrl = ApplicationHost.GetForms().GetFStrompreisNeu().Controls.Find("__nba" & Format(i, "n0"), True)
+				ctrl = ApplicationHost.GetForms().FStrompreisNeu.Controls.Find("__nba" & Format(i, "n0"), True)
 
 				With CType(ctrl(0), ComboBox)
 					.Items.Clear()
@@ -149,16 +149,16 @@ Module PriceConfigurator
 
 			' The lists are refilled above, so the stored indices can only be selected after that
 			' step.
-			.GetScheduleCheckBox().Checked = FormDataStore.Parameters(0).ScheduleEnabled
-			.GetPeriod1CheckBox().Checked = FormDataStore.Parameters(0).Period1Enabled
-			.GetPeriod2CheckBox().Checked = FormDataStore.Parameters(0).Period2Enabled
-			.GetPeriod3CheckBox().Checked = FormDataStore.Parameters(0).Period3Enabled
-			.GetPeriod1StartComboBox().SelectedIndex = FormDataStore.Parameters(0).Period1Start
-			.GetPeriod1EndComboBox().SelectedIndex = FormDataStore.Parameters(0).Period1End
-			.GetPeriod2StartComboBox().SelectedIndex = FormDataStore.Parameters(0).Period2Start
-			.GetPeriod2EndComboBox().SelectedIndex = FormDataStore.Parameters(0).Period2End
-			.GetPeriod3StartComboBox().SelectedIndex = FormDataStore.Parameters(0).Period3Start
-			.GetPeriod3EndComboBox().SelectedIndex = FormDataStore.Parameters(0).Period3End
+			.GetScheduleCheckBox().Checked = FormDataStore.Parameters(0).HasRangeA
+			.GetPeriod1CheckBox().Checked = FormDataStore.Parameters(0).HasRangeB
+			.GetPeriod2CheckBox().Checked = FormDataStore.Parameters(0).HasRangeC
+			.GetPeriod3CheckBox().Checked = FormDataStore.Parameters(0).HasRangeD
+			.GetPeriod1StartComboBox().SelectedIndex = FormDataStore.Parameters(0).RangeAStart
+			.GetPeriod1EndComboBox().SelectedIndex = FormDataStore.Parameters(0).RangeAEnd
+			.GetPeriod2StartComboBox().SelectedIndex = FormDataStore.Parameters(0).RangeBStart
+			.GetPeriod2EndComboBox().SelectedIndex = FormDataStore.Parameters(0).RangeBEnd
+			.GetPeriod3StartComboBox().SelectedIndex = FormDataStore.Parameters(0).RangeCStart
+			.GetPeriod3EndComboBox().SelectedIndex = FormDataStore.Parameters(0).RangeCEnd
 			.GetSchedulePanel().Enabled = .GetScheduleCheckBox().Checked
 			.GetPeriod1Panel().Enabled = .GetPeriod1CheckBox().Checked
 			.GetPeriod2Panel().Enabled = .GetPeriod2CheckBox().Checked
@@ -178,21 +178,21 @@ Module PriceConfigurator
 
 		' Nothing is stored while the schedule is invalid, and the dialog stays open.
 		If PriceConfigurator.IsScheduleValid = False Then
-			MsgBox("Die Zeiträume der Heizungskonfiguration sind ungültig.", MsgBoxStyle.Critical, ApplicationHost.GetForms().GetHauptform().Text)
+			MsgBox("Die Zeiträume der Heizungskonfiguration sind ungültig.", MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
 		Else
 			Try
-				With ApplicationHost.GetForms().GetFStrompreisNeu()
+				With ApplicationHost.GetForms().FStrompreisNeu
 					FormDataStore.Parameters(0).PriceDetailsEnabled = .GetPriceDetailsCheckBox().Checked
 
-					FormDataStore.Parameters(0).BasePriceUnit = .GetBasePriceUnitComboBox().SelectedIndex + 1
-					FormDataStore.Parameters(0).ConsumptionPriceUnit = .GetConsumptionPriceUnitComboBox().SelectedIndex + 1
+					FormDataStore.Parameters(0).ZoneSelectionA = .GetBasePriceUnitComboBox().SelectedIndex + 1
+					FormDataStore.Parameters(0).ZoneSelectionB = .GetConsumptionPriceUnitComboBox().SelectedIndex + 1
 					' Text is converted implicitly, so non-numeric input throws and goes to the
 					' Catch below. Fields assigned before the failing one keep their new values,
 					' and the dialog stays open.
-					FormDataStore.Parameters(0).BasePrices(0) = .GetBasePriceTextBox().Text
-					FormDataStore.Parameters(0).ConsumptionPrices(0) = .GetConsumptionPriceTextBox().Text
+					FormDataStore.Parameters(0).ZoneTemperaturesA(0) = .GetBasePriceTextBox().Text
+					FormDataStore.Parameters(0).ZoneTemperaturesB(0) = .GetConsumptionPriceTextBox().Text
 
-					Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsPercentScaled
+					Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
 						Case False
 							FormDataStore.Parameters(0).FirstRate = .GetFirstRateTextBox().Text
 							FormDataStore.Parameters(0).SecondRate = .GetSecondRateTextBox().Text
@@ -205,26 +205,26 @@ Module PriceConfigurator
 					FormDataStore.Parameters(0).FirstOption = .GetFirstOptionCheckBox().Checked
 					FormDataStore.Parameters(0).SecondOption = .GetSecondOptionCheckBox().Checked
 					FormDataStore.Parameters(0).EfficiencyFactor = .GetEfficiencyTextBox().Text
-					FormDataStore.Parameters(0).Capacity = .GetCapacityTextBox().Text / 1000
+					FormDataStore.Parameters(0).UsageUnitsA = .GetCapacityTextBox().Text / 1000
 
 					PriceConfigurator.BuildSummaryText()
 
-					FormDataStore.Parameters(0).ScheduleEnabled = .GetScheduleCheckBox().Checked
-					FormDataStore.Parameters(0).Period1Enabled = .GetPeriod1CheckBox().Checked
-					FormDataStore.Parameters(0).Period2Enabled = .GetPeriod2CheckBox().Checked
-					FormDataStore.Parameters(0).Period3Enabled = .GetPeriod3CheckBox().Checked
-					FormDataStore.Parameters(0).Period1Start = .GetPeriod1StartComboBox().SelectedIndex
-					FormDataStore.Parameters(0).Period1End = .GetPeriod1EndComboBox().SelectedIndex
-					FormDataStore.Parameters(0).Period2Start = .GetPeriod2StartComboBox().SelectedIndex
-					FormDataStore.Parameters(0).Period2End = .GetPeriod2EndComboBox().SelectedIndex
-					FormDataStore.Parameters(0).Period3Start = .GetPeriod3StartComboBox().SelectedIndex
-					FormDataStore.Parameters(0).Period3End = .GetPeriod3EndComboBox().SelectedIndex
+					FormDataStore.Parameters(0).HasRangeA = .GetScheduleCheckBox().Checked
+					FormDataStore.Parameters(0).HasRangeB = .GetPeriod1CheckBox().Checked
+					FormDataStore.Parameters(0).HasRangeC = .GetPeriod2CheckBox().Checked
+					FormDataStore.Parameters(0).HasRangeD = .GetPeriod3CheckBox().Checked
+					FormDataStore.Parameters(0).RangeAStart = .GetPeriod1StartComboBox().SelectedIndex
+					FormDataStore.Parameters(0).RangeAEnd = .GetPeriod1EndComboBox().SelectedIndex
+					FormDataStore.Parameters(0).RangeBStart = .GetPeriod2StartComboBox().SelectedIndex
+					FormDataStore.Parameters(0).RangeBEnd = .GetPeriod2EndComboBox().SelectedIndex
+					FormDataStore.Parameters(0).RangeCStart = .GetPeriod3StartComboBox().SelectedIndex
+					FormDataStore.Parameters(0).RangeCEnd = .GetPeriod3EndComboBox().SelectedIndex
 
 					' The dialog is hidden only after every field was stored without error.
 					.Hide()
 				End With
 			Catch
-				MsgBox(StringResources.InputErrorMessage(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().GetHauptform().Text)
+				MsgBox(StringResources.InputErrorMessage(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
 			End Try
 		End If
 	End Sub
@@ -250,7 +250,7 @@ Module PriceConfigurator
 	Public Sub ResetDefaultSchedule()
 		PriceConfigurator.IsPopulating = False
 
-		With ApplicationHost.GetForms().GetFStrompreisNeu()
+		With ApplicationHost.GetForms().FStrompreisNeu
 			.GetPeriod1CheckBox().Checked = True
 			.GetPeriod2CheckBox().Checked = True
 			.GetPeriod3CheckBox().Checked = True
@@ -276,7 +276,7 @@ Module PriceConfigurator
 		' The maximum period length is 8 slots, which is two hours.
 		Dim std As Integer = 8
 
-		With ApplicationHost.GetForms().GetFStrompreisNeu()
+		With ApplicationHost.GetForms().FStrompreisNeu
 
 			If .GetPeriod1CheckBox().Checked = True Then
 				' A period must be longer than one slot and at most std slots. An end at or before

@@ -2,11 +2,11 @@ Module PriceEditor
     Public Sub EditPriceIfChanged(ByVal skipIfUnchanged As Boolean)
         If Utilities2.IsBusy Then
             If DatabaseHelper.StageIndex = 1 Then
-                If ApplicationHost.GetForms().kzr().__n04344a8e9772afe99369c833().Checked Then
+                If ApplicationHost.GetForms().Hauptform().__n04344a8e9772afe99369c833().Checked Then
                     ' And binds tighter than Or, so this reads ((stored equals current for both
-                    ' values) Or ceq) And skipIfUnchanged. With skipIfUnchanged False the dialog
+                    ' values) Or UseBackupLoad) And skipIfUnchanged. With skipIfUnchanged False the dialog
                     ' always opens, and every operand is evaluated either way.
-                    If Not ((CashflowLoader.Records(1).bsi(1).bqf = CDbl(Utilities2.TotalAmount) And CashflowLoader.Records(23).bsi(1).bqf = CDbl(Utilities2.DiscountAmount) Or FormDataStore.Parameters(0).ceq) And skipIfUnchanged) Then
+                    If Not ((CashflowLoader.Records(1).Tranches(1).Factor = CDbl(Utilities2.TotalAmount) And CashflowLoader.Records(23).Tranches(1).Factor = CDbl(Utilities2.DiscountAmount) Or FormDataStore.Parameters(0).UseBackupLoad) And skipIfUnchanged) Then
                         ShowPriceDialog()
                     End If
                 End If
@@ -15,31 +15,31 @@ Module PriceEditor
     End Sub
 
     Public Sub ShowPriceDialog()
-        Dim dialog As WindowsApplication1.FProjektwerte_Remote = ApplicationHost.GetForms().kyy()
+        Dim dialog As WindowsApplication1.FProjektwerte_Remote = ApplicationHost.GetForms().FProjektwerte_Remote
         dialog.__ne4ab3a57a31e8dc98528508f().Text = StringTable2.chy(643499403) & Utilities2.SelectedName & StringTable2.chy(643498663)
         dialog.__n4f19aca9c3f1ab4f58bfb919().Text = StringTable2.chy(643499403) & Utilities2.SelectedCode & StringTable2.chy(643498663)
-        ' When the selected entry's bmr is set, all four figures are shown times 100 with the bmq
-        ' suffix instead of bmp. ApplyPriceDialog divides by 100 again, so 0.035 shows as 3.5.
-        If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr Then
-            dialog.__nc2e812ac7d6492f8ae0ceadd().Text = Format(CashflowLoader.Records(1).bsi(1).bqf, StringTable2.chy(643507242))
+        ' When the selected entry's IsActive is set, all four figures are shown times 100 with the Unit
+        ' suffix instead of Name. ApplyPriceDialog divides by 100 again, so 0.035 shows as 3.5.
+        If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
+            dialog.__nc2e812ac7d6492f8ae0ceadd().Text = Format(CashflowLoader.Records(1).Tranches(1).Factor, StringTable2.chy(643507242))
             dialog.__n13d86d8f7fdb29974f13d66c().Text = Format(Utilities2.TotalAmount, StringTable2.chy(643507242))
             ' Record 23 and DiscountAmount are shown negated: a stored -120 appears as 120.
             ' ApplyPriceDialog negates back.
-            dialog.__n659e277d4aff614a8b3cb85b().Text = Format(-CashflowLoader.Records(23).bsi(1).bqf, StringTable2.chy(643507242))
+            dialog.__n659e277d4aff614a8b3cb85b().Text = Format(-CashflowLoader.Records(23).Tranches(1).Factor, StringTable2.chy(643507242))
             dialog.__n435cbce7189940693e288a72().Text = Format(-Utilities2.DiscountAmount, StringTable2.chy(643507242))
-            dialog.__n05b1ec368be786dbf5383ef3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
-            dialog.__n939a50fc54abf70233627006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
-            dialog.__n82c72b8b4defeb3f1f9aa3ec().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
-            dialog.__n9f4d719caa6bdf028fb02ba0().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
+            dialog.__n05b1ec368be786dbf5383ef3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.__n939a50fc54abf70233627006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.__n82c72b8b4defeb3f1f9aa3ec().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.__n9f4d719caa6bdf028fb02ba0().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
         Else
-            dialog.__nc2e812ac7d6492f8ae0ceadd().Text = Format(CashflowLoader.Records(1).bsi(1).bqf * 100, StringTable2.chy(643507242))
+            dialog.__nc2e812ac7d6492f8ae0ceadd().Text = Format(CashflowLoader.Records(1).Tranches(1).Factor * 100, StringTable2.chy(643507242))
             dialog.__n13d86d8f7fdb29974f13d66c().Text = Format(Utilities2.TotalAmount * 100D, StringTable2.chy(643507242))
-            dialog.__n659e277d4aff614a8b3cb85b().Text = Format(-CashflowLoader.Records(23).bsi(1).bqf * 100, StringTable2.chy(643507242))
+            dialog.__n659e277d4aff614a8b3cb85b().Text = Format(-CashflowLoader.Records(23).Tranches(1).Factor * 100, StringTable2.chy(643507242))
             dialog.__n435cbce7189940693e288a72().Text = Format(-Utilities2.DiscountAmount * 100D, StringTable2.chy(643507242))
-            dialog.__n05b1ec368be786dbf5383ef3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
-            dialog.__n939a50fc54abf70233627006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
-            dialog.__n82c72b8b4defeb3f1f9aa3ec().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
-            dialog.__n9f4d719caa6bdf028fb02ba0().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
+            dialog.__n05b1ec368be786dbf5383ef3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.__n939a50fc54abf70233627006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.__n82c72b8b4defeb3f1f9aa3ec().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.__n9f4d719caa6bdf028fb02ba0().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
         End If
         ' The comparison is on formatted text, so values that differ only beyond the format's
         ' precision count as equal.
@@ -57,31 +57,31 @@ Module PriceEditor
             dialog.__nc0e6ec16658453403b4a0021().Enabled = True
             dialog.__n659e277d4aff614a8b3cb85b().BackColor = Color.LightCoral
         End If
-        ' The ceq flag round-trips through this checkbox and is written back in ApplyPriceDialog.
-        dialog.__n4159c77b67080f344485ff03().Checked = FormDataStore.Parameters(0).ceq
+        ' The UseBackupLoad flag round-trips through this checkbox and is written back in ApplyPriceDialog.
+        dialog.__n4159c77b67080f344485ff03().Checked = FormDataStore.Parameters(0).UseBackupLoad
         dialog.ShowDialog()
         dialog = Nothing
     End Sub
 
     Public Sub ApplyPriceDialog()
-        Dim dialog As WindowsApplication1.FProjektwerte_Remote = ApplicationHost.GetForms().kyy()
-        If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr Then
+        Dim dialog As WindowsApplication1.FProjektwerte_Remote = ApplicationHost.GetForms().FProjektwerte_Remote
+        If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
             ' CDbl parses with the current culture and throws on text that is not a number.
-            CashflowLoader.Records(1).bsi(1).bqf = CDbl(dialog.__nc2e812ac7d6492f8ae0ceadd().Text)
-            CashflowLoader.Records(23).bsi(1).bqf = -CDbl(dialog.__n659e277d4aff614a8b3cb85b().Text)
+            CashflowLoader.Records(1).Tranches(1).Factor = CDbl(dialog.__nc2e812ac7d6492f8ae0ceadd().Text)
+            CashflowLoader.Records(23).Tranches(1).Factor = -CDbl(dialog.__n659e277d4aff614a8b3cb85b().Text)
         Else
-            CashflowLoader.Records(1).bsi(1).bqf = CDbl(dialog.__nc2e812ac7d6492f8ae0ceadd().Text) / 100
-            CashflowLoader.Records(23).bsi(1).bqf = -CDbl(dialog.__n659e277d4aff614a8b3cb85b().Text) / 100
+            CashflowLoader.Records(1).Tranches(1).Factor = CDbl(dialog.__nc2e812ac7d6492f8ae0ceadd().Text) / 100
+            CashflowLoader.Records(23).Tranches(1).Factor = -CDbl(dialog.__n659e277d4aff614a8b3cb85b().Text) / 100
         End If
-        ' Copies the new record 23 value and its brg to every later record with brh = 3. Records
+        ' Copies the new record 23 value and its Indexation to every later record with Category = 3. Records
         ' in 2021 and 2022 keep their own values. Records must exist up to RecordCount.
         For i = 24 To CashflowLoader.RecordCount
-            If CashflowLoader.Records(i).brh = 3 And (CashflowLoader.Records(i).brt < 2021 Or CashflowLoader.Records(i).brt > 2022) Then
-                CashflowLoader.Records(i).bsi(1).bqf = CashflowLoader.Records(23).bsi(1).bqf
-                CashflowLoader.Records(i).brg = CashflowLoader.Records(23).brg
+            If CashflowLoader.Records(i).Category = 3 And (CashflowLoader.Records(i).StartPeriod < 2021 Or CashflowLoader.Records(i).StartPeriod > 2022) Then
+                CashflowLoader.Records(i).Tranches(1).Factor = CashflowLoader.Records(23).Tranches(1).Factor
+                CashflowLoader.Records(i).Indexation = CashflowLoader.Records(23).Indexation
             End If
         Next
-        FormDataStore.Parameters(0).ceq = dialog.__n4159c77b67080f344485ff03().Checked
+        FormDataStore.Parameters(0).UseBackupLoad = dialog.__n4159c77b67080f344485ff03().Checked
         dialog = Nothing
         ' Refreshes only after all records and the flag are updated, so the list shows the final
         ' state.

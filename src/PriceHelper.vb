@@ -10,11 +10,11 @@ Module PriceHelper
     Public Sub UpdatePriceLabel()
 
         Dim _ret As String = StringResources.PriceCaptions(FormTextLoader.StepCounter)
-        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UsesCents
+        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
             Case False
-                _ret += Format(FormDataStore.Parameters(0).kostenmwh, StringTable2.GetString(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitName & StringTable2.GetString(643499755))
+                _ret += Format(FormDataStore.Parameters(0).HeatExchangerArea, StringTable2.GetString(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetString(643499755))
             Case True
-                _ret += Format(FormDataStore.Parameters(0).kostenmwh * 100, StringTable2.GetString(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).CentUnitName & StringTable2.GetString(643499755))
+                _ret += Format(FormDataStore.Parameters(0).HeatExchangerArea * 100, StringTable2.GetString(643018854) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.GetString(643499755))
         End Select
         _ret += StringTable2.GetString(643498663)
 
@@ -25,17 +25,17 @@ Module PriceHelper
 
     Public Sub ShowPriceDialog()
         Dim tmp As WindowsApplication1.FWaermeeinspeisungPreis = My.Forms.FWaermeeinspeisungPreis
-        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UsesCents
+        Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
             Case False
-                tmp.PriceTextBox.Text = Format(FormDataStore.Parameters(0).kostenmwh, StringTable2.GetString(643507242))
-                tmp.UnitLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).UnitName & StringTable2.GetString(643499755)
+                tmp.PriceTextBox.Text = Format(FormDataStore.Parameters(0).HeatExchangerArea, StringTable2.GetString(643507242))
+                tmp.PriceLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetString(643499755)
             Case True
-                tmp.PriceTextBox.Text = Format(FormDataStore.Parameters(0).kostenmwh * 100, StringTable2.GetString(643507242))
-                tmp.UnitLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CentUnitName & StringTable2.GetString(643499755)
+                tmp.PriceTextBox.Text = Format(FormDataStore.Parameters(0).HeatExchangerArea * 100, StringTable2.GetString(643507242))
+                tmp.PriceLabel.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.GetString(643499755)
         End Select
         ' The trackbar holds (factor - 1) * 1000 and the label shows a tenth of that. A factor of
         ' 1.025 gives 25 on the bar and 2.5 on the label.
-        tmp.PriceTrackBar.Value = CInt((FormDataStore.Parameters(0).fastteuerung - 1) * 1000)
+        tmp.PriceTrackBar.Value = CInt((FormDataStore.Parameters(0).HeatExchangerLoss - 1) * 1000)
         tmp.ValueLabel.Text = Format(tmp.PriceTrackBar.Value / 10, StringTable2.GetString(643515915))
         tmp.ShowDialog()
         tmp = Nothing
@@ -49,15 +49,15 @@ Module PriceHelper
 
         Try
             Dim tmp As WindowsApplication1.FWaermeeinspeisungPreis = My.Forms.FWaermeeinspeisungPreis
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UsesCents
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
-                    FormDataStore.Parameters(0).kostenmwh = CDbl(tmp.PriceTextBox.Text)
+                    FormDataStore.Parameters(0).HeatExchangerArea = CDbl(tmp.PriceTextBox.Text)
                 Case True
-                    FormDataStore.Parameters(0).kostenmwh = CDbl(tmp.PriceTextBox.Text) / 100
+                    FormDataStore.Parameters(0).HeatExchangerArea = CDbl(tmp.PriceTextBox.Text) / 100
             End Select
             ' Inverse of the mapping in ShowPriceDialog: a bar value of 25 gives a factor of
             ' 1.025.
-            FormDataStore.Parameters(0).fastteuerung = (tmp.PriceTrackBar.Value / 1000) + 1
+            FormDataStore.Parameters(0).HeatExchangerLoss = (tmp.PriceTrackBar.Value / 1000) + 1
             UpdatePriceLabel()
             tmp.Hide()
             tmp = Nothing
@@ -74,7 +74,7 @@ Module PriceHelper
     ''' </summary>
     Public Sub ComputeCompoundPrices()
         For i = 1 To Utilities2.StatusCode
-            FormDataStore.Parameters(i).kostenmwh = FormDataStore.Parameters(0).kostenmwh * FormDataStore.Parameters(0).fastteuerung ^ i
+            FormDataStore.Parameters(i).HeatExchangerArea = FormDataStore.Parameters(0).HeatExchangerArea * FormDataStore.Parameters(0).HeatExchangerLoss ^ i
         Next
     End Sub
 

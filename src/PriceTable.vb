@@ -35,7 +35,7 @@ Module PriceTable
             Else
                 ' A zero count warns and returns early, skipping details, schedules and ratios.
                 ' Records keeps its earlier contents.
-                MsgBox(StringResources.dkf(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, ApplicationHost.GetForms().mdiESCO.Text)
+                MsgBox(StringResources.dkf(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, ApplicationHost.GetForms().Hauptform.Text)
                 Verb.Close()
                 Exit Sub
             End If
@@ -57,9 +57,9 @@ Module PriceTable
                 Records(counter).Id = Reader.GetInt32(0)
                 Records(counter).Names(1) = Reader.GetString(1)
                 Records(counter).Code = Reader.GetString(2)
-                ' Prices(0), Cost and Surcharge are scaled by the selected catalog entry's bms at
+                ' Prices(0), Cost and Surcharge are scaled by the selected catalog entry's Price at
                 ' load time. Changing the selection later does not rescale them.
-                Records(counter).Prices(0) = Reader.GetDecimal(3) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                Records(counter).Prices(0) = Reader.GetDecimal(3) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 Records(counter).Factor = Reader.GetDecimal(4)
 
                 If Not Reader.IsDBNull(5) Then
@@ -86,13 +86,13 @@ Module PriceTable
                 Records(counter).Period = Reader.GetInt32(12)
                 Records(counter).IsActive = Reader.GetBoolean(13)
                 Records(counter).InterestRate = Reader.GetDecimal(14)
-                Records(counter).Cost = Reader.GetDecimal(15) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                Records(counter).Cost = Reader.GetDecimal(15) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 Records(counter).Density = Reader.GetDecimal(16)
                 Records(counter).IsFixed = Reader.GetBoolean(17)
                 Records(counter).Minimum = Reader.GetDecimal(18)
                 Records(counter).Maximum = Reader.GetDecimal(19)
                 Records(counter).Typical = Reader.GetDecimal(20)
-                Records(counter).Surcharge = Reader.GetDecimal(21) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                Records(counter).Surcharge = Reader.GetDecimal(21) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 Records(counter).OptionIndex = Reader.GetInt32(22)
                 ' Columns 23 to 25 fill Names(2) to Names(4).
                 For X = 2 To 4
@@ -139,11 +139,11 @@ Module PriceTable
         Befehl.Connection = Verb
         For index = 1 To RecordCount
             Try
-                Befehl.CommandText = StringTable2.chy(643484282) & FormDataStore.State.cfx & StringTable2.chy(643509417) & index & StringTable2.chy(643501819)
+                Befehl.CommandText = StringTable2.chy(643484282) & FormDataStore.State.ActiveRunId & StringTable2.chy(643509417) & index & StringTable2.chy(643501819)
                 Reader = Befehl.ExecuteReader
                 Do While Reader.Read
                     Records(index).Code = Reader.GetString(0)
-                    ' This step scales by Utilities2.Balance, not bms.
+                    ' This step scales by Utilities2.Balance, not Price.
                     Records(index).Prices(0) = Reader.GetDecimal(1) * Utilities2.Balance
                     Records(index).Factor = Reader.GetDecimal(2)
                     Records(index).BaseAmount = Reader.GetDecimal(3)
@@ -234,7 +234,7 @@ Module PriceTable
         Dim count As Integer
         Dim index As Integer
 
-        With ApplicationHost.GetForms().mdiESCO.GridCnct
+        With ApplicationHost.GetForms().Hauptform.ResultsList
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False
@@ -275,11 +275,11 @@ Module PriceTable
                     count += 1
                     .Items.Add(Records(index).Names(FormTextLoader.StepCounter))
                     .Items(count - 1).SubItems.Add(Records(index).Code)
-                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                         Case False
-                            .Items(count - 1).SubItems.Add(Format(Records(index).Prices(0), StringTable2.chy(643536237)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+                            .Items(count - 1).SubItems.Add(Format(Records(index).Prices(0), StringTable2.chy(643536237)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                         Case True
-                            .Items(count - 1).SubItems.Add(Format(Records(index).Prices(0), StringTable2.chy(643499740)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp)
+                            .Items(count - 1).SubItems.Add(Format(Records(index).Prices(0), StringTable2.chy(643499740)) & StringTable2.chy(643529776) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                     End Select
                     .Items(count - 1).SubItems.Add(Format(Records(index).InterestRate, StringTable2.chy(643559826)))
                     ' A zero minimum, maximum or typical value is shown as an empty cell.
@@ -331,10 +331,10 @@ Module PriceTable
     ''' selected.
     ''' </summary>
     Public Sub ShowEditDialog()
-        Dim index As Integer = CInt(ApplicationHost.GetForms().mdiESCO.GridCnct.SelectedItems(0).SubItems(10).Text)
+        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(10).Text)
 
         With ApplicationHost.GetForms().FPreisBrennstoff
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
                     .TextBox2.Text = Format(Records(index).Prices(0), StringTable2.chy(643536237))
                 Case True
@@ -343,8 +343,8 @@ Module PriceTable
             ' Shown as a percentage and divided by 100 in SaveEditedValues, so both sides must
             ' change together.
             .TextBox1.Text = Format(Records(index).InterestRate * 100, StringTable2.chy(643485114))
-            .Label3.Text = StringResources.dkp(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & ApplicationHost.GetForms().mdiESCO.GridCnct.SelectedItems(0).Text & StringTable2.chy(643501707)
-            .Label6.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643507116) & ApplicationHost.GetForms().mdiESCO.GridCnct.SelectedItems(0).SubItems(1).Text
+            .Label3.Text = StringResources.dkp(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).Text & StringTable2.chy(643501707)
+            .Label6.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507116) & ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(1).Text
             .TextBox3.Text = Format(Records(index).BaseAmount, StringTable2.chy(643485096))
             .Label11.Text = StringTable2.chy(643485087) & Records(index).Code
             .TextBox4.Text = Format(Records(index).Factor, StringTable2.chy(643507242))
@@ -355,15 +355,15 @@ Module PriceTable
                 .TextBox4.Enabled = True
             End If
             .TextBox5.Text = Format(Records(index).Density, StringTable2.chy(643499740))
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
                     .TextBox7.Text = Format(Records(index).Surcharge, StringTable2.chy(643485096))
-                    .Label18.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmp & StringTable2.chy(643499755)
+                    .Label18.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
                 Case True
-                    ' When bmr is set, the surcharge is shown times 100 and divided by 100 again
+                    ' When IsActive is set, the surcharge is shown times 100 and divided by 100 again
                     ' on save.
                     .TextBox7.Text = Format(Records(index).Surcharge * 100, StringTable2.chy(643485096))
-                    .Label18.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmq & StringTable2.chy(643499755)
+                    .Label18.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
             End Select
             .TextBox6.Text = Format(Records(index).Tax, StringTable2.chy(643499700))
 
@@ -438,7 +438,7 @@ Module PriceTable
     ''' list, which reselects the first row.
     ''' </summary>
     Public Sub SaveEditedValues()
-        Dim index As Integer = CInt(ApplicationHost.GetForms().mdiESCO.GridCnct.SelectedItems(0).SubItems(10).Text)
+        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(10).Text)
 
         With ApplicationHost.GetForms().FPreisBrennstoff
             ' CDbl throws on non-numeric text and nothing here catches it. Fields assigned before
@@ -448,7 +448,7 @@ Module PriceTable
             Records(index).BaseAmount = CDbl(.TextBox3.Text)
             Records(index).Factor = CDbl(.TextBox4.Text)
             Records(index).Density = CDbl(.TextBox5.Text)
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
                     Records(index).Surcharge = CDbl(.TextBox7.Text)
                 Case True
@@ -507,7 +507,7 @@ Module PriceTable
                 entry.OptionIndex = Reader.GetInt32(5)
                 entry.Discount = Reader.GetDecimal(6)
                 entry.IsOptionEditable = Reader.GetBoolean(7)
-                entry.Prices(0) = Reader.GetDecimal(8) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).bms
+                entry.Prices(0) = Reader.GetDecimal(8) * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 entry.InterestRate = Reader.GetDecimal(9)
             Loop
             Reader.Close()
@@ -519,7 +519,7 @@ Module PriceTable
         Verb.Close()
 
         With ApplicationHost.GetForms().FPreisBrennstoff
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).bmr
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
                     .TextBox2.Text = Format(entry.Prices(0), StringTable2.chy(643499764))
                 Case True
@@ -567,7 +567,7 @@ Module PriceTable
     End Sub
 
     ''' <summary>
-    ''' Runs one statement against the TimeText store, only when Parameters(0).cbc is nonzero. The
+    ''' Runs one statement against the TimeText store, only when Parameters(0).BoilerCount2 is nonzero. The
     ''' reader is closed at once without reading rows.
     ''' </summary>
     Public Sub DeleteStaleRecords()
@@ -577,11 +577,11 @@ Module PriceTable
         Dim Reader As SQLiteDataReader
         Try
             Verb.Open()
-            Select Case FormDataStore.Parameters(0).cbc
+            Select Case FormDataStore.Parameters(0).BoilerCount2
                 Case 0
                 Case Else
                     Befehl.Connection = Verb
-                    Befehl.CommandText = StringTable2.chy(643484835) & FormDataStore.State.cfx & StringTable2.chy(643485494)
+                    Befehl.CommandText = StringTable2.chy(643484835) & FormDataStore.State.ActiveRunId & StringTable2.chy(643485494)
                     Reader = Befehl.ExecuteReader
                     Reader.Close()
             End Select
@@ -645,6 +645,12 @@ Module PriceTable
         Public Discount As Double
         Public PreviousDiscount As Double
         Public IsVisible As Boolean
+        Public Description As String
+        Public Numerator As Double
+        Public Denominator As Double
+        Public ConversionDivisor As Double
+        Public ShowInConsumption As Boolean
+        Public IsChecked As Boolean
     End Structure
 
 End Module

@@ -29,7 +29,7 @@ Module ProfileLoader
                 ' A count of zero shows a warning and keeps the earlier arrays.
                 ReDim ProfileRecords(RecordCount)
             Else
-                MsgBox(StringTable2.GetText(643017174), MsgBoxStyle.Exclamation, MainForm.Text)
+                MsgBox(StringTable2.GetText(643017174), MsgBoxStyle.Exclamation, Hauptform.Text)
                 myConnection.Close()
                 Exit Sub
             End If
@@ -51,7 +51,7 @@ Module ProfileLoader
             reader_t.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
-            MsgBox(StringTable2.GetText(643016822), MsgBoxStyle.Exclamation, MainForm.Text)
+            MsgBox(StringTable2.GetText(643016822), MsgBoxStyle.Exclamation, Hauptform.Text)
             myConnection.Close()
         End Try
         myConnection.Close()

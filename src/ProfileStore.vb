@@ -39,7 +39,7 @@ Module ProfileStore
             If RecordCount > 0 Then
                 ReDim Records(RecordCount)
             Else
-                MsgBox(StringResources.NoRecordsText(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, Haupt.Text)
+                MsgBox(StringResources.NoRecordsText(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, Hauptform.Text)
                 verbindungGebaeude.Close()
                 Exit Sub
             End If
@@ -80,7 +80,7 @@ Module ProfileStore
         Dim suchtext_see() As String
 
         'Aktuellen Suchtext aufnehmen
-        suchtext = Haupt.Suchgebaeude.Text
+        suchtext = Hauptform.Suchgebaeude.Text
 
         'Suchtext verarbeiten
         suchtext = LCase(suchtext)
@@ -89,7 +89,7 @@ Module ProfileStore
         'Einträge neu laden
         LoadRecords()
 
-        With Haupt.Gebaeudeliste
+        With Hauptform.Gebaeudeliste
             .ListViewItemSorter = Nothing
             Sorter = Nothing
             .Clear()
@@ -185,7 +185,7 @@ NoTrefferSee:
             .Columns(7).Width = 0
             .Columns(8).Width = 0
             .Columns(9).Width = -2
-            If ConfigManager.Config.WorkMode Then
+            If ConfigManager.Config.FileLoaded Then
                 .Columns(10).Width = -2
                 .Columns(11).Width = -2
             Else
@@ -209,14 +209,14 @@ NoTrefferSee:
 
         'Listview sortieren
         Sorter = New ListViewItemSorter
-        Haupt.Gebaeudeliste.ListViewItemSorter = Sorter
+        Hauptform.Gebaeudeliste.ListViewItemSorter = Sorter
         SortByColumn(6, True)
 
         'Verweise deaktivieren
-        Haupt.Wgfaktor.Enabled = False
-        Haupt.Wgtemperatur.Enabled = False
-        Haupt.Wgbukoptimum.Enabled = False
-        Haupt.Wggradstundenheizung.Enabled = False
+        Hauptform.Wgfaktor.Enabled = False
+        Hauptform.Wgtemperatur.Enabled = False
+        Hauptform.Wgbukoptimum.Enabled = False
+        Hauptform.Wggradstundenheizung.Enabled = False
     End Sub
 
     Sub SortByColumn(ByVal spalte As Integer, ByVal wechsel As Boolean)
@@ -249,21 +249,21 @@ NoTrefferSee:
         End If
 
         'Und jetzt erst die Sortierung
-        Haupt.Gebaeudeliste.Sort()
+        Hauptform.Gebaeudeliste.Sort()
     End Sub
 
     Sub SelectProfile(ByVal auswahl As Integer, ByVal wert1 As Boolean, ByVal noblatt As Boolean)
         Dim abfrage As Boolean
 
-        If ConfigManager.Config.WorkMode And Not noblatt And auswahl <> 0 Then
+        If ConfigManager.Config.FileLoaded And Not noblatt And auswahl <> 0 Then
             If HasHourlyData(auswahl) = False Then
-                MsgBox(StringResources.NoHourlyDataText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Haupt.Text)
+                MsgBox(StringResources.NoHourlyDataText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
                 Exit Sub
             End If
         End If
 
         If auswahl = 0 Then
-            abfrage = MsgBox(StringResources.ExitQuestionText(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & StringResources.ExitQuestionDetailText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Haupt.Text) = MsgBoxResult.No
+            abfrage = MsgBox(StringResources.ExitQuestionText(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & StringResources.ExitQuestionDetailText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Hauptform.Text) = MsgBoxResult.No
             If abfrage Then
                 Call Environment.Exit(-1)
             Else
@@ -272,17 +272,17 @@ NoTrefferSee:
             End If
         End If
 
-        If auswahl = FormDataStore.State.CurrentId And Not noblatt Then
-            MsgBox(StringResources.AlreadySelectedText(FormTextLoader.StepCounter), MsgBoxStyle.Information, Haupt.Text)
+        If auswahl = FormDataStore.State.ActiveRunId And Not noblatt Then
+            MsgBox(StringResources.AlreadySelectedText(FormTextLoader.StepCounter), MsgBoxStyle.Information, Hauptform.Text)
             Exit Sub
         End If
 
         If Utilities2.IsLoaded Then
-            Select Case MsgBox(StringResources.SaveChangesPrefixText(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.Name & StringTable2.GetString(643501423) & StringResources.SaveChangesSuffixText(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Haupt.Text)
+            Select Case MsgBox(StringResources.StringTable067(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & ProjectForm.Data.Name & StringTable2.GetString(643501423) & StringResources.StringTable068(FormTextLoader.StepCounter), MsgBoxStyle.YesNoCancel, Hauptform.Text)
                 Case MsgBoxResult.Cancel
                     Exit Sub
                 Case MsgBoxResult.Yes
-                    FormDataStore.SaveInputsToDatabase(FormDataStore.State.CurrentId, False)
+                    FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
                     Utilities2.IsLoaded = False
                 Case MsgBoxResult.No
                     'vorgang nicht ändern
@@ -291,41 +291,41 @@ NoTrefferSee:
         End If
 
         'Warnungen:
-        If ConfigManager.Config.WorkMode Then
+        If ConfigManager.Config.FileLoaded Then
             abfrage = IsFlagged(auswahl)
             If abfrage Then
-                If MsgBox(StringResources.FlaggedWarningText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Haupt.Text) = MsgBoxResult.No Then Exit Sub
+                If MsgBox(StringResources.FlaggedWarningText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Hauptform.Text) = MsgBoxResult.No Then Exit Sub
             End If
         End If
 
-        SetActiveState(FormDataStore.State.CurrentId, True)
+        SetActiveState(FormDataStore.State.ActiveRunId, True)
         SetActiveState(auswahl, False)
 
         Utilities2.SetFormStatus(False, False, String.Empty)
 
         'Parameter ändern
-        Haupt.Fortschrittsbalken.Visible = True
-        Haupt.Fortschrittsbalken.Minimum = 0
-        Haupt.Fortschrittsbalken.Maximum = 8
-        Haupt.Fortschrittsbalken.Value = 0
+        Hauptform.Fortschrittsbalken.Visible = True
+        Hauptform.Fortschrittsbalken.Minimum = 0
+        Hauptform.Fortschrittsbalken.Maximum = 8
+        Hauptform.Fortschrittsbalken.Value = 0
 
         'Daten umladen
         ProjectLoader.LoadProject(auswahl)
-        Haupt.Fortschrittsbalken.Value = Haupt.Fortschrittsbalken.Value + 2
+        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
         BannerRenderer.DrawBanner()
         MLastgangimport.ResetData()
-        Haupt.Fortschrittsbalken.Value = Haupt.Fortschrittsbalken.Value + 2
-        LoadProfileValues(FormDataStore.State.CurrentId)
-        Haupt.Fortschrittsbalken.Value = Haupt.Fortschrittsbalken.Value + 2
+        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
+        LoadProfileValues(FormDataStore.State.ActiveRunId)
+        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
 
-        ChartRenderer.ConfigureLineChart(Not Haupt.Uhrdeaktivieren.Checked, Haupt.Uhrprogramm.Checked, Haupt.Uhrbetriebsmittel.Checked, Haupt.Uhrwachstum.Checked, Haupt.Uhrinitialisierung)
-        Haupt.Fortschrittsbalken.Value = Haupt.Fortschrittsbalken.Value + 2
+        ChartRenderer.ConfigureLineChart(Not Hauptform.Uhrdeaktivieren.Checked, Hauptform.Uhrprogramm.Checked, Hauptform.Uhrbetriebsmittel.Checked, Hauptform.Uhrwachstum.Checked, Hauptform.Uhrinitialisierung)
+        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
 
-        If wert1 Then Haupt.Reitermitteln.SelectedIndex = 1
+        If wert1 Then Hauptform.Reitermitteln.SelectedIndex = 1
 
         'beenden
         Utilities2.IsLoaded = False
-        Haupt.Fortschrittsbalken.Visible = False
+        Hauptform.Fortschrittsbalken.Visible = False
         Utilities2.ResetMainForm()
         RefreshList(True)
 
@@ -335,9 +335,9 @@ NoTrefferSee:
     Sub RecalculateProfile(ByVal auswahl As Integer)
         'Alte Werte löschen und neu speichern
         DeleteProfileValues(auswahl)
-        Haupt.Fortschrittsbalken.Value = Haupt.Fortschrittsbalken.Value + 1
+        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 1
         SaveProfileValues(auswahl)
-        Haupt.Fortschrittsbalken.Value = Haupt.Fortschrittsbalken.Value + 1
+        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 1
     End Sub
 
     Sub SaveProfileValues(ByVal auswahl As Integer)
@@ -701,20 +701,20 @@ NoTrefferSee:
     End Sub
 
     Sub DeleteRecord(ByVal auswahl As Integer, ByVal gebaeudename As String)
-        If auswahl = FormDataStore.State.CurrentId Then
-            MsgBox(StringResources.CannotDeleteActiveText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Haupt.Text)
+        If auswahl = FormDataStore.State.ActiveRunId Then
+            MsgBox(StringResources.CannotDeleteActiveText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             Exit Sub
-        ElseIf ConfigManager.Config.WorkMode Then
+        ElseIf ConfigManager.Config.FileLoaded Then
             Dim ergebnis As Boolean
             ergebnis = IsFlagged(auswahl)
             If ergebnis Then
-                MsgBox(StringResources.CannotDeleteFlaggedText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Haupt.Text)
+                MsgBox(StringResources.CannotDeleteFlaggedText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
                 Exit Sub
             End If
         End If
 
         'Sicherheitsabfrage, ob wirklich löschen
-        If MsgBox(StringResources.DeleteConfirmPrefixText(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & gebaeudename & StringTable2.GetString(643501423) & StringResources.DeleteConfirmSuffixText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Haupt.Text) = MsgBoxResult.No Then
+        If MsgBox(StringResources.DeleteConfirmPrefixText(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & gebaeudename & StringTable2.GetString(643501423) & StringResources.DeleteConfirmSuffixText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Hauptform.Text) = MsgBoxResult.No Then
             Exit Sub
         End If
         Dim verbindunggebaeude_loeschen As New SQLite.SQLiteConnection, befehlgebaeude_loeschen As New SQLite.SQLiteCommand, lesergebaeude_loeschen As SQLite.SQLiteDataReader
@@ -745,7 +745,7 @@ NoTrefferSee:
         DeleteDetailRows(auswahl)
         DeleteSummaryRows(auswahl)
 
-        If MsgBox(StringResources.DeleteDependentQuestionText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Haupt.Text) = MsgBoxResult.Yes Then
+        If MsgBox(StringResources.DeleteDependentQuestionText(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, Hauptform.Text) = MsgBoxResult.Yes Then
             ApplyDependentRecords(auswahl)
         End If
 
@@ -783,17 +783,17 @@ NoTrefferSee:
             If imperativ Then
                 'unmittelbar übernehmen
                 FormDataStore.SaveInputsToDatabase(id_que, False)
-                PlantRecordStore.DuplicateEntries(FormDataStore.State.CurrentId, id_que)
-                SetActiveState(FormDataStore.State.CurrentId, True)
+                PlantRecordStore.DuplicateEntries(FormDataStore.State.ActiveRunId, id_que)
+                SetActiveState(FormDataStore.State.ActiveRunId, True)
                 SetActiveState(id_que, False)
-                FormDataStore.State.CurrentId = id_que
+                FormDataStore.State.ActiveRunId = id_que
 
                 BannerRenderer.DrawBanner()
             Else
                 If Not verwendeparameter Then
                     FormDataStore.SaveInputsToDatabase(id_que, True)
                 Else
-                    FormDataStore.State.CurrentId = id_que
+                    FormDataStore.State.ActiveRunId = id_que
                 End If
 
                 Select Case DatabaseHelper.StageIndex
@@ -870,7 +870,7 @@ NoTrefferSee:
             End If
         End If
 
-        MsgBox(StringResources.CreatedPrefixText(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & neuname & StringTable2.GetString(643501423) & StringResources.CreatedSuffixText(FormTextLoader.StepCounter), MsgBoxStyle.Information, Haupt.Text)
+        MsgBox(StringResources.CreatedPrefixText(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & neuname & StringTable2.GetString(643501423) & StringResources.CreatedSuffixText(FormTextLoader.StepCounter), MsgBoxStyle.Information, Hauptform.Text)
         If imperativ Then
             ViewStateManager.ApplyViewVisibility(True)
         End If
@@ -905,9 +905,9 @@ NoTrefferSee:
         RefreshList(True)
 
         'Beim aktuell gewählten Gebäude auch die Anzeige anpassen
-        If gab_id = FormDataStore.State.CurrentId Then
+        If gab_id = FormDataStore.State.ActiveRunId Then
             ProjectForm.Data.Name = neuname
-            ProjectForm.Data.Description = neintrag
+            ProjectForm.Data.Location = neintrag
             BannerRenderer.DrawBanner()
         End If
     End Sub
@@ -1049,7 +1049,7 @@ NoTrefferSee:
 
         nummer_alt = 0
 
-        If ConfigManager.Config.WorkMode Then
+        If ConfigManager.Config.FileLoaded Then
             nummer_alt = CInt(AppDatabase.ReadSqliteStringValue(StringTable2.GetString(643509262), True))
             If nummer_alt <> 0 Then
                 For i = 1 To RecordCount
@@ -1066,7 +1066,7 @@ NoTrefferSee:
         nummer_alt = 0
         For i = 1 To RecordCount
             If Records(i).Date > arbeits_datum Then
-                If Not ConfigManager.Config.WorkMode Or Not Records(i).IsDefault Then
+                If Not ConfigManager.Config.FileLoaded Or Not Records(i).IsDefault Then
                     arbeits_datum = Records(i).Date
                     nummer_alt = Records(i).Id
                 End If

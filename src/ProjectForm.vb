@@ -10,7 +10,7 @@ Module ProjectForm
     ''' </summary>
     Public Sub ShowProjectForm(ohneInfo As Boolean, ohneBild As Boolean)
 
-        With ApplicationHost.GetForms().GetProjectForm()
+        With ApplicationHost.GetForms().FProjektdaten
 
             'Textbox mit Daten füllen
             .GetTextBox9().Text = Data.ProjectNumber
@@ -62,7 +62,7 @@ Module ProjectForm
     ''' </summary>
     Public Sub SaveFormData()
 
-        With ApplicationHost.GetForms().GetProjectForm()
+        With ApplicationHost.GetForms().FProjektdaten
 
             'Datenübernahme aus der Textbox-Feldern
             Data.ProjectNumber = .GetTextBox9().Text
@@ -85,7 +85,7 @@ Module ProjectForm
 
         'Überschrift aktualisieren!
 
-        ProfileStore.UpdateRecordName(FormDataStore.State.CurrentIndex, Data.Name, Data.Location)
+        ProfileStore.UpdateRecordName(FormDataStore.State.ActiveRunId, Data.Name, Data.Location)
     End Sub
 
     'Allgemeine Daten eines Projektes
@@ -106,6 +106,9 @@ Module ProjectForm
         Dim Remarks As String
         Dim SpareA As String
         Dim SpareB As String
+        Dim ProjectTitle As String
+        Dim Author As String
+        Dim Company As String
 
 
     End Structure

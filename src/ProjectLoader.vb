@@ -23,8 +23,8 @@ Module ProjectLoader
         Dim cm As New SQLiteCommand
         ' These are set before the connection opens, so they hold li and True even if the query
         ' fails or returns no row.
-        FormDataStore.State.ProjectId = li
-        FormDataStore.State.ProjectLoaded = True
+        FormDataStore.State.ActiveRunId = li
+        FormDataStore.State.IsValid = True
 
 
         Dim reader As SQLiteDataReader
@@ -44,8 +44,8 @@ Module ProjectLoader
                 ' 93, 102 and 104 are not read. A column added or moved in the query shifts every
                 ' index after it. A NULL in any column read with these typed getters throws and
                 ' ends the loop at that field.
-                FormDataStore.State.ProjectNumber = reader.GetString(0)
-                FormDataStore.State.ProjectTitle = reader.GetString(1)
+                FormDataStore.State.DatabaseName = reader.GetString(0)
+                FormDataStore.State.DatabasePath = reader.GetString(1)
 
                 ' CSng narrows the stored decimal to single precision, so digits beyond about
                 ' seven significant places are rounded away.
@@ -102,23 +102,23 @@ Module ProjectLoader
                 FormDataStore.Parameters(0).IsRenovation = CBool(reader.GetBoolean(53))
                 FormDataStore.Parameters(0).EnergyUnitsA = reader.GetInt32(54)
                 FormDataStore.Parameters(0).RunTimeSeconds = reader.GetInt32(55)
-                FormDataStore.Parameters(0).RunTimeSecondsAlt = reader.GetInt32(56)
+                FormDataStore.Parameters(0).EnergyUnitsB = reader.GetInt32(56)
                 FormDataStore.Parameters(0).InsulationFactor = CSng(reader.GetDecimal(57))
-                FormDataStore.Parameters(0).OptionIndex = reader.GetInt32(58)
-                ProjectForm.Data.InfoText1 = reader.GetString(59)
-                ProjectForm.Data.InfoText2 = reader.GetString(60)
-                ProjectForm.Data.InfoText3 = reader.GetString(61)
-                ProjectForm.Data.InfoText4 = reader.GetString(62)
-                ProjectForm.Data.InfoText5 = reader.GetString(63)
-                ProjectForm.Data.InfoText6 = reader.GetString(64)
-                ProjectForm.Data.InfoText7 = reader.GetString(65)
-                ProjectForm.Data.InfoText8 = reader.GetString(66)
-                ProjectForm.Data.InfoText9 = reader.GetString(67)
-                ProjectForm.Data.InfoText10 = reader.GetString(68)
-                ProjectForm.Data.InfoText11 = reader.GetString(69)
-                ProjectForm.Data.InfoText12 = reader.GetString(70)
-                ProjectForm.Data.InfoText13 = reader.GetString(71)
-                ProjectForm.Data.InfoText14 = reader.GetString(72)
+                FormDataStore.Parameters(0).InsulationClass = reader.GetInt32(58)
+                ProjectForm.Data.ProjectNumber = reader.GetString(59)
+                ProjectForm.Data.Name = reader.GetString(60)
+                ProjectForm.Data.Code = reader.GetString(61)
+                ProjectForm.Data.[Alias] = reader.GetString(62)
+                ProjectForm.Data.Address = reader.GetString(63)
+                ProjectForm.Data.Location = reader.GetString(64)
+                ProjectForm.Data.Owner = reader.GetString(65)
+                ProjectForm.Data.Contact = reader.GetString(66)
+                ProjectForm.Data.Phone = reader.GetString(67)
+                ProjectForm.Data.Fax = reader.GetString(68)
+                ProjectForm.Data.Email = reader.GetString(69)
+                ProjectForm.Data.Website = reader.GetString(70)
+                ProjectForm.Data.Notes = reader.GetString(71)
+                ProjectForm.Data.Remarks = reader.GetString(72)
                 FormDataStore.Parameters(0).EnablePumpA = CBool(reader.GetBoolean(73))
                 FormDataStore.Parameters(0).EnablePumpB = CBool(reader.GetBoolean(74))
                 FormDataStore.Parameters(0).EnablePumpC = CBool(reader.GetBoolean(75))
@@ -126,7 +126,7 @@ Module ProjectLoader
                 FormDataStore.Parameters(0).EnablePumpE = reader.GetBoolean(77)
                 FormDataStore.Parameters(0).StartDate = reader.GetDateTime(78)
                 FormDataStore.Parameters(0).StartMonthIndex = reader.GetInt32(79)
-                ProjectForm.Data.InfoText15 = reader.GetString(80)
+                ProjectForm.Data.SpareA = reader.GetString(80)
                 FormDataStore.Parameters(0).EnableAux1 = (reader.GetBoolean(81))
 
                 FormDataStore.Parameters(0).HasSolarOverride = reader.GetBoolean(83)
@@ -187,7 +187,7 @@ Module ProjectLoader
                 FormDataStore.Parameters(0).HeatExchangerArea = reader.GetDouble(130)
                 FormDataStore.Parameters(0).HeatExchangerLoss = reader.GetDouble(131)
                 FormDataStore.Parameters(0).UseBypass = reader.GetBoolean(132)
-                ProjectForm.Data.InfoText16 = reader.GetString(133)
+                ProjectForm.Data.SpareB = reader.GetString(133)
 
                 FormDataStore.Parameters(0).FloorCount = reader.GetInt32(134)
                 FormDataStore.Parameters(0).BypassCount = reader.GetInt32(135)
@@ -290,7 +290,7 @@ Module ProjectLoader
                     ' CLng rounds halves to the even neighbour. With a Balance of 0.5, 45 seconds
                     ' gives 22.5 and becomes 22, while 15 seconds gives 7.5 and becomes 8.
                     FormDataStore.Parameters(0).RunTimeSeconds = CLng(FormDataStore.Parameters(0).RunTimeSeconds * Utilities2.Balance)
-                    FormDataStore.Parameters(0).RunTimeSecondsAlt = CLng(FormDataStore.Parameters(0).RunTimeSecondsAlt * Utilities2.Balance)
+                    FormDataStore.Parameters(0).EnergyUnitsB = CLng(FormDataStore.Parameters(0).EnergyUnitsB * Utilities2.Balance)
 
                     FormDataStore.Parameters(0).PeakFactor *= CDbl(Utilities2.Balance)
                     FormDataStore.Parameters(0).OffPeakFactor *= CDbl(Utilities2.Balance)
@@ -344,7 +344,7 @@ Module ProjectLoader
 
             ' The title uses the number and title of the last row read, placed between two table
             ' strings.
-            ApplicationHost.GetForms().MainForm.ProjectLabel.Text = StringTable2.GetText(643465484) & FormDataStore.State.ProjectNumber & StringTable2.GetText(643529776) & FormDataStore.State.ProjectTitle
+            ApplicationHost.GetForms().Hauptform.ProjectLabel.Text = StringTable2.GetText(643465484) & FormDataStore.State.DatabaseName & StringTable2.GetText(643529776) & FormDataStore.State.DatabasePath
             Reset()
 
         Catch ex As Exception

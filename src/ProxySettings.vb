@@ -51,10 +51,10 @@ Module ProxySettings
                     ' Stored as the text of a Boolean; ShowProxyDialog reads it back with CBool.
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().kyz().__n6251caf7a40d844e6e843166().Checked), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608578), storedString, False)
-                    MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
                     ApplicationHost.GetForms().kyz().Hide()
                 Else
-                    MsgBox(StringResources.edt(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.edt(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 End If
             Else
                 If AppDatabase.CanOpenMySqlConnection(connectionString) Then
@@ -67,10 +67,10 @@ Module ProxySettings
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485322), builder.ProxyPassword, False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().kyz().__n6251caf7a40d844e6e843166().Checked), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608578), storedString, False)
-                    MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
                 Else
                     Utilities2.ProfileName = String.Empty
-                    MsgBox(StringResources.eds(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.eds(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 End If
                 ' In permanent mode the dialog closes on either outcome. An empty ProfileName is
                 ' what marks the failure.
@@ -80,10 +80,10 @@ Module ProxySettings
             ' Mirrors the failure branches above: the same messages, and in permanent mode
             ' ProfileName is cleared and the dialog hidden.
             If Not permanent Then
-                MsgBox(StringResources.edt(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                MsgBox(StringResources.edt(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             Else
                 Utilities2.ProfileName = String.Empty
-                MsgBox(StringResources.eds(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                MsgBox(StringResources.eds(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ApplicationHost.GetForms().kyz().Hide()
             End If
         End Try

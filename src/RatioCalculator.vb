@@ -27,7 +27,7 @@ Module RatioCalculator
             ' A zero denominator is overwritten with 1 in the record itself, so that ratio equals
             ' the numerator.
             If PriceTable.Records(h).Denominator = 0.0R Then PriceTable.Records(h).Denominator = 1.0R
-            PriceTable.Records(h).Ratio = PriceTable.Records(h).Numerator / PriceTable.Records(h).Denominator
+            PriceTable.Records(h).Reserve = PriceTable.Records(h).Numerator / PriceTable.Records(h).Denominator
         Next
 
     End Sub

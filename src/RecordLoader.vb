@@ -7,7 +7,7 @@ Module RecordLoader
         Dim sira As Integer
         Dim baglan As New SQLiteConnection
         Dim cmd As New SQLiteCommand
-        baglan.ConnectionString = Utilities2.ConnectionString
+        baglan.ConnectionString = Utilities2.ServerAddress
         Dim vor As SQLiteDataReader
         Try
             baglan.Open()
@@ -22,7 +22,7 @@ Module RecordLoader
                 ' empty, so 3 patients fill Records(1) to Records(3).
                 ReDim Records(RecordCount)
             Else
-                MsgBox("Hiç hasta kaydı bulunmamaktadır.", MsgBoxStyle.Exclamation, Form1.Text)
+                MsgBox("Hiç hasta kaydı bulunmamaktadır.", MsgBoxStyle.Exclamation, Hauptform.Text)
                 baglan.Close() : Exit Sub
             End If
             cmd.Connection = baglan

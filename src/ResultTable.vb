@@ -34,13 +34,13 @@ Module ResultTable
 
         ' The errors-only filter is read on each call, so toggling the checkbox only needs a
         ' refill without rebuild.
-        Dim showErrorsOnly As Boolean = ApplicationHost.GetForms().CheckForm().ErrorsOnlyCheckBox().Checked
+        Dim showErrorsOnly As Boolean = ApplicationHost.GetForms().kxg().__nb2269fe06b9dbca18094217a().Checked
 
         If rebuild = True Then
             BuildResultRows()
         End If
 
-        Dim resultList As ListView = ApplicationHost.GetForms().CheckForm().ResultsListView()
+        Dim resultList As ListView = ApplicationHost.GetForms().kxg().__n87d0cd982bc93071e0aba836()
 
         resultList.BeginUpdate()
 
@@ -205,21 +205,21 @@ Module ResultTable
                     ' instead of 0.03 and 0.12, so both sides stay in the same unit. Example: with
                     ' Scale 1 and ExchangeRate 1, a price of 0.08 is checked against 0.03 to 0.12,
                     ' or 8 against 3 to 12.
-                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit
+                    Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                         Case False
                             .Value = PriceTable.Records(recordIndex).Prices(0)
-                            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetString(643507116) & PriceTable.Records(recordIndex).Unit
+                            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetString(643507116) & PriceTable.Records(recordIndex).Code
 
 
-                            .LowerLimit = 0.03 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                            .UpperLimit = 0.12 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                            .LowerLimit = 0.03 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                            .UpperLimit = 0.12 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
 
 
                         Case True
                             .Value = PriceTable.Records(recordIndex).Prices(0) * 100
-                            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol & StringTable2.GetString(643507116) & PriceTable.Records(recordIndex).Unit
-                            .LowerLimit = 3 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                            .UpperLimit = 12 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.GetString(643507116) & PriceTable.Records(recordIndex).Code
+                            .LowerLimit = 3 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                            .UpperLimit = 12 * PriceTable.Records(recordIndex).Scale * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
 
                     End Select
 
@@ -247,7 +247,7 @@ Module ResultTable
 
                     ' PriceIncrease is stored as a fraction and shown as percent. Example: 0.03
                     ' becomes 3, inside -2 to 5.
-                    .Value = PriceTable.Records(recordIndex).PriceIncrease * 100
+                    .Value = PriceTable.Records(recordIndex).InterestRate * 100
 
 
                     .Detail = StringTable2.GetString(643549720)
@@ -278,17 +278,17 @@ Module ResultTable
             .Label = StringTable.TextTable143(StringTable.TableVersion) & StringTable2.GetString(643529776) & StringTable.TextTable160(StringTable.TableVersion)
 
 
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
-                    .Value = FormDataStore.Parameters(0).PeakPrice
-                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
-                    .LowerLimit = 0.1 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                    .UpperLimit = 0.35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                    .Value = FormDataStore.Parameters(0).FlowTemperature
+                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                    .LowerLimit = 0.1 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                    .UpperLimit = 0.35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 Case True
-                    .Value = FormDataStore.Parameters(0).PeakPrice * 100
-                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol
-                    .LowerLimit = 10 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                    .UpperLimit = 35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                    .Value = FormDataStore.Parameters(0).FlowTemperature * 100
+                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit
+                    .LowerLimit = 10 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                    .UpperLimit = 35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
             End Select
             .ValueText = Format((.Value), StringTable2.GetString(643499764))
             .LowerText = Format((.LowerLimit), StringTable2.GetString(643515915))
@@ -310,18 +310,18 @@ Module ResultTable
             .Label = StringTable.TextTable143(StringTable.TableVersion) & StringTable2.GetString(643529776) & StringTable.TextTable161(StringTable.TableVersion)
 
 
-            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit
+            Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                 Case False
-                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
-                    .Value = FormDataStore.Parameters(0).OffPeakPrice
-                    .LowerLimit = 0.08 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                    .UpperLimit = 0.33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                    .Value = FormDataStore.Parameters(0).ReturnTemperature
+                    .LowerLimit = 0.08 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                    .UpperLimit = 0.33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
 
                 Case True
-                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol
-                    .Value = FormDataStore.Parameters(0).OffPeakPrice * 100
-                    .LowerLimit = 8 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                    .UpperLimit = 33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                    .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit
+                    .Value = FormDataStore.Parameters(0).ReturnTemperature * 100
+                    .LowerLimit = 8 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                    .UpperLimit = 33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
             End Select
 
 
@@ -341,7 +341,7 @@ Module ResultTable
 
         ' Both second-tariff rows exist only when a second tariff is set. They reuse the limits of
         ' the first tariff.
-        If FormDataStore.Parameters(0).HasSecondTariff = True Then
+        If FormDataStore.Parameters(0).UseAltTemperatures = True Then
 
 
             rowIndex = rowIndex + 1
@@ -350,17 +350,17 @@ Module ResultTable
                 .Label = StringTable.TextTable143(StringTable.TableVersion) & StringTable2.GetString(643529776) & StringTable.TextTable160(StringTable.TableVersion) & StringTable2.GetString(643529776) & StringTable.TextTable340(StringTable.TableVersion)
 
 
-                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit
+                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                     Case False
-                        .Value = FormDataStore.Parameters(0).PeakPrice2
-                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
-                        .LowerLimit = 0.1 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                        .UpperLimit = 0.35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                        .Value = FormDataStore.Parameters(0).AltFlowTemperature
+                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                        .LowerLimit = 0.1 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                        .UpperLimit = 0.35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                     Case True
-                        .Value = FormDataStore.Parameters(0).PeakPrice2 * 100
-                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol
-                        .LowerLimit = 10 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                        .UpperLimit = 35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                        .Value = FormDataStore.Parameters(0).AltFlowTemperature * 100
+                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit
+                        .LowerLimit = 10 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                        .UpperLimit = 35 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 End Select
                 .ValueText = Format((.Value), StringTable2.GetString(643499764))
                 .LowerText = Format((.LowerLimit), StringTable2.GetString(643515915))
@@ -383,17 +383,17 @@ Module ResultTable
                 .Label = StringTable.TextTable143(StringTable.TableVersion) & StringTable2.GetString(643529776) & StringTable.TextTable161(StringTable.TableVersion) & StringTable2.GetString(643529776) & StringTable.TextTable340(StringTable.TableVersion)
 
 
-                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).UseSubunit
+                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                     Case False
-                        .Value = FormDataStore.Parameters(0).OffPeakPrice2
-                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
-                        .LowerLimit = 0.08 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                        .UpperLimit = 0.33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                        .Value = FormDataStore.Parameters(0).AltReturnTemperature
+                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                        .LowerLimit = 0.08 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                        .UpperLimit = 0.33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                     Case True
-                        .Value = FormDataStore.Parameters(0).OffPeakPrice2 * 100
-                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).SubunitSymbol
-                        .LowerLimit = 8 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-                        .UpperLimit = 33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+                        .Value = FormDataStore.Parameters(0).AltReturnTemperature * 100
+                        .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit
+                        .LowerLimit = 8 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+                        .UpperLimit = 33 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
                 End Select
                 .ValueText = Format((.Value), StringTable2.GetString(643499764))
                 .LowerText = Format((.LowerLimit), StringTable2.GetString(643515915))
@@ -419,7 +419,7 @@ Module ResultTable
 
             ' The general price increase allows -1 to 5 %, a narrower range than the -2 to 5 %
             ' used for each price record.
-            .Value = FormDataStore.Parameters(0).PriceIncreaseRate * 100
+            .Value = FormDataStore.Parameters(0).DhwShare * 100
             .LowerLimit = -1
             .UpperLimit = 5
 
@@ -484,7 +484,7 @@ Module ResultTable
                 .Category = StringTable.TextTable298(StringTable.TableVersion)
                 .Label = StringTable.TextTable299(StringTable.TableVersion) & StringTable2.GetString(643529776) & profileIndex & StringTable2.GetString(643529776) & StringTable.TextTable302(StringTable.TableVersion)
                 .Detail = StringTable2.GetString(643531592)
-                .Value = WindowsApplication1.MLastgangimport._loadProfiles(profileIndex).heizungbedarf + WindowsApplication1.MLastgangimport._loadProfiles(profileIndex).wwbedarf
+                .Value = WindowsApplication1.MLastgangimport._loadProfiles(profileIndex).heizungbedarf + WindowsApplication1.MLastgangimport._loadProfiles(profileIndex).WaterDemand
                 .LowerLimit = 10000
                 .UpperLimit = 4000000
                 .ValueText = Format((.Value), StringTable2.GetString(643530951))
@@ -845,7 +845,7 @@ Module ResultTable
 
             ' ValueText indexes ControlInfos by the raw fuehrungsart value. That value must be a
             ' valid index there, even when it lies outside the accepted 1 to 2.
-            .ValueText = ControlDefaults.ControlInfos(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart).Texts(FormTextLoader.StepCounter)
+            .ValueText = ControlDefaults.ControlInfos(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart).Labels(FormTextLoader.StepCounter)
             .LowerText = StringResources.TextControlModeAllowed(FormTextLoader.StepCounter)
             .UpperText = StringResources.TextControlModeAllowed(FormTextLoader.StepCounter)
 
@@ -869,7 +869,7 @@ Module ResultTable
             ' the first module. The value and limit texts show Volume and ScaleFlowValue results
             ' instead, so the displayed numbers are not the ones compared. Example: thleistung 100
             ' requires a Capacity of 100 to 500.
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Capacity
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Diameter
 
             .UpperLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung * 5
 
@@ -877,8 +877,8 @@ Module ResultTable
 
             .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung
 
-            .LowerText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).TemperatureSpread)), StringTable2.GetString(643530951))
-            .UpperText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung * 5, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).TemperatureSpread)), StringTable2.GetString(643530951))
+            .LowerText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).ReserveCapacity)), StringTable2.GetString(643530951))
+            .UpperText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung * 5, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).ReserveCapacity)), StringTable2.GetString(643530951))
 
             If .Value >= .LowerLimit And .Value <= .UpperLimit Then
                 .IsInRange = True
@@ -966,13 +966,13 @@ Module ResultTable
         With _rows(rowIndex)
             .Category = StringTable.TextTable008(StringTable.TableVersion)
             .Label = StringResources.LabelSavings(FormTextLoader.StepCounter)
-            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
+            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 
             .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis
             ' The lower limit is 5 % of the investment, scaled by the exchange rate. Example: an
             ' investment of 200000 at rate 1 requires savings of at least 10000.
-            .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) * 0.05 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
-            .UpperLimit = 100000000 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).ExchangeRate
+            .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) * 0.05 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+            .UpperLimit = 100000000 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
 
             .ValueText = Format((.Value), StringTable2.GetString(643530951))
             .LowerText = Format((.LowerLimit), StringTable2.GetString(643530951))
@@ -991,7 +991,7 @@ Module ResultTable
         With _rows(rowIndex)
             .Category = StringTable.TextTable008(StringTable.TableVersion)
             .Label = StringResources.LabelInvestment(FormTextLoader.StepCounter)
-            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol
+            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 
             .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0)
             ' Investment is accepted between half and double the cost CalculateInvestCost gives
@@ -1017,7 +1017,7 @@ Module ResultTable
         With _rows(rowIndex)
             .Category = StringTable.TextTable008(StringTable.TableVersion)
             .Label = StringResources.LabelMaintenanceCost(FormTextLoader.StepCounter)
-            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).CurrencySymbol & StringTable2.GetString(643499755)
+            .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.GetString(643499755)
 
             ' This is maintenance cost per operating hour: the total maintenance cost divided by
             ' the first module's operating hours. It is accepted between half and double the value

@@ -10,7 +10,7 @@ Public NotInheritable Class RoundButton
         Dim Kuerzepfeil As New System.Drawing.Drawing2D.GraphicsPath
 
         Kuerzepfeil.AddEllipse(0, 0, CInt(ClientSize.Width * 0.9), CInt(ClientSize.Height * 0.9))
-        Region = New Region(Kuerzepfeil)
+        Region = New System.Drawing.Region(Kuerzepfeil)
 
         MyBase.OnPaint(pe)
 

@@ -74,15 +74,15 @@ Module Scheduler
             ' _session.Weights. MonthTargets below therefore already use the climate-derived
             ' weights.
             If Not CalculateAllocations() Then
-                My.Forms.FLastgangGenerator.StatusLabel.Text = StringResources.CalcFailedText(FormTextLoader.StepCounter)
-                My.Forms.FLastgangGenerator.GetLabel113.Text = StringTable2.GetText(643562025)
-                My.Forms.FLastgangGenerator.GetPictureBox3.Visible = False
-                My.Forms.FLastgangGenerator.WarningPictureBox.Visible = True
-                My.Forms.FLastgangGenerator.GetChart1.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox2.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox8.Visible = False
-                My.Forms.FLastgangGenerator.GetButton62.Visible = False
-                My.Forms.FLastgangGenerator.GetButton14.Visible = False
+                My.Forms.FLastgangGenerator.Label24.Text = StringResources.CalcFailedText(FormTextLoader.StepCounter)
+                My.Forms.FLastgangGenerator.Label113.Text = StringTable2.GetText(643562025)
+                My.Forms.FLastgangGenerator.PictureBox3.Visible = False
+                My.Forms.FLastgangGenerator.PictureBox1.Visible = True
+                My.Forms.FLastgangGenerator.Chart1.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox2.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox8.Visible = False
+                My.Forms.FLastgangGenerator.Button62.Visible = False
+                My.Forms.FLastgangGenerator.Button14.Visible = False
                 _updatingUi = True
                 Return False
             End If
@@ -454,7 +454,7 @@ Module Scheduler
             Next
         Next
 
-        ChartReportBuilder.PlotHourlyChart(_session.[Variant], _session.Year, My.Forms.FLastgangGenerator.GetComboBox22.SelectedIndex, My.Forms.FLastgangGenerator.GetComboBox1.SelectedIndex, My.Forms.FLastgangGenerator.GetComboBox3.SelectedIndex, My.Forms.FLastgangGenerator.GetRadioButton2.Checked)
+        ChartReportBuilder.PlotHourlyChart(_session.[Variant], _session.Year, My.Forms.FLastgangGenerator.ComboBox22.SelectedIndex, My.Forms.FLastgangGenerator.ComboBox1.SelectedIndex, My.Forms.FLastgangGenerator.ComboBox3.SelectedIndex, My.Forms.FLastgangGenerator.RadioButton2.Checked)
 
         Return True
     End Function
@@ -471,22 +471,22 @@ Module Scheduler
         Dim month, factor, profileIndex As Integer
 
         With My.Forms.FLastgangGenerator
-            _session.Year = CInt(.GetComboBox12.Text)
-            _session.[Variant] = .GetComboBox6.SelectedIndex + 1
-            _session.Title = .GetTextBox1.Text
-            _session.Description = .GetTextBox3.Text
-            _session.Reference = .GetTextBox2.Text
+            _session.Year = CInt(.ComboBox12.Text)
+            _session.[Variant] = .ComboBox6.SelectedIndex + 1
+            _session.Title = .TextBox1.Text
+            _session.Description = .TextBox3.Text
+            _session.Reference = .TextBox2.Text
             _session.UseManualShares = .CheckBoxSlot60.Checked
             ' The track bars hold whole percent, so 20 becomes 0.2.
-            _session.FirstShare = .FirstShareTrackBar.Value / 100
-            _session.SecondShare = .GetTrackBar2.Value / 100
-            _session.ThirdShare = .GetTrackBar5.Value / 100
-            _session.ThresholdA = .GetTrackBar3.Value
-            _session.ThresholdB = .GetTrackBar42.Value
-            _session.ThresholdC = .GetTrackBar14.Value
+            _session.FirstShare = .TrackBar6.Value / 100
+            _session.SecondShare = .TrackBar2.Value / 100
+            _session.ThirdShare = .TrackBar5.Value / 100
+            _session.ThresholdA = .TrackBar3.Value
+            _session.ThresholdB = .TrackBar42.Value
+            _session.ThresholdC = .TrackBar14.Value
             _session.UseManualShares = .CheckBoxSlot60.Checked
-            _session.UseProportional = .GetCheckBox1.Checked
-            _session.UseDefaultLayout = .GetCheckBox32.Checked
+            _session.UseProportional = .CheckBox1.Checked
+            _session.UseDefaultLayout = .CheckBox32.Checked
         End With
 
         ' ReDim clears these tables, so a month that no profile's MonthMask covers keeps all-zero
@@ -533,7 +533,7 @@ Module Scheduler
         ' so the reload replaces those edits.
         If Not keepData And _pendingChanges And embedded Then
             If settingsId = _session.SettingsId Then
-                If MsgBox(StringResources.SavePromptStart(FormTextLoader.StepCounter) & StringTable2.GetText(643533007) & StringResources.SavePromptEnd(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, My.Forms.FMain.Text) = MsgBoxResult.No Then
+                If MsgBox(StringResources.SavePromptStart(FormTextLoader.StepCounter) & StringTable2.GetText(643533007) & StringResources.SavePromptEnd(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, My.Forms.Hauptform.Text) = MsgBoxResult.No Then
                     Exit Sub
                 End If
                 confirmed = True
@@ -558,47 +558,47 @@ Module Scheduler
         End If
 
         With My.Forms.FLastgangGenerator
-            .GetComboBox12.Items.Clear()
+            .ComboBox12.Items.Clear()
             ' The years on offer run from ten years back to next year.
             For index = Year(Now) - 10 To Year(Now) + 1
-                .GetComboBox12.Items.Add(CStr(index))
+                .ComboBox12.Items.Add(CStr(index))
             Next
-            .GetComboBox12.SelectedItem = CStr(_session.Year)
+            .ComboBox12.SelectedItem = CStr(_session.Year)
 
             LoadLocationData()
 
-            .GetComboBox2.Items.Clear()
+            .ComboBox2.Items.Clear()
             For index = 1 To DatabaseLoader.ItemCount
-                .GetComboBox2.Items.Add(DatabaseLoader.Items(index)._labels(FormTextLoader.StepCounter))
+                .ComboBox2.Items.Add(DatabaseLoader.Items(index)._labels(FormTextLoader.StepCounter))
             Next
             ' _session.Month stores a 1-based region index here, while the combo box is 0-based.
             ' An index past the list falls back to the first entry.
-            If _session.Month > .GetComboBox2.Items.Count - 1 Then
-                .GetComboBox2.SelectedIndex = 0
+            If _session.Month > .ComboBox2.Items.Count - 1 Then
+                .ComboBox2.SelectedIndex = 0
             Else
-                .GetComboBox2.SelectedIndex = _session.Month - 1
+                .ComboBox2.SelectedIndex = _session.Month - 1
             End If
 
-            .GetComboBox6.Items.Clear()
-            .GetComboBox6.Items.Add(StringResources.VariantOneText(FormTextLoader.StepCounter))
-            .GetComboBox6.Items.Add(StringResources.VariantTwoText(FormTextLoader.StepCounter))
-            .GetComboBox6.SelectedIndex = _session.[Variant] - 1
+            .ComboBox6.Items.Clear()
+            .ComboBox6.Items.Add(StringResources.VariantOneText(FormTextLoader.StepCounter))
+            .ComboBox6.Items.Add(StringResources.VariantTwoText(FormTextLoader.StepCounter))
+            .ComboBox6.SelectedIndex = _session.[Variant] - 1
 
             .CheckBoxSlot60.Checked = _session.UseManualShares
-            .FirstShareTrackBar.Enabled = _session.UseManualShares
-            .GetLabel13.Enabled = _session.UseManualShares
-            .GetCheckBox1.Checked = _session.UseProportional
-            .FirstShareTrackBar.Value = CInt(_session.FirstShare * 100)
-            .FirstShareTrackBar.Enabled = _session.UseManualShares
-            .GetLabel13.Enabled = _session.UseManualShares
+            .TrackBar6.Enabled = _session.UseManualShares
+            .Label13.Enabled = _session.UseManualShares
+            .CheckBox1.Checked = _session.UseProportional
+            .TrackBar6.Value = CInt(_session.FirstShare * 100)
+            .TrackBar6.Enabled = _session.UseManualShares
+            .Label13.Enabled = _session.UseManualShares
 
-            .GetTextBox1.Text = _session.Title
-            .GetTextBox3.Text = _session.Description
-            .GetTextBox2.Text = _session.Reference
+            .TextBox1.Text = _session.Title
+            .TextBox3.Text = _session.Description
+            .TextBox2.Text = _session.Reference
 
             RefreshPeriodList()
 
-            .AnnualTargetTextBox.Text = CStr(_session.AnnualTarget)
+            .TextBox22.Text = CStr(_session.AnnualTarget)
 
             ' Slider maximum: the largest weight in permille plus 100, at most 1000, rounded up to
             ' a whole hundred. Weights of 0.084 give 84 + 100 = 184, so the maximum is 200.
@@ -633,8 +633,8 @@ Module Scheduler
                 CType(trackBars(0), TrackBar).Value = CInt(weights(index) * 1000)
                 checkBoxes = My.Forms.FLastgangGenerator.Controls.Find(StringTable2.GetText(643491491) & Format(index, StringTable2.GetText(643501568)), True)
                 CType(checkBoxes(0), CheckBox).Checked = True
-                .GetToolTip1.SetToolTip(CType(checkBoxes(0), CheckBox), StringResources.MonthTipStart(FormTextLoader.StepCounter) & MonthName(index, False) & StringResources.MonthTipEnd(FormTextLoader.StepCounter))
-                BalanceMonthlyShares(index, CDbl(My.Forms.FLastgangGenerator.AnnualTargetTextBox.Text))
+                .ToolTip1.SetToolTip(CType(checkBoxes(0), CheckBox), StringResources.MonthTipStart(FormTextLoader.StepCounter) & MonthName(index, False) & StringResources.MonthTipEnd(FormTextLoader.StepCounter))
+                BalanceMonthlyShares(index, CDbl(My.Forms.FLastgangGenerator.TextBox22.Text))
             Next
 
             ' Restores the stored lock states, replacing the temporary locks set above.
@@ -643,45 +643,45 @@ Module Scheduler
                 CType(checkBoxes(0), CheckBox).Checked = monthEnabled(index)
             Next
 
-            .GetTrackBar2.Value = CInt(_session.SecondShare * 100)
-            .GetLabel2.Text = CStr(.GetTrackBar2.Value) & StringTable2.GetText(643547678)
+            .TrackBar2.Value = CInt(_session.SecondShare * 100)
+            .Label2.Text = CStr(.TrackBar2.Value) & StringTable2.GetText(643547678)
             ' The label shows the share as an amount of the annual target and switches unit at
             ' 100000. Example: 70 % of 109200 is 76440, below the threshold.
-            amount = CLng(.GetTrackBar2.Value / 100 * CLng(.AnnualTargetTextBox.Text))
+            amount = CLng(.TrackBar2.Value / 100 * CLng(.TextBox22.Text))
             If amount >= 100000 Then
-                .SecondShareLabel.Text = Format(amount / 1000, StringTable2.GetText(643530951)) & StringTable2.GetText(643491459)
+                .Label23.Text = Format(amount / 1000, StringTable2.GetText(643530951)) & StringTable2.GetText(643491459)
             Else
-                .SecondShareLabel.Text = Format(amount, StringTable2.GetText(643530951)) & StringTable2.GetText(643485121)
+                .Label23.Text = Format(amount, StringTable2.GetText(643530951)) & StringTable2.GetText(643485121)
             End If
 
             ' StageIndex 7 allows six characters, 6 allows four, and all others allow five.
             Select Case DatabaseHelper.StageIndex
                 Case 7
-                    .GetTextBox12.MaxLength = 6
+                    .TextBox12.MaxLength = 6
                 Case 6
-                    .GetTextBox12.MaxLength = 4
+                    .TextBox12.MaxLength = 4
                 Case Else
-                    .GetTextBox12.MaxLength = 5
+                    .TextBox12.MaxLength = 5
             End Select
-            .GetTextBox12.Text = _session.RegionCode
-            LookupLocation(Trim(.GetTextBox12.Text))
+            .TextBox12.Text = _session.RegionCode
+            LookupLocation(Trim(.TextBox12.Text))
 
-            .GetTrackBar3.Value = CInt(_session.ThresholdA)
-            .GetLabel8.Text = CStr(.GetTrackBar3.Value) & StringTable2.GetText(643529929)
-            .GetTrackBar42.Value = CInt(_session.ThresholdB)
-            .GetLabel92.Text = CStr(.GetTrackBar42.Value) & StringTable2.GetText(643529929)
+            .TrackBar3.Value = CInt(_session.ThresholdA)
+            .Label8.Text = CStr(.TrackBar3.Value) & StringTable2.GetText(643529929)
+            .TrackBar42.Value = CInt(_session.ThresholdB)
+            .Label92.Text = CStr(.TrackBar42.Value) & StringTable2.GetText(643529929)
 
-            .GetTrackBar5.Value = CInt(_session.ThirdShare * 100)
-            .GetLabel10.Text = CStr(.GetTrackBar5.Value) & StringTable2.GetText(643547678)
-            amount = CLng(.GetTrackBar5.Value / 100 * CLng(.AnnualTargetTextBox.Text))
+            .TrackBar5.Value = CInt(_session.ThirdShare * 100)
+            .Label10.Text = CStr(.TrackBar5.Value) & StringTable2.GetText(643547678)
+            amount = CLng(.TrackBar5.Value / 100 * CLng(.TextBox22.Text))
             If amount >= 100000 Then
-                .GetLabel14.Text = Format(amount / 1000, StringTable2.GetText(643530951)) & StringTable2.GetText(643491459)
+                .Label14.Text = Format(amount / 1000, StringTable2.GetText(643530951)) & StringTable2.GetText(643491459)
             Else
-                .GetLabel14.Text = Format(amount, StringTable2.GetText(643530951)) & StringTable2.GetText(643485121)
+                .Label14.Text = Format(amount, StringTable2.GetText(643530951)) & StringTable2.GetText(643485121)
             End If
 
-            .GetTrackBar14.Value = CInt(_session.ThresholdC)
-            .GetLabel112.Text = CStr(.GetTrackBar14.Value) & StringTable2.GetText(643529929)
+            .TrackBar14.Value = CInt(_session.ThresholdC)
+            .Label112.Text = CStr(.TrackBar14.Value) & StringTable2.GetText(643529929)
 
             GeneratorPanel.RefreshSettingsList()
             WeekPlanHelpers.RefreshEntryList()
@@ -692,16 +692,16 @@ Module Scheduler
             _pendingChanges = False
             UpdateTitle()
 
-            .GetCheckBox32.Checked = _session.UseDefaultLayout
-            .LayoutPanel.Enabled = .GetCheckBox32.Checked
-            .GetPanel2.Enabled = Not .LayoutPanel.Enabled
-            .ManualPanel.Enabled = Not .LayoutPanel.Enabled
+            .CheckBox32.Checked = _session.UseDefaultLayout
+            .Panel1.Enabled = .CheckBox32.Checked
+            .Panel2.Enabled = Not .Panel1.Enabled
+            .Panel5.Enabled = Not .Panel1.Enabled
 
             ChartReportBuilder.RefreshSelectors()
 
-            .GetRadioButton1.Checked = True
-            .GetPanel3.Enabled = True
-            .GetPanel4.Enabled = False
+            .RadioButton1.Checked = True
+            .Panel3.Enabled = True
+            .Panel4.Enabled = False
 
             ' _updatingUi True lets FillHolidayList and UpdateStatus run. They return at once
             ' while it is False, and they clear it themselves while working, so they do not run
@@ -710,7 +710,7 @@ Module Scheduler
             FillHolidayList()
             UpdateStatus()
 
-            If .GetTabControl1.SelectedIndex > 0 Then
+            If .TabControl1.SelectedIndex > 0 Then
                 _pendingChanges = True
             End If
 
@@ -718,7 +718,7 @@ Module Scheduler
                 ' The flag is cleared while switching tabs, so routines guarded by it return early
                 ' during the switch.
                 _updatingUi = False
-                My.Forms.FLastgangGenerator.GetTabControl1.SelectedIndex = 1
+                My.Forms.FLastgangGenerator.TabControl1.SelectedIndex = 1
                 _updatingUi = True
             End If
 
@@ -739,7 +739,7 @@ Module Scheduler
         If Not _updatingUi Then Exit Sub
 
         _updatingUi = False
-        With My.Forms.FLastgangGenerator.GetListView4
+        With My.Forms.FLastgangGenerator.ListView4
             .Clear()
             .Columns.Clear()
             .CheckBoxes = True
@@ -800,7 +800,7 @@ Module Scheduler
     ''' </summary>
     Public Sub SyncCheckedHolidays()
         Dim index As Integer
-        With My.Forms.FLastgangGenerator.GetListView4
+        With My.Forms.FLastgangGenerator.ListView4
             For index = 1 To .Items.Count
                 _session.Holidays(CInt(.Items(index - 1).SubItems(4).Text), CInt(.Items(index - 1).SubItems(3).Text)).IsSelected = .Items(index - 1).Checked
             Next
@@ -868,7 +868,7 @@ Module Scheduler
             If DatabaseLoader.ItemCount > 0 Then
                 ReDim DatabaseLoader.Items(DatabaseLoader.ItemCount)
             Else
-                MsgBox(StringResources.NoDataText(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, My.Forms.FMain.Text)
+                MsgBox(StringResources.NoDataText(FormTextLoader.StepCounter), MsgBoxStyle.Exclamation, My.Forms.Hauptform.Text)
                 connection.Close()
                 Exit Sub
             End If
@@ -1237,7 +1237,7 @@ Module Scheduler
         Dim endName, startName As String
         Dim period As Integer
 
-        With My.Forms.FLastgangGenerator.PeriodListView
+        With My.Forms.FLastgangGenerator.ListView7
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False
@@ -1269,8 +1269,8 @@ Module Scheduler
             .Columns(1).Width = -2
             .Columns(2).Width = -2
 
-            My.Forms.FLastgangGenerator.GetButton53.Enabled = False
-            My.Forms.FLastgangGenerator.GetButton4.Enabled = False
+            My.Forms.FLastgangGenerator.Button53.Enabled = False
+            My.Forms.FLastgangGenerator.Button4.Enabled = False
         End With
 
         UpdateStatus()
@@ -1367,7 +1367,7 @@ Module Scheduler
     Public Sub SavePeriod(ByVal period As Integer)
         With My.Forms.FBetriebsferien
             If .GetDatePicker1.Value > .GetDatePicker2.Value Then
-                MsgBox(StringResources.InvalidRangeText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, My.Forms.FMain.Text)
+                MsgBox(StringResources.InvalidRangeText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
                 Exit Sub
             End If
         End With
@@ -1712,14 +1712,14 @@ Module Scheduler
                 ' Heating part: only months at or below ThresholdB get one, proportional to how
                 ' far the temperature lies under ThresholdA. Example with the defaults 20 and 15:
                 ' a month at 0 degrees gets 20 times its base load, and a month at 16 gets none.
-                If DatabaseLoader.MonthlyRecords(_session.LocationIndex).MonthlyTemperatures(month) <= _session.ThresholdB Then
-                    heatLoad(month) = baseLoad(month) * (_session.ThresholdA - DatabaseLoader.MonthlyRecords(_session.LocationIndex).MonthlyTemperatures(month))
+                If DatabaseLoader.MonthlyRecords(_session.LocationIndex)._monthly(month) <= _session.ThresholdB Then
+                    heatLoad(month) = baseLoad(month) * (_session.ThresholdA - DatabaseLoader.MonthlyRecords(_session.LocationIndex)._monthly(month))
                 End If
                 ' Cooling part: applies when the temperature plus 5 lies above ThresholdC. Example
                 ' with the default 18: a month at 18 degrees gets 5 times its base load, and a
                 ' month at 13 gets none.
-                If DatabaseLoader.MonthlyRecords(_session.LocationIndex).MonthlyTemperatures(month) + 5.0F > _session.ThresholdC Then
-                    coolLoad(month) = baseLoad(month) * (DatabaseLoader.MonthlyRecords(_session.LocationIndex).MonthlyTemperatures(month) + 5.0F - _session.ThresholdC)
+                If DatabaseLoader.MonthlyRecords(_session.LocationIndex)._monthly(month) + 5.0F > _session.ThresholdC Then
+                    coolLoad(month) = baseLoad(month) * (DatabaseLoader.MonthlyRecords(_session.LocationIndex)._monthly(month) + 5.0F - _session.ThresholdC)
                 End If
 
                 ' Index 0 collects the yearly totals.
@@ -1813,7 +1813,7 @@ Module Scheduler
                 CType(checkBoxes(0), CheckBox).Checked = True
             Next
 
-            BalanceMonthlyShares(1, CDbl(My.Forms.FLastgangGenerator.AnnualTargetTextBox.Text))
+            BalanceMonthlyShares(1, CDbl(My.Forms.FLastgangGenerator.TextBox22.Text))
 
             For month = 1 To 12
                 checkBoxes = My.Forms.FLastgangGenerator.Controls.Find(StringTable2.GetText(643491491) & Format(month, StringTable2.GetText(643501568)), True)
@@ -1851,8 +1851,8 @@ Module Scheduler
             End Select
 
             If postalCode = String.Empty Or Len(postalCode) <> codeLength Then
-                .GetLabel6.Text = String.Empty
-                .GetLabel42.Text = String.Empty
+                .Label6.Text = String.Empty
+                .Label42.Text = String.Empty
                 ' LocationIndex 0 marks a missing location for UpdateStatus.
                 _session.RegionCode = CStr(0)
                 _session.LocationIndex = 0
@@ -1886,8 +1886,8 @@ Module Scheduler
                         labelConnection.Close()
                         serverConnection.Close()
                     Else
-                        .GetLabel6.Text = String.Empty
-                        .GetLabel42.Text = String.Empty
+                        .Label6.Text = String.Empty
+                        .Label42.Text = String.Empty
                         labelConnection.Close()
                         serverConnection.Close()
                         Exit Sub
@@ -1907,17 +1907,17 @@ Module Scheduler
                     ' The last matching row is kept.
                     Do While reader.Read
                         locationIndex = reader.GetInt32(0)
-                        .GetLabel6.Text = reader.GetString(1)
+                        .Label6.Text = reader.GetString(1)
                     Loop
                     reader.Close()
 
                     ' The place name comes from the loaded climate records at the index found.
-                    .GetLabel42.Text = DatabaseLoader.MonthlyRecords(locationIndex).PlaceName
+                    .Label42.Text = DatabaseLoader.MonthlyRecords(locationIndex).Name
                     _session.RegionCode = postalCode
                     _session.LocationIndex = locationIndex
                 Catch ex As Exception
-                    .GetLabel6.Text = String.Empty
-                    .GetLabel42.Text = String.Empty
+                    .Label6.Text = String.Empty
+                    .Label42.Text = String.Empty
                     labelConnection.Close()
                     serverConnection.Close()
                 End Try
@@ -1976,17 +1976,17 @@ Module Scheduler
         connection.ConnectionString = Utilities2.TimeText
 
         Try
-            My.Forms.FLastgangGenerator.GetProgressBar1.Visible = True
-            My.Forms.FLastgangGenerator.GetProgressBar1.Minimum = 0
-            My.Forms.FLastgangGenerator.GetProgressBar1.Maximum = 15
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value = 0
+            My.Forms.FLastgangGenerator.ProgressBar1.Visible = True
+            My.Forms.FLastgangGenerator.ProgressBar1.Minimum = 0
+            My.Forms.FLastgangGenerator.ProgressBar1.Maximum = 15
+            My.Forms.FLastgangGenerator.ProgressBar1.Value = 0
 
             connection.Open()
             command.Connection = connection
 
             ' DoEvents and the short pause after each step let the progress bar repaint while the
             ' work runs on the UI thread.
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2014,7 +2014,7 @@ Module Scheduler
             reader = command.ExecuteReader
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2022,7 +2022,7 @@ Module Scheduler
             reader = command.ExecuteReader
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2039,7 +2039,7 @@ Module Scheduler
             Next
             transaction.Commit()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2047,7 +2047,7 @@ Module Scheduler
             reader = command.ExecuteReader
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2064,7 +2064,7 @@ Module Scheduler
             Next
             transaction.Commit()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2072,7 +2072,7 @@ Module Scheduler
             reader = command.ExecuteReader
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2092,7 +2092,7 @@ Module Scheduler
 
             ReDim profileRows(0)
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2107,7 +2107,7 @@ Module Scheduler
             Loop
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2125,7 +2125,7 @@ Module Scheduler
                 reader.Close()
             Next
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2133,7 +2133,7 @@ Module Scheduler
             reader = command.ExecuteReader
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2194,7 +2194,7 @@ Module Scheduler
 
             ReDim groupRows(0)
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2209,7 +2209,7 @@ Module Scheduler
             Loop
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2227,7 +2227,7 @@ Module Scheduler
                 reader.Close()
             Next
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2235,7 +2235,7 @@ Module Scheduler
             reader = command.ExecuteReader
             reader.Close()
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+            My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
 
@@ -2291,12 +2291,12 @@ Module Scheduler
                 transaction.Commit()
             Next
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value = My.Forms.FLastgangGenerator.GetProgressBar1.Maximum
+            My.Forms.FLastgangGenerator.ProgressBar1.Value = My.Forms.FLastgangGenerator.ProgressBar1.Maximum
             System.Windows.Forms.Application.DoEvents()
             System.Threading.Thread.Sleep(5)
-            My.Forms.FLastgangGenerator.GetProgressBar1.Visible = False
+            My.Forms.FLastgangGenerator.ProgressBar1.Visible = False
         Catch ex As Exception
-            MsgBox(StringTable2.GetText(643470438), MsgBoxStyle.Critical, My.Forms.FMain.Text)
+            MsgBox(StringTable2.GetText(643470438), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
             MessageBox.Show(ex.Message)
             connection.Close()
         End Try
@@ -2307,7 +2307,7 @@ Module Scheduler
         RefreshSettingsView()
 
         If interactive Then
-            MsgBox(StringResources.SavedTextStart(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & _session.Title & StringTable2.GetText(643501423) & StringResources.SavedTextEnd(FormTextLoader.StepCounter), MsgBoxStyle.Information, My.Forms.FMain.Text)
+            MsgBox(StringResources.SavedTextStart(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & _session.Title & StringTable2.GetText(643501423) & StringResources.SavedTextEnd(FormTextLoader.StepCounter), MsgBoxStyle.Information, My.Forms.Hauptform.Text)
         End If
     End Sub
 
@@ -2336,7 +2336,7 @@ Module Scheduler
             Loop
             reader.Close()
         Catch ex As Exception
-            MsgBox(StringTable2.GetText(643470358), MsgBoxStyle.Critical, My.Forms.FMain.Text)
+            MsgBox(StringTable2.GetText(643470358), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
             MessageBox.Show(ex.Message)
             connection.Close()
         End Try
@@ -2412,7 +2412,7 @@ Module Scheduler
 
         Dim index As Integer
 
-        With My.Forms.FLastgangGenerator.GetListView5
+        With My.Forms.FLastgangGenerator.ListView5
             .ListViewItemSorter = Nothing
             _sortComparer = Nothing
 
@@ -2492,8 +2492,8 @@ Module Scheduler
             ' The initial sort uses column 5, which maps to hidden column 6, in descending order.
             SortList(5, True)
 
-            My.Forms.FLastgangGenerator.DeleteSettingsButton.Enabled = False
-            My.Forms.FLastgangGenerator.GetButton9.Enabled = False
+            My.Forms.FLastgangGenerator.Button8.Enabled = False
+            My.Forms.FLastgangGenerator.Button9.Enabled = False
         End With
     End Sub
 
@@ -2514,18 +2514,18 @@ Module Scheduler
         Dim row As Integer
 
         If _savedSettings(settingsIndex).SettingsId = _session.SettingsId Then
-            MsgBox(StringResources.DeleteActiveText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, My.Forms.FMain.Text)
+            MsgBox(StringResources.DeleteActiveText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
         Else
             If confirm Then
-                If MsgBox(StringResources.DeletePromptStart(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & _savedSettings(settingsIndex).Title & StringTable2.GetText(643501423) & StringResources.DeletePromptEnd(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, My.Forms.FMain.Text) = MsgBoxResult.No Then
+                If MsgBox(StringResources.DeletePromptStart(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & _savedSettings(settingsIndex).Title & StringTable2.GetText(643501423) & StringResources.DeletePromptEnd(FormTextLoader.StepCounter), MsgBoxStyle.YesNo Or MsgBoxStyle.Question, My.Forms.Hauptform.Text) = MsgBoxResult.No Then
                     Exit Sub
                 End If
             End If
 
-            My.Forms.FLastgangGenerator.GetProgressBar1.Visible = True
-            My.Forms.FLastgangGenerator.GetProgressBar1.Minimum = 0
-            My.Forms.FLastgangGenerator.GetProgressBar1.Maximum = 10
-            My.Forms.FLastgangGenerator.GetProgressBar1.Value = 0
+            My.Forms.FLastgangGenerator.ProgressBar1.Visible = True
+            My.Forms.FLastgangGenerator.ProgressBar1.Minimum = 0
+            My.Forms.FLastgangGenerator.ProgressBar1.Maximum = 10
+            My.Forms.FLastgangGenerator.ProgressBar1.Value = 0
 
             connection.ConnectionString = Utilities2.TimeText
 
@@ -2537,7 +2537,7 @@ Module Scheduler
                 reader = command.ExecuteReader
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2545,7 +2545,7 @@ Module Scheduler
                 reader = command.ExecuteReader
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2553,7 +2553,7 @@ Module Scheduler
                 reader = command.ExecuteReader
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2561,7 +2561,7 @@ Module Scheduler
                 reader = command.ExecuteReader
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2575,7 +2575,7 @@ Module Scheduler
                 Loop
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2593,7 +2593,7 @@ Module Scheduler
                     reader.Close()
                 Next
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2601,7 +2601,7 @@ Module Scheduler
                 reader = command.ExecuteReader
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2615,7 +2615,7 @@ Module Scheduler
                 Loop
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2633,7 +2633,7 @@ Module Scheduler
                     reader.Close()
                 Next
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
@@ -2641,16 +2641,16 @@ Module Scheduler
                 reader = command.ExecuteReader
                 reader.Close()
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+                My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
 
-                My.Forms.FLastgangGenerator.GetProgressBar1.Value = My.Forms.FLastgangGenerator.GetProgressBar1.Maximum
+                My.Forms.FLastgangGenerator.ProgressBar1.Value = My.Forms.FLastgangGenerator.ProgressBar1.Maximum
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(5)
-                My.Forms.FLastgangGenerator.GetProgressBar1.Visible = False
+                My.Forms.FLastgangGenerator.ProgressBar1.Visible = False
             Catch ex As Exception
-                MsgBox(StringTable2.GetText(643470936), MsgBoxStyle.Critical, My.Forms.FMain.Text)
+                MsgBox(StringTable2.GetText(643470936), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
                 MessageBox.Show(ex.Message)
                 connection.Close()
             End Try
@@ -2736,7 +2736,7 @@ Module Scheduler
             End Select
         End If
 
-        My.Forms.FLastgangGenerator.GetListView5.Sort()
+        My.Forms.FLastgangGenerator.ListView5.Sort()
     End Sub
 
     ''' <summary>
@@ -2775,15 +2775,15 @@ Module Scheduler
         Next
 
         If Not GeneratorPanel.IsFullyCovered(coverage) Then
-            My.Forms.FLastgangGenerator.StatusLabel.Text = StringResources.StatusRulesMissing(FormTextLoader.StepCounter)
-            My.Forms.FLastgangGenerator.GetLabel113.Text = StringTable2.GetText(643521477)
-            My.Forms.FLastgangGenerator.GetPictureBox3.Visible = False
-            My.Forms.FLastgangGenerator.WarningPictureBox.Visible = True
-            My.Forms.FLastgangGenerator.GetChart1.Visible = False
-            My.Forms.FLastgangGenerator.GetGroupBox2.Visible = False
-            My.Forms.FLastgangGenerator.GetGroupBox8.Visible = False
-            My.Forms.FLastgangGenerator.GetButton62.Visible = False
-            My.Forms.FLastgangGenerator.GetButton14.Visible = False
+            My.Forms.FLastgangGenerator.Label24.Text = StringResources.StatusRulesMissing(FormTextLoader.StepCounter)
+            My.Forms.FLastgangGenerator.Label113.Text = StringTable2.GetText(643521477)
+            My.Forms.FLastgangGenerator.PictureBox3.Visible = False
+            My.Forms.FLastgangGenerator.PictureBox1.Visible = True
+            My.Forms.FLastgangGenerator.Chart1.Visible = False
+            My.Forms.FLastgangGenerator.GroupBox2.Visible = False
+            My.Forms.FLastgangGenerator.GroupBox8.Visible = False
+            My.Forms.FLastgangGenerator.Button62.Visible = False
+            My.Forms.FLastgangGenerator.Button14.Visible = False
             _updatingUi = True
         Else
             For profileIndex = 1 To _session.ProfileCount
@@ -2797,54 +2797,54 @@ Module Scheduler
             Next
 
             If Not WeekPlanHelpers.NoDaysChecked(monthsCovered) Then
-                My.Forms.FLastgangGenerator.StatusLabel.Text = StringResources.StatusDaysMissing(FormTextLoader.StepCounter)
-                My.Forms.FLastgangGenerator.GetLabel113.Text = StringTable2.GetText(643521469)
-                My.Forms.FLastgangGenerator.GetPictureBox3.Visible = False
-                My.Forms.FLastgangGenerator.WarningPictureBox.Visible = True
-                My.Forms.FLastgangGenerator.GetChart1.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox2.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox8.Visible = False
-                My.Forms.FLastgangGenerator.GetButton62.Visible = False
-                My.Forms.FLastgangGenerator.GetButton14.Visible = False
+                My.Forms.FLastgangGenerator.Label24.Text = StringResources.StatusDaysMissing(FormTextLoader.StepCounter)
+                My.Forms.FLastgangGenerator.Label113.Text = StringTable2.GetText(643521469)
+                My.Forms.FLastgangGenerator.PictureBox3.Visible = False
+                My.Forms.FLastgangGenerator.PictureBox1.Visible = True
+                My.Forms.FLastgangGenerator.Chart1.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox2.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox8.Visible = False
+                My.Forms.FLastgangGenerator.Button62.Visible = False
+                My.Forms.FLastgangGenerator.Button14.Visible = False
                 _updatingUi = True
             ElseIf _session.UseDefaultLayout And _session.LocationIndex = 0 Then
-                My.Forms.FLastgangGenerator.StatusLabel.Text = StringResources.StatusLocationMissing(FormTextLoader.StepCounter)
-                My.Forms.FLastgangGenerator.GetLabel113.Text = StringTable2.GetText(643521461)
-                My.Forms.FLastgangGenerator.GetPictureBox3.Visible = False
-                My.Forms.FLastgangGenerator.WarningPictureBox.Visible = True
-                My.Forms.FLastgangGenerator.GetChart1.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox2.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox8.Visible = False
-                My.Forms.FLastgangGenerator.GetButton62.Visible = False
-                My.Forms.FLastgangGenerator.GetButton14.Visible = False
+                My.Forms.FLastgangGenerator.Label24.Text = StringResources.StatusLocationMissing(FormTextLoader.StepCounter)
+                My.Forms.FLastgangGenerator.Label113.Text = StringTable2.GetText(643521461)
+                My.Forms.FLastgangGenerator.PictureBox3.Visible = False
+                My.Forms.FLastgangGenerator.PictureBox1.Visible = True
+                My.Forms.FLastgangGenerator.Chart1.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox2.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox8.Visible = False
+                My.Forms.FLastgangGenerator.Button62.Visible = False
+                My.Forms.FLastgangGenerator.Button14.Visible = False
                 _updatingUi = True
             ElseIf _session.AnnualTarget = 0 Then
-                My.Forms.FLastgangGenerator.StatusLabel.Text = StringResources.StatusTargetMissing(FormTextLoader.StepCounter)
-                My.Forms.FLastgangGenerator.GetLabel113.Text = StringTable2.GetText(643521461)
-                My.Forms.FLastgangGenerator.GetPictureBox3.Visible = False
-                My.Forms.FLastgangGenerator.WarningPictureBox.Visible = True
-                My.Forms.FLastgangGenerator.GetChart1.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox2.Visible = False
-                My.Forms.FLastgangGenerator.GetGroupBox8.Visible = False
-                My.Forms.FLastgangGenerator.GetButton62.Visible = False
-                My.Forms.FLastgangGenerator.GetButton14.Visible = False
+                My.Forms.FLastgangGenerator.Label24.Text = StringResources.StatusTargetMissing(FormTextLoader.StepCounter)
+                My.Forms.FLastgangGenerator.Label113.Text = StringTable2.GetText(643521461)
+                My.Forms.FLastgangGenerator.PictureBox3.Visible = False
+                My.Forms.FLastgangGenerator.PictureBox1.Visible = True
+                My.Forms.FLastgangGenerator.Chart1.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox2.Visible = False
+                My.Forms.FLastgangGenerator.GroupBox8.Visible = False
+                My.Forms.FLastgangGenerator.Button62.Visible = False
+                My.Forms.FLastgangGenerator.Button14.Visible = False
                 _updatingUi = True
             Else
-                My.Forms.FLastgangGenerator.StatusLabel.Text = StringResources.StatusReady(FormTextLoader.StepCounter)
-                My.Forms.FLastgangGenerator.GetLabel113.Text = StringTable2.GetText(643544775)
-                My.Forms.FLastgangGenerator.GetPictureBox3.Visible = True
-                My.Forms.FLastgangGenerator.WarningPictureBox.Visible = False
+                My.Forms.FLastgangGenerator.Label24.Text = StringResources.StatusReady(FormTextLoader.StepCounter)
+                My.Forms.FLastgangGenerator.Label113.Text = StringTable2.GetText(643544775)
+                My.Forms.FLastgangGenerator.PictureBox3.Visible = True
+                My.Forms.FLastgangGenerator.PictureBox1.Visible = False
                 If ComputeSchedule() Then
-                    My.Forms.FLastgangGenerator.GetChart1.Visible = True
-                    My.Forms.FLastgangGenerator.GetGroupBox2.Visible = True
-                    My.Forms.FLastgangGenerator.GetGroupBox8.Visible = True
+                    My.Forms.FLastgangGenerator.Chart1.Visible = True
+                    My.Forms.FLastgangGenerator.GroupBox2.Visible = True
+                    My.Forms.FLastgangGenerator.GroupBox8.Visible = True
                     ' Which of the two buttons shows depends on the selected variant.
-                    If My.Forms.FLastgangGenerator.GetComboBox6.SelectedIndex = 0 Then
-                        My.Forms.FLastgangGenerator.GetButton62.Visible = True
-                        My.Forms.FLastgangGenerator.GetButton14.Visible = False
+                    If My.Forms.FLastgangGenerator.ComboBox6.SelectedIndex = 0 Then
+                        My.Forms.FLastgangGenerator.Button62.Visible = True
+                        My.Forms.FLastgangGenerator.Button14.Visible = False
                     Else
-                        My.Forms.FLastgangGenerator.GetButton14.Visible = True
-                        My.Forms.FLastgangGenerator.GetButton62.Visible = False
+                        My.Forms.FLastgangGenerator.Button14.Visible = True
+                        My.Forms.FLastgangGenerator.Button62.Visible = False
                     End If
                 End If
                 _updatingUi = True
@@ -2865,7 +2865,7 @@ Module Scheduler
         command.Connection = connection
         Dim reader As SQLiteDataReader
 
-        My.Forms.FLastgangGenerator.GetProgressBar1.Value += 1
+        My.Forms.FLastgangGenerator.ProgressBar1.Value += 1
         System.Windows.Forms.Application.DoEvents()
         System.Threading.Thread.Sleep(5)
 
@@ -2881,7 +2881,7 @@ Module Scheduler
     End Function
 
     Public Sub UpdateTitle()
-        My.Forms.FLastgangGenerator.GetLabel142.Text = _session.Title & StringTable2.GetText(643553676) & _session.Description & StringTable2.GetText(643553676) & _session.Reference
+        My.Forms.FLastgangGenerator.Label142.Text = _session.Title & StringTable2.GetText(643553676) & _session.Description & StringTable2.GetText(643553676) & _session.Reference
     End Sub
 
     ''' <summary>

@@ -25,7 +25,7 @@ Partial Module BoilerPlantReport
             For k As Integer = 1 To i Step 1
 
                 If k = 1 Then
-                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).esp + FormDataStore.Parameters(0).cam
+                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds
 
                     fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fcashflow(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest_overall, formatString))
 

@@ -6,8 +6,8 @@ Module SettingsDialogHelper
     With settingsForm
       ' Title and description are read from ProjectForm.Data, but saving writes them to
       ' Scheduler._session.
-      .TextBox1.Text = ProjectForm.Data.Title
-      .TextBox2.Text = ProjectForm.Data.Description
+      .TextBox1.Text = ProjectForm.Data.Name
+      .TextBox2.Text = ProjectForm.Data.Location
       .TextBox3.Text = String.Empty 'leert die Eintragung (falls diese Form zuvor verwendet wurde)
       .TextBox1.Focus()
       .ShowDialog()
@@ -26,11 +26,11 @@ Module SettingsDialogHelper
       Scheduler.LoadSchedule(0)
       Scheduler._session.Title = .TextBox1.Text
       Scheduler._session.Description = .TextBox2.Text
-      Scheduler._session.Remark = .TextBox3.Text
+      Scheduler._session.Reference = .TextBox3.Text
 
-      Scheduler.LoadHolidays(Scheduler._session.HolidayRegion, True)
+      Scheduler.LoadHolidays(Scheduler._session.Month, True)
       Scheduler.SaveSchedule(False, True)
-      Scheduler.RefreshView(Scheduler._session.ViewMode, True, True)
+      Scheduler.RefreshView(Scheduler._session.SettingsId, True, True)
       ' The form is hidden, not closed, so the same instance is shown again later.
       .Hide()
     End With

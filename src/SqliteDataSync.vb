@@ -5,7 +5,7 @@ Module SqliteDataSync
 #Region "Datenbankverbindung"
 
     ''' <summary>
-    ''' Fills cbu and cbv, months 1 to 12, from the project's rows. Column 2 picks the array (1 or
+    ''' Fills CounterReadingsA and CounterReadingsB, months 1 to 12, from the project's rows. Column 2 picks the array (1 or
     ''' 2), column 0 the month and column 1 the value. Rows with any other column 2 value are
     ''' skipped.
     ''' </summary>
@@ -17,8 +17,8 @@ Module SqliteDataSync
 
         ' ReDim without Preserve clears both arrays first, so a month with no row stays 0. The
         ' arrays are cleared even when opening the connection fails.
-        ReDim FormDataStore.Parameters(0).cbu(12)
-        ReDim FormDataStore.Parameters(0).cbv(12)
+        ReDim FormDataStore.Parameters(0).CounterReadingsA(12)
+        ReDim FormDataStore.Parameters(0).CounterReadingsB(12)
         conn.ConnectionString = Utilities2.TimeText
 
 
@@ -33,9 +33,9 @@ Module SqliteDataSync
                     Case 1
                         ' A month in column 0 outside 0 to 12 throws, which ends the read at the
                         ' message box with the remaining rows unread.
-                        FormDataStore.Parameters(0).cbu(reader.GetInt32(0)) = reader.GetInt32(1)
+                        FormDataStore.Parameters(0).CounterReadingsA(reader.GetInt32(0)) = reader.GetInt32(1)
                     Case 2
-                        FormDataStore.Parameters(0).cbv(reader.GetInt32(0)) = reader.GetInt32(1)
+                        FormDataStore.Parameters(0).CounterReadingsB(reader.GetInt32(0)) = reader.GetInt32(1)
                 End Select
 
             Loop
@@ -52,8 +52,8 @@ Module SqliteDataSync
     End Sub
 
     ''' <summary>
-    ''' Deletes the project's rows, then writes 24 rows: months 1 to 12 from cbu, then months 1 to
-    ''' 12 from cbv. The delete must come first so a repeated save replaces rows rather than adding
+    ''' Deletes the project's rows, then writes 24 rows: months 1 to 12 from CounterReadingsA, then months 1 to
+    ''' 12 from CounterReadingsB. The delete must come first so a repeated save replaces rows rather than adding
     ''' to them.
     ''' </summary>
     Public Sub SaveCountsToDatabase(ByVal projektnummer As Integer)
@@ -81,7 +81,7 @@ Module SqliteDataSync
             'Eintrag neu erstellen
             For index = 1 To 12
 
-                command.CommandText = StringTable2.chy(643478377) & projektnummer & StringTable2.chy(643478300) & index & StringTable2.chy(643497360) & FormDataStore.Parameters(0).cbu(index) & StringTable2.chy(643510001)
+                command.CommandText = StringTable2.chy(643478377) & projektnummer & StringTable2.chy(643478300) & index & StringTable2.chy(643497360) & FormDataStore.Parameters(0).CounterReadingsA(index) & StringTable2.chy(643510001)
                 reader = command.ExecuteReader()
                 reader.Close()
 
@@ -90,7 +90,7 @@ Module SqliteDataSync
 
             For index = 1 To 12
 
-                command.CommandText = StringTable2.chy(643478377) & projektnummer & StringTable2.chy(643478290) & index & StringTable2.chy(643497360) & FormDataStore.Parameters(0).cbv(index) & StringTable2.chy(643510001)
+                command.CommandText = StringTable2.chy(643478377) & projektnummer & StringTable2.chy(643478290) & index & StringTable2.chy(643497360) & FormDataStore.Parameters(0).CounterReadingsB(index) & StringTable2.chy(643510001)
                 reader = command.ExecuteReader()
                 reader.Close()
 
@@ -109,7 +109,7 @@ Module SqliteDataSync
     End Sub
 
     ''' <summary>
-    ''' Table 1 shows cbu and Table 2 shows cbv in the twelve numbered controls. Any other value
+    ''' Table 1 shows CounterReadingsA and Table 2 shows CounterReadingsB in the twelve numbered controls. Any other value
     ''' changes nothing.
     ''' </summary>
     Public Sub ShowCountsOnForm(ByVal Table As Integer)
@@ -118,11 +118,11 @@ Module SqliteDataSync
         Select Case Table
             Case 1
                 For index = 1 To 12
-                    ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).cbu(index), StringTable2.chy(643530951))
+                    ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).CounterReadingsA(index), StringTable2.chy(643530951))
                 Next
             Case 2
                 For index = 1 To 12
-                    ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).cbv(index), StringTable2.chy(643530951))
+                    ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).CounterReadingsB(index), StringTable2.chy(643530951))
                 Next
         End Select
     End Sub
@@ -135,11 +135,11 @@ Module SqliteDataSync
             Case 1
                 For index = 1 To 12
                     ' CLng rounds half to even, so "2.5" is stored as 2 and "3.5" as 4.
-                    FormDataStore.Parameters(0).cbu(index) = CLng(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
+                    FormDataStore.Parameters(0).CounterReadingsA(index) = CLng(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
                 Next
             Case 2
                 For index = 1 To 12
-                    FormDataStore.Parameters(0).cbv(index) = CLng(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
+                    FormDataStore.Parameters(0).CounterReadingsB(index) = CLng(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
                 Next
         End Select
     End Sub
@@ -158,7 +158,7 @@ Module SqliteDataSync
 
             ValidateControlValues = True
         Catch
-            MsgBox(StringResources.dnq(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+            MsgBox(StringResources.dnq(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             ValidateControlValues = False
         End Try
     End Function

@@ -31,23 +31,24 @@ Friend Module StartupModule
         IO.Directory.SetCurrentDirectory(Application.StartupPath)
 
         StringTable.LoadTextTables()
+        TextTables.LoadAll()
 
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
-        ConfigManager.ApplyLanguage(ConfigManager.Config.anu)
+        ConfigManager.ApplyLanguage(ConfigManager.Config.SourceName)
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
-        ConfigManager.ApplyFuelType(ConfigManager.Config.anw)
+        ConfigManager.ApplyFuelType(ConfigManager.Config.TargetName)
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
-        ConfigManager.ApplyHeatingType(ConfigManager.Config.aom)
+        ConfigManager.ApplyHeatingType(ConfigManager.Config.OptionalText)
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
@@ -64,7 +65,7 @@ Friend Module StartupModule
         Threading.Thread.Sleep(10)
 
         ' Fenstergröße wiederherstellen
-        bg.bew()
+        Utilities.DoNothing()
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
@@ -104,7 +105,7 @@ Friend Module StartupModule
         Threading.Thread.Sleep(10)
 
         ' Laden der Anlagen
-        bg.bey()
+        Utilities.StartAnlagen()
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
@@ -122,18 +123,18 @@ Friend Module StartupModule
         Threading.Thread.Sleep(10)
 
 
-        If ConfigManager.Config.anr = True Then
+        If ConfigManager.Config.FileLoaded = True Then
 
-            With ApplicationHost.GetForms().kzr().GetGroupBox012()
+            With ApplicationHost.GetForms().Hauptform().GetGroupBox012()
                 ' das Fenstertext wird angepasst
                 .Text &= StringResources.efq(FormTextLoader.StepCounter)
 
                 ' die Felder müssen gefüllt werden, damit die übernommen werden
-                bg.bew()
+                Utilities.DoNothing()
             End With
         End If
         ' Walks the whole form tree before the data is loaded into the controls.
-        CreateControlGraphics(ApplicationHost.GetForms().kzr())
+        CreateControlGraphics(ApplicationHost.GetForms().Hauptform())
         ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
@@ -172,7 +173,7 @@ Friend Module StartupModule
 
         MWP_Anlagen.InitializeCoefficients()
 
-        With ApplicationHost.GetForms().kzr()
+        With ApplicationHost.GetForms().Hauptform()
             'aktuelles Datum einsetzen
             .GetDatePicker().Value = Now
 
@@ -183,8 +184,8 @@ Friend Module StartupModule
         End With
 
         ' damit die Tabs weg gehen
-        For Each tabSeite As TabPage In ApplicationHost.GetForms().kxh().__n8506f0d8ac20e4a07a5b33d2().TabPages
-            ApplicationHost.GetForms().kxh().__n8506f0d8ac20e4a07a5b33d2().TabPages.Remove(tabSeite)
+        For Each tabSeite As TabPage In ApplicationHost.GetForms().DetailsForm().MainTabControl().TabPages
+            ApplicationHost.GetForms().DetailsForm().MainTabControl().TabPages.Remove(tabSeite)
 
             ' alle wegschmeißen und in sicherungs Liste aufnehmen
             Utilities2.OpenTabs.Add(tabSeite)
@@ -214,7 +215,7 @@ Friend Module StartupModule
         Threading.Thread.Sleep(10)
 
 
-        If ProfileStore.Records(1).esc = StringResources.edn(1) Then
+        If ProfileStore.Records(1).Contact = StringResources.edn(1) Then
             DatabaseHelper.ApplyPreset(DatabaseHelper.StageIndex)
             ProfileStore.RefreshList(True)
         End If

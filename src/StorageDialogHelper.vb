@@ -87,7 +87,7 @@ Module StorageDialogHelper
             .Columns(6).HeaderText = StringTable.TextTable417(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & StringTable.TextTable416(FormTextLoader.StepCounter)
             .Columns(6).DefaultCellStyle.Format = StringTable2.GetString(643560391)
             .Columns(7).HeaderText = StringTable2.GetString(643562781)
-            .Columns(7).DefaultCellStyle.Format = StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).longname
+            .Columns(7).DefaultCellStyle.Format = StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             .Columns(8).HeaderText = StringTable2.GetString(643494964)
             .Columns(8).DefaultCellStyle.Format = StringTable2.GetString(643494946)
         End With
@@ -267,7 +267,7 @@ Module StorageDialogHelper
                 OBJ_para.GetTextBox3.Text = StringTable2.GetString(643495103)
         End Select
         OBJ_para.GetTextBox7.Text = Format(HeatStorageService.StorageUnits(index).Price, StringTable2.GetString(643499731))
-        OBJ_para.GetLabel8.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).longname
+        OBJ_para.GetLabel8.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
         ' TextBox4 shows the total capacity, TextBox6 the high part and TextBox15 the low part.
         OBJ_para.GetTextBox4.Text = Format(HeatStorageService.StorageUnits(index).CapacityLow + HeatStorageService.StorageUnits(index).CapacityHigh, StringTable2.GetString(643530951))
         OBJ_para.GetTextBox6.Text = Format(HeatStorageService.StorageUnits(index).CapacityHigh, StringTable2.GetString(643530951))

@@ -1,5 +1,17 @@
 Partial Friend Module StringResources
 
+    Public Sub InitErrorCodes()
+        FillBlockOne()
+        FillBlockTwo()
+        FillBlockThree()
+        FillBlockFour()
+        FillBlockFive()
+        FillBlockSix()
+        FillBlockSeven()
+        LoadLabelsOne()
+        LoadLabelsTwo()
+    End Sub
+
     ''' <summary>
     ''' Fills MessageTable001 through MessageTable051, five slots each, for 51 × 5 = 255 lookups.
     ''' The assignments run top to bottom and nothing catches an error. If an array is missing or a

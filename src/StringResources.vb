@@ -1,6 +1,6 @@
 Partial Module StringResources
     ''' <summary>
-    ''' The single As String at the end types every name in this comma list, so all 837 arrays are
+    ''' The single As String at the end types every name in this comma list, so all 1316 arrays are
     ''' String arrays. Giving one name its own As clause would change the type of that name and of
     ''' every name before it back to its own As. Keep the closing As String on the last entry when
     ''' adding or removing names.
@@ -89,5 +89,53 @@ Partial Module StringResources
         MessageTable241(5), MessageTable242(5), MessageTable243(5), MessageTable244(5), MessageTable245(5), MessageTable246(5), MessageTable247(5), MessageTable248(5), MessageTable249(5), MessageTable250(5),
         MessageTable251(5), MessageTable252(5),
         LabelSet1(5), LabelSet2(5), LabelSet3(5), LabelSet4(5), LabelSet5(5), LabelSet6(5), LabelSet7(5), LabelSet8(5), LabelSet9(5), LabelSet10(5),
-        LabelSet11(5), LabelSet12(5), LabelSet13(5), LabelSet14(5), LabelSet15(5), LabelSet16(5), LabelSet17(5), LabelSet18(5), LabelSet19(5), LabelSet20(5) As String
+        LabelSet11(5), LabelSet12(5), LabelSet13(5), LabelSet14(5), LabelSet15(5), LabelSet16(5), LabelSet17(5), LabelSet18(5), LabelSet19(5), LabelSet20(5),
+        UnberechnetText(5), LicenseMsg01(5), LicenseMsg02(5), LicenseMsg03(5), LicenseMsg04(5), LicenseMsg05(5), LicenseMsg06(5), LicenseMsg07(5), LicenseMsg08(5), LicenseMsg09(5),
+        LicenseMsg10(5), LicenseMsg11(5), LicenseMsg12(5), LicenseMsg13(5), LicenseMsg14(5), LicenseMsg15(5), LicenseMsg16(5), LicenseMsg17(5), LicenseMsg18(5), LicenseMsg19(5),
+        LicenseMsg20(5), LicenseMsg21(5), LicenseMsg22(5), LicenseMsg23(5), LicenseMsg24(5), LicenseMsg25(5), LicenseMsg26(5), LicenseMsg27(5), LicenseMsg28(5), LicenseMsg29(5),
+        LicenseMsg30(5), LicenseMsg31(5), LicenseMsg32(5), LicenseMsg33(5), LicenseMsg34(5), LicenseMsg35(5), LicenseMsg36(5), LicenseMsg37(5), LicenseMsg38(5), UncoveredDemandWarning(5),
+        WholeYearText(5), CreditAmountMessages(5), InterestRateMessages(5), LoanTermMessages(5), ModuleCaptions(5), dsc(5), del(5), FileLocked(5), InvalidFileName(5), NoAssociatedProgram(5),
+        SaveImageFailed(5), SaveImageFilter(5), SaveImageTitle(5), AllDaysText(5), AllMonthsText(5), DateAxisTitle(5), HourAxisTitle(5), HourColumnTitle(5), HourUnitText(5), SeriesTitle(5),
+        ValueColumnTitle(5), WeekText(5), SavedMessages(5), BrowserStartError(5), ConfigErrorLine1(5), ConfigErrorLine2(5), ConfigErrorLine3(5), ConfigErrorLine4(5), RegistrationHint(5), RegistrationPrompt(5),
+        ToolTipTexts1(5), ToolTipTexts2(5), ToolTipTexts3(5), ToolTipTexts4(5), ToolTipTexts5(5), Heiligabend(5), Karfreitag(5), Maifeiertag(5), Ostermontag(5), TagDerEntstehung(5),
+        TagDerErneuerung(5), TagDerSlawenapostel(5), TagDerStaatlichkeit(5), TagDerVerbrennung(5), TagDesKampfes(5), TagDesSieges(5), Weihnachtsfeiertag1(5), Weihnachtsfeiertag2(5), EditionNames(5), ActiveTexts(5),
+        InputErrorTitle(5), InvalidInputText(5), NumberExpectedText(5), PositiveNumberExpectedText(5), dns(5), dnt(5), dnu(5), dnv(5), dnw(5), dnx(5),
+        dny(5), dnz(5), doa(5), doc(5), dod(5), doe(5), dof(5), doh(5), doi(5), doj(5),
+        dok(5), dol(5), dom(5), don(5), doo(5), dop(5), dgm(5), CalculationStateMessage(5), EmptyFieldMessage(5), InputFieldPrefix(5),
+        InvalidNumberMessage(5), InvalidRangeMessage(5), ListEnabledMessage(5), NoOptionMessage(5), NoSelectionMessage(5), OptionalValueMessage(5), ProjectSelectionMessage(5), RangeFieldPrefix(5), SelectionFieldPrefix(5), SynthNegativeMessage(5),
+        SynthOutputMessage(5), SynthSelectionMessage(5), SynthStatusMessage(5), SynthTemperatureMessage(5), SynthValueMessage(5), NoTaxText(5), VatRateText(5), AllYearText(5), DeletePromptEnd(5), DeletePromptStart(5),
+        EditProfileTitle(5), HourTipEnd(5), HourTipStart(5), MonthsHeading(5), NameHeader(5), NewProfileTitle(5), NumberHeader(5), SelectDayMessage(5), SelectMonthMessage(5), Advent1(5),
+        Advent2(5), Advent3(5), Advent4(5), Allerheiligen(5), Altweiberfasching(5), Aschermittwoch(5), AugsburgerFriedensfest(5), BussUndBettag(5), ChristiHimmelfahrt(5), Erscheinungsfest(5),
+        Fastnacht(5), Fronleichnam(5), Gruendonnerstag(5), Karsamstag(5), MariaeHimmelfahrt(5), Muttertag(5), Neujahr(5), Nikolaus(5), Ostersonntag(5), PfingstSamstag(5),
+        PfingstSonntag(5), Pfingstmontag(5), Reformationstag(5), Rosenmontag(5), Sylvester(5), TagDerEinheit(5), Valentinstag(5), Walpurgisnacht(5), ResetHintsQuestion(5), ConfirmDeleteSlotOne(5),
+        ConfirmDeleteSlotThree(5), ConfirmDeleteSlotTwo(5), FileDeleteError(5), FileNotSelected(5), FileOpenError(5), FileSaveError(5), ImageFilter(5), InvalidFileType(5), OpenMainImageTitle(5), OpenSlotOneTitle(5),
+        OpenSlotThreeTitle(5), OpenSlotTwoTitle(5), dnr(5), ehf(5), ehg(5), ehh(5), ColCost(5), ColDescription(5), ColDowntime(5), ColEndHours(5),
+        ColEndValue(5), ColIndex(5), ColInterval(5), ColModule(5), DowntimeQuestion1(5), DowntimeQuestion2(5), DowntimeQuestion3(5), ErrorCost(5), ErrorDowntime(5), ErrorDuration(5),
+        ErrorEndHours(5), ErrorEndValue(5), IntervalCycles(5), IntervalDays(5), IntervalDaysPrefix(5), IntervalDraws(5), IntervalEveryCycle(5), IntervalEveryDay(5), IntervalEveryDraw(5), IntervalEveryHour(5),
+        IntervalEveryYear(5), IntervalFormatPrefix(5), IntervalHours(5), IntervalYears(5), KindCost(5), KindDynamic(5), KindNoRuntime(5), KindRuntime(5), LabelTimespan(5), ModuleCaptionPrefix(5),
+        ModuleEach(5), ModuleGeneral(5), ModuleItemPrefix(5), NotSet(5), TitleEditCost(5), TitleEditMaintenance(5), TitleNewCost(5), TitleNewMaintenance(5), TotalPrefix(5), HeaderDescription(5),
+        HeaderFirstMeasure(5), HeaderFirstPercent(5), HeaderKey(5), HeaderName(5), HeaderNumber(5), HeaderRatio(5), HeaderSecondMeasure(5), HeaderSecondPercent(5), HeaderType(5), MsgAlreadyCombined(5),
+        MsgCombineTypeMismatch(5), MsgCombinedPrefix(5), MsgCombinedSuffix(5), MsgConfirmDelete(5), MsgDeleted(5), MsgTypeMismatch(5), dsd(5), dse(5), dsf(5), ColumnControlMode(5),
+        ColumnCoverage(5), ColumnManufacturer(5), ColumnName(5), ColumnNumber(5), ColumnOperatingHours(5), ColumnOperatingHoursB(5), ColumnPayback(5), ColumnSavings(5), ColumnStorage(5), ColumnSwitchOns(5),
+        FormatNoPayback(5), TextCalculating(5), TextCurrent(5), TextHeatPump(5), TextManufacturer(5), TextMinutes(5), TextModule(5), TextProgress(5), TextRemaining(5), TextSeconds(5),
+        BaseFee2013Caption(5), BaseFee2015Caption(5), BonusCaption(5), ChangedValuesIntro(5), ChangedValuesQuestion(5), ColumnHeader01(5), ColumnHeader02(5), ColumnHeader03(5), ColumnHeader04(5), ColumnHeader05(5),
+        ColumnHeader06(5), ColumnHeader07(5), ColumnHeader08(5), ColumnHeader09(5), ColumnHeader10(5), ColumnHeader11(5), ColumnHeader12(5), ColumnHeader13(5), ColumnHeader14(5), ColumnHeader23(5),
+        DeleteQuestionEnd(5), DeleteQuestionStart(5), ExtraBonusCaption(5), FieldEmptyMessage(5), FieldMessageStart(5), FieldNotNumericMessage(5), FieldNotPositiveMessage(5), Grant2013Caption(5), Grant2015Caption(5), NoProfileText(5),
+        PercentSumMessage(5), PlausibilityTitle(5), PreviousValueCaption(5), RatioQuestion(5), SelectTypeMessage(5), SharePercentMessage(5), BasePriceLabel(5), ConsumptionPriceLabel(5), EfficiencyLabel(5), FirstRateLabel(5),
+        InputErrorMessage(5), RateLabel(5), SecondRateLabel(5), SummaryTitle(5), InputErrorMessages(5), PriceCaptions(5), dkf(5), dkg(5), dkh(5), dki(5),
+        dkj(5), dkk(5), dkl(5), dkm(5), dkp(5), dkq(5), dkr(5), dks(5), AlreadySelectedText(5), CannotDeleteActiveText(5),
+        CannotDeleteFlaggedText(5), CreatedPrefixText(5), CreatedSuffixText(5), DefaultNoteText(5), DeleteConfirmPrefixText(5), DeleteConfirmSuffixText(5), DeleteDependentQuestionText(5), ExitQuestionDetailText(5), ExitQuestionText(5), FlaggedWarningText(5),
+        HeaderBranchText(5), HeaderCategoryText(5), HeaderCommentText(5), HeaderContactText(5), HeaderDateText(5), HeaderDefaultText(5), HeaderIdText(5), HeaderNameText(5), HeaderRemarksText(5), NoHourlyDataText(5),
+        NoRecordsText(5), NoText(5), TimeSuffixText(5), YesText(5), edr(5), eds(5), edt(5), edu(5), edv(5), LabelControlMode(5),
+        LabelHeatCoverage(5), LabelHeatingHotWaterRatio(5), LabelInvestment(5), LabelMaintenanceCost(5), LabelManualOverride(5), LabelObservationPeriod(5), LabelOperatingHours(5), LabelSavings(5), LabelStorageSize(5), LabelSupplement(5),
+        LabelSwitchOns(5), RemarkControlMode(5), RemarkFunding(5), RemarkFundingRate(5), RemarkHeatCoverage(5), RemarkInvestment(5), RemarkMaintenanceCost(5), RemarkManualOverride(5), RemarkObservationPeriod(5), RemarkOperatingHours(5),
+        RemarkProjectNumber(5), RemarkSavings(5), RemarkSecondTariff(5), RemarkStartDate(5), RemarkStorageSize(5), RemarkSupplement(5), RemarkSwitchOns(5), RemarkUncoveredDemand(5), TextActive(5), TextControlModeAllowed(5),
+        TextCorrection(5), TextInactive(5), TextNotOk(5), TextOk(5), CalcFailedText(5), ClockSuffix(5), DateColumn(5), DefaultPeriodName(5), DefaultTitle(5), DeleteActiveText(5),
+        DescriptionHeader(5), EditPeriodTitle(5), FromColumn(5), IdHeader(5), InvalidRangeText(5), ModifiedHeader(5), MonthTipEnd(5), MonthTipStart(5), NameColumn(5), NewPeriodTitle(5),
+        NoDataText(5), PublicColumn(5), ReferenceHeader(5), SaveAsText(5), SavePromptEnd(5), SavePromptStart(5), SavedTextEnd(5), SavedTextStart(5), StatusDaysMissing(5), StatusLocationMissing(5),
+        StatusReady(5), StatusRulesMissing(5), StatusTargetMissing(5), TargetHeader(5), TitleHeader(5), ToColumn(5), VariantHeader(5), VariantOneName(5), VariantOneText(5), VariantTwoName(5),
+        VariantTwoText(5), WeekdayColumn(5), dnq(5), edn(5), efq(5), efr(5), TipButton4(5), TipButton5(5), TipButton8(5), TipButton9(5),
+        TipCancel(5), TipFilter(5), TipHint(5), TipInput(5), TipOption(5), TipPreset(5), TipPrice(5), TipProfile(5), TipSelection(5), TipTextBox5(5),
+        TipTextBox6(5), TipUnit(5), dgh(5), dgi(5), dgj(5), ColumnDescription(5), DayTooltipPrefix(5), DayTooltipSuffix(5), DescriptionPrefix(5), EditPlanTitle(5),
+        NewPlanTitle(5), NoMonthSelected(5), ProfileOption1(5), ProfileOption2(5), ProfileOption3(5), ProfileOption4(5), ProfileOption5(5), ProfileOption6(5), ProfileOption7(5) As String
 End Module

@@ -58,13 +58,13 @@ Module TariffZoneLoader
             For z = 1 To HighestZoneIndex
                 ' List position i - 1 holds TariffZones(i). ShowTariffZoneDialog and
                 ' ApplySelectedZoneRate rely on that offset.
-                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).mbTarifzone
+                Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                     Case False
-                        .Items.Add(TariffZones(z).Number & bg.mcsH & TariffZones(z).Description & bg.mcsH & Format(TariffZones(z).Rate, fg.crc) & bg.fcGr & CatalogLoader.Entries(CatalogLoader.SelectedIndex).mxTarifzoneTrim & "")
+                        .Items.Add(TariffZones(z).Number & bg.mcsH & TariffZones(z).Description & bg.mcsH & Format(TariffZones(z).Rate, fg.crc) & bg.fcGr & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & "")
                     ' FirstRead is never changed, so this Case matches mbTarifzone = True and
                     ' shows the rate times 100; for example, 0.05 is shown as 5.
                     Case FirstRead
-                        .Items.Add(TariffZones(z).Number & bg.mcsH & TariffZones(z).Description & bg.mcsH & Format(TariffZones(z).Rate * 100, fg.crc) & bg.fcGr & CatalogLoader.Entries(CatalogLoader.SelectedIndex).mxTarifzoneProzent & "")
+                        .Items.Add(TariffZones(z).Number & bg.mcsH & TariffZones(z).Description & bg.mcsH & Format(TariffZones(z).Rate * 100, fg.crc) & bg.fcGr & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & "")
                 End Select
             Next
         End With
@@ -73,6 +73,7 @@ Module TariffZoneLoader
 
 
     Public Sub ShowTariffZoneDialog()
+        LoadTariffZones()
         With My.Forms.FFR_Tarifzone
             ' mdTarifzone is a 1-based list position and is applied only if the list is that long.
             ' A value of 0 clears the selection.

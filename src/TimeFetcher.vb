@@ -52,7 +52,7 @@ Module TimeFetcher
         Try
             ' Only a failed name lookup gives the 2000-01-01 fallback; errors from the connect
             ' below are not caught.
-            Dns.GetHostEntry(Host)
+            System.Net.Dns.GetHostEntry(Host)
         Catch exp As Exception
             Return DateAndTime.DateSerial(2000, 1, 1)
         End Try

@@ -13,10 +13,10 @@ Module UsageStore
                 command.CommandText = StringTable2.GetString(643465717) & FormDataStore.State.RecordId & StringTable2.GetString(643509791) & entryType & StringTable2.GetString(643509791) & entryValue & StringTable2.GetString(643510001)
                 reader = command.ExecuteReader()
             Catch ex As Exception
-                FormDataStore.State.IsActive = False
+                FormDataStore.State.IsValid = False
                 FormValidation.ApplyDisplayState(False)
                 ProjectLoader.Release()
-                MsgBox(StringTable2.GetString(643465654), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringTable2.GetString(643465654), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             End Try
             .Close()
         End With
@@ -66,10 +66,10 @@ Module UsageStore
                 End If
                 Return True
             Catch ex As Exception
-                FormDataStore.State.IsActive = False
+                FormDataStore.State.IsValid = False
                 FormValidation.ApplyDisplayState(False)
                 ProjectLoader.Release()
-                MsgBox(StringTable2.GetString(643466235), MsgBoxStyle.Critical, ApplicationHost.GetForms().MainForm.Text)
+                MsgBox(StringTable2.GetString(643466235), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 MessageBox.Show(ex.Message)
                 .Close()
                 Return False

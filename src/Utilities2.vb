@@ -167,7 +167,7 @@ Friend Module Utilities2
     ''' the status text and image.
     ''' </summary>
     Public Sub ResetMainForm()
-        With ApplicationHost.GetForms.kzr
+        With ApplicationHost.GetForms.Hauptform
             .StatusLabel.Text = StringResources.dgh(FormTextLoader.StepCounter)
             .StatusLabel.Image = AppResources.GetBitmap18
             .GetButton4.Enabled = True
@@ -185,7 +185,7 @@ Friend Module Utilities2
     ''' every case.
     ''' </summary>
     Public Sub SetFormStatus(ByVal yes As Boolean, ByVal myes As Boolean, ByVal tstrx As String)
-        With ApplicationHost.GetForms.kzr
+        With ApplicationHost.GetForms.Hauptform
             If yes = False Then
                 .StatusLabel.Text = StringResources.dgi(FormTextLoader.StepCounter)
                 .ControlBox = False
@@ -210,7 +210,7 @@ Friend Module Utilities2
     End Sub
 
     Public Sub ShowReadyState()
-        With ApplicationHost.GetForms.kzr
+        With ApplicationHost.GetForms.Hauptform
             .StatusLabel.Text = StringResources.dgj(FormTextLoader.StepCounter)
             .StatusLabel.Image = AppResources.GetBitmap19
             .GetButton4.Enabled = True

@@ -9,7 +9,7 @@ Module ViewStateManager
         Dim mainf As Hauptform
         ProfileStore.RefreshList(True)
 
-        mainf = ApplicationHost.GetForms().kzr()
+        mainf = ApplicationHost.GetForms().Hauptform()
         mainf.GetButton5().Visible = False
         mainf.GetButton4().Visible = False
         mainf.ProgressBar().Visible = False
@@ -30,7 +30,7 @@ Module ViewStateManager
     Public Sub ShowStepOneView()
         Dim mainf As Hauptform
 
-        mainf = ApplicationHost.GetForms().kzr()
+        mainf = ApplicationHost.GetForms().Hauptform()
         mainf.GetButton5().Visible = True
         mainf.GetButton4().Visible = True
         mainf.ProgressBar().Visible = False
@@ -41,7 +41,7 @@ Module ViewStateManager
     Public Sub ShowStepTwoView()
         Dim mainf As Hauptform
 
-        mainf = ApplicationHost.GetForms().kzr()
+        mainf = ApplicationHost.GetForms().Hauptform()
         mainf.GetButton5().Visible = True
         mainf.GetButton4().Visible = True
         mainf.ProgressBar().Visible = False
@@ -52,7 +52,7 @@ Module ViewStateManager
     Public Sub ShowStepThreeView()
         Dim mainf As Hauptform
 
-        mainf = ApplicationHost.GetForms().kzr()
+        mainf = ApplicationHost.GetForms().Hauptform()
         mainf.GetButton5().Visible = True
         mainf.GetButton4().Visible = True
         mainf.ProgressBar().Visible = False
@@ -66,7 +66,7 @@ Module ViewStateManager
     Public Sub ApplyViewVisibility(ByVal invisible As Boolean)
         Dim mainf As Hauptform
 
-        mainf = ApplicationHost.GetForms().kzr()
+        mainf = ApplicationHost.GetForms().Hauptform()
 
         If Not invisible Then
             mainf.GetButton5().Visible = True
@@ -94,25 +94,25 @@ Module ViewStateManager
         Dim j As Integer
         Dim mainf As Hauptform
 
-        FormDataStore.Parameters(0).caz = False
-        FormDataStore.Parameters(0).cay = False
-        FormDataStore.Parameters(0).cba = False
+        FormDataStore.Parameters(0).EnableAux3 = False
+        FormDataStore.Parameters(0).EnableAux2 = False
+        FormDataStore.Parameters(0).EnableAux4 = False
 
-        ' caz marks a group 3 unit, cay a group 1 unit, and cba both together.
+        ' EnableAux3 marks a group 3 unit, EnableAux2 a group 1 unit, and EnableAux4 both together.
         For i = 1 To CALDEFEN_Anlagen.CurrentPortfolio.anzahlanlagen
             If CALDEFEN_Anlagen.CurrentPortfolio.anlagen(i).gruppe = 3 Then
-                FormDataStore.Parameters(0).caz = True
+                FormDataStore.Parameters(0).EnableAux3 = True
             End If
             If CALDEFEN_Anlagen.CurrentPortfolio.anlagen(i).gruppe = 1 Then
-                FormDataStore.Parameters(0).cay = True
+                FormDataStore.Parameters(0).EnableAux2 = True
             End If
         Next
 
-        If FormDataStore.Parameters(0).caz And FormDataStore.Parameters(0).cay Then
-            FormDataStore.Parameters(0).cba = True
+        If FormDataStore.Parameters(0).EnableAux3 And FormDataStore.Parameters(0).EnableAux2 Then
+            FormDataStore.Parameters(0).EnableAux4 = True
         End If
 
-        mainf = ApplicationHost.GetForms().kzr()
+        mainf = ApplicationHost.GetForms().Hauptform()
 
         FormDataStore.ReadFormOptions()
 
@@ -125,12 +125,12 @@ Module ViewStateManager
 
             ' Meldung des Startzeitunterschieds
             If FormDataStore.HourOffset > 1 Then
-                MsgBox(StringResources.MessageTable058(FormTextLoader.StepCounter) & StringResources.MessageTable059(FormTextLoader.StepCounter) & FormDataStore.SelectedYear & StringResources.MessageTable060(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().kzr().Text)
+                MsgBox(StringResources.MessageTable058(FormTextLoader.StepCounter) & StringResources.MessageTable059(FormTextLoader.StepCounter) & FormDataStore.SelectedYear & StringResources.MessageTable060(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
             End If
 
             FormDataStore.HourOffset = 1
-            FormDataStore.Parameters(0).bzu = DateSerial(CInt(CStr(FormDataStore.SelectedYear)), 1, 1)
-            ApplicationHost.GetForms().kzr().GetDatePicker().Value = FormDataStore.Parameters(0).bzu
+            FormDataStore.Parameters(0).StartDate = DateSerial(CInt(CStr(FormDataStore.SelectedYear)), 1, 1)
+            ApplicationHost.GetForms().Hauptform().GetDatePicker().Value = FormDataStore.Parameters(0).StartDate
         End If
 
         ' StatusCode is the number of year segments. It is the combo index plus 1, plus one more
@@ -164,7 +164,7 @@ Module ViewStateManager
 
         mainf.GetButton5().Visible = False
         mainf.GetButton4().Visible = True
-        mainf.GetToolTip1().SetToolTip(mainf.GetButton32(), StringResources.MessageTable061(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & FormDataStore.Parameters(0).bzk & StringTable2.chy(643529776) & StringResources.MessageTable062(FormTextLoader.StepCounter))
+        mainf.GetToolTip1().SetToolTip(mainf.GetButton32(), StringResources.MessageTable061(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & FormDataStore.Parameters(0).SystemType & StringTable2.chy(643529776) & StringResources.MessageTable062(FormTextLoader.StepCounter))
         mainf.ProgressBar().Visible = False
         mainf.GetSelectionListView().Items.Clear()
         mainf.GetConfirmButton().Enabled = False
@@ -210,23 +210,23 @@ Module ViewStateManager
 
         ' Design einstellen
         If sommergefunden Then
-            ApplicationHost.GetForms().kzr().__nac7f599b17ec18f2d8bde4f9().Checked = True
+            ApplicationHost.GetForms().Hauptform().__nac7f599b17ec18f2d8bde4f9().Checked = True
         Else
             If wintergefunden Then
-                ApplicationHost.GetForms().kzr().__n81c53efe04cf75ecc62d2cba().Checked = True
+                ApplicationHost.GetForms().Hauptform().__n81c53efe04cf75ecc62d2cba().Checked = True
             Else
                 If Not sommergefunden And Not wintergefunden Then
-                    ApplicationHost.GetForms().kzr().__n8d0c59d6c005263ea312d4c7().Checked = True
+                    ApplicationHost.GetForms().Hauptform().__n8d0c59d6c005263ea312d4c7().Checked = True
                 End If
             End If
         End If
 
-        ' bzv picks how the schedule is prepared. Any other value leaves the schedule as it is.
-        Select Case FormDataStore.Parameters(0).bzv
+        ' HeatingMode picks how the schedule is prepared. Any other value leaves the schedule as it is.
+        Select Case FormDataStore.Parameters(0).HeatingMode
             Case 0
                 CashflowLoader.BuildSchedule()
             Case 1
-                CashflowLoader.InitializeDefaults(FormDataStore.Parameters(0).bzw)
+                CashflowLoader.InitializeDefaults(FormDataStore.Parameters(0).OutdoorTempOffset)
             Case 2
                 CashflowLoader.ClearSchedule()
         End Select
@@ -326,15 +326,15 @@ Module ViewStateManager
             ' check fails. Otherwise the missing-items dialog lists the entries.
             If Utilities2.Footers(1) = String.Empty And Utilities2.Headers(1) = String.Empty Then
                 If FormValidation.ApplyDisplayState(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().kzr().__na91de0d0cfec3f133b83ca2f().TabPages(0).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(0).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.ValidateInputs(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().kzr().__na91de0d0cfec3f133b83ca2f().TabPages(1).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(1).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.UpdateImportButtons(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().kzr().__na91de0d0cfec3f133b83ca2f().TabPages(2).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(2).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.ValidateOptions(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().kzr().__na91de0d0cfec3f133b83ca2f().TabPages(3).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(3).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.CheckEnabledState(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().kzr().__na91de0d0cfec3f133b83ca2f().TabPages(4).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().kzr().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(4).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 End If
             Else
                 ShowMissingItemsDialog()

@@ -27,12 +27,12 @@ Module WeekPlanHelpers
         labels = New Control(0) {}
         bars = New Control(0) {}
 
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
         'Zwischensumme berechnen
         For i = 1 To 7
-            sliders = objLastgangGeneratorWochen.Controls.Find("TrB" & i, True)
-            boxes = objLastgangGeneratorWochen.Controls.Find("ChB" & i, True)
+            sliders = objLastgangGeneratorWochen.Controls.Find("TrackBar" & i, True)
+            boxes = objLastgangGeneratorWochen.Controls.Find("CheckBox" & i, True)
             shares(i) = DirectCast(sliders(0), TrackBar).Value
             total = total + shares(i)
             locked(i) = DirectCast(boxes(0), CheckBox).Checked
@@ -71,7 +71,7 @@ Module WeekPlanHelpers
                 For i = 1 To 7
                     ' Each pass gives one tenth to the smallest unlocked day still below
                     ' TrackBar1's Maximum. On a tie the lowest day number keeps the pick.
-                    If (locked(i) = False And shares(i) < objLastgangGeneratorWochen.GetTrackBar1().Maximum) Then
+                    If (locked(i) = False And shares(i) < objLastgangGeneratorWochen.TrackBar1.Maximum) Then
                         If pick = 0 Then
                             pick = i
                             pickValue = shares(i)
@@ -93,25 +93,25 @@ Module WeekPlanHelpers
         End If
 
         If total <> 1000 Then
-            objLastgangGeneratorWochen.GetLabel301().Focus()
+            objLastgangGeneratorWochen.Label301.Focus()
             ' If no unlocked day can take up the difference, the day at index absorbs all of it
             ' even when that day is locked. For example, a total of 1003 with every day locked and
             ' index 2 lowers day 2 by 3.
             shares(index) = shares(index) - (total - 1000)
 
-            focused = objLastgangGeneratorWochen.Controls.Find("TrB" & index, True)
+            focused = objLastgangGeneratorWochen.Controls.Find("TrackBar" & index, True)
             DirectCast(focused(0), TrackBar).Focus()
         End If
 
         For i = 1 To 7
-            labels = objLastgangGeneratorWochen.Controls.Find("lblMZ" & Format(i, "00"), True)
+            labels = objLastgangGeneratorWochen.Controls.Find("Label2" & Format(i, "00"), True)
             labels(0) = DirectCast(labels(0), Label)
             ' 143 tenths show as 14.3. StorePlanFromForm parses this text back into the plan
             ' factors, so saved factors carry only this one decimal.
             labels(0).Text = Format(shares(i) / 10, "0.0")
 
 
-            labels = objLastgangGeneratorWochen.Controls.Find("lblkW" & Format(i, "00"), True)
+            labels = objLastgangGeneratorWochen.Controls.Find("Label3" & Format(i, "00"), True)
             labels(0) = DirectCast(labels(0), Label)
             ' kWh per day is share × annual / 1000, so 143 tenths of 2100 kWh give 300.3. The text
             ' is later parsed back with CDbl, so every format here must stay numeric.
@@ -141,7 +141,7 @@ Module WeekPlanHelpers
         maxValue = CInt(Math.Ceiling(maxValue / 100) * 100)
 
         For i = 1 To 7
-            bars = objLastgangGeneratorWochen.Controls.Find("TrB" & i, True)
+            bars = objLastgangGeneratorWochen.Controls.Find("TrackBar" & i, True)
             ' Maximum is set before Value so the new Value is never checked against a stale,
             ' smaller Maximum. A TrackBar rejects values outside its range.
             DirectCast(bars(0), TrackBar).Maximum = maxValue
@@ -149,7 +149,7 @@ Module WeekPlanHelpers
         Next
 
         objLastgangGeneratorWochen = Nothing
-        ' These read back the lblkW texts written above, so they must run after the label loop.
+        ' These read back the Label301-Label307 texts written above, so they must run after the label loop.
         UpdatePriceLabel()
         UpdateDepositLabel()
     End Sub
@@ -170,81 +170,81 @@ Module WeekPlanHelpers
 
         Dim i As Integer
 
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
         ' UpdatePlanTitle exits while Label15 is disabled, so the field changes below do not
         ' overwrite the description mid-load.
-        objLastgangGeneratorWochen.GetLabel15().Enabled = False
+        objLastgangGeneratorWochen.Label15.Enabled = False
 
         Select Case index
             Case 0
                 objLastgangGeneratorWochen.Text = StringResources.NewPlanTitle(FormTextLoader.StepCounter)
-                objLastgangGeneratorWochen.GetComboBox3().Items.Clear()
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().SelectedIndex = 6
-                objLastgangGeneratorWochen.GetComboBox1().Items.Clear()
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().SelectedIndex = 6
-                objLastgangGeneratorWochen.GetTextBox1().Text = "1000"
-                objLastgangGeneratorWochen.GetCheckBox25().Checked = True
-                objLastgangGeneratorWochen.GetRateTrackBar().Value = 100
+                objLastgangGeneratorWochen.ComboBox3.Items.Clear()
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.SelectedIndex = 6
+                objLastgangGeneratorWochen.ComboBox1.Items.Clear()
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.SelectedIndex = 6
+                objLastgangGeneratorWochen.TextBox1.Text = "1000"
+                objLastgangGeneratorWochen.CheckBox25.Checked = True
+                objLastgangGeneratorWochen.TrackBar8.Value = 100
 
                 For i = 1 To 12
-                    boxes = objLastgangGeneratorWochen.Controls.Find("Monat" & Format(i, "00"), True)
+                    boxes = objLastgangGeneratorWochen.Controls.Find("CheckBox2" & Format(i, "00"), True)
                     DirectCast(boxes(0), CheckBox).Checked = False
                 Next
 
                 For i = 1 To 7
-                    bars = objLastgangGeneratorWochen.Controls.Find("TrB" & i, True)
+                    bars = objLastgangGeneratorWochen.Controls.Find("TrackBar" & i, True)
                     DirectCast(bars(0), TrackBar).Value = 143
                 Next
                 ' Seven times 143 is 1001, so this balance trims one tenth. All shares are equal
                 ' and ties go to the lowest day, so day 1 becomes 142 unless it is locked. This
                 ' runs before the lock boxes below are cleared, so locks still on the form decide
                 ' which day gives up the tenth.
-                BalanceSliders(1, CDbl(objLastgangGeneratorWochen.GetTextBox1().Text))
+                BalanceSliders(1, CDbl(objLastgangGeneratorWochen.TextBox1.Text))
 
                 For i = 1 To 7
-                    boxes = objLastgangGeneratorWochen.Controls.Find("ChB" & i, True)
-                    Dim tips As ToolTip = ApplicationHost.GetForms().GetWeekPlanForm().GetToolTip1()
+                    boxes = objLastgangGeneratorWochen.Controls.Find("CheckBox" & i, True)
+                    Dim tips As ToolTip = ApplicationHost.GetForms().FLastgangGeneratorWochen.ToolTip1
                     tips.SetToolTip(DirectCast(boxes(0), CheckBox), StringResources.DayTooltipPrefix(FormTextLoader.StepCounter) & " " & WeekdayName(i, False, FirstDayOfWeek.Monday) & " " & StringResources.DayTooltipSuffix(FormTextLoader.StepCounter))
                     DirectCast(boxes(0), CheckBox).Checked = False
                 Next
 
             Case Else
                 objLastgangGeneratorWochen.Text = StringResources.EditPlanTitle(FormTextLoader.StepCounter)
-                objLastgangGeneratorWochen.GetComboBox3().Items.Clear()
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox3().Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Clear()
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox3.Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
                 ' Category and Kind are 1-based and map to list positions 0 to 6.
-                objLastgangGeneratorWochen.GetComboBox3().SelectedIndex = profile.Category - 1
-                objLastgangGeneratorWochen.GetComboBox1().Items.Clear()
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
-                objLastgangGeneratorWochen.GetComboBox1().SelectedIndex = profile.Kind - 1
-                objLastgangGeneratorWochen.GetTextBox1().Text = CStr(profile.Count)
+                objLastgangGeneratorWochen.ComboBox3.SelectedIndex = profile.Category - 1
+                objLastgangGeneratorWochen.ComboBox1.Items.Clear()
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption1(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption2(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption3(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption4(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption5(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption6(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.Items.Add(StringResources.ProfileOption7(FormTextLoader.StepCounter))
+                objLastgangGeneratorWochen.ComboBox1.SelectedIndex = profile.Kind - 1
+                objLastgangGeneratorWochen.TextBox1.Text = CStr(profile.Count)
 
                 For i = 1 To 7
                     ' Same headroom rule as in BalanceSliders: a factor of 0.143 gives 143, plus
@@ -254,40 +254,40 @@ Module WeekPlanHelpers
                     End If
                 Next
                 maxValue = CInt(Math.Ceiling(maxValue / 100) * 100)
-                objLastgangGeneratorWochen.GetTextBox2().Text = profile.Code
-                objLastgangGeneratorWochen.GetCheckBox25().Checked = profile.IsActive
-                objLastgangGeneratorWochen.GetRateTrackBar().Value = CInt(profile.Rate * 100)
+                objLastgangGeneratorWochen.TextBox2.Text = profile.Code
+                objLastgangGeneratorWochen.CheckBox25.Checked = profile.IsActive
+                objLastgangGeneratorWochen.TrackBar8.Value = CInt(profile.Rate * 100)
 
                 For i = 1 To 7
-                    bars = objLastgangGeneratorWochen.Controls.Find("TrB" & i, True)
+                    bars = objLastgangGeneratorWochen.Controls.Find("TrackBar" & i, True)
                     DirectCast(bars(0), TrackBar).Maximum = maxValue
                     DirectCast(bars(0), TrackBar).Value = CInt(profile.Factors(i) * 1000)
                 Next
 
-                BalanceSliders(1, CDbl(objLastgangGeneratorWochen.GetTextBox1().Text))
+                BalanceSliders(1, CDbl(objLastgangGeneratorWochen.TextBox1.Text))
 
                 For i = 1 To 7
-                    boxes = objLastgangGeneratorWochen.Controls.Find("ChB" & i, True)
-                    ApplicationHost.GetForms().GetWeekPlanForm().GetToolTip1().SetToolTip(DirectCast(boxes(0), CheckBox), StringResources.DayTooltipPrefix(FormTextLoader.StepCounter) & WeekdayName(i, False, FirstDayOfWeek.Monday) & StringResources.DayTooltipSuffix(FormTextLoader.StepCounter))
+                    boxes = objLastgangGeneratorWochen.Controls.Find("CheckBox" & i, True)
+                    ApplicationHost.GetForms().FLastgangGeneratorWochen.ToolTip1.SetToolTip(DirectCast(boxes(0), CheckBox), StringResources.DayTooltipPrefix(FormTextLoader.StepCounter) & WeekdayName(i, False, FirstDayOfWeek.Monday) & StringResources.DayTooltipSuffix(FormTextLoader.StepCounter))
                     ' Day locks are restored only after the balance above, so that balance ran
                     ' under whatever locks the form still held.
                     DirectCast(boxes(0), CheckBox).Checked = profile.DayMask(i)
                 Next
 
                 For i = 1 To 12
-                    boxes = ApplicationHost.GetForms().GetWeekPlanForm().Controls.Find("Monat" & Format(i, "00"), True)
+                    boxes = ApplicationHost.GetForms().FLastgangGeneratorWochen.Controls.Find("CheckBox2" & Format(i, "00"), True)
                     DirectCast(boxes(0), CheckBox).Checked = profile.MonthMask(i)
                 Next
         End Select
 
-        objLastgangGeneratorWochen.GetLabel15().Enabled = True
+        objLastgangGeneratorWochen.Label15.Enabled = True
         ' DisableTakenDays parses this text with CInt, so the index must be written here first.
         ' Index 0 matches no entry, so a new plan sees every month used by any entry as taken.
-        objLastgangGeneratorWochen.GetLabel15().Text = CStr(index)
+        objLastgangGeneratorWochen.Label15.Text = CStr(index)
         DisableTakenDays()
-        ApplicationHost.GetForms().GetPlannerForm().GetEditEntryButton().Enabled = False
-        ApplicationHost.GetForms().GetPlannerForm().GetDeleteEntryButton().Enabled = False
-        ApplicationHost.GetForms().GetPlannerForm().GetEditResultButton().Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button3.Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button22.Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button42.Enabled = False
 
         If openDialog = True Then
             ' With openDialog False the form is only filled, as RefreshEntryList does when
@@ -313,16 +313,16 @@ Module WeekPlanHelpers
         ReDim plan.Factors(9)
         ReDim plan.DayMask(7)
 
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
-        plan.Code = objLastgangGeneratorWochen.GetTextBox2().Text
-        plan.IsActive = objLastgangGeneratorWochen.GetCheckBox25().Checked
+        plan.Code = objLastgangGeneratorWochen.TextBox2.Text
+        plan.IsActive = objLastgangGeneratorWochen.CheckBox25.Checked
 
         Dim isEnabled As Boolean
         Dim anyMonth As Boolean
 
         For i = 1 To 12
-            found = objLastgangGeneratorWochen.Controls.Find("Monat" & Format(i, "00"), True)
+            found = objLastgangGeneratorWochen.Controls.Find("CheckBox2" & Format(i, "00"), True)
             isEnabled = DirectCast(found(0), CheckBox).Enabled
 
             ' Disabled months belong to other entries and stay False here, so no month is stored
@@ -335,13 +335,13 @@ Module WeekPlanHelpers
 
         ' Without any month the plan is not stored and the form stays open.
         If anyMonth = False Then
-            MsgBox(StringResources.NoMonthSelected(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().GetMainForm().Text)
+            MsgBox(StringResources.NoMonthSelected(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
             Exit Sub
         End If
 
         'Füllt die kurzen Felder aus (z.B. 2,2%)
         For i = 1 To 7
-            found = objLastgangGeneratorWochen.Controls.Find("lblMZ" & Format(i, "00"), True)
+            found = objLastgangGeneratorWochen.Controls.Find("Label2" & Format(i, "00"), True)
             found(0) = DirectCast(found(0), Label)
             ' Parsed in the current culture, the same one Format used to write it, so 14.3 becomes
             ' 0.143.
@@ -349,7 +349,7 @@ Module WeekPlanHelpers
         Next
 
         For i = 1 To 7
-            found = objLastgangGeneratorWochen.Controls.Find("ChB" & i, True)
+            found = objLastgangGeneratorWochen.Controls.Find("CheckBox" & i, True)
             isEnabled = DirectCast(found(0), CheckBox).Enabled
             If isEnabled = True Then
                 plan.DayMask(i) = DirectCast(found(0), CheckBox).Checked
@@ -358,22 +358,22 @@ Module WeekPlanHelpers
 
         ' CDbl first so a decimal text is accepted. CLng then rounds to a whole number, with
         ' halves going to even.
-        plan.Count = CLng(CDbl(objLastgangGeneratorWochen.GetTextBox1().Text))
-        plan.Code = objLastgangGeneratorWochen.GetTextBox2().Text
-        plan.Category = objLastgangGeneratorWochen.GetComboBox3().SelectedIndex + 1
-        plan.Rate = objLastgangGeneratorWochen.GetRateTrackBar().Value / 100
-        plan.Kind = objLastgangGeneratorWochen.GetComboBox1().SelectedIndex + 1
-        plan.Percent = objLastgangGeneratorWochen.GetPercentTrackBar().Value / 100
+        plan.Count = CLng(CDbl(objLastgangGeneratorWochen.TextBox1.Text))
+        plan.Code = objLastgangGeneratorWochen.TextBox2.Text
+        plan.Category = objLastgangGeneratorWochen.ComboBox3.SelectedIndex + 1
+        plan.Rate = objLastgangGeneratorWochen.TrackBar8.Value / 100
+        plan.Kind = objLastgangGeneratorWochen.ComboBox1.SelectedIndex + 1
+        plan.Percent = objLastgangGeneratorWochen.TrackBar9.Value / 100
 
         Select Case index
-            ' Both -1 and 0 append. Entries is 1-based, so EntryCount is also the index of the
+            ' Both -1 and 0 append. Regions is 1-based, so ProfileCount is also the index of the
             ' last entry.
             Case -1, 0
-                Scheduler._session.EntryCount += 1
-                ReDim Preserve Scheduler._session.Entries(Scheduler._session.EntryCount)
-                Scheduler._session.Entries(Scheduler._session.EntryCount) = plan
+                Scheduler._session.ProfileCount += 1
+                ReDim Preserve Scheduler._session.Regions(Scheduler._session.ProfileCount)
+                Scheduler._session.Regions(Scheduler._session.ProfileCount) = plan
             Case Else
-                Scheduler._session.Entries(index) = plan
+                Scheduler._session.Regions(index) = plan
         End Select
 
 
@@ -386,32 +386,32 @@ Module WeekPlanHelpers
         Dim prefix As String
         Dim title As String
 
-        If ApplicationHost.GetForms().GetWeekPlanForm().GetLabel15().Enabled = False Then Exit Sub
+        If ApplicationHost.GetForms().FLastgangGeneratorWochen.Label15.Enabled = False Then Exit Sub
         ' Unchecks months claimed by other entries before the title is built from the checkboxes.
         DisableTakenDays()
 
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
         'Schonmal checken, ob eine Berechnung stattfindet
-        If objLastgangGeneratorWochen.GetCheckBox25().Checked = False Then Exit Sub
+        If objLastgangGeneratorWochen.CheckBox25.Checked = False Then Exit Sub
 
         prefix = String.Empty
         title = String.Empty
 
         ' Month short names are joined with Chr(34) as the separator. December gets a space
         ' instead, which RTrim strips at the end.
-        If objLastgangGeneratorWochen.GetCheckBox201().Enabled And objLastgangGeneratorWochen.GetCheckBox201().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 1) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox202().Enabled And objLastgangGeneratorWochen.GetCheckBox202().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 2) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox203().Enabled And objLastgangGeneratorWochen.GetCheckBox203().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 3) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox204().Enabled And objLastgangGeneratorWochen.GetCheckBox204().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 4) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox205().Enabled And objLastgangGeneratorWochen.GetCheckBox205().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 5) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox206().Enabled And objLastgangGeneratorWochen.GetCheckBox206().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 6) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox207().Enabled And objLastgangGeneratorWochen.GetCheckBox207().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 7) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox208().Enabled And objLastgangGeneratorWochen.GetCheckBox208().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 8) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox209().Enabled And objLastgangGeneratorWochen.GetCheckBox209().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 9) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox210().Enabled And objLastgangGeneratorWochen.GetCheckBox210().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 10) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox211().Enabled And objLastgangGeneratorWochen.GetCheckBox211().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 11) & Chr(34)
-        If objLastgangGeneratorWochen.GetCheckBox212().Enabled And objLastgangGeneratorWochen.GetCheckBox212().Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 12) & " "
+        If objLastgangGeneratorWochen.CheckBox201.Enabled And objLastgangGeneratorWochen.CheckBox201.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 1) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox202.Enabled And objLastgangGeneratorWochen.CheckBox202.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 2) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox203.Enabled And objLastgangGeneratorWochen.CheckBox203.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 3) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox204.Enabled And objLastgangGeneratorWochen.CheckBox204.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 4) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox205.Enabled And objLastgangGeneratorWochen.CheckBox205.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 5) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox206.Enabled And objLastgangGeneratorWochen.CheckBox206.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 6) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox207.Enabled And objLastgangGeneratorWochen.CheckBox207.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 7) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox208.Enabled And objLastgangGeneratorWochen.CheckBox208.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 8) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox209.Enabled And objLastgangGeneratorWochen.CheckBox209.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 9) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox210.Enabled And objLastgangGeneratorWochen.CheckBox210.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 10) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox211.Enabled And objLastgangGeneratorWochen.CheckBox211.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 11) & Chr(34)
+        If objLastgangGeneratorWochen.CheckBox212.Enabled And objLastgangGeneratorWochen.CheckBox212.Checked Then title = title & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 12) & " "
 
         ' Three consecutive months collapse into one SecondaryGrid entry: 3-5, 6-8 and 9-11. These
         ' replacements must run before the whole-year replace, which looks only for SecondaryGrid
@@ -422,7 +422,7 @@ Module WeekPlanHelpers
 
         ' Winter spans the year end, so months 1 and 2 lead the text and December trails it. Both
         ' leading months are dropped and December becomes SecondaryGrid entry 4, placed last.
-        If objLastgangGeneratorWochen.GetCheckBox212().Checked And objLastgangGeneratorWochen.GetCheckBox201().Checked And objLastgangGeneratorWochen.GetCheckBox202().Checked Then
+        If objLastgangGeneratorWochen.CheckBox212.Checked And objLastgangGeneratorWochen.CheckBox201.Checked And objLastgangGeneratorWochen.CheckBox202.Checked Then
             title = Replace(title, TextTables.ShortTextGrid(FormTextLoader.StepCounter, 1) & Chr(34) & TextTables.ShortTextGrid(FormTextLoader.StepCounter, 2) & Chr(34), String.Empty)
             title = Replace(title, TextTables.ShortTextGrid(FormTextLoader.StepCounter, 12) & " ", TextTables.SecondaryGrid(FormTextLoader.StepCounter, 4))
         End If
@@ -437,7 +437,7 @@ Module WeekPlanHelpers
         If title <> String.Empty Then
             title = StringResources.DescriptionPrefix(FormTextLoader.StepCounter) & title
         End If
-        objLastgangGeneratorWochen.GetTextBox2().Text = prefix & title
+        objLastgangGeneratorWochen.TextBox2.Text = prefix & title
         objLastgangGeneratorWochen = Nothing
 
     End Sub
@@ -448,34 +448,34 @@ Module WeekPlanHelpers
         Dim result As Double
 
         Dim found As Control()
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
-        ' ComboBox3 positions 0 to 6 select labels lblkW01 to lblkW07. With no selection the index
-        ' becomes 0, and lblkW00 is not found.
-        i = objLastgangGeneratorWochen.GetComboBox3().SelectedIndex + 1
+        ' ComboBox3 positions 0 to 6 select labels Label301 to Label307. With no selection the index
+        ' becomes 0, and Label300 is not found.
+        i = objLastgangGeneratorWochen.ComboBox3.SelectedIndex + 1
 
         found = New Control(0) {}
-        found = objLastgangGeneratorWochen.Controls.Find("lblkW" & Format(i, "00"), True)
+        found = objLastgangGeneratorWochen.Controls.Find("Label3" & Format(i, "00"), True)
         found(0) = DirectCast(found(0), Label)
         value = CDbl(found(0).Text)
 
         ' The rate is a percentage, so 300.3 kWh at 100 stays 300.3.
-        result = value * objLastgangGeneratorWochen.GetRateTrackBar().Value / 100
+        result = value * objLastgangGeneratorWochen.TrackBar8.Value / 100
 
         Select Case result
             Case Is >= 10000
-                objLastgangGeneratorWochen.GetLabel19().Text = Format(result, "#######0")
+                objLastgangGeneratorWochen.Label19.Text = Format(result, "#######0")
             Case Is >= 1000
-                objLastgangGeneratorWochen.GetLabel19().Text = Format(result, "#####0.0")
+                objLastgangGeneratorWochen.Label19.Text = Format(result, "#####0.0")
             Case Is >= 100
-                objLastgangGeneratorWochen.GetLabel19().Text = Format(result, "#######0")
+                objLastgangGeneratorWochen.Label19.Text = Format(result, "#######0")
             Case Is >= 10
-                objLastgangGeneratorWochen.GetLabel19().Text = Format(result, "##0.00")
+                objLastgangGeneratorWochen.Label19.Text = Format(result, "##0.00")
             Case Else
-                objLastgangGeneratorWochen.GetLabel19().Text = Format(result, "#0.000")
+                objLastgangGeneratorWochen.Label19.Text = Format(result, "#0.000")
         End Select
 
-        objLastgangGeneratorWochen.GetRateValueLabel().Text = CStr(objLastgangGeneratorWochen.GetRateTrackBar().Value)
+        objLastgangGeneratorWochen.Label20.Text = CStr(objLastgangGeneratorWochen.TrackBar8.Value)
         objLastgangGeneratorWochen = Nothing
 
     End Sub
@@ -486,32 +486,32 @@ Module WeekPlanHelpers
         Dim result As Double
 
         Dim found As Control()
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
-        i = objLastgangGeneratorWochen.GetComboBox1().SelectedIndex + 1
+        i = objLastgangGeneratorWochen.ComboBox1.SelectedIndex + 1
 
         found = New Control(0) {}
-        found = objLastgangGeneratorWochen.Controls.Find("lblkW" & Format(i, "00"), True)
+        found = objLastgangGeneratorWochen.Controls.Find("Label3" & Format(i, "00"), True)
         found(0) = DirectCast(found(0), Label)
         value = CDbl(found(0).Text)
 
         ' The percentage applies to the kWh of the day selected in ComboBox1.
-        result = value * objLastgangGeneratorWochen.GetPercentTrackBar().Value / 100
+        result = value * objLastgangGeneratorWochen.TrackBar9.Value / 100
 
         Select Case result
             Case Is >= 10000
-                objLastgangGeneratorWochen.GetPercentKwhLabel().Text = Format(result, "#######0")
+                objLastgangGeneratorWochen.Label25.Text = Format(result, "#######0")
             Case Is >= 1000
-                objLastgangGeneratorWochen.GetPercentKwhLabel().Text = Format(result, "#####0.0")
+                objLastgangGeneratorWochen.Label25.Text = Format(result, "#####0.0")
             Case Is >= 100
-                objLastgangGeneratorWochen.GetPercentKwhLabel().Text = Format(result, "#######0")
+                objLastgangGeneratorWochen.Label25.Text = Format(result, "#######0")
             Case Is >= 10
-                objLastgangGeneratorWochen.GetPercentKwhLabel().Text = Format(result, "##0.00")
+                objLastgangGeneratorWochen.Label25.Text = Format(result, "##0.00")
             Case Else
-                objLastgangGeneratorWochen.GetPercentKwhLabel().Text = Format(result, "#0.000")
+                objLastgangGeneratorWochen.Label25.Text = Format(result, "#0.000")
         End Select
 
-        objLastgangGeneratorWochen.GetLabel1().Text = CStr(objLastgangGeneratorWochen.GetPercentTrackBar().Value)
+        objLastgangGeneratorWochen.Label1.Text = CStr(objLastgangGeneratorWochen.TrackBar9.Value)
         objLastgangGeneratorWochen = Nothing
 
     End Sub
@@ -519,7 +519,7 @@ Module WeekPlanHelpers
     Public Sub RefreshEntryList()
 
         Dim entryList As ListView
-        entryList = ApplicationHost.GetForms().GetPlannerForm().GetEntryListView()
+        entryList = ApplicationHost.GetForms().FLastgangGenerator.ListView1
         entryList.Clear()
         entryList.Columns.Clear()
         entryList.CheckBoxes = False
@@ -535,18 +535,18 @@ Module WeekPlanHelpers
 
         Dim entry As ListViewItem
         Dim i As Integer
-        For i = 1 To Scheduler._session.EntryCount
+        For i = 1 To Scheduler._session.ProfileCount
             ' When the session's text language differs from the current one, each active entry is
             ' loaded into the week form without showing it and retitled in the current texts. This
             ' rewrites the form fields and Label15 as a side effect.
-            If Scheduler._session.TextLanguage <> FormTextLoader.StepCounter And Scheduler._session.Entries(i).IsActive = True Then
-                Call ShowPlanEditor(Scheduler._session.Entries(i), i, False)
+            If Scheduler._session.ModeCount <> FormTextLoader.StepCounter And Scheduler._session.Regions(i).IsActive = True Then
+                Call ShowPlanEditor(Scheduler._session.Regions(i), i, False)
                 UpdatePlanTitle()
-                Scheduler._session.Entries(i).Code = ApplicationHost.GetForms().GetWeekPlanForm().GetTextBox2().Text
+                Scheduler._session.Regions(i).Code = ApplicationHost.GetForms().FLastgangGeneratorWochen.TextBox2.Text
             End If
 
             entry = entryList.Items.Add(CStr(i))
-            entry.SubItems.Add(Scheduler._session.Entries(i).Code)
+            entry.SubItems.Add(Scheduler._session.Regions(i).Code)
             entry = Nothing
         Next
 
@@ -557,16 +557,16 @@ Module WeekPlanHelpers
 
         If entryList.Items.Count > 0 Then entryList.Items(0).Selected = True
 
-        ApplicationHost.GetForms().GetPlannerForm().GetEditEntryButton().Enabled = False
-        ApplicationHost.GetForms().GetPlannerForm().GetDeleteEntryButton().Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button3.Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button22.Enabled = False
         entryList = Nothing
 
         ' Every change to the entries regenerates the default plans.
         Call RefreshResultList()
         ' The buttons are disabled again after the selection and the result refresh.
-        ApplicationHost.GetForms().GetPlannerForm().GetEditEntryButton().Enabled = False
-        ApplicationHost.GetForms().GetPlannerForm().GetDeleteEntryButton().Enabled = False
-        ApplicationHost.GetForms().GetPlannerForm().GetEditResultButton().Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button3.Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button22.Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button42.Enabled = False
         Call Scheduler.UpdateStatus()
 
     End Sub
@@ -580,35 +580,35 @@ Module WeekPlanHelpers
 
         parts(0) = StringResources.DeleteQuestionStart(FormTextLoader.StepCounter)
         parts(1) = """"
-        parts(2) = Scheduler._session.Entries(index).Code
+        parts(2) = Scheduler._session.Regions(index).Code
         parts(3) = """" & " "
         parts(4) = StringResources.DeleteQuestionEnd(FormTextLoader.StepCounter)
 
         question = String.Concat(parts)
 
-        If MsgBox(question, MsgBoxStyle.YesNo + MsgBoxStyle.Question, ApplicationHost.GetForms().GetMainForm().Text) = MsgBoxResult.No Then Exit Sub
+        If MsgBox(question, MsgBoxStyle.YesNo + MsgBoxStyle.Question, ApplicationHost.GetForms().Hauptform().Text) = MsgBoxResult.No Then Exit Sub
 
         'Wenn einfach eine Seite gelöscht wird, die nicht die Letzte ist,
         'Werden alle Zeilen, die nicht mehr vorhanden sein sollen, hochgeschoben.
-        If index < Scheduler._session.EntryCount Then
+        If index < Scheduler._session.ProfileCount Then
             ' Entries from index onwards move down one slot. Index must lie between 1 and
-            ' EntryCount.
-            For i = index To Scheduler._session.EntryCount - 1
-                Scheduler._session.Entries(i) = Scheduler._session.Entries(i + 1)
+            ' ProfileCount.
+            For i = index To Scheduler._session.ProfileCount - 1
+                Scheduler._session.Regions(i) = Scheduler._session.Regions(i + 1)
             Next
         End If
 
         'Die letzte wird in jedem Fall gelöscht, ob umgeschoben oder einfach in der Seitengröße verkleinert
-        Scheduler._session.EntryCount -= 1
-        ' Shrinks the array so its upper bound matches EntryCount again.
-        ReDim Preserve Scheduler._session.Entries(Scheduler._session.EntryCount)
+        Scheduler._session.ProfileCount -= 1
+        ' Shrinks the array so its upper bound matches ProfileCount again.
+        ReDim Preserve Scheduler._session.Regions(Scheduler._session.ProfileCount)
 
         RefreshEntryList()
 
     End Sub
 
     ''' <summary>
-    ''' Fills Results with default plans for months no entry covers: the whole year if nothing is
+    ''' Fills Profiles with default plans for months no entry covers: the whole year if nothing is
     ''' covered, otherwise whole seasons, then single months.
     ''' </summary>
     Public Sub GenerateSchedules()
@@ -623,20 +623,20 @@ Module WeekPlanHelpers
         Dim i As Integer
         Dim d As Integer
 
-        Scheduler._session.ResultCount = 0
-        ReDim Scheduler._session.Results(0)
+        Scheduler._session.ReservedIndex = 0
+        ReDim Scheduler._session.Profiles(0)
 
         ' covered becomes the union of all entries' months. Each entry's MonthMask must have slots
         ' up to 12.
-        For i = 1 To Scheduler._session.EntryCount
+        For i = 1 To Scheduler._session.ProfileCount
             For m = 1 To 12
-                isCovered = Scheduler._session.Entries(i).MonthMask(m)
+                isCovered = Scheduler._session.Regions(i).MonthMask(m)
                 If isCovered = True Then covered(m) = True
             Next
         Next
 
         isCovered = NoDaysChecked(covered)
-        ' When every month is covered by an entry, no default plan is needed and Results stays
+        ' When every month is covered by an entry, no default plan is needed and Profiles stays
         ' empty.
         If isCovered = True Then Exit Sub
 
@@ -648,12 +648,12 @@ Module WeekPlanHelpers
 
         ' No entry covers any month, so one whole-year plan is added. All months then count as
         ' covered, and the season and month steps add nothing.
-        Scheduler._session.ResultCount += 1
-        ReDim Preserve Scheduler._session.Results(Scheduler._session.ResultCount)
-        ReDim Scheduler._session.Results(Scheduler._session.ResultCount).MonthMask(12)
+        Scheduler._session.ReservedIndex += 1
+        ReDim Preserve Scheduler._session.Profiles(Scheduler._session.ReservedIndex)
+        ReDim Scheduler._session.Profiles(Scheduler._session.ReservedIndex).MonthMask(12)
 
         For m = 1 To 12
-            Scheduler._session.Results(Scheduler._session.ResultCount).MonthMask(m) = True
+            Scheduler._session.Profiles(Scheduler._session.ReservedIndex).MonthMask(m) = True
         Next
 
         For m = 1 To 12
@@ -694,12 +694,12 @@ SeasonRules:
                 If isCovered = True Then GoTo NextSeason
             Next
 
-            Scheduler._session.ResultCount += 1
+            Scheduler._session.ReservedIndex += 1
 
-            ReDim Preserve Scheduler._session.Results(Scheduler._session.ResultCount)
-            ReDim Scheduler._session.Results(Scheduler._session.ResultCount).MonthMask(12)
+            ReDim Preserve Scheduler._session.Profiles(Scheduler._session.ReservedIndex)
+            ReDim Scheduler._session.Profiles(Scheduler._session.ReservedIndex).MonthMask(12)
             For m = 1 To 3
-                Scheduler._session.Results(Scheduler._session.ResultCount).MonthMask(seasonMonths(season, m)) = True
+                Scheduler._session.Profiles(Scheduler._session.ReservedIndex).MonthMask(seasonMonths(season, m)) = True
             Next
 
             For m = 1 To 3
@@ -717,35 +717,35 @@ NextSeason:
             If allCovered = True Then Exit For
             isCovered = covered(m)
             If isCovered = True Then GoTo NextMonth
-            Scheduler._session.ResultCount += 1
-            ReDim Preserve Scheduler._session.Results(Scheduler._session.ResultCount)
-            ReDim Scheduler._session.Results(Scheduler._session.ResultCount).MonthMask(12)
-            Scheduler._session.Results(Scheduler._session.ResultCount).MonthMask(m) = True
+            Scheduler._session.ReservedIndex += 1
+            ReDim Preserve Scheduler._session.Profiles(Scheduler._session.ReservedIndex)
+            ReDim Scheduler._session.Profiles(Scheduler._session.ReservedIndex).MonthMask(12)
+            Scheduler._session.Profiles(Scheduler._session.ReservedIndex).MonthMask(m) = True
             covered(m) = True
 NextMonth:
         Next
 
 Finish:
-        For i = 1 To Scheduler._session.ResultCount
-            Scheduler._session.Results(i).IsActive = True
-            Scheduler._session.Results(i).Code = DescribeSelectedDays(Scheduler._session.Results(i))
-            Scheduler._session.Results(i).ProfileId = -1
-            ReDim Scheduler._session.Results(i).Factors(7)
+        For i = 1 To Scheduler._session.ReservedIndex
+            Scheduler._session.Profiles(i).IsActive = True
+            Scheduler._session.Profiles(i).Code = DescribeSelectedDays(Scheduler._session.Profiles(i))
+            Scheduler._session.Profiles(i).ProfileId = -1
+            ReDim Scheduler._session.Profiles(i).Factors(7)
             ' Six days of 0.143 plus one of 0.142 sum to 1.000.
             For d = 1 To 6
-                Scheduler._session.Results(i).Factors(d) = 0.143
+                Scheduler._session.Profiles(i).Factors(d) = 0.143
             Next
             For d = 7 To 7
-                Scheduler._session.Results(i).Factors(d) = 0.142
+                Scheduler._session.Profiles(i).Factors(d) = 0.142
             Next
-            ReDim Scheduler._session.Results(i).DayMask(7)
+            ReDim Scheduler._session.Profiles(i).DayMask(7)
             ' Category and Kind 7 select the last list position, 6, when the plan is opened in the
             ' editor.
-            Scheduler._session.Results(i).Count = 2100
-            Scheduler._session.Results(i).Rate = 1
-            Scheduler._session.Results(i).Percent = 0
-            Scheduler._session.Results(i).Category = 7
-            Scheduler._session.Results(i).Kind = 7
+            Scheduler._session.Profiles(i).Count = 2100
+            Scheduler._session.Profiles(i).Rate = 1
+            Scheduler._session.Profiles(i).Percent = 0
+            Scheduler._session.Profiles(i).Category = 7
+            Scheduler._session.Profiles(i).Kind = 7
         Next
 
     End Sub
@@ -775,7 +775,7 @@ Finish:
 
         Dim prefix As String
         Dim description As String
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
         prefix = String.Empty
         description = String.Empty
@@ -814,13 +814,13 @@ Finish:
     End Function
 
     Public Sub RefreshResultList()
-        ' Results are rebuilt from the entries before they are listed.
+        ' Profiles are rebuilt from the entries before they are listed.
         GenerateSchedules()
 
         Dim i As Integer
 
         Dim resultList As ListView
-        resultList = ApplicationHost.GetForms().GetPlannerForm().GetResultListView()
+        resultList = ApplicationHost.GetForms().FLastgangGenerator.ListView6
         resultList.Clear()
         resultList.Columns.Clear()
         resultList.CheckBoxes = False
@@ -835,18 +835,18 @@ Finish:
         resultList.Columns(1).TextAlign = HorizontalAlignment.Left
 
         Dim entry As ListViewItem
-        For i = 1 To Scheduler._session.ResultCount
+        For i = 1 To Scheduler._session.ReservedIndex
             entry = resultList.Items.Add(CStr(i))
-            entry.SubItems.Add(Scheduler._session.Results(i).Code)
+            entry.SubItems.Add(Scheduler._session.Profiles(i).Code)
             entry = Nothing
         Next
 
         resultList.Columns(0).Width = -2
         resultList.Columns(1).Width = -2
 
-        ApplicationHost.GetForms().GetPlannerForm().GetEditResultButton().Enabled = False
+        ApplicationHost.GetForms().FLastgangGenerator.Button42.Enabled = False
         ' Creating profiles needs at least one generated plan.
-        If ApplicationHost.GetForms().GetPlannerForm().GetResultListView().Items.Count > 0 Then ApplicationHost.GetForms().GetPlannerForm().GetCreateProfileButton().Enabled = True Else ApplicationHost.GetForms().GetPlannerForm().GetCreateProfileButton().Enabled = False
+        If ApplicationHost.GetForms().FLastgangGenerator.ListView6.Items.Count > 0 Then ApplicationHost.GetForms().FLastgangGenerator.Button13.Enabled = True Else ApplicationHost.GetForms().FLastgangGenerator.Button13.Enabled = False
         resultList = Nothing
 
     End Sub
@@ -864,18 +864,18 @@ Finish:
         Dim i As Integer
 
         'Prüft erstmal, welche Monate noch aktiv sein können
-        current = CInt(ApplicationHost.GetForms().GetWeekPlanForm().GetLabel15().Text)
+        current = CInt(ApplicationHost.GetForms().FLastgangGeneratorWochen.Label15.Text)
 
-        For i = 1 To Scheduler._session.EntryCount
+        For i = 1 To Scheduler._session.ProfileCount
             If i <> current Then
                 For m = 1 To 12
-                    If Scheduler._session.Entries(i).MonthMask(m) = True Then taken(m) = True
+                    If Scheduler._session.Regions(i).MonthMask(m) = True Then taken(m) = True
                 Next
             End If
         Next
 
         For i = 1 To 12
-            boxes = ApplicationHost.GetForms().GetWeekPlanForm().Controls.Find("Monat" & Format(i, "00"), True)
+            boxes = ApplicationHost.GetForms().FLastgangGeneratorWochen.Controls.Find("CheckBox2" & Format(i, "00"), True)
             ' Months used by other entries are unchecked and disabled.
             If taken(i) = True Then DirectCast(boxes(0), CheckBox).Checked = False
             DirectCast(boxes(0), CheckBox).Enabled = Not (taken(i))
@@ -893,28 +893,28 @@ Finish:
 
         Dim i As Integer
 
-        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().GetWeekPlanForm()
+        Dim objLastgangGeneratorWochen = ApplicationHost.GetForms().FLastgangGeneratorWochen
 
         ' The flag is cleared while the sliders are reset and set again before the second balance.
         Scheduler._updatingUi = False
 
         For i = 1 To 7
-            bars = objLastgangGeneratorWochen.Controls.Find("TrB" & i, True)
+            bars = objLastgangGeneratorWochen.Controls.Find("TrackBar" & i, True)
             DirectCast(bars(0), TrackBar).Value = 143
         Next
         ' 7 × 143 is 1001, trimmed here to 1000 before the locks are cleared.
-        BalanceSliders(1, CDbl(objLastgangGeneratorWochen.GetTextBox1().Text))
+        BalanceSliders(1, CDbl(objLastgangGeneratorWochen.TextBox1.Text))
 
         For i = 1 To 7
-            boxes = objLastgangGeneratorWochen.Controls.Find("ChB" & i, True)
-            ApplicationHost.GetForms().GetWeekPlanForm().GetToolTip1().SetToolTip(DirectCast(boxes(0), CheckBox), StringResources.DayTooltipPrefix(FormTextLoader.StepCounter) & WeekdayName(i, False, FirstDayOfWeek.Monday) & StringResources.DayTooltipSuffix(FormTextLoader.StepCounter))
+            boxes = objLastgangGeneratorWochen.Controls.Find("CheckBox" & i, True)
+            ApplicationHost.GetForms().FLastgangGeneratorWochen.ToolTip1.SetToolTip(DirectCast(boxes(0), CheckBox), StringResources.DayTooltipPrefix(FormTextLoader.StepCounter) & WeekdayName(i, False, FirstDayOfWeek.Monday) & StringResources.DayTooltipSuffix(FormTextLoader.StepCounter))
             DirectCast(boxes(0), CheckBox).Checked = False
         Next
 
         Scheduler._updatingUi = True
         ' The total is already 1000 here, so this pass only refreshes the labels, slider range and
         ' prices with the flag set.
-        BalanceSliders(1, CDbl(objLastgangGeneratorWochen.GetTextBox1().Text))
+        BalanceSliders(1, CDbl(objLastgangGeneratorWochen.TextBox1.Text))
         objLastgangGeneratorWochen = Nothing
 
     End Sub

@@ -369,53 +369,53 @@ Partial Module FormTextLoader
     ''' </summary>
     Sub LocalizeOverallPlantPriorityFirst()
         With FGesamtanlagePrio
-            .GetOkButton.Text = StringTable2.chy(643533953)
-            .GetTitleLabel.Text = StringTable2.chy(643534693)
+            .Button1.Text = StringTable2.chy(643533953)
+            .Label1.Text = StringTable2.chy(643534693)
             .Text = StringTable2.chy(643534557)
-            .GetOrderGroup.Text = StringTable2.chy(643534779)
-            .GetEnableCheckBox.Text = StringTable2.chy(643520868)
-            .GroupBox30.Text = StringTable2.chy(643534760)
+            .GroupBox1.Text = StringTable2.chy(643534779)
+            .CheckBox1.Text = StringTable2.chy(643520868)
+            .GroupBox1.Text = StringTable2.chy(643534760)
         End With
     End Sub
 
     Sub LocalizeOverallPlantPrioritySecond()
         With FGesamtanlagePrio
-            .GetOkButton.Text = StringTable2.chy(643407696)
+            .Button1.Text = StringTable2.chy(643407696)
             .Text = StringTable2.chy(643407674)
             ' The fourth variant uses this same key for the order group.
-            .GetOrderGroup.Text = StringTable2.chy(643475154)
-            .GetEnableCheckBox.Text = StringTable2.chy(643407631)
-            .GroupBox30.Text = StringTable2.chy(643407796)
+            .GroupBox1.Text = StringTable2.chy(643475154)
+            .CheckBox1.Text = StringTable2.chy(643407631)
+            .GroupBox1.Text = StringTable2.chy(643407796)
         End With
     End Sub
 
     Sub LocalizeOverallPlantPriorityThird()
         With FGesamtanlagePrio
-            .GetOkButton.Text = StringTable2.chy(643407455)
+            .Button1.Text = StringTable2.chy(643407455)
             .Text = StringTable2.chy(643407392)
-            .GetOrderGroup.Text = StringTable2.chy(643449507)
-            .GetEnableCheckBox.Text = StringTable2.chy(643407579)
-            .GroupBox30.Text = StringTable2.chy(643404104)
+            .GroupBox1.Text = StringTable2.chy(643449507)
+            .CheckBox1.Text = StringTable2.chy(643407579)
+            .GroupBox1.Text = StringTable2.chy(643404104)
         End With
     End Sub
 
     Sub LocalizeOverallPlantPriorityFourth()
         With FGesamtanlagePrio
-            .GetOkButton.Text = StringTable2.chy(643404197)
+            .Button1.Text = StringTable2.chy(643404197)
             .Text = StringTable2.chy(643404165)
-            .GetOrderGroup.Text = StringTable2.chy(643475154)
-            .GetEnableCheckBox.Text = StringTable2.chy(643403869)
-            .GroupBox30.Text = StringTable2.chy(643403787)
+            .GroupBox1.Text = StringTable2.chy(643475154)
+            .CheckBox1.Text = StringTable2.chy(643403869)
+            .GroupBox1.Text = StringTable2.chy(643403787)
         End With
     End Sub
 
     Sub LocalizeOverallPlantPriorityFifth()
         With FGesamtanlagePrio
-            .GetOkButton.Text = StringTable2.chy(643403942)
+            .Button1.Text = StringTable2.chy(643403942)
             .Text = StringTable2.chy(643404653)
-            .GetOrderGroup.Text = StringTable2.chy(643438530)
-            .GetEnableCheckBox.Text = StringTable2.chy(643404594)
-            .GroupBox30.Text = StringTable2.chy(643404717)
+            .GroupBox1.Text = StringTable2.chy(643438530)
+            .CheckBox1.Text = StringTable2.chy(643404594)
+            .GroupBox1.Text = StringTable2.chy(643404717)
         End With
     End Sub
 

@@ -1,0 +1,3 @@
+Public Class EntryForm
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FIndex
+
+End Class

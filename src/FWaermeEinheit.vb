@@ -1,0 +1,3 @@
+Public Class FWaermeEinheit
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FundingForm
+
+End Class

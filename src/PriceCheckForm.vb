@@ -1,0 +1,3 @@
+Public Class PriceCheckForm
+
+End Class
