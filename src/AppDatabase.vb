@@ -207,12 +207,12 @@ Module AppDatabase
         End Try
         connection.Close()
         If Not CInt(level) = 0 Then
-            My.Forms.Hauptform.GetHostTextBox.Enabled = False
-            My.Forms.Hauptform.GetFilterTextBox.Enabled = False
-            My.Forms.Hauptform.GetPortTextBox.Enabled = False
-            My.Forms.Hauptform.GetSearchTextBox.Enabled = False
-            My.Forms.Hauptform.GetAddButton.Visible = False
-            My.Forms.Hauptform.SaveButton.Enabled = False
+            My.Forms.Hauptform.HostTextBox.Enabled = False
+            My.Forms.Hauptform.TextBox33.Enabled = False
+            My.Forms.Hauptform.PortTextBox.Enabled = False
+            My.Forms.Hauptform.TextBox27.Enabled = False
+            My.Forms.Hauptform.AddButton.Visible = False
+            My.Forms.Hauptform.Button18.Enabled = False
         End If
     End Sub
 
@@ -457,10 +457,10 @@ CheckStart:
             End If
             Select Case Utilities2.IsBusy
                 Case True
-                    My.Forms.Hauptform.GetGroupBox2.Visible = True
+                    My.Forms.Hauptform.GroupBox2.Visible = True
                     MySqlRecordLoader.LoadRecordsFromMySql()
                     HintStore.LoadHints()
-                    My.Forms.Hauptform.PhotoPictureBox.Visible = True
+                    My.Forms.Hauptform.PictureBox15.Visible = True
                     serverDate = Format(TimeFetcher.ReadTimeFromDatabase(), StringTable2.GetText(643514202))
                     serverTime = Format(TimeFetcher.ReadTimeFromDatabase(), StringTable2.GetText(643612422))
                     Select Case licenseKey
@@ -491,8 +491,8 @@ CheckStart:
                                 SaveSqliteRecordBatch(keys, values)
                                 LoadMySqlSettings(enteredKey, hardwareId)
                                 MsgBox(StringResources.LicenseMsg08(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & StringResources.LicenseMsg09(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & My.Forms.Hauptform.Text & StringTable2.GetText(643607616), MsgBoxStyle.Information, My.Forms.Hauptform.Text)
-                                My.Forms.Hauptform.PhotoPictureBox.Visible = True
-                                My.Forms.Hauptform.GetPictureBox01.Visible = False
+                                My.Forms.Hauptform.PictureBox15.Visible = True
+                                My.Forms.Hauptform.PictureBox1.Visible = False
                                 MySqlHelper.IsConnected = False
                                 Exit Sub
                             End If
@@ -528,16 +528,16 @@ CheckStart:
                                     values(3) = StringResources.LicenseMsg07(FormTextLoader.StepCounter)
                                     SaveSqliteRecordBatch(keys, values)
                                     LoadMySqlSettings(licenseKey, hardwareId)
-                                    My.Forms.Hauptform.PhotoPictureBox.Visible = True
-                                    My.Forms.Hauptform.GetPictureBox01.Visible = False
+                                    My.Forms.Hauptform.PictureBox15.Visible = True
+                                    My.Forms.Hauptform.PictureBox1.Visible = False
                                     MySqlHelper.IsConnected = False
                                     WriteSqliteRecord(StringTable2.GetText(643607636), serverTime, False)
                                     Exit Sub
                             End Select
                     End Select
                 Case False
-                    My.Forms.Hauptform.GetGroupBox2.Visible = False
-                    My.Forms.Hauptform.PhotoPictureBox.Visible = False
+                    My.Forms.Hauptform.GroupBox2.Visible = False
+                    My.Forms.Hauptform.PictureBox15.Visible = False
                     Select Case licenseKey
                         Case String.Empty
                             MsgBox(StringResources.LicenseMsg20(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & StringResources.LicenseMsg21(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & My.Forms.Hauptform.Text & StringTable2.GetText(643529776) & StringResources.LicenseMsg22(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & StringResources.LicenseMsg23(FormTextLoader.StepCounter), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
@@ -563,9 +563,9 @@ CheckStart:
                             ElseIf ExemptIds.Contains(storedHardwareId) Then
                                 If storedHardwareId = hardwareId Then
                                     MySqlHelper.IsConnected = False
-                                    My.Forms.Hauptform.GetPictureBox01.Visible = True
-                                    My.Forms.Hauptform.PhotoPictureBox.Visible = False
-                                    My.Forms.Hauptform.StatusLabel2.Text = StringResources.LicenseMsg32(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & Format(licenseExpiry, StringTable2.GetText(643485612)) & StringTable2.GetText(643529776) & StringResources.LicenseMsg33(FormTextLoader.StepCounter)
+                                    My.Forms.Hauptform.PictureBox1.Visible = True
+                                    My.Forms.Hauptform.PictureBox15.Visible = False
+                                    My.Forms.Hauptform.Label63.Text = StringResources.LicenseMsg32(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & Format(licenseExpiry, StringTable2.GetText(643485612)) & StringTable2.GetText(643529776) & StringResources.LicenseMsg33(FormTextLoader.StepCounter)
                                     WriteSqliteRecord(StringTable2.GetText(643607636), Format(Now, StringTable2.GetText(643612422)), False)
                                     Exit Sub
                                 End If
@@ -575,9 +575,9 @@ CheckStart:
                             Else
                                 If storedHardwareId = hardwareId Then
                                     MySqlHelper.IsConnected = False
-                                    My.Forms.Hauptform.GetPictureBox01.Visible = True
-                                    My.Forms.Hauptform.PhotoPictureBox.Visible = False
-                                    My.Forms.Hauptform.StatusLabel2.Text = StringResources.LicenseMsg32(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & Format(nextCheckDate, StringTable2.GetText(643485612)) & StringTable2.GetText(643529776) & StringResources.LicenseMsg33(FormTextLoader.StepCounter)
+                                    My.Forms.Hauptform.PictureBox1.Visible = True
+                                    My.Forms.Hauptform.PictureBox15.Visible = False
+                                    My.Forms.Hauptform.Label63.Text = StringResources.LicenseMsg32(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & Format(nextCheckDate, StringTable2.GetText(643485612)) & StringTable2.GetText(643529776) & StringResources.LicenseMsg33(FormTextLoader.StepCounter)
                                     WriteSqliteRecord(StringTable2.GetText(643607636), Format(Now, StringTable2.GetText(643612422)), False)
                                     Exit Sub
                                 End If

@@ -50,7 +50,7 @@ Module BannerRenderer
         ' afterwards leaves the banner intact.
         ausgangsbild.Save(bildStream, Imaging.ImageFormat.Bmp)
         bannerBild = New Bitmap(bildStream)
-        ApplicationHost.GetForms().Hauptform().GetBannerPictureBox().Image = New Bitmap(bannerBild)
+        ApplicationHost.GetForms().Hauptform().BannerPictureBox().Image = New Bitmap(bannerBild)
 
         grafik.Dispose()
         ausgangsbild.Dispose()

@@ -115,7 +115,7 @@ Partial Module BoilerPlantReport
 
 
             'Jumpto-Tab entfernen, Übersicht löschen
-            For Each clear As TabPage In ApplicationHost.GetForms().DetailsForm.MainTabControl.TabPages
+            For Each clear As TabPage In ApplicationHost.GetForms().DetailsForm.MainTabControl.TabPages.Cast(Of TabPage)().ToArray()
                 ApplicationHost.GetForms().DetailsForm.MainTabControl.TabPages.Remove(clear)
             Next
 
@@ -155,7 +155,7 @@ Partial Module BoilerPlantReport
                 Next
             End If
 
-            If ApplicationHost.GetForms().Hauptform.SimpleViewMenuItem.Checked = True Then
+            If ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked = True Then
                 .SecondCombo().SelectedIndex = 0
                 If .ThirdCombo().Items.Count > 0 Then
                     .ThirdCombo().SelectedIndex = 0
@@ -210,7 +210,7 @@ Partial Module BoilerPlantReport
 
             ' The year is passed as a 1-based position through CByte, so index + 1 must stay at
             ' 255 or below. The month index is passed raw, with 0 meaning the whole year.
-            ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform.SimpleViewMenuItem.Checked = False, True, CByte(.FirstCombo().SelectedIndex + 1), CByte(.SecondCombo().SelectedIndex), .ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, .FirstCheck().Checked, .SecondCheck().Checked, .ThirdCheck().Checked, .CheckBox01.Checked, .ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked = False, True, CByte(.FirstCombo().SelectedIndex + 1), CByte(.SecondCombo().SelectedIndex), .ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, .FirstCheck().Checked, .SecondCheck().Checked, .ThirdCheck().Checked, .CheckBox01.Checked, .ChartFive, False)
 
             .FirstTextBox().Enabled = False
             .SixthTextBox().Enabled = False

@@ -337,7 +337,7 @@ Module CALDEFEN_Anlagen
     ''' name variants, so it must be between 1 and 5.
     ''' </summary>
     Public Sub RefreshPlantGrid()
-        ApplicationHost.GetForms().VLB_Zeitreihendarstellung_Energie.dgvAnlagengesamtuebersicht.Rows.Clear()
+        ApplicationHost.GetForms().Hauptform.dataGridView3.Rows.Clear()
         Dim i As Integer = 1
         Dim row As DataGridViewRow
         With CurrentPortfolio
@@ -345,7 +345,7 @@ Module CALDEFEN_Anlagen
 
                 With .anlagen(i)
                     row = New DataGridViewRow()
-                    row.CreateCells(ApplicationHost.GetForms().VLB_Zeitreihendarstellung_Energie.dgvAnlagengesamtuebersicht)
+                    row.CreateCells(ApplicationHost.GetForms().Hauptform.dataGridView3)
                     row.Cells(0).Value = i
                     row.Cells(1).Value = .aktiviert
                     row.Cells(2).Value = .name
@@ -371,8 +371,8 @@ Module CALDEFEN_Anlagen
                             End If
                     End Select
                     row.Cells(7).Value = .leistungzuranzeige
-                    ApplicationHost.GetForms().VLB_Zeitreihendarstellung_Energie.dgvAnlagengesamtuebersicht.Rows.Add(row)
-                    ApplicationHost.GetForms().VLB_Zeitreihendarstellung_Energie.dgvAnlagengesamtuebersicht.AutoResizeColumns()
+                    ApplicationHost.GetForms().Hauptform.dataGridView3.Rows.Add(row)
+                    ApplicationHost.GetForms().Hauptform.dataGridView3.AutoResizeColumns()
                 End With
 
             Next
@@ -823,7 +823,7 @@ Module CALDEFEN_Anlagen
             FormDataStore.State.IsValid = False
             FormValidation.ApplyDisplayState(False)
             ProjectLoader.Release()
-            MsgBox("Fehler", MsgBoxStyle.Critical, ApplicationHost.GetForms().VLB_Zeitreihendarstellung_Energie.Text)
+            MsgBox("Fehler", MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
             MessageBox.Show(ex.Message)
             connection.Close()
         End Try

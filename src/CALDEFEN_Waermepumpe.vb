@@ -326,19 +326,19 @@ Module CALDEFEN_Waermepumpe
     End Sub
 
     Sub UpdatePriceSummary()
-        If Not IsNumeric(BRIRARIX_Waermepumpe_Details.DetailInput03.Text) Or Not IsNumeric(BRIRARIX_Waermepumpe_Details.DetailInput02.Text) Then
+        If Not IsNumeric(BRIRARIX_Waermepumpe_Details.TextBox1006.Text) Or Not IsNumeric(BRIRARIX_Waermepumpe_Details.TextBox2006.Text) Then
             MsgBox("Eingabefehler! Es können nur Zahlen verwendet werden!", MsgBoxStyle.Critical, BRIRARIX_Waermepumpe.Text)
         Else
-            If BRIRARIX_Waermepumpe_Details.DetailInput03.Text <> "" And BRIRARIX_Waermepumpe_Details.DetailInput02.Text <> "" Then
-                BRIRARIX_Waermepumpe.HeatingPowerTextBox.Text = BRIRARIX_Waermepumpe_Details.DetailInput03.Text 'heizleistung
-                BRIRARIX_Waermepumpe.TextBox3.Text = BRIRARIX_Waermepumpe_Details.DetailInput02.Text 'heizcop
+            If BRIRARIX_Waermepumpe_Details.TextBox1006.Text <> "" And BRIRARIX_Waermepumpe_Details.TextBox2006.Text <> "" Then
+                BRIRARIX_Waermepumpe.HeatingPowerTextBox.Text = BRIRARIX_Waermepumpe_Details.TextBox1006.Text 'heizleistung
+                BRIRARIX_Waermepumpe.TextBox3.Text = BRIRARIX_Waermepumpe_Details.TextBox2006.Text 'heizcop
             Else
-                BRIRARIX_Waermepumpe.HeatingPowerTextBox.Text = BRIRARIX_Waermepumpe_Details.ValueBox23.Text 'heizleistung
-                BRIRARIX_Waermepumpe.TextBox3.Text = BRIRARIX_Waermepumpe_Details.ValueBox22.Text 'heizcop
+                BRIRARIX_Waermepumpe.HeatingPowerTextBox.Text = BRIRARIX_Waermepumpe_Details.TextBox1007.Text 'heizleistung
+                BRIRARIX_Waermepumpe.TextBox3.Text = BRIRARIX_Waermepumpe_Details.TextBox2007.Text 'heizcop
             End If
 
-            BRIRARIX_Waermepumpe.CoolingPowerTextBox.Text = BRIRARIX_Waermepumpe_Details.DetailInput07.Text 'kuehleistung
-            BRIRARIX_Waermepumpe.TextBox8.Text = BRIRARIX_Waermepumpe_Details.DetailInput06.Text 'kuehleer
+            BRIRARIX_Waermepumpe.CoolingPowerTextBox.Text = BRIRARIX_Waermepumpe_Details.TextBox3005.Text 'kuehleistung
+            BRIRARIX_Waermepumpe.TextBox8.Text = BRIRARIX_Waermepumpe_Details.TextBox4005.Text 'kuehleer
             BRIRARIX_Waermepumpe_Details.Hide()
         End If
 

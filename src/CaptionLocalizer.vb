@@ -72,9 +72,9 @@ Friend Module CaptionLocalizer
         With _Hauptform
             ' All three labels get the same key in every set, so they always show identical text.
             ' One of them can differ only if it is given its own key in each routine.
-            .EighthLabel.Text = StringTable2.GetString(643517788)
-            .EleventhLabel.Text = StringTable2.GetString(643517788)
-            .FourteenthLabel.Text = StringTable2.GetString(643517788)
+            .Label15.Text = StringTable2.GetString(643517788)
+            .Label12.Text = StringTable2.GetString(643517788)
+            .Label11.Text = StringTable2.GetString(643517788)
         End With
         _Hauptform = Nothing
     End Sub
@@ -134,9 +134,9 @@ Friend Module CaptionLocalizer
         _Details = Nothing
         Dim _Hauptform As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
         With _Hauptform
-            .EighthLabel.Text = StringTable2.GetString(643350336)
-            .EleventhLabel.Text = StringTable2.GetString(643350336)
-            .FourteenthLabel.Text = StringTable2.GetString(643350336)
+            .Label15.Text = StringTable2.GetString(643350336)
+            .Label12.Text = StringTable2.GetString(643350336)
+            .Label11.Text = StringTable2.GetString(643350336)
         End With
         _Hauptform = Nothing
     End Sub
@@ -195,9 +195,9 @@ Friend Module CaptionLocalizer
         _Details = Nothing
         Dim _Hauptform As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
         With _Hauptform
-            .EighthLabel.Text = StringTable2.GetString(643346495)
-            .EleventhLabel.Text = StringTable2.GetString(643346495)
-            .FourteenthLabel.Text = StringTable2.GetString(643346495)
+            .Label15.Text = StringTable2.GetString(643346495)
+            .Label12.Text = StringTable2.GetString(643346495)
+            .Label11.Text = StringTable2.GetString(643346495)
         End With
         _Hauptform = Nothing
     End Sub
@@ -256,9 +256,9 @@ Friend Module CaptionLocalizer
         _Details = Nothing
         Dim _Hauptform As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
         With _Hauptform
-            .EighthLabel.Text = StringTable2.GetString(643347030)
-            .EleventhLabel.Text = StringTable2.GetString(643347030)
-            .FourteenthLabel.Text = StringTable2.GetString(643347030)
+            .Label15.Text = StringTable2.GetString(643347030)
+            .Label12.Text = StringTable2.GetString(643347030)
+            .Label11.Text = StringTable2.GetString(643347030)
         End With
         _Hauptform = Nothing
     End Sub
@@ -317,9 +317,9 @@ Friend Module CaptionLocalizer
         _Details = Nothing
         Dim _Hauptform As WindowsApplication1.Hauptform = ApplicationHost.GetForms().Hauptform
         With _Hauptform
-            .EighthLabel.Text = StringTable2.GetString(643348335)
-            .EleventhLabel.Text = StringTable2.GetString(643348335)
-            .FourteenthLabel.Text = StringTable2.GetString(643348335)
+            .Label15.Text = StringTable2.GetString(643348335)
+            .Label12.Text = StringTable2.GetString(643348335)
+            .Label11.Text = StringTable2.GetString(643348335)
         End With
         _Hauptform = Nothing
     End Sub

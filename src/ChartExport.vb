@@ -66,19 +66,19 @@ Module ChartExport
             ' Each checked radio redraws the chart; the second argument is True for the second and
             ' third radio, the last only for the third.
             If details.SecondRadio().Checked = True Then
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().GetColorCheck().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
 
             End If
 
             If details.FirstRadio().Checked = True Then
 
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().GetColorCheck().Checked = False, False, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, False, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
 
             End If
 
             If details.ThirdRadio().Checked = True Then
 
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().GetColorCheck().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), True)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), True)
 
             End If
 

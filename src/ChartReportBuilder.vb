@@ -327,7 +327,7 @@ Module ChartReportBuilder
     Dim rowIndex As Integer
     Dim resultsView As System.Windows.Forms.ListView
     SortRecordsByValue()
-    resultsView = ApplicationHost.GetForms.FLastgangGenerator.ResultsListView
+    resultsView = ApplicationHost.GetForms.FLastgangGenerator.ListView2
     With resultsView
       .Clear()
       .Columns.Clear()

@@ -402,56 +402,56 @@ Module ConfigManager
         Dim form As WindowsApplication1.Hauptform = My.Forms.Hauptform
         Select Case FormTextLoader.StepCounter
             Case 1
-                form.GetMenuItem11().Checked = True
-                form.GetMenuItem10().Image = AppResources.GetBitmap34()
+                form.deutschToolStripMenuItem1().Checked = True
+                form.interfaceLanguageToolStripMenuItem().Image = AppResources.GetBitmap34()
             Case 2
-                form.GetMenuItem12().Checked = True
-                form.GetMenuItem10().Image = AppResources.GetBitmap76()
+                form.englischToolStripMenuItem1().Checked = True
+                form.interfaceLanguageToolStripMenuItem().Image = AppResources.GetBitmap76()
             Case 3
-                form.GetTextGroupThreeMenuItem().Checked = True
-                form.GetMenuItem10().Image = AppResources.GetBitmap65()
+                form.polnischToolStripMenuItem1().Checked = True
+                form.interfaceLanguageToolStripMenuItem().Image = AppResources.GetBitmap65()
             Case 4
-                form.GetMenuItem13().Checked = True
-                form.GetMenuItem10().Image = AppResources.GetBitmap43()
+                form.frenchToolStripMenuItem1().Checked = True
+                form.interfaceLanguageToolStripMenuItem().Image = AppResources.GetBitmap43()
             Case 5
-                form.GetColorMenuItem().Checked = True
-                form.GetMenuItem10().Image = AppResources.GetBitmap72()
+                form.tschechischToolStripMenuItem1().Checked = True
+                form.interfaceLanguageToolStripMenuItem().Image = AppResources.GetBitmap72()
         End Select
         Select Case DatabaseHelper.StageIndex
             Case 1
-                form.GetOpenMenuItem().Checked = True
-                form.GetFileMenuItem().Image = AppResources.GetBitmap34()
+                form.deutschlandToolStripMenuItem().Checked = True
+                form.localizationToolStripMenuItem().Image = AppResources.GetBitmap34()
             Case 4
-                form.GetSaveMenuItem().Checked = True
-                form.GetFileMenuItem().Image = AppResources.GetBitmap43()
+                form.frankreichToolStripMenuItem().Checked = True
+                form.localizationToolStripMenuItem().Image = AppResources.GetBitmap43()
             Case 5
-                form.GetHelpMenuItem().Checked = True
-                form.GetFileMenuItem().Image = AppResources.GetBitmap28()
+                form.belgienToolStripMenuItem().Checked = True
+                form.localizationToolStripMenuItem().Image = AppResources.GetBitmap28()
             Case 6
-                form.GetAboutMenuItem().Checked = True
-                form.GetFileMenuItem().Image = AppResources.GetBitmap14()
+                form.austriaToolStripMenuItem().Checked = True
+                form.localizationToolStripMenuItem().Image = AppResources.GetBitmap14()
             Case 7
-                form.GetStageSevenMenuItem().Checked = True
-                form.GetFileMenuItem().Image = AppResources.GetBitmap72()
+                form.tschechienToolStripMenuItem().Checked = True
+                form.localizationToolStripMenuItem().Image = AppResources.GetBitmap72()
         End Select
         ' Unlike the other entries, this item is both set and cleared from the current flag.
-        form.GetExportMenuItem().Checked = Config.ShowMessages
+        form.aktiviertToolStripMenuItem().Checked = Config.ShowMessages
         Select Case CatalogLoader.SelectedIndex
             Case 1
-                form.GetSettingsMenuItem().Checked = True
-                form.GetExitMenuItem().Image = AppResources.GetBitmap36()
+                form.eurToolStripMenuItem().Checked = True
+                form.currencyToolStripMenuItem().Image = AppResources.GetBitmap36()
             Case 2
-                form.GetToolsMenuItem().Checked = True
-                form.GetExitMenuItem().Image = AppResources.GetBitmap65()
+                form.plnToolStripMenuItem().Checked = True
+                form.currencyToolStripMenuItem().Image = AppResources.GetBitmap65()
             Case 3
-                form.GetWindowMenuItem().Checked = True
-                form.GetExitMenuItem().Image = AppResources.GetBitmap72()
+                form.czkToolStripMenuItem().Checked = True
+                form.currencyToolStripMenuItem().Image = AppResources.GetBitmap72()
             Case 4
-                form.GetLanguageMenuItem().Checked = True
-                form.GetExitMenuItem().Image = AppResources.GetBitmap75()
+                form.usdToolStripMenuItem().Checked = True
+                form.currencyToolStripMenuItem().Image = AppResources.GetBitmap75()
             Case 5
-                form.GetThemeMenuItem().Checked = True
-                form.GetExitMenuItem().Image = AppResources.GetBitmap76()
+                form.gpbToolStripMenuItem().Checked = True
+                form.currencyToolStripMenuItem().Image = AppResources.GetBitmap76()
         End Select
         form = Nothing
     End Sub

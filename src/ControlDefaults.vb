@@ -57,24 +57,24 @@ Module ControlDefaults
 
         ' The mapping runs in reverse: entry 1 goes to CheckBox05 and entry 5 to CheckBox012. Keep
         ' the text, tooltip and Checked blocks in the same order.
-        ApplicationHost.GetForms().Hauptform.GetCheckBox05().Text = ControlInfos(1).Labels(FormTextLoader.StepCounter)
-        ApplicationHost.GetForms().Hauptform.GetCheckBox04().Text = ControlInfos(2).Labels(FormTextLoader.StepCounter)
-        ApplicationHost.GetForms().Hauptform.GetCheckBox03().Text = ControlInfos(3).Labels(FormTextLoader.StepCounter)
-        ApplicationHost.GetForms().Hauptform.GetCheckBox02().Text = ControlInfos(4).Labels(FormTextLoader.StepCounter)
-        ApplicationHost.GetForms().Hauptform.GetCheckBox012().Text = ControlInfos(5).Labels(FormTextLoader.StepCounter)
+        ApplicationHost.GetForms().Hauptform.CheckBox5().Text = ControlInfos(1).Labels(FormTextLoader.StepCounter)
+        ApplicationHost.GetForms().Hauptform.checkBox4().Text = ControlInfos(2).Labels(FormTextLoader.StepCounter)
+        ApplicationHost.GetForms().Hauptform.CheckBox3().Text = ControlInfos(3).Labels(FormTextLoader.StepCounter)
+        ApplicationHost.GetForms().Hauptform.CheckBox2().Text = ControlInfos(4).Labels(FormTextLoader.StepCounter)
+        ApplicationHost.GetForms().Hauptform.checkBox12().Text = ControlInfos(5).Labels(FormTextLoader.StepCounter)
 
-        ApplicationHost.GetForms().Hauptform.GetToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.GetCheckBox05(), ControlInfos(1).Tooltip)
-        ApplicationHost.GetForms().Hauptform.GetToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.GetCheckBox04(), ControlInfos(2).Tooltip)
-        ApplicationHost.GetForms().Hauptform.GetToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.GetCheckBox03(), ControlInfos(3).Tooltip)
-        ApplicationHost.GetForms().Hauptform.GetToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.GetCheckBox02(), ControlInfos(4).Tooltip)
-        ApplicationHost.GetForms().Hauptform.GetToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.GetCheckBox012(), ControlInfos(5).Tooltip)
+        ApplicationHost.GetForms().Hauptform.ToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.CheckBox5(), ControlInfos(1).Tooltip)
+        ApplicationHost.GetForms().Hauptform.ToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.checkBox4(), ControlInfos(2).Tooltip)
+        ApplicationHost.GetForms().Hauptform.ToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.CheckBox3(), ControlInfos(3).Tooltip)
+        ApplicationHost.GetForms().Hauptform.ToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.CheckBox2(), ControlInfos(4).Tooltip)
+        ApplicationHost.GetForms().Hauptform.ToolTip1().SetToolTip(ApplicationHost.GetForms().Hauptform.checkBox12(), ControlInfos(5).Tooltip)
 
         ' Checked states come only from the first parameter set, so calling this again resets any
         ' unsaved ticks.
-        ApplicationHost.GetForms().Hauptform.GetCheckBox05().Checked = FormDataStore.Parameters(0).EnablePumpA
-        ApplicationHost.GetForms().Hauptform.GetCheckBox04().Checked = FormDataStore.Parameters(0).EnablePumpB
-        ApplicationHost.GetForms().Hauptform.GetCheckBox03().Checked = FormDataStore.Parameters(0).EnablePumpC
-        ApplicationHost.GetForms().Hauptform.GetCheckBox02().Checked = FormDataStore.Parameters(0).EnablePumpD
-        ApplicationHost.GetForms().Hauptform.GetCheckBox012().Checked = FormDataStore.Parameters(0).EnablePumpE
+        ApplicationHost.GetForms().Hauptform.CheckBox5().Checked = FormDataStore.Parameters(0).EnablePumpA
+        ApplicationHost.GetForms().Hauptform.checkBox4().Checked = FormDataStore.Parameters(0).EnablePumpB
+        ApplicationHost.GetForms().Hauptform.CheckBox3().Checked = FormDataStore.Parameters(0).EnablePumpC
+        ApplicationHost.GetForms().Hauptform.CheckBox2().Checked = FormDataStore.Parameters(0).EnablePumpD
+        ApplicationHost.GetForms().Hauptform.checkBox12().Checked = FormDataStore.Parameters(0).EnablePumpE
     End Sub
 End Module

@@ -50,11 +50,11 @@ Module DatabaseExport
         FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
         Utilities2.SetFormStatus(False, False, String.Empty)
 
-        Hauptform.ExportProgressBar.Visible = True
-        Hauptform.ExportProgressBar.Minimum = 0
-        Hauptform.ExportProgressBar.Maximum = 9
-        Hauptform.ExportProgressBar.Value = 0
-        Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+        Hauptform.ToolStripProgressBar1.Visible = True
+        Hauptform.ToolStripProgressBar1.Minimum = 0
+        Hauptform.ToolStripProgressBar1.Maximum = 9
+        Hauptform.ToolStripProgressBar1.Value = 0
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
         System.Windows.Forms.Application.DoEvents()
         objSw = New StreamWriter(ExportPath, False)
         conn.ConnectionString = Utilities2.TimeText
@@ -115,7 +115,7 @@ Module DatabaseExport
             strInsert = strInsert & StringTable2.chy(643498663)
             dr.Close()
             objSw.WriteLine(strInsert)
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -156,7 +156,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -198,7 +198,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -239,7 +239,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -281,7 +281,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.Connection = conn
@@ -336,7 +336,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             For GrootVar1 As Integer = 1 To INTEIDCount
@@ -353,7 +353,7 @@ Module DatabaseExport
                 objSw.WriteLine()
                 dr.Close()
             Next
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             strattachment = String.Empty
@@ -428,7 +428,7 @@ Module DatabaseExport
                 objSw.WriteLine(strInsert)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             For GrootVar2 As Integer = 1 To INTOS
@@ -500,7 +500,7 @@ Module DatabaseExport
             MsgBox(StringResources.MessageTable101(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             conn.Close()
         End Try
-        Hauptform.ExportProgressBar.Visible = False
+        Hauptform.ToolStripProgressBar1.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 
@@ -547,10 +547,10 @@ Module DatabaseExport
                 End If
             Loop
             Utilities2.SetFormStatus(False, False, String.Empty)
-            Hauptform.ExportProgressBar.Visible = True
-            Hauptform.ExportProgressBar.Minimum = 0
-            Hauptform.ExportProgressBar.Maximum = 20
-            Hauptform.ExportProgressBar.Value = 0
+            Hauptform.ToolStripProgressBar1.Visible = True
+            Hauptform.ToolStripProgressBar1.Minimum = 0
+            Hauptform.ToolStripProgressBar1.Maximum = 20
+            Hauptform.ToolStripProgressBar1.Value = 0
         Else
             ExportPath = importPath
         End If
@@ -564,7 +564,7 @@ Module DatabaseExport
                 lines(lineCount) = sr.ReadLine()
             End While
             sr.Close()
-            Hauptform.ExportProgressBar.Maximum = lineCount
+            Hauptform.ToolStripProgressBar1.Maximum = lineCount
             insertIds = New Integer(0) {}
             mappedIds = New Integer(0) {}
             conn.ConnectionString = Utilities2.TimeText
@@ -881,7 +881,7 @@ Module DatabaseExport
                         End While
                         dr.Close()
                 End Select
-                Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+                Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
                 System.Windows.Forms.Application.DoEvents()
             Next
 
@@ -916,7 +916,7 @@ Module DatabaseExport
             MsgBox(StringResources.MessageTable105(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & Hauptform.Text & StringTable2.chy(643597047) & StringResources.MessageTable104(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
             If Not importPath = String.Empty Then Environment.Exit(-1)
         End Try
-        Hauptform.ExportProgressBar.Visible = False
+        Hauptform.ToolStripProgressBar1.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 
@@ -994,26 +994,26 @@ Module DatabaseExport
         Try
             Utilities2.SetFormStatus(False, False, String.Empty)
 
-            Hauptform.ExportProgressBar.Visible = True
-            Hauptform.ExportProgressBar.Minimum = 0
-            Hauptform.ExportProgressBar.Maximum = 10
-            Hauptform.ExportProgressBar.Value = 0
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Visible = True
+            Hauptform.ToolStripProgressBar1.Minimum = 0
+            Hauptform.ToolStripProgressBar1.Maximum = 10
+            Hauptform.ToolStripProgressBar1.Value = 0
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
 
             FormDataStore.SaveInputsToDatabase(FormDataStore.State.ActiveRunId, False)
 
-            Hauptform.ExportProgressBar.Maximum = Hauptform.ExportProgressBar.Maximum + 2
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Maximum = Hauptform.ToolStripProgressBar1.Maximum + 2
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
             System.IO.File.Copy(System.Windows.Forms.Application.StartupPath & StringTable2.chy(643596978), ExportPath, True)
-            Hauptform.ExportProgressBar.Value = Hauptform.ExportProgressBar.Value + 1
+            Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
             System.Windows.Forms.Application.DoEvents()
             MsgBox(StringResources.MessageTable108(FormTextLoader.StepCounter) & StringTable2.chy(643533007) & ExportPath & StringTable2.chy(643533007) & StringResources.MessageTable109(FormTextLoader.StepCounter), MsgBoxStyle.Information, Hauptform.Text)
         Catch
             MsgBox(StringResources.MessageTable101(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
         End Try
-        Hauptform.ExportProgressBar.Visible = False
+        Hauptform.ToolStripProgressBar1.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 
@@ -1060,10 +1060,10 @@ Module DatabaseExport
 
         Utilities2.SetFormStatus(False, False, String.Empty)
 
-        Hauptform.ExportProgressBar.Visible = True
-        Hauptform.ExportProgressBar.Minimum = 0
-        Hauptform.ExportProgressBar.Maximum = 10
-        Hauptform.ExportProgressBar.Value = 0
+        Hauptform.ToolStripProgressBar1.Visible = True
+        Hauptform.ToolStripProgressBar1.Minimum = 0
+        Hauptform.ToolStripProgressBar1.Maximum = 10
+        Hauptform.ToolStripProgressBar1.Value = 0
 
         conn.ConnectionString = Utilities2.TimeText
         Try
@@ -1071,7 +1071,7 @@ Module DatabaseExport
             cmd.Connection = conn
             cmd.CommandText = StringTable2.chy(643596959) + ExportPath + StringTable2.chy(643596940)
             cmd.ExecuteNonQuery()
-            Hauptform.ExportProgressBar.Value = 1
+            Hauptform.ToolStripProgressBar1.Value = 1
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643597623)
@@ -1087,7 +1087,7 @@ Module DatabaseExport
                 versionText = dr.GetString(0)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = 2
+            Hauptform.ToolStripProgressBar1.Value = 2
             System.Windows.Forms.Application.DoEvents()
             If importedVersion > currentVersion Then
                 MsgBox(StringResources.MessageTable111(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
@@ -1106,12 +1106,12 @@ Module DatabaseExport
                 secondCount = dr.GetInt32(0)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = 3
+            Hauptform.ToolStripProgressBar1.Value = 3
             System.Windows.Forms.Application.DoEvents()
             If MsgBox(StringResources.MessageTable112(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CType(firstCount, String) & StringTable2.chy(643553676) & StringResources.MessageTable113(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CType(secondCount, String) & StringTable2.chy(643533007) & StringResources.MessageTable114(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Hauptform.Text) = MsgBoxResult.No Then
                 Exit Try
             End If
-            Hauptform.ExportProgressBar.Value = 4
+            Hauptform.ToolStripProgressBar1.Value = 4
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643597415)
@@ -1129,7 +1129,7 @@ Module DatabaseExport
                 tableNames(k) = dr.GetString(0)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = 5
+            Hauptform.ToolStripProgressBar1.Value = 5
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643598157)
@@ -1149,7 +1149,7 @@ Module DatabaseExport
                 createStatements(k) = dr.GetString(1)
             End While
             dr.Close()
-            Hauptform.ExportProgressBar.Value = 6
+            Hauptform.ToolStripProgressBar1.Value = 6
             System.Windows.Forms.Application.DoEvents()
 
             trans = conn.BeginTransaction()
@@ -1166,7 +1166,7 @@ Module DatabaseExport
                 cmd.ExecuteNonQuery()
             Next
             trans.Commit()
-            Hauptform.ExportProgressBar.Value = 7
+            Hauptform.ToolStripProgressBar1.Value = 7
             System.Windows.Forms.Application.DoEvents()
 
             cmd.CommandText = StringTable2.chy(643598041) + versionText + StringTable2.chy(643598011)
@@ -1176,10 +1176,10 @@ Module DatabaseExport
             Utilities.DoNothing()
             cmd.CommandText = StringTable2.chy(643611004)
             cmd.ExecuteNonQuery()
-            Hauptform.ExportProgressBar.Value = 8
+            Hauptform.ToolStripProgressBar1.Value = 8
             System.Windows.Forms.Application.DoEvents()
             conn.Close()
-            Hauptform.ExportProgressBar.Value = 9
+            Hauptform.ToolStripProgressBar1.Value = 9
             System.Windows.Forms.Application.DoEvents()
 
             ProfileStore.LoadRecords()
@@ -1187,7 +1187,7 @@ Module DatabaseExport
             Utilities2.IsLoaded = False
             ProfileStore.SelectProfile(ProfileStore.FindLatestRecordId(), False, False)
             Hauptform.cboParentCategories.SelectedIndex = 0
-            Hauptform.ExportProgressBar.Value = 10
+            Hauptform.ToolStripProgressBar1.Value = 10
             System.Windows.Forms.Application.DoEvents()
             MsgBox(StringResources.MessageTable115(FormTextLoader.StepCounter), MsgBoxStyle.Information, Hauptform.Text)
         Catch ex As Exception
@@ -1195,7 +1195,7 @@ Module DatabaseExport
             MsgBox(StringResources.MessageTable116(FormTextLoader.StepCounter), MsgBoxStyle.Critical, Hauptform.Text)
         End Try
         conn.Close()
-        Hauptform.ExportProgressBar.Visible = False
+        Hauptform.ToolStripProgressBar1.Visible = False
         Utilities2.ResetMainForm()
     End Sub
 

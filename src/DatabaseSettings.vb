@@ -90,23 +90,23 @@ Module DatabaseSettings
 
 		' If several items are checked, the later test wins. If none is checked, SelectedOption
 		' keeps its old value.
-		If hf.GetMenuItem03().Checked = True Then
+		If hf.MenuItem03().Checked = True Then
 			Settings.SelectedOption = 0
 		End If
-		If hf.GetMenuItemOption1().Checked = True Then
+		If hf.DeutschToolStripMenuItem().Checked = True Then
 			Settings.SelectedOption = 1
 		End If
-		If hf.GetMenuItemOption2().Checked = True Then
+		If hf.EnglischToolStripMenuItem().Checked = True Then
 			Settings.SelectedOption = 2
 		End If
-		If hf.GetMenuItem08().Checked = True Then
+		If hf.polnischToolStripMenuItem().Checked = True Then
 			Settings.SelectedOption = 3
 		End If
 
-		If hf.GetMenuItem02().Checked = True Then
+		If hf.MenuItem02().Checked = True Then
 			Settings.IsAlternate = False
 		End If
-		If hf.GetMenuItemAlternate().Checked = True Then
+		If hf.MenuItem01().Checked = True Then
 			Settings.IsAlternate = True
 		End If
 
@@ -126,20 +126,20 @@ Module DatabaseSettings
 		' checks nothing.
 		Select Case DatabaseSettings.Settings.SelectedOption
 			Case 0
-				hf.GetMenuItem03().Checked = True
+				hf.MenuItem03().Checked = True
 			Case 1
-				hf.GetMenuItemOption1().Checked = True
+				hf.DeutschToolStripMenuItem().Checked = True
 			Case 2
-				hf.GetMenuItemOption2().Checked = True
+				hf.EnglischToolStripMenuItem().Checked = True
 			Case 3
-				hf.GetMenuItem08().Checked = True
+				hf.polnischToolStripMenuItem().Checked = True
 		End Select
 
 		Select Case DatabaseSettings.Settings.IsAlternate
 			Case False
-				hf.GetMenuItem02().Checked = True
+				hf.MenuItem02().Checked = True
 			Case wert
-				hf.GetMenuItemAlternate().Checked = True
+				hf.MenuItem01().Checked = True
 		End Select
 
 		hf = Nothing

@@ -28,7 +28,7 @@ Module DefaultTexts
             StringResources.ActiveTexts(i) = text
         Next
 
-        ApplicationHost.GetForms().Hauptform.ListGroupBox().Text = text
+        ApplicationHost.GetForms().Hauptform.GroupBox18().Text = text
     End Sub
 
     Public Sub ShowEditDialog()

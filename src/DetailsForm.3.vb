@@ -9,7 +9,7 @@ Partial Public Class DetailsForm
         End If
     End Sub
 
-    Private Sub OnBackClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdButton.Click
+    Private Sub OnBackClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ButtonOne.Click
         ProjectForm.ShowProjectForm(True, False)
         ' The project form is shown before the report is exported.
         InstallationReportWriter.ExportReport(2)
@@ -138,11 +138,11 @@ Partial Public Class DetailsForm
     ''' </summary>
     Private Sub OnApplyOptionsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox01.CheckedChanged
         If SecondRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
                         FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
         If ThirdRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
                         FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
@@ -342,14 +342,14 @@ Partial Public Class DetailsForm
     Private Sub OnShowAdvancedOptions(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThirdRadio.CheckedChanged
         If ThirdRadio.Checked Then
             ' Pending window messages are processed before the chart is rebuilt.
-            If Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked Then Application.DoEvents()
+            If Not My.Forms.Hauptform.ChkSimpleView.Checked Then Application.DoEvents()
             FirstCheck.Visible = True
             SecondCheck.Visible = True
             ' GetThirdCheck is hidden in this mode, but its Checked state is still passed to the
             ' chart.
             ThirdCheck.Visible = False
             CheckBox01.Visible = True
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ActiveParameterCheckBox.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
 
         End If
     End Sub

@@ -192,6 +192,8 @@ Partial Class DetailsForm
         Me.ProgressBar = New System.Windows.Forms.ProgressBar()
         Me.SecondButton = New System.Windows.Forms.Button()
         Me.Button04 = New System.Windows.Forms.Button()
+        Me.ChartStyleComboBox = New System.Windows.Forms.ComboBox()
+        Me.CheckBoxTilgungkumulieren = New System.Windows.Forms.CheckBox()
         Me.MainTabControl.SuspendLayout()
         Me.TabPageSeven.SuspendLayout()
         Me.LayoutPanel.SuspendLayout()
@@ -416,6 +418,7 @@ Partial Class DetailsForm
         Me.Panel02.Controls.Add(Me.ThirdLabel)
         Me.Panel02.Controls.Add(Me.RangeLabel)
         Me.Panel02.Controls.Add(Me.ThirdCombo)
+        Me.Panel02.Controls.Add(Me.ChartStyleComboBox)
         Me.Panel02.Location = New System.Drawing.Point(246, 678)
         Me.Panel02.Name = "Panel2"
         Me.Panel02.Size = New System.Drawing.Size(939, 97)
@@ -1202,6 +1205,7 @@ Partial Class DetailsForm
         Me.TabPageThree.AutoScroll = True
         Me.TabPageThree.BackColor = System.Drawing.Color.White
         Me.TabPageThree.Controls.Add(Me.SortCheckBox)
+        Me.TabPageThree.Controls.Add(Me.CheckBoxTilgungkumulieren)
         Me.TabPageThree.Controls.Add(Me.SecondGroup)
         Me.TabPageThree.Controls.Add(Me.ChartThree)
         Me.TabPageThree.Controls.Add(Me.ListViewTwo)
@@ -2110,6 +2114,25 @@ Partial Class DetailsForm
         Me.SecondButton.UseVisualStyleBackColor = False
         Me.SecondButton.Visible = False
         '
+        'ChartStyleComboBox
+        '
+        Me.ChartStyleComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ChartStyleComboBox.FormattingEnabled = True
+        Me.ChartStyleComboBox.Location = New System.Drawing.Point(54, 72)
+        Me.ChartStyleComboBox.Name = "ChartStyleComboBox"
+        Me.ChartStyleComboBox.Size = New System.Drawing.Size(79, 21)
+        Me.ChartStyleComboBox.TabIndex = 24
+        '
+        'CheckBoxTilgungkumulieren
+        '
+        Me.CheckBoxTilgungkumulieren.AutoSize = True
+        Me.CheckBoxTilgungkumulieren.Location = New System.Drawing.Point(497, 163)
+        Me.CheckBoxTilgungkumulieren.Name = "CheckBoxTilgungkumulieren"
+        Me.CheckBoxTilgungkumulieren.Size = New System.Drawing.Size(120, 17)
+        Me.CheckBoxTilgungkumulieren.TabIndex = 1
+        Me.CheckBoxTilgungkumulieren.Text = "Tilgung kumulieren"
+        Me.CheckBoxTilgungkumulieren.UseVisualStyleBackColor = True
+        '
         'Button04
         '
         Me.Button04.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
@@ -2257,4 +2280,6 @@ Partial Class DetailsForm
     Friend WithEvents ColumnHeader As System.Windows.Forms.ColumnHeader
     Friend WithEvents ProgressBar As System.Windows.Forms.ProgressBar
     Friend WithEvents SecondButton As System.Windows.Forms.Button
+    Friend WithEvents ChartStyleComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CheckBoxTilgungkumulieren As System.Windows.Forms.CheckBox
 End Class

@@ -41,10 +41,10 @@ Module DetailsModule
                     .GetTurnoverShareTextBox.Text = Format(ng.GetDecimal(18) * 100, StringTable2.GetString(643515915))
                     .GetSoldShareTextBox.Text = Format(ng.GetDecimal(19) * 100, StringTable2.GetString(643515915))
                     .GetTaxPanel.Enabled = .GetCheckBox4.Checked
-                    factor = PriceTable.Records(ApplicationHost.GetForms.Hauptform.GetModeComboBox.SelectedIndex + 1).Factor
-                    power = CDbl(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text)
-                    price = CDbl(ApplicationHost.GetForms.Hauptform.GetFilterTextBox.Text)
-                    share = CDbl(ApplicationHost.GetForms.Hauptform.GetSearchTextBox.Text) / 100
+                    factor = PriceTable.Records(ApplicationHost.GetForms.Hauptform.ModeComboBox.SelectedIndex + 1).Factor
+                    power = CDbl(ApplicationHost.GetForms.Hauptform.HostTextBox.Text)
+                    price = CDbl(ApplicationHost.GetForms.Hauptform.TextBox33.Text)
+                    share = CDbl(ApplicationHost.GetForms.Hauptform.TextBox27.Text) / 100
                     .GetCheckBox5.Checked = ng.GetBoolean(24)
                     .GetInsulationCheckBox.Checked = ng.GetBoolean(27)
                     .GetLabel50.Text = Format(power, StringTable2.GetString(643486062))
@@ -88,8 +88,8 @@ Module DetailsModule
                         .GetCheckBox5.Enabled = True
                     End If
                     .GetCheckBox7.Checked = ng.GetBoolean(28)
-                    If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
-                        If CLng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) <= 20 And Year(ApplicationHost.GetForms.Hauptform.GetDatePicker.Value) < 2021 Then
+                    If IsNumeric(ApplicationHost.GetForms.Hauptform.HostTextBox.Text) Then
+                        If CLng(ApplicationHost.GetForms.Hauptform.HostTextBox.Text) <= 20 And Year(ApplicationHost.GetForms.Hauptform.dateTimePicker1.Value) < 2021 Then
                             Select Case Year(FormDataStore.Parameters(0).StartDate)
                                 Case Is < 2015
                                     If Not ng.IsDBNull(6) Then
@@ -165,37 +165,37 @@ Module DetailsModule
     Public Sub ShowDetails()
         Dim bh = ApplicationHost.GetForms.Hauptform
         Dim fwj1 As String()
-        If Not (bh.GetHostTextBox.TextLength > 0 AndAlso IsNumeric(bh.GetHostTextBox.Text)) Then
-            fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.GetErrorLabel.Text, StringTable2.GetString(643501423), StringResources.NumberExpectedText(FormTextLoader.StepCounter)}
+        If Not (bh.HostTextBox.TextLength > 0 AndAlso IsNumeric(bh.HostTextBox.Text)) Then
+            fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.Label52.Text, StringTable2.GetString(643501423), StringResources.NumberExpectedText(FormTextLoader.StepCounter)}
             MsgBox(String.Concat(fwj1), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
-        ElseIf Not (bh.GetFilterTextBox.TextLength > 0 AndAlso IsNumeric(bh.GetFilterTextBox.Text)) Then
-            fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.GetFilterLabel.Text, StringTable2.GetString(643501423), StringResources.NumberExpectedText(FormTextLoader.StepCounter)}
+        ElseIf Not (bh.TextBox33.TextLength > 0 AndAlso IsNumeric(bh.TextBox33.Text)) Then
+            fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.Label65.Text, StringTable2.GetString(643501423), StringResources.NumberExpectedText(FormTextLoader.StepCounter)}
             MsgBox(String.Concat(fwj1), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
-        ElseIf Not (bh.GetSearchTextBox.TextLength > 0 AndAlso IsNumeric(bh.GetSearchTextBox.Text) AndAlso CDbl(bh.GetSearchTextBox.Text) > 0) Then
-            fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.GetPrefixLabel.Text, StringTable2.GetString(643501423), StringResources.PositiveNumberExpectedText(FormTextLoader.StepCounter)}
+        ElseIf Not (bh.TextBox27.TextLength > 0 AndAlso IsNumeric(bh.TextBox27.Text) AndAlso CDbl(bh.TextBox27.Text) > 0) Then
+            fwj1 = {StringResources.InvalidInputText(FormTextLoader.StepCounter), StringTable2.GetString(643501428), bh.PrefixLabel.Text, StringTable2.GetString(643501423), StringResources.PositiveNumberExpectedText(FormTextLoader.StepCounter)}
             MsgBox(String.Concat(fwj1), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
         Else
             Dim de As Integer
             With ApplicationHost.GetForms.FMeineBHKWDetails
-                .Text = StringResources.MessageTable052(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & ApplicationHost.GetForms.Hauptform.GetUserTextBox.Text
-                If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
-                    .GetLabel11.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)), StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                .Text = StringResources.MessageTable052(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & ApplicationHost.GetForms.Hauptform.UserTextBox.Text
+                If IsNumeric(ApplicationHost.GetForms.Hauptform.HostTextBox.Text) Then
+                    .GetLabel11.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.HostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)), StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 Else
                     .GetLabel11.Text = String.Empty
                 End If
-                If IsNumeric(ApplicationHost.GetForms.Hauptform.GetFilterTextBox.Text) And IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
-                    .GetGrantLabel.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateGrant(CSng(ApplicationHost.GetForms.Hauptform.GetFilterTextBox.Text), Year(FormDataStore.Parameters(0).StartDate), CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text)), String.Empty) & StringTable2.GetString(643480720)
+                If IsNumeric(ApplicationHost.GetForms.Hauptform.TextBox33.Text) And IsNumeric(ApplicationHost.GetForms.Hauptform.HostTextBox.Text) Then
+                    .GetGrantLabel.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateGrant(CSng(ApplicationHost.GetForms.Hauptform.TextBox33.Text), Year(FormDataStore.Parameters(0).StartDate), CSng(ApplicationHost.GetForms.Hauptform.HostTextBox.Text)), String.Empty) & StringTable2.GetString(643480720)
                 Else
                     .GetGrantLabel.Text = String.Empty
                 End If
                 If Year(FormDataStore.Parameters(0).StartDate) > 2014 Then
-                    If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
-                        .GetLabel13.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)) * 0.25, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                    If IsNumeric(ApplicationHost.GetForms.Hauptform.HostTextBox.Text) Then
+                        .GetLabel13.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.HostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)) * 0.25, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                     Else
                         .GetLabel13.Text = String.Empty
                     End If
-                    If IsNumeric(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text) Then
-                        .GetLabel16.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.GetHostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)) * 0.6, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                    If IsNumeric(ApplicationHost.GetForms.Hauptform.HostTextBox.Text) Then
+                        .GetLabel16.Text = StringResources.MessageTable053(FormTextLoader.StepCounter) & Format(CalculateFee(CSng(ApplicationHost.GetForms.Hauptform.HostTextBox.Text), Year(FormDataStore.Parameters(0).StartDate)) * 0.6, StringTable2.GetString(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                     Else
                         .GetLabel16.Text = String.Empty
                     End If
@@ -357,7 +357,7 @@ Module DetailsModule
                 If s3 > s1 Then nr = nr + 1
                 If s2 > kmz Then nr = nr + 1
                 If s4 > s2 Then nr = nr + 1
-                satz = PriceTable.Records(ApplicationHost.GetForms.Hauptform.GetModeComboBox.SelectedIndex + 1).Factor
+                satz = PriceTable.Records(ApplicationHost.GetForms.Hauptform.ModeComboBox.SelectedIndex + 1).Factor
                 If s2 * satz < s1 Then nr = nr + 1
                 If s4 * satz < s3 Then nr = nr + 1
                 If s2 * satz < s1 + s5 Then nr = nr + 1

@@ -45,8 +45,8 @@ Partial Class FPreisBrennstoff
         Me.Panel4 = New System.Windows.Forms.Panel()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.ComboBox11 = New System.Windows.Forms.ComboBox()
-        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.GroupBox2 = New System.Windows.Forms.GroupBox()
         Me.Button2 = New System.Windows.Forms.Button()
         Me.Button1 = New System.Windows.Forms.Button()
         Me.OkButton = New System.Windows.Forms.Button()
@@ -205,6 +205,7 @@ Partial Class FPreisBrennstoff
         '
         Me.Panel4.Controls.Add(Me.Label17)
         Me.Panel4.Controls.Add(Me.ComboBox11)
+        Me.Panel4.Controls.Add(Me.ComboBox1)
         Me.Panel4.Controls.Add(Me.GroupBox2)
         Me.Panel4.Location = New System.Drawing.Point(12, 220)
         Me.Panel4.Name = "Panel4"
@@ -227,27 +228,26 @@ Partial Class FPreisBrennstoff
         Me.ComboBox11.TabIndex = 21
         Me.ComboBox11.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
         '
-        'GroupBox2
-        '
-        Me.GroupBox2.Controls.Add(Me.ComboBox1)
-        Me.GroupBox2.Controls.Add(Me.Button2)
-        Me.GroupBox2.Location = New System.Drawing.Point(8, 33)
-        Me.GroupBox2.Name = "GroupBox2"
-        Me.GroupBox2.Size = New System.Drawing.Size(278, 55)
-        Me.GroupBox2.TabIndex = 22
-        Me.GroupBox2.Text = "GroupBox2"
-        '
         'ComboBox1
         '
-        Me.ComboBox1.Location = New System.Drawing.Point(8, 20)
+        Me.ComboBox1.Location = New System.Drawing.Point(8, 33)
         Me.ComboBox1.Name = "ComboBox1"
         Me.ComboBox1.Size = New System.Drawing.Size(160, 21)
-        Me.ComboBox1.TabIndex = 23
+        Me.ComboBox1.TabIndex = 22
         Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        '
+        'GroupBox2
+        '
+        Me.GroupBox2.Controls.Add(Me.Button2)
+        Me.GroupBox2.Location = New System.Drawing.Point(176, 33)
+        Me.GroupBox2.Name = "GroupBox2"
+        Me.GroupBox2.Size = New System.Drawing.Size(150, 55)
+        Me.GroupBox2.TabIndex = 23
+        Me.GroupBox2.Text = "GroupBox2"
         '
         'Button2
         '
-        Me.Button2.Location = New System.Drawing.Point(176, 20)
+        Me.Button2.Location = New System.Drawing.Point(8, 20)
         Me.Button2.Name = "Button2"
         Me.Button2.Size = New System.Drawing.Size(90, 25)
         Me.Button2.TabIndex = 24
@@ -349,8 +349,8 @@ Partial Class FPreisBrennstoff
     Friend WithEvents Panel4 As System.Windows.Forms.Panel
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents ComboBox11 As System.Windows.Forms.ComboBox
-    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
     Friend WithEvents Button2 As System.Windows.Forms.Button
     Friend WithEvents Button1 As System.Windows.Forms.Button
     Friend WithEvents OkButton As System.Windows.Forms.Button

@@ -5,12 +5,8 @@ Public Class FPreisBrennstoff
     End Sub
 
     Private Sub Button1_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles Button1.Click
-        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(10).Text)
+        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ListView1.SelectedItems(0).SubItems(10).Text)
         PriceTable.LoadRecordForEdit(PriceTable.Records(index).Id)
-    End Sub
-
-    Private Sub ComboBox11_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox11.SelectedIndexChanged
-        GroupBox2.Enabled = (ComboBox11.SelectedIndex = 1 And DatabaseHelper.StageIndex = 1)
     End Sub
 
     Private Sub CancelButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CancelButton.Click

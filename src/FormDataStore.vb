@@ -209,18 +209,18 @@ Module FormDataStore
         With mainForm
             ' Registerkarte Allgemein
             If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
-                .ChangedTextBox().Text = Format(Parameters(0).FlowTemperature, StringTable2.chy(643499740))
-                .ThirdTextBox().Text = Format(Parameters(0).ReturnTemperature, StringTable2.chy(643499740))
-                .SeventhLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
-                .FifteenthLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+                .TextBox17().Text = Format(Parameters(0).FlowTemperature, StringTable2.chy(643499740))
+                .TextBox18().Text = Format(Parameters(0).ReturnTemperature, StringTable2.chy(643499740))
+                .Label1006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+                .Label25().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
             Else
-                .ChangedTextBox().Text = Format(Parameters(0).FlowTemperature * 100, StringTable2.chy(643499764))
-                .ThirdTextBox().Text = Format(Parameters(0).ReturnTemperature * 100, StringTable2.chy(643499764))
-                .SeventhLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
-                .FifteenthLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+                .TextBox17().Text = Format(Parameters(0).FlowTemperature * 100, StringTable2.chy(643499764))
+                .TextBox18().Text = Format(Parameters(0).ReturnTemperature * 100, StringTable2.chy(643499764))
+                .Label1006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+                .Label25().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
             End If
-            .GetTextBox6().Text = Parameters(0).DhwShare * 100
-            Dim cbx As ComboBox = .GetCountryComboBox() 'LF_Groesse
+            .TextBox6().Text = Parameters(0).DhwShare * 100
+            Dim cbx As ComboBox = .CountryComboBox() 'LF_Groesse
             If cbx.Items.Count = 0 Then
                 cbx.Items.Clear()
                 cbx.Items.Add(ColumnLabels.FirstUnits(FormTextLoader.StepCounter))
@@ -228,9 +228,9 @@ Module FormDataStore
             End If
             cbx.SelectedIndex = Parameters(0).ZoneSelectionA - 1
             cbx = Nothing
-            .GetSearchTextBox2().Text = Format(Parameters(0).ZoneTemperaturesA(0), StringTable2.chy(643499731)) ' LF_spez_Last 
-            .GetCountryLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name 'LF_einheit
-            Dim cbx2 As ComboBox = .GetCityComboBox() ' VF_Groesse
+            .SearchTextBox2().Text = Format(Parameters(0).ZoneTemperaturesA(0), StringTable2.chy(643499731)) ' LF_spez_Last 
+            .CountryLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name 'LF_einheit
+            Dim cbx2 As ComboBox = .CityComboBox() ' VF_Groesse
             If cbx2.Items.Count = 0 Then
                 cbx2.Items.Clear()
                 cbx2.Items.Add(ColumnLabels.FirstUnits(FormTextLoader.StepCounter))
@@ -238,66 +238,66 @@ Module FormDataStore
             End If
             cbx2.SelectedIndex = Parameters(0).ZoneSelectionB - 1
             cbx2 = Nothing
-            .GetZipTextBox().Text = Format(Parameters(0).ZoneTemperaturesB(0), StringTable2.chy(643499731)) ' LF_spez_Last 
-            .GetCityLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499714)
+            .ZipTextBox().Text = Format(Parameters(0).ZoneTemperaturesB(0), StringTable2.chy(643499731)) ' LF_spez_Last 
+            .CityLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499714)
             PriceConfigurator.BuildSummaryText()
             ' Registerkarte 2, Tab-Pages
-            .SecondComboBox().Text = Parameters(0).BoilerLevel1 'VGR
-            .FirstComboBox().Text = Parameters(0).BoilerLevel2
-            .FifthComboBox().Text = Parameters(0).BoilerLevel3 'RLT
-            .SixthComboBox().Text = Parameters(0).BoilerLevel4
-            .ThirdComboBox().Text = Parameters(0).BoilerLevel5 'WW
-            .FourthComboBox().Text = Parameters(0).BoilerLevel6
+            .ComboBox1().Text = Parameters(0).BoilerLevel1 'VGR
+            .ComboBox2().Text = Parameters(0).BoilerLevel2
+            .ComboBox3().Text = Parameters(0).BoilerLevel3 'RLT
+            .ComboBox4().Text = Parameters(0).BoilerLevel4
+            .ComboBox5().Text = Parameters(0).BoilerLevel5 'WW
+            .ComboBox6().Text = Parameters(0).BoilerLevel6
             If Parameters(0).BoilerLevel1 = Parameters(0).BoilerLevel2 Then
-                .GetCheckBox32().Checked = True
+                .CheckBox32().Checked = True
             Else
-                .GetCheckBox32().Checked = False
+                .CheckBox32().Checked = False
             End If
             If Parameters(0).BoilerLevel3 = Parameters(0).BoilerLevel4 Then
-                .GetCheckBox2().Checked = True
+                .CheckBox2().Checked = True
             Else
-                .GetCheckBox2().Checked = False
+                .CheckBox2().Checked = False
             End If
             If Parameters(0).BoilerLevel5 = Parameters(0).BoilerLevel6 Then
-                .GetCheckBox1().Checked = True
+                .CheckBox1().Checked = True
             Else
-                .GetCheckBox1().Checked = False
+                .CheckBox1().Checked = False
             End If
-            .GetTextBox5().Text = Parameters(0).BoilerLoadPercent * 100
-            .GetDescriptionTextBox().Text = Parameters(0).EnergyPrice 'out_Pbel_ww_nbe
-            .GetNotesTextBox().Enabled = False
-            .GetPasswordTextBox().Enabled = False
-            .InputTextBox().Enabled = False
-            .SearchTextBox().Enabled = False
+            .TextBox5().Text = Parameters(0).BoilerLoadPercent * 100
+            .DescriptionTextBox().Text = Parameters(0).EnergyPrice 'out_Pbel_ww_nbe
+            .TextBox21().Enabled = False
+            .PasswordTextBox().Enabled = False
+            .TextBox26().Enabled = False
+            .TextBox27().Enabled = False
             Select Case Parameters(0).ScheduleMode   ' Brennwertbetrieb
                 Case 0
-                    .OptionRadioButton().Checked = True
+                    .RadioButton11().Checked = True
                 Case 1
                     .__naff76b8d3673b36713f49258().Checked = True
-                    .GetFirstRadioButton().Checked = True
+                    .FirstRadioButton().Checked = True
                 Case 2
-                    .GetFirstRadioButton().Checked = True
+                    .FirstRadioButton().Checked = True
             End Select
-            .GetPanel2().Enabled = .GetFirstRadioButton().Checked
+            .Panel2().Enabled = .FirstRadioButton().Checked
             HeatStorageService.RefreshStorageListView(False)
             PriceHelper.UpdatePriceLabel()
-            .GetTextBox012().Text = Parameters(0).BaseTariff ' Dauerlast
+            .TextBox12().Text = Parameters(0).BaseTariff ' Dauerlast
             If Parameters(0).IsSolarActive And Parameters(0).HasSolarOverride Then
-                ApplicationHost.GetForms().Hauptform.GetGroupBox01().Enabled = False 'Feiertag_aufteilen
+                ApplicationHost.GetForms().Hauptform.GroupBox1().Enabled = False 'Feiertag_aufteilen
             Else
-                ApplicationHost.GetForms().Hauptform.GetGroupBox01().Enabled = True 'Feiertag_aufteilen
+                ApplicationHost.GetForms().Hauptform.GroupBox1().Enabled = True 'Feiertag_aufteilen
             End If
-            ApplicationHost.GetForms().Hauptform.GetDatePicker().Value = Parameters(0).StartDate 'Startzeitpunkt_DateTimePicker
-            .GetSecondCheckBox().Checked = Parameters(0).ShowYearSelector 'wahl_Uebertragung_Langzeitdaten_CheckBox
-            ApplicationHost.GetForms().Hauptform.GetFirstLabel().Visible = Parameters(0).ShowYearSelector 'langzeitdaten_gruppebox
-            ApplicationHost.GetForms().Hauptform.GetFirstComboBox().Visible = Parameters(0).ShowYearSelector 'Uebertragung_Langzeitdaten_ComboBox
-            If .GetFirstComboBox().Items.Count = 0 Then
+            ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value = Parameters(0).StartDate 'Startzeitpunkt_DateTimePicker
+            .SecondCheckBox().Checked = Parameters(0).ShowYearSelector 'wahl_Uebertragung_Langzeitdaten_CheckBox
+            ApplicationHost.GetForms().Hauptform.Label3().Visible = Parameters(0).ShowYearSelector 'langzeitdaten_gruppebox
+            ApplicationHost.GetForms().Hauptform.ComboBox2().Visible = Parameters(0).ShowYearSelector 'Uebertragung_Langzeitdaten_ComboBox
+            If .ComboBox2().Items.Count = 0 Then
                 For yearValue As Integer = 2002 To Year(Now)
-                    .GetFirstComboBox().Items.Add(CStr(yearValue))
+                    .ComboBox2().Items.Add(CStr(yearValue))
                 Next
             End If
             SelectYearItem()
-            ApplicationHost.GetForms().Hauptform.GetSecondComboBox().SelectedIndex = Parameters(0).StartMonthIndex - 1 'Zeitschrittweite
+            ApplicationHost.GetForms().Hauptform.ComboBox1().SelectedIndex = Parameters(0).StartMonthIndex - 1 'Zeitschrittweite
             DatabaseUpdater.RefreshListView()
             Select Case Parameters(0).HeatingMode  'Winterzeitjahr
                 Case 0
@@ -309,39 +309,39 @@ Module FormDataStore
             End Select
             .__n670179cb4fd8db0b28b2badd().Checked = Parameters(0).EnableBuffer
             .__nfc39e2963a820503b7eedce0().Checked = Parameters(0).EnableStorage
-            .GetTextBox1().Text = Parameters(0).StorageCapacity
+            .TextBox1().Text = Parameters(0).StorageCapacity
             .__nffbdaed47bd07a328bde146e().Text = Parameters(0).StorageLossRate * 100
             If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
-                .GetLabel3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                .Label3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             Else
-                .GetLabel3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+                .Label3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             End If
-            .GetResetButton().Visible = False
-            .DatePicker().Value = Now
-            .FilterTextBox().Text = Parameters(0).RunTimeSeconds
-            .FilterLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
+            .Button21().Visible = False
+            .DateTimePicker2().Value = Now
+            .TextBox33().Text = Parameters(0).RunTimeSeconds
+            .Label65().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             .__n84affbf422a0ecd9d0103daf().Checked = Parameters(0).UseGridCharge
             .__ndd2515eafd223e60d0da4d4b().Checked = Parameters(0).UseTariffA
-            .GetCheckBox01().Checked = Parameters(0).UseTariffC
+            .CheckBox1().Checked = Parameters(0).UseTariffC
             .__n545965fed59125cd97853884().Checked = Parameters(0).UseStorageCharge
             .__n49082e1f233f277cbaf5593c().Checked = Not Parameters(0).InvertMonitoring
-            .GetShowHiddenCheckBox().Checked = Parameters(0).UseSummerMode
+            .ShowHiddenCheckBox().Checked = Parameters(0).UseSummerMode
             If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
-                .GetTextBox04().Text = Format(Parameters(0).MinFlowTemperature, StringTable2.chy(643499700))  'VF_Zp
-                .GetTextBox03().Text = Format(Parameters(0).MaxFlowTemperature, StringTable2.chy(643499700))  'RL_Zp
-                .GetLabel06().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)   'VF_Zp_Einheit
+                .TextBox4().Text = Format(Parameters(0).MinFlowTemperature, StringTable2.chy(643499700))  'VF_Zp
+                .TextBox3().Text = Format(Parameters(0).MaxFlowTemperature, StringTable2.chy(643499700))  'RL_Zp
+                .label6().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)   'VF_Zp_Einheit
                 .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)    'RL_Zp_Einheit
             Else
-                .GetTextBox04().Text = Format(Parameters(0).MinFlowTemperature * 100, StringTable2.chy(643499700))  'VF_Zp
-                .GetTextBox03().Text = Format(Parameters(0).MaxFlowTemperature * 100, StringTable2.chy(643499700))  'RL_Zp
-                .GetLabel06().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)   'VF_Zp_Einheit
+                .TextBox4().Text = Format(Parameters(0).MinFlowTemperature * 100, StringTable2.chy(643499700))  'VF_Zp
+                .TextBox3().Text = Format(Parameters(0).MaxFlowTemperature * 100, StringTable2.chy(643499700))  'RL_Zp
+                .label6().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)   'VF_Zp_Einheit
                 .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)    'RL_Zp_Einheit
             End If
-            .GetTrackBar01().Value = (Parameters(0).ElectricityFactor - 1) * 1000
-            .GetLabel032().Text = Format(.GetTrackBar01().Value / 10, StringTable2.chy(643515915))
+            .trackBar1().Value = (Parameters(0).ElectricityFactor - 1) * 1000
+            .label32().Text = Format(.trackBar1().Value / 10, StringTable2.chy(643515915))
             .__n251a1af253622e4b51b40ad9().Checked = Parameters(0).UseTariffB
             DefaultTexts.ApplyText()
-            UpdateControlsForYear(ApplicationHost.GetForms().Hauptform.GetDatePicker().Value)
+            UpdateControlsForYear(ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value)
             HeatPumpGridLoader.LoadOverview()
         End With
     End Sub
@@ -351,30 +351,30 @@ Module FormDataStore
             With mainForm
                 ' Registerkarte Allgemein
                 ' TPs
-                Parameters(0).ZoneSelectionA = .GetCountryComboBox().SelectedIndex + 1
-                Parameters(0).ZoneSelectionB = .GetCityComboBox().SelectedIndex + 1
-                Parameters(0).ZoneTemperaturesA(0) = CSng(.GetSearchTextBox2().Text)
-                Parameters(0).ZoneTemperaturesB(0) = CSng(.GetZipTextBox().Text)
+                Parameters(0).ZoneSelectionA = .CountryComboBox().SelectedIndex + 1
+                Parameters(0).ZoneSelectionB = .CityComboBox().SelectedIndex + 1
+                Parameters(0).ZoneTemperaturesA(0) = CSng(.SearchTextBox2().Text)
+                Parameters(0).ZoneTemperaturesB(0) = CSng(.ZipTextBox().Text)
                 'Temp
                 If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
-                    Parameters(0).FlowTemperature = CSng(.ChangedTextBox().Text)
-                    Parameters(0).ReturnTemperature = CSng(.ThirdTextBox().Text)
+                    Parameters(0).FlowTemperature = CSng(.TextBox17().Text)
+                    Parameters(0).ReturnTemperature = CSng(.TextBox18().Text)
                 Else
-                    Parameters(0).FlowTemperature = .ChangedTextBox().Text / 100
-                    Parameters(0).ReturnTemperature = .ThirdTextBox().Text / 100
+                    Parameters(0).FlowTemperature = .TextBox17().Text / 100
+                    Parameters(0).ReturnTemperature = .TextBox18().Text / 100
                 End If
-                Parameters(0).DhwShare = .GetTextBox6().Text / 100
+                Parameters(0).DhwShare = .TextBox6().Text / 100
                 ' Registerkarte 2, Tab-Pages
-                Parameters(0).BoilerLevel1 = .SecondComboBox().Text 'VGR
-                Parameters(0).BoilerLevel2 = .FirstComboBox().Text
-                Parameters(0).BoilerLevel3 = .FifthComboBox().Text 'RLT
-                Parameters(0).BoilerLevel4 = .SixthComboBox().Text
-                Parameters(0).BoilerLevel5 = .ThirdComboBox().Text 'WW
-                Parameters(0).BoilerLevel6 = .FourthComboBox().Text
-                Parameters(0).UseBoiler1 = .GetCheckBox32().Checked
-                Parameters(0).UseBoiler2 = .GetCheckBox2().Checked
-                Parameters(0).UseBoiler3 = .GetCheckBox1().Checked
-                Parameters(0).BoilerLoadPercent = .GetTextBox5().Text / 100
+                Parameters(0).BoilerLevel1 = .ComboBox1().Text 'VGR
+                Parameters(0).BoilerLevel2 = .ComboBox2().Text
+                Parameters(0).BoilerLevel3 = .ComboBox3().Text 'RLT
+                Parameters(0).BoilerLevel4 = .ComboBox4().Text
+                Parameters(0).BoilerLevel5 = .ComboBox5().Text 'WW
+                Parameters(0).BoilerLevel6 = .ComboBox6().Text
+                Parameters(0).UseBoiler1 = .CheckBox32().Checked
+                Parameters(0).UseBoiler2 = .CheckBox2().Checked
+                Parameters(0).UseBoiler3 = .CheckBox1().Checked
+                Parameters(0).BoilerLoadPercent = .TextBox5().Text / 100
             End With
             LoadProfile.MarkActiveHours()
             Utilities2.IsLoaded = True
@@ -384,11 +384,11 @@ Module FormDataStore
     End Sub
     Public Sub ReadFormOptions()
         If FormValidation.ValidateOptions(True) Then
-            Parameters(0).EnablePumpA = ApplicationHost.GetForms().Hauptform.GetCheckBox05().Checked
-            Parameters(0).EnablePumpB = ApplicationHost.GetForms().Hauptform.GetCheckBox04().Checked
-            Parameters(0).EnablePumpC = ApplicationHost.GetForms().Hauptform.GetCheckBox03().Checked
-            Parameters(0).EnablePumpD = ApplicationHost.GetForms().Hauptform.GetCheckBox02().Checked
-            Parameters(0).EnablePumpE = ApplicationHost.GetForms().Hauptform.GetCheckBox012().Checked
+            Parameters(0).EnablePumpA = ApplicationHost.GetForms().Hauptform.CheckBox5().Checked
+            Parameters(0).EnablePumpB = ApplicationHost.GetForms().Hauptform.checkBox4().Checked
+            Parameters(0).EnablePumpC = ApplicationHost.GetForms().Hauptform.CheckBox3().Checked
+            Parameters(0).EnablePumpD = ApplicationHost.GetForms().Hauptform.CheckBox2().Checked
+            Parameters(0).EnablePumpE = ApplicationHost.GetForms().Hauptform.checkBox12().Checked
             With ApplicationHost.GetForms().Hauptform
                 If .__n04344a8e9772afe99369c833().Checked Then
                     Parameters(0).HeatingMode = 0
@@ -399,25 +399,25 @@ Module FormDataStore
                 End If
                 Parameters(0).EnableBuffer = .__n670179cb4fd8db0b28b2badd().Checked
                 Parameters(0).EnableStorage = .__nfc39e2963a820503b7eedce0().Checked
-                Parameters(0).StorageCapacity = .GetTextBox1().Text
+                Parameters(0).StorageCapacity = .TextBox1().Text
                 Parameters(0).StorageLossRate = .__nffbdaed47bd07a328bde146e().Text / 100
             End With
-            Parameters(0).StartDate = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value
-            Parameters(0).StartMonthIndex = ApplicationHost.GetForms().Hauptform.GetSecondComboBox().SelectedIndex + 1    'Zeitschrittweite
-            SelectedYear = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value.Year
-            Parameters(0).YearSelection = ApplicationHost.GetForms().Hauptform.GetFirstComboBox().SelectedItem
-            Parameters(0).ShowYearSelector = ApplicationHost.GetForms().Hauptform.GetSecondCheckBox().Checked
-            If ApplicationHost.GetForms().Hauptform.OptionRadioButton().Checked Then
+            Parameters(0).StartDate = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value
+            Parameters(0).StartMonthIndex = ApplicationHost.GetForms().Hauptform.ComboBox1().SelectedIndex + 1    'Zeitschrittweite
+            SelectedYear = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Year
+            Parameters(0).YearSelection = ApplicationHost.GetForms().Hauptform.ComboBox2().SelectedItem
+            Parameters(0).ShowYearSelector = ApplicationHost.GetForms().Hauptform.SecondCheckBox().Checked
+            If ApplicationHost.GetForms().Hauptform.RadioButton11().Checked Then
                 Parameters(0).ScheduleMode = 0
             End If
             If ApplicationHost.GetForms().Hauptform.__naff76b8d3673b36713f49258().Checked Then
                 Parameters(0).ScheduleMode = 1
             End If
-            If ApplicationHost.GetForms().Hauptform.GetFirstRadioButton().Checked Then
+            If ApplicationHost.GetForms().Hauptform.FirstRadioButton().Checked Then
                 Parameters(0).ScheduleMode = 2
             End If
-            Parameters(0).RunTimeSeconds = ApplicationHost.GetForms().Hauptform.FilterTextBox().Text
-            Parameters(0).ElectricityFactor = ApplicationHost.GetForms().Hauptform.GetTrackBar01().Value / 1000 + 1
+            Parameters(0).RunTimeSeconds = ApplicationHost.GetForms().Hauptform.TextBox33().Text
+            Parameters(0).ElectricityFactor = ApplicationHost.GetForms().Hauptform.trackBar1().Value / 1000 + 1
             Utilities2.IsLoaded = True
         End If
     End Sub
@@ -433,12 +433,12 @@ Module FormDataStore
         Dim command As New System.Data.SQLite.SQLiteCommand
         Application.DoEvents()
         Utilities2.SetFormStatus(False, False, String.Empty)
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Visible = True
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Minimum = 0
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Maximum = 8
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Value = 0
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Visible = True
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Minimum = 0
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Maximum = 8
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value = 0
         ReadFormAll()
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value += 1
         Dim reader As System.Data.SQLite.SQLiteDataReader
         connection.ConnectionString = Utilities2.TimeText
         Try
@@ -654,11 +654,11 @@ Module FormDataStore
             MessageBox.Show(ex.Message)
             connection.Close()
         End Try
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value += 1
         connection.Close()
         SaveResultRows(plantIndex)
         WindowsApplication1.CALDEFEN_Anlagen.SavePlantData(plantIndex)
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value += 1
         If Not skipDetails Then
             SqliteDataSync.SaveCountsToDatabase(plantIndex)
             HeatStorageService.SaveStorageUnitsToDb(plantIndex)
@@ -666,14 +666,14 @@ Module FormDataStore
                 AppDatabase.WriteSqliteRecord(StringTable2.chy(643509262), CStr(plantIndex), True)
             End If
             ProfileStore.RecalculateProfile(plantIndex)
-            ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
+            ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value += 1
             DatabaseUpdater.UpsertRecord(plantIndex)
-            ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 1
+            ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value += 1
             WindowsApplication1.CALDEFEN_Waermepumpe.SavePumpToDatabase(State.ActiveRunId)
         Else
-            ApplicationHost.GetForms().Hauptform.ProgressBar().Value += 2
+            ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Value += 2
         End If
-        ApplicationHost.GetForms().Hauptform.ProgressBar().Visible = False
+        ApplicationHost.GetForms().Hauptform.ToolStripProgressBar1().Visible = False
         ProfileStore.RefreshList(True)
         Utilities2.ResetMainForm()
         Utilities2.IsLoaded = False
@@ -835,14 +835,14 @@ Module FormDataStore
                     daysInMonth = 28
             End Select
             For day As Byte = 1 To daysInMonth
-                If month = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value.Month And day = ApplicationHost.GetForms().Hauptform.GetDatePicker().Value.Day Then Exit For
+                If month = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Month And day = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Day Then Exit For
                 HourOffset += 24
             Next
         Next
     End Sub
     Public Sub SelectYearItem()
         With ApplicationHost.GetForms().Hauptform
-            If .GetFirstComboBox().Items.Count = 0 Then Exit Sub
+            If .ComboBox2().Items.Count = 0 Then Exit Sub
             Dim targetYear As Integer
             Dim found As Integer
             If Parameters(0).YearSelection = 9999 Then
@@ -852,13 +852,13 @@ Module FormDataStore
             End If
             For yearValue As Integer = 2002 To Year(Now)
                 If yearValue = targetYear Then
-                    .GetFirstComboBox().SelectedIndex = yearValue - 2002
+                    .ComboBox2().SelectedIndex = yearValue - 2002
                     found = 1
                     Exit For
                 End If
             Next
             If found = 0 Then
-                .GetFirstComboBox().SelectedIndex = .GetFirstComboBox().Items.Count - 1
+                .ComboBox2().SelectedIndex = .ComboBox2().Items.Count - 1
             End If
         End With
     End Sub
@@ -866,12 +866,12 @@ Module FormDataStore
         If Year(startDate) > 2020 Then
             ApplicationHost.GetForms().Hauptform.__n545965fed59125cd97853884().Enabled = False 'Stromkostenzuschlag. Faktor wird abgefragt
             ApplicationHost.GetForms().Hauptform.__n49082e1f233f277cbaf5593c().Enabled = False 'Stromkostenentlastung. Faktor wird abgefragt
-            ApplicationHost.GetForms().Hauptform.GetCheckBox06().Checked = False 'Solaranlagen über 7kWp
-            ApplicationHost.GetForms().Hauptform.GetCheckBox06().Visible = False 'Solaranlagen über 7kWp
+            ApplicationHost.GetForms().Hauptform.CheckBox6().Checked = False 'Solaranlagen über 7kWp
+            ApplicationHost.GetForms().Hauptform.CheckBox6().Visible = False 'Solaranlagen über 7kWp
         Else
             ApplicationHost.GetForms().Hauptform.__n545965fed59125cd97853884().Enabled = True 'Stromkostenzuschlag. Faktor wird abgefragt
             ApplicationHost.GetForms().Hauptform.__n49082e1f233f277cbaf5593c().Enabled = True 'Stromkostenentlastung. Faktor wird abgefragt
-            ApplicationHost.GetForms().Hauptform.GetCheckBox06().Visible = True 'Solaranlagen über 7kWp
+            ApplicationHost.GetForms().Hauptform.CheckBox6().Visible = True 'Solaranlagen über 7kWp
         End If
     End Sub
 End Module

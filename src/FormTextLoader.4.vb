@@ -354,7 +354,7 @@ Module FormTextLoader
     Public Sub SetReportSelectionTextsFirst()
         Dim ctl As WindowsApplication1.FBerichtAuswahl = ApplicationHost.GetForms().FBerichtAuswahl
         ctl.HeaderLabel.Text = StringTable2.GetString(643430671)
-        ctl.SubHeaderLabel.Text = StringTable2.GetString(643430484)
+        ctl.ReportOption1.Text = StringTable2.GetString(643430484)
         ctl.ReportOption2.Text = StringTable2.GetString(643430443)
         ctl.ReportOption3.Text = StringTable2.GetString(643554111)
         ctl.ReportOption4.Text = StringTable2.GetString(643554058)
@@ -378,12 +378,12 @@ Module FormTextLoader
         ctl.OptionGroup6.Text = StringTable2.GetString(643555143)
         ctl.ReportOption17.Text = StringTable2.GetString(643555104)
         ctl.ReportOption16.Text = StringTable2.GetString(643555314)
-        ctl.ReportOption18.Text = StringTable2.GetString(643555282)
-        ctl.ReportOption19.Text = StringTable2.GetString(643555235)
-        ctl.ReportOption20.Text = StringTable2.GetString(643554924)
+        ctl.ActionButton4.Text = StringTable2.GetString(643555282)
+        ctl.OptionGroup5.Text = StringTable2.GetString(643555235)
+        ctl.ActionButton2.Text = StringTable2.GetString(643554924)
         ctl.OptionGroup8.Text = StringTable2.GetString(643554899)
         ' ActionButton5, 6 and 8 share one key. ActionButton3, 7 and 9 share the key of
-        ' ReportOption20, so those four controls always show the same text.
+        ' ActionButton2, so those four controls always show the same text.
         ctl.ActionButton5.Text = StringTable2.GetString(643554864)
         ctl.ActionButton3.Text = StringTable2.GetString(643554924)
         ctl.OptionGroup9.Text = StringTable2.GetString(643555062)
@@ -398,7 +398,7 @@ Module FormTextLoader
     Public Sub SetReportSelectionTextsSecond()
         Dim ctl As WindowsApplication1.FBerichtAuswahl = ApplicationHost.GetForms().FBerichtAuswahl
         ctl.HeaderLabel.Text = StringTable2.GetString(643430618)
-        ctl.SubHeaderLabel.Text = StringTable2.GetString(643431206)
+        ctl.ReportOption1.Text = StringTable2.GetString(643431206)
         ctl.ReportOption2.Text = StringTable2.GetString(643431407)
         ctl.ReportOption3.Text = StringTable2.GetString(643431372)
         ctl.ReportOption4.Text = StringTable2.GetString(643431336)
@@ -422,12 +422,12 @@ Module FormTextLoader
         ctl.OptionGroup6.Text = StringTable2.GetString(643431493)
         ctl.ReportOption17.Text = StringTable2.GetString(643431483)
         ctl.ReportOption16.Text = StringTable2.GetString(643431449)
-        ctl.ReportOption18.Text = StringTable2.GetString(643431434)
-        ctl.ReportOption19.Text = StringTable2.GetString(643431661)
-        ctl.ReportOption20.Text = StringTable2.GetString(643431650)
+        ctl.ActionButton4.Text = StringTable2.GetString(643431434)
+        ctl.OptionGroup5.Text = StringTable2.GetString(643431661)
+        ctl.ActionButton2.Text = StringTable2.GetString(643431650)
         ctl.OptionGroup8.Text = StringTable2.GetString(643431633)
         ' The same sharing holds in this variant: ActionButton5, 6 and 8 share 643474705, while
-        ' ActionButton3, 7, 9 and ReportOption20 share 643431650.
+        ' ActionButton3, 7, 9 and ActionButton2 share 643431650.
         ctl.ActionButton5.Text = StringTable2.GetString(643474705)
         ctl.ActionButton3.Text = StringTable2.GetString(643431650)
         ctl.OptionGroup9.Text = StringTable2.GetString(643431618)

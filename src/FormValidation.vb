@@ -9,24 +9,24 @@ Module FormValidation
 			' Returns True while the stored state is active, with the group box locked; otherwise
 			' returns False, unlocks it and buffers the state message.
 			If FormDataStore.State.IsValid Then
-				.ThirdLabel.Visible = True
-				.ClearButton.Visible = True
-				.GetButton5.Visible = True
+				.Label4.Visible = True
+				.Button3.Visible = True
+				.Button5.Visible = True
 				.InfoLabel.Visible = True
-				.GetGroupBox1.Enabled = False
+				.GroupBox1.Enabled = False
 				Utilities2.ResetMainForm()
 				ApplyDisplayState = True
 
-				.ThirdLabel.Visible = False
-				.ClearButton.Visible = False
+				.Label4.Visible = False
+				.Button3.Visible = False
 				.InfoLabel.Visible = False
 			Else
-				.ThirdLabel.Visible = False
-				.ClearButton.Visible = False
-				.GetButton5.Visible = False
-				.GetButton6.Visible = False
+				.Label4.Visible = False
+				.Button3.Visible = False
+				.Button5.Visible = False
+				.Button6.Visible = False
 				.InfoLabel.Visible = False
-				.GetGroupBox1.Enabled = True
+				.GroupBox1.Enabled = True
 				Utilities2.ShowReadyState()
 				ApplyDisplayState = False
 				FormValidation.StoreError(StringResources.CalculationStateMessage(FormTextLoader.StepCounter))
@@ -51,175 +51,175 @@ Module FormValidation
 
 		With mainForm
 
-			If .ChangedTextBox.Text <> String.Empty Then
+			If .TextBox17.Text <> String.Empty Then
 				missingCount = missingCount - 1
-				.ChangedTextBox.BackColor = Color.LightYellow
+				.TextBox17.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .FourthLabel.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label5.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
 				' Silent mode only suppresses the red marking; the message is still buffered and
 				' filled fields still turn light yellow.
-				If silent = False Then .ChangedTextBox.BackColor = Color.Red
+				If silent = False Then .TextBox17.BackColor = Color.Red
 			End If
 
-			If .ThirdTextBox.Text <> String.Empty Then
+			If .TextBox18.Text <> String.Empty Then
 				missingCount = missingCount - 1
-				.ThirdTextBox.BackColor = Color.LightYellow
+				.TextBox18.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .FifthLabel.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
-				If silent = False Then .ThirdTextBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label10.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
+				If silent = False Then .TextBox18.BackColor = Color.Red
 			End If
 
-			If .GetTextBox04.Text <> String.Empty Then
+			If .TextBox4.Text <> String.Empty Then
 				missingCount = missingCount - 1
-				.GetTextBox04.BackColor = Color.LightYellow
+				.TextBox4.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel07.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
-				If silent = False Then .GetTextBox04.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label7.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
+				If silent = False Then .TextBox4.BackColor = Color.Red
 			End If
 
-			If .GetTextBox03.Text <> String.Empty Then
+			If .TextBox3.Text <> String.Empty Then
 				missingCount = missingCount - 1
-				.GetTextBox03.BackColor = Color.LightYellow
+				.TextBox3.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel05.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
-				If silent = False Then .GetTextBox03.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label5.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
+				If silent = False Then .TextBox3.BackColor = Color.Red
 			End If
 
-			If .GetTextBox6.Text <> String.Empty Then
+			If .TextBox6.Text <> String.Empty Then
 				missingCount = missingCount - 1
-				.GetTextBox6.BackColor = Color.LightYellow
+				.TextBox6.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel4.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
-				If silent = False Then .GetTextBox6.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label4.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
+				If silent = False Then .TextBox6.BackColor = Color.Red
 			End If
 
-			If .GetTextBox5.Text <> String.Empty Then
+			If .TextBox5.Text <> String.Empty Then
 				missingCount = missingCount - 1
-				.GetTextBox5.BackColor = Color.LightYellow
+				.TextBox5.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel22.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
-				If silent = False Then .GetTextBox5.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .label22.Text & StringTable2.GetString(643501423) & StringResources.EmptyFieldMessage(FormTextLoader.StepCounter))
+				If silent = False Then .TextBox5.BackColor = Color.Red
 			End If
 
-			If .SecondComboBox.SelectedIndex > -1 Then
+			If .ComboBox1.SelectedIndex > -1 Then
 				missingCount = missingCount - 1
-				.SecondComboBox.BackColor = Color.LightYellow
+				.ComboBox1.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .SixthLabel.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
-				If silent = False Then .SecondComboBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label1009.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
+				If silent = False Then .ComboBox1.BackColor = Color.Red
 			End If
 
-			If .FirstComboBox.SelectedIndex > -1 Then
+			If .ComboBox2.SelectedIndex > -1 Then
 				missingCount = missingCount - 1
-				.FirstComboBox.BackColor = Color.LightYellow
+				.ComboBox2.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .SixthLabel.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
-				If silent = False Then .FirstComboBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label1009.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
+				If silent = False Then .ComboBox2.BackColor = Color.Red
 			End If
 
-			If .FifthComboBox.SelectedIndex > -1 Then
+			If .ComboBox3.SelectedIndex > -1 Then
 				missingCount = missingCount - 1
-				.FifthComboBox.BackColor = Color.LightYellow
+				.ComboBox3.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .ThirteenthLabel.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
-				If silent = False Then .FifthComboBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label14.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
+				If silent = False Then .ComboBox3.BackColor = Color.Red
 			End If
 
-			If .SixthComboBox.SelectedIndex > -1 Then
+			If .ComboBox4.SelectedIndex > -1 Then
 				missingCount = missingCount - 1
-				.SixthComboBox.BackColor = Color.LightYellow
+				.ComboBox4.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .ThirteenthLabel.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
-				If silent = False Then .SixthComboBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label14.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
+				If silent = False Then .ComboBox4.BackColor = Color.Red
 			End If
 
-			If .ThirdComboBox.SelectedIndex > -1 Then
+			If .ComboBox5.SelectedIndex > -1 Then
 				missingCount = missingCount - 1
-				.ThirdComboBox.BackColor = Color.LightYellow
+				.ComboBox5.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .SeventhLabel.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
-				If silent = False Then .ThirdComboBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label1006.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
+				If silent = False Then .ComboBox5.BackColor = Color.Red
 			End If
 
-			If .FourthComboBox.SelectedIndex > -1 Then
+			If .ComboBox6.SelectedIndex > -1 Then
 				missingCount = missingCount - 1
-				.FourthComboBox.BackColor = Color.LightYellow
+				.ComboBox6.BackColor = Color.LightYellow
 			Else
-				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .SeventhLabel.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
-				If silent = False Then .FourthComboBox.BackColor = Color.Red
+				Call FormValidation.StoreError(StringResources.SelectionFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label1006.Text & StringTable2.GetString(643501423) & StringResources.NoSelectionMessage(FormTextLoader.StepCounter))
+				If silent = False Then .ComboBox6.BackColor = Color.Red
 			End If
 
 			' Failed numeric checks store a message but leave the field colour as set by the empty
 			' check above; an entry such as "abc" stays light yellow.
-			If IsNumeric(.ChangedTextBox.Text) Then
+			If IsNumeric(.TextBox17.Text) Then
 				' The text is converted to a number for this comparison, so "0" passes and "-1"
 				' fails.
-				If .ChangedTextBox.Text >= 0 Then
+				If .TextBox17.Text >= 0 Then
 					invalidCount = invalidCount - 1
 				Else
-					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .FourthLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label5.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 				End If
 			Else
-				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .FourthLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label5.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 			End If
 
-			If IsNumeric(.ThirdTextBox.Text) Then
-				If .ThirdTextBox.Text >= 0 Then
+			If IsNumeric(.TextBox18.Text) Then
+				If .TextBox18.Text >= 0 Then
 					invalidCount = invalidCount - 1
 				Else
-					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .FifthLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label10.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 				End If
 			Else
-				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .FifthLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label10.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 			End If
 
-			If IsNumeric(.GetTextBox04.Text) Then
-				If .GetTextBox04.Text >= 0 Then
+			If IsNumeric(.TextBox4.Text) Then
+				If .TextBox4.Text >= 0 Then
 					invalidCount = invalidCount - 1
 				Else
-					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel07.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label7.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 				End If
 			Else
-				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel07.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label7.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 			End If
 
-			If IsNumeric(.GetTextBox03.Text) Then
-				If .GetTextBox03.Text >= 0 Then
+			If IsNumeric(.TextBox3.Text) Then
+				If .TextBox3.Text >= 0 Then
 					invalidCount = invalidCount - 1
 				Else
-					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel05.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label5.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 				End If
 			Else
-				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel05.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label5.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 			End If
-			If IsNumeric(.GetTextBox6.Text) Then
+			If IsNumeric(.TextBox6.Text) Then
 				' This field may be negative, but only above -100, so -100 itself is rejected.
-				If .GetTextBox6.Text > -100 Then
+				If .TextBox6.Text > -100 Then
 					invalidCount = invalidCount - 1
 				Else
-					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel4.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+					Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label4.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 				End If
 			Else
-				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetLabel4.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.InputFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label4.Text & StringTable2.GetString(643501423) & StringResources.InvalidNumberMessage(FormTextLoader.StepCounter))
 			End If
 
 			' The second combo box may not sit at a higher index than the first. When both are
 			' unselected, -1 <= -1 passes here, and the missing count blocks the run instead.
-			If .SecondComboBox.SelectedIndex <= .FirstComboBox.SelectedIndex Then
+			If .ComboBox1.SelectedIndex <= .ComboBox2.SelectedIndex Then
 				invalidCount = invalidCount - 1
 			Else
-				Call FormValidation.StoreMessage(StringResources.RangeFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .SixthLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidRangeMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.RangeFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label1009.Text & StringTable2.GetString(643501423) & StringResources.InvalidRangeMessage(FormTextLoader.StepCounter))
 			End If
-			If .FifthComboBox.SelectedIndex <= .SixthComboBox.SelectedIndex Then
+			If .ComboBox3.SelectedIndex <= .ComboBox4.SelectedIndex Then
 				invalidCount = invalidCount - 1
 			Else
-				Call FormValidation.StoreMessage(StringResources.RangeFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .ThirteenthLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidRangeMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.RangeFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label14.Text & StringTable2.GetString(643501423) & StringResources.InvalidRangeMessage(FormTextLoader.StepCounter))
 			End If
 
-			If .ThirdComboBox.SelectedIndex <= .FourthComboBox.SelectedIndex Then
+			If .ComboBox5.SelectedIndex <= .ComboBox6.SelectedIndex Then
 				invalidCount = invalidCount - 1
 			Else
-				Call FormValidation.StoreMessage(StringResources.RangeFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .SeventhLabel.Text & StringTable2.GetString(643501423) & StringResources.InvalidRangeMessage(FormTextLoader.StepCounter))
+				Call FormValidation.StoreMessage(StringResources.RangeFieldPrefix(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label1006.Text & StringTable2.GetString(643501423) & StringResources.InvalidRangeMessage(FormTextLoader.StepCounter))
 			End If
 
 			' The ticked box adds one more required entry, which is cleared only by a non-empty
@@ -265,8 +265,8 @@ Module FormValidation
 
 		If MLastgangimport._loadIndex > 0 Then
 			missingCount = missingCount - 1
-			mainForm.SeventeenthLabel.Visible = True
-			mainForm.NextButton.Visible = True
+			mainForm.Label8.Visible = True
+			mainForm.Button24.Visible = True
 		Else
 			Call FormValidation.StoreError(StringTable2.GetString(643482478))
 		End If
@@ -294,18 +294,18 @@ Module FormValidation
 		Dim missingCount As Integer
 		missingCount = missingCount + 1
 
-		If mainForm.FilterTextBox.Text <> String.Empty Then
-			If IsNumeric(mainForm.FilterTextBox.Text) Then
+		If mainForm.TextBox33.Text <> String.Empty Then
+			If IsNumeric(mainForm.TextBox33.Text) Then
 				missingCount = missingCount - 1
 			End If
 		End If
 
 		' This radio button adds a second required entry, which only a non-empty numeric value in
 		' the linked text box clears.
-		If mainForm.GetRadioButton03.Checked = True Then
+		If mainForm.RadioButton3.Checked = True Then
 			missingCount = missingCount + 1
-			If mainForm.GetTextBox012.Text <> String.Empty Then
-				If IsNumeric(mainForm.GetTextBox012.Text) Then
+			If mainForm.TextBox12.Text <> String.Empty Then
+				If IsNumeric(mainForm.TextBox12.Text) Then
 					missingCount = missingCount - 1
 				End If
 			End If
@@ -315,7 +315,7 @@ Module FormValidation
 		missingCount = missingCount + 1
 		' Passes when at least one of the six checkboxes is ticked or the first parameter set
 		' already has its option set.
-		If Not mainForm.GetCheckBox05.Checked And Not mainForm.GetCheckBox04.Checked And Not mainForm.GetCheckBox03.Checked And Not mainForm.GetCheckBox02.Checked And Not mainForm.GetCheckBox022.Checked And Not mainForm.GetCheckBox012.Checked And Not FormDataStore.Parameters(0).EnablePumpF Then
+		If Not mainForm.CheckBox5.Checked And Not mainForm.checkBox4.Checked And Not mainForm.CheckBox3.Checked And Not mainForm.CheckBox2.Checked And Not mainForm.checkBox22.Checked And Not mainForm.checkBox12.Checked And Not FormDataStore.Parameters(0).EnablePumpF Then
 			Call FormValidation.StoreError(StringResources.NoOptionMessage(FormTextLoader.StepCounter))
 		Else
 			missingCount = missingCount - 1
@@ -341,7 +341,7 @@ Module FormValidation
 		Dim missingCount As Integer = 1
 
 		' Passes only when the detail list view is enabled.
-		If mainForm.GetDetailListView.Enabled Then missingCount = missingCount - 1 Else Call FormValidation.StoreError(StringResources.ListEnabledMessage(FormTextLoader.StepCounter))
+		If mainForm.DetailListView.Enabled Then missingCount = missingCount - 1 Else Call FormValidation.StoreError(StringResources.ListEnabledMessage(FormTextLoader.StepCounter))
 
 		If invalidCount <> 0 Or missingCount <> 0 Then
 			Utilities2.ShowReadyState()

@@ -111,14 +111,14 @@ Partial Public Class Hauptform
     Private Sub ApplyFilterChecks(sender As Object, e As System.EventArgs)
         ' The first chart argument is the negation of the invert box. The chart redraws only while
         ' that box is enabled.
-        If GetInvertCheckBox.Enabled Then ChartRenderer.ConfigureLineChart(Not GetInvertCheckBox.Checked, GetOptionCheckBox.Checked, GetCheckBox4.Checked, GetFirstCheckBox.Checked, GetChart)
+        If ChkSimpleView.Enabled Then ChartRenderer.ConfigureLineChart(Not ChkSimpleView.Checked, OptionCheckBox.Checked, checkBox4.Checked, FirstCheckBox.Checked, Chart1)
     End Sub
 
     Private Sub UpdateToggleText(sender As Object, e As System.EventArgs)
-        If GetRadioButton1.Checked Then
-            GetRadioButton1.Text = StringResources.StringTable069(FormTextLoader.StepCounter)
+        If RadioButton1.Checked Then
+            RadioButton1.Text = StringResources.StringTable069(FormTextLoader.StepCounter)
         Else
-            GetRadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
+            RadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
         End If
     End Sub
 
@@ -128,48 +128,48 @@ Partial Public Class Hauptform
     ''' UpdateToggleText.
     ''' </summary>
     Private Sub RefreshWithControlsLocked(sender As Object, e As System.EventArgs)
-        GetButton32.Enabled = False
-        GetButton22.Enabled = False
-        GetRadioButton1.Visible = True
-        GetRadioButton1.Checked = False
-        GetCalculationControl.Enabled = False
-        GetRadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
+        button32.Enabled = False
+        Button22.Enabled = False
+        RadioButton1.Visible = True
+        RadioButton1.Checked = False
+        CalculationControl.Enabled = False
+        RadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
         ' This handler differs from RefreshWithoutFlag only in the first argument, True.
         PlantAnalysis.RunCalculation(True, False)
-        GetButton32.Enabled = True
-        GetButton22.Enabled = True
-        GetRadioButton1.Visible = False
-        GetCalculationControl.Enabled = True
+        button32.Enabled = True
+        Button22.Enabled = True
+        RadioButton1.Visible = False
+        CalculationControl.Enabled = True
     End Sub
 
     Private Sub RefreshWithoutFlag(sender As Object, e As System.EventArgs)
-        GetButton32.Enabled = False
-        GetButton22.Enabled = False
-        GetRadioButton1.Visible = True
-        GetRadioButton1.Checked = False
-        GetCalculationControl.Enabled = False
-        GetRadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
+        button32.Enabled = False
+        Button22.Enabled = False
+        RadioButton1.Visible = True
+        RadioButton1.Checked = False
+        CalculationControl.Enabled = False
+        RadioButton1.Text = StringResources.StringTable070(FormTextLoader.StepCounter)
         PlantAnalysis.RunCalculation(False, False)
-        GetButton32.Enabled = True
-        GetButton22.Enabled = True
-        GetRadioButton1.Visible = False
-        GetCalculationControl.Enabled = True
+        button32.Enabled = True
+        Button22.Enabled = True
+        RadioButton1.Visible = False
+        CalculationControl.Enabled = True
     End Sub
 
 #Region "Haupttaskleiste"
 
     Private Sub SortListByColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
         ' Sorting is skipped for an empty list.
-        If GetSelectionListView.Items.Count > 0 Then PlantAnalysis.SortByColumn(e.Column, False)
+        If SelectionListView.Items.Count > 0 Then PlantAnalysis.SortByColumn(e.Column, False)
     End Sub
 
     Private Sub OpenSelectedItemDialog(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         ' The first column's text is the index into HeatPumps, and CInt fails if it is not an
         ' integer. Unlike OpenSelectedItemDialogIfAny, this handler has no selection check.
-        PlantAnalysis._savedCount = CInt(GetSelectionListView.SelectedItems(0).SubItems(0).Text)
+        PlantAnalysis._savedCount = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
         ' The annual balance is simulated before the details are filled. The dialog then opens
         ' modally.
-        PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not GetInvertCheckBox.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
+        PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
         BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
         ApplicationHost.GetForms().DetailsForm.ShowDialog()
     End Sub
@@ -181,29 +181,29 @@ Partial Public Class Hauptform
     Private Sub SelectPreviousPage(sender As Object, e As System.EventArgs)
         ' Navigation is relative to ModeCode, not to the tab control's current index. Setting
         ' SelectedIndex raises Selecting, so ValidateTabSelection can still refuse the change.
-        GetMainTabControl.SelectedIndex = Utilities2.ModeCode - 1
+        TabControl1.SelectedIndex = Utilities2.ModeCode - 1
     End Sub
 
     Private Sub SelectNextPage(sender As Object, e As System.EventArgs)
-        GetMainTabControl.SelectedIndex = Utilities2.ModeCode + 1
+        TabControl1.SelectedIndex = Utilities2.ModeCode + 1
     End Sub
 
     Private Sub FilterNumericInput(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
         ' Validation sees the text before this keystroke. Replacing the key with Chr(0) drops it.
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), ChangedTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox17.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub RestoreDefaultTextIfEmpty1(sender As Object, e As System.EventArgs)
         ' Clearing the field restores the default text, so the field is never left empty.
-        If ChangedTextBox.Text = String.Empty Then ChangedTextBox.Text = StringTable2.GetString(643547201)
+        If TextBox17.Text = String.Empty Then TextBox17.Text = StringTable2.GetString(643547201)
     End Sub
 
     Private Sub FilterTextInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), ThirdTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox18.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub RestoreDefaultTextIfEmpty2(sender As Object, e As System.EventArgs)
-        If ThirdTextBox.Text = String.Empty Then ThirdTextBox.Text = StringTable2.GetString(643547201)
+        If TextBox18.Text = String.Empty Then TextBox18.Text = StringTable2.GetString(643547201)
     End Sub
 
     Private Sub HandleNoOpEvent2(sender As Object, e As System.EventArgs)
@@ -234,66 +234,66 @@ Partial Public Class Hauptform
         Cursor.Current = Cursors.WaitCursor
         ' VB's Or does not short-circuit, so ChangeStep runs for the target tab even when
         ' ControlBox is hidden. The tab change is cancelled if either check fails.
-        If Not Me.ControlBox Or Not ViewStateManager.ChangeStep(GetMainTabControl.SelectedIndex) Then e.Cancel = True
+        If Not Me.ControlBox Or Not ViewStateManager.ChangeStep(TabControl1.SelectedIndex) Then e.Cancel = True
         Cursor.Current = Cursors.Arrow
     End Sub
 
     Private Sub ToggleFirstSectionFields(sender As Object, e As System.EventArgs)
         ' While the box is checked, both combos are forced to their first entry and locked.
         ' Unchecking re-enables them but keeps that entry.
-        If GetCheckBox32.Checked Then
-            SecondComboBox.SelectedIndex = 0
-            SecondComboBox.Enabled = False
-            FirstComboBox.SelectedIndex = 0
-            FirstComboBox.Enabled = False
+        If CheckBox32.Checked Then
+            ComboBox1.SelectedIndex = 0
+            ComboBox1.Enabled = False
+            ComboBox2.SelectedIndex = 0
+            ComboBox2.Enabled = False
         Else
-            SecondComboBox.Enabled = True
-            FirstComboBox.Enabled = True
+            ComboBox1.Enabled = True
+            ComboBox2.Enabled = True
         End If
     End Sub
 
     Private Sub ToggleSecondSectionFields(sender As Object, e As System.EventArgs)
-        If GetCheckBox2.Checked Then
-            FifthComboBox.SelectedIndex = 0
-            FifthComboBox.Enabled = False
-            SixthComboBox.SelectedIndex = 0
-            SixthComboBox.Enabled = False
+        If CheckBox2.Checked Then
+            ComboBox3.SelectedIndex = 0
+            ComboBox3.Enabled = False
+            ComboBox4.SelectedIndex = 0
+            ComboBox4.Enabled = False
         Else
-            FifthComboBox.Enabled = True
-            SixthComboBox.Enabled = True
+            ComboBox3.Enabled = True
+            ComboBox4.Enabled = True
         End If
     End Sub
 
     Private Sub ToggleThirdSectionFields(sender As Object, e As System.EventArgs)
-        If GetCheckBox1.Checked Then
-            ThirdComboBox.SelectedIndex = 0
-            ThirdComboBox.Enabled = False
-            FourthComboBox.SelectedIndex = 0
-            FourthComboBox.Enabled = False
+        If CheckBox1.Checked Then
+            ComboBox5.SelectedIndex = 0
+            ComboBox5.Enabled = False
+            ComboBox6.SelectedIndex = 0
+            ComboBox6.Enabled = False
         Else
-            ThirdComboBox.Enabled = True
-            FourthComboBox.Enabled = True
+            ComboBox5.Enabled = True
+            ComboBox6.Enabled = True
         End If
     End Sub
 
     Private Sub FocusSelectedListItems(sender As Object, e As System.EventArgs)
-        ResultsList.FullRowSelect = True
+        ListView1.FullRowSelect = True
         ' HideSelection False keeps the selection highlighted after the list loses focus.
-        ResultsList.HideSelection = False
-        If ResultsList.SelectedIndices.Count > 0 Then
-            For Each it As System.Windows.Forms.ListViewItem In ResultsList.SelectedItems
+        ListView1.HideSelection = False
+        If ListView1.SelectedIndices.Count > 0 Then
+            For Each it As System.Windows.Forms.ListViewItem In ListView1.SelectedItems
                 it.Focused = True
             Next it
             ' The button is enabled only while at least one row is selected.
-            GetButton7.Enabled = True
+            Button7.Enabled = True
         Else
-            GetButton7.Enabled = False
+            Button7.Enabled = False
         End If
     End Sub
 
     Private Sub OnListSelectionChanged(sender As Object, e As System.EventArgs)
         ' Every selection change that leaves a row selected opens the edit dialog.
-        If ResultsList.SelectedItems.Count > 0 Then PriceTable.ShowEditDialog()
+        If ListView1.SelectedItems.Count > 0 Then PriceTable.ShowEditDialog()
     End Sub
 
     Private Sub HandleNoOpEvent8(sender As Object, e As System.EventArgs)
@@ -301,42 +301,42 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub FilterTextInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetTextBox5.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox5.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub FilterTextInputWithSelection(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
         ' CByte throws OverflowException once the caret is past position 255, so this field must
         ' stay within that length.
-        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetTextBox6.Text, CByte(GetTextBox6.SelectionStart)) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), TextBox6.Text, CByte(TextBox6.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub ResetEmptyTextBox1(sender As Object, e As System.EventArgs)
-        If GetTextBox6.Text = String.Empty Then GetTextBox6.Text = StringTable2.GetString(643547201)
+        If TextBox6.Text = String.Empty Then TextBox6.Text = StringTable2.GetString(643547201)
     End Sub
 
     Private Sub ResetEmptyTextBox2(sender As Object, e As System.EventArgs)
-        If GetTextBox5.Text = String.Empty Then GetTextBox5.Text = StringTable2.GetString(643547201)
+        If TextBox5.Text = String.Empty Then TextBox5.Text = StringTable2.GetString(643547201)
     End Sub
 
     Private Sub FocusSelectedListItemsAndEnable(sender As Object, e As System.EventArgs)
-        GetSelectionListView.FullRowSelect = True
-        GetSelectionListView.HideSelection = False
-        If GetSelectionListView.SelectedIndices.Count > 0 Then
-            For Each it As System.Windows.Forms.ListViewItem In GetSelectionListView.SelectedItems
+        SelectionListView.FullRowSelect = True
+        SelectionListView.HideSelection = False
+        If SelectionListView.SelectedIndices.Count > 0 Then
+            For Each it As System.Windows.Forms.ListViewItem In SelectionListView.SelectedItems
                 it.Focused = True
             Next it
-            GetConfirmButton.Enabled = True
-            HelpButton.Enabled = True
+            ConfirmButton.Enabled = True
+            Button23.Enabled = True
         Else
-            GetConfirmButton.Enabled = False
-            HelpButton.Enabled = False
+            ConfirmButton.Enabled = False
+            Button23.Enabled = False
         End If
     End Sub
 
     Private Sub OpenSelectedItemDialogIfAny(sender As Object, e As System.EventArgs)
-        If GetSelectionListView.SelectedItems.Count > 0 Then
-            PlantAnalysis._savedCount = CInt(GetSelectionListView.SelectedItems(0).SubItems(0).Text)
-            PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not GetInvertCheckBox.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
+        If SelectionListView.SelectedItems.Count > 0 Then
+            PlantAnalysis._savedCount = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
+            PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
             BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
             ApplicationHost.GetForms().DetailsForm.ShowDialog()
         End If
@@ -359,7 +359,7 @@ Partial Public Class Hauptform
 
     Private Sub RefreshOnItemChecked(sender As Object, e As ItemCheckedEventArgs)
         ' Check changes made while the list is disabled do not trigger a recalculation.
-        If GetListView2.Enabled Then
+        If listView2.Enabled Then
             PlantAnalysis.ReadCheckedItems()
             PlantAnalysis.RunCalculation(False, True)
             AnlagenView.RefreshUnberechnetColumn()
@@ -367,26 +367,26 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub UpdateVisibilityOnCheck1(sender As Object, e As System.EventArgs)
-        If GetOptionCheckBox.Enabled Then
+        If OptionCheckBox.Enabled Then
             ' The invert box is hidden when none of the three series boxes is checked. The chart
             ' still redraws with the current values.
-            If Not GetOptionCheckBox.Checked And Not GetCheckBox4.Checked And Not GetFirstCheckBox.Checked Then
-                GetInvertCheckBox.Visible = False
+            If Not OptionCheckBox.Checked And Not checkBox4.Checked And Not FirstCheckBox.Checked Then
+                ChkSimpleView.Visible = False
             Else
-                GetInvertCheckBox.Visible = True
+                ChkSimpleView.Visible = True
             End If
-            ChartRenderer.ConfigureLineChart(Not GetInvertCheckBox.Checked, GetOptionCheckBox.Checked, GetCheckBox4.Checked, GetFirstCheckBox.Checked, GetChart)
+            ChartRenderer.ConfigureLineChart(Not ChkSimpleView.Checked, OptionCheckBox.Checked, checkBox4.Checked, FirstCheckBox.Checked, Chart1)
         End If
     End Sub
 
     Private Sub UpdateVisibilityOnCheck2(sender As Object, e As System.EventArgs)
-        If GetCheckBox4.Enabled Then
-            If Not GetOptionCheckBox.Checked And Not GetCheckBox4.Checked And Not GetFirstCheckBox.Checked Then
-                GetInvertCheckBox.Visible = False
+        If checkBox4.Enabled Then
+            If Not OptionCheckBox.Checked And Not checkBox4.Checked And Not FirstCheckBox.Checked Then
+                ChkSimpleView.Visible = False
             Else
-                GetInvertCheckBox.Visible = True
+                ChkSimpleView.Visible = True
             End If
-            ChartRenderer.ConfigureLineChart(Not GetInvertCheckBox.Checked, GetOptionCheckBox.Checked, GetCheckBox4.Checked, GetFirstCheckBox.Checked, GetChart)
+            ChartRenderer.ConfigureLineChart(Not ChkSimpleView.Checked, OptionCheckBox.Checked, checkBox4.Checked, FirstCheckBox.Checked, Chart1)
         End If
     End Sub
 
@@ -396,12 +396,12 @@ Partial Public Class Hauptform
 
     Private Sub FilterTextInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
         ' The same 255-character caret limit applies here because of CByte.
-        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetDescriptionTextBox.Text, CByte(GetDescriptionTextBox.SelectionStart)) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), DescriptionTextBox.Text, CByte(DescriptionTextBox.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub FilterTextInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
         ' The same 255-character caret limit applies here because of CByte.
-        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetNameTextBox2.Text, CByte(GetNameTextBox2.SelectionStart)) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), NameTextBox2.Text, CByte(NameTextBox2.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub SortListByDefaultColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
@@ -410,7 +410,7 @@ Partial Public Class Hauptform
 
     Private Sub RefreshOnItemChecked2(sender As Object, e As ItemCheckedEventArgs)
         ' Check changes made while the list is disabled do not trigger a recalculation.
-        If GetListView1.Enabled Then
+        If ListView1.Enabled Then
             ManufacturerList.StoreCheckedItems()
             PlantAnalysis.RunCalculation(False, True)
             AnlagenView.RefreshUnberechnetColumn()
@@ -428,17 +428,17 @@ Partial Public Class Hauptform
     Private Sub BeginSelectionEdit(sender As Object, e As System.EventArgs)
         Utilities2.SetFormStatus(True, False, String.Empty)
         ' Without a selection, CurrentId keeps its previous value.
-        If GetDetailListView.SelectedItems.Count > 0 Then PlantRecordStore.CurrentId = CLng(GetDetailListView.SelectedItems(0).Text)
+        If DetailListView.SelectedItems.Count > 0 Then PlantRecordStore.CurrentId = CLng(DetailListView.SelectedItems(0).Text)
         PlantRecordStore.RowCount = 3
         ' One selected entry is deleted directly. Several go through the confirmation in
         ' MaintenanceSheet. With none selected, nothing is deleted, but the list is still
         ' reloaded.
-        If GetDetailListView.SelectedIndices.Count = 1 Then
+        If DetailListView.SelectedIndices.Count = 1 Then
             PlantRecordStore.DeleteEntry(CInt(PlantRecordStore.CurrentId), True)
-        ElseIf GetDetailListView.SelectedIndices.Count > 1 Then
+        ElseIf DetailListView.SelectedIndices.Count > 1 Then
             MaintenanceSheet.ConfirmAndProcessSelected()
         End If
-        PlantRecordStore.LoadEntries(GetEntryComboBox.SelectedIndex)
+        PlantRecordStore.LoadEntries(EntryComboBox.SelectedIndex)
         PlantRecordStore.RefreshListView()
         Utilities2.ResetMainForm()
     End Sub
@@ -448,8 +448,8 @@ Partial Public Class Hauptform
         ' validation leaves the edit state in place.
         If PlantRecordStore.ValidateAndSave(PlantRecordStore.RowCount) Then
             Utilities2.ResetMainForm()
-            GetAddButton.Enabled = True
-            GetEntryComboBox.Enabled = True
+            AddButton.Enabled = True
+            EntryComboBox.Enabled = True
         End If
     End Sub
 
@@ -460,24 +460,24 @@ Partial Public Class Hauptform
         PlantRecordStore.ClearForm()
         PlantRecordStore.ShowListPanel()
         Utilities2.ResetMainForm()
-        GetAddButton.Enabled = True
-        GetEntryComboBox.Enabled = True
+        AddButton.Enabled = True
+        EntryComboBox.Enabled = True
     End Sub
 
     Private Sub FilterTextInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetHostTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), HostTextBox.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub FilterTextInput7(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetPortTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), PortTextBox.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub FilterTextInput8(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetFilterTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox33.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub FilterTextInput9(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetSearchTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox27.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub FilterAsciiInput1(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
@@ -501,7 +501,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub FilterTextInput10(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetNotesTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox21.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub HandleNoOpEvent13(sender As Object, e As System.EventArgs)
@@ -509,7 +509,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub SyncEnabledWithCheckbox(sender As Object, e As System.EventArgs)
-        GetPanel2.Enabled = GetFirstRadioButton.Checked
+        Panel2.Enabled = FirstRadioButton.Checked
     End Sub
 
     Private Sub FilterAsciiInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
@@ -517,7 +517,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub FilterTextInput11(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), SearchTextBox.Text) Then e.KeyChar = Nothing
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox27.Text) Then e.KeyChar = Nothing
     End Sub
 
     Private Sub ApplyActionOne(sender As Object, e As System.EventArgs)

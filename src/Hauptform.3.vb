@@ -7,10 +7,10 @@ Partial Public Class Hauptform
         ' open the pump editor. Does nothing while PlantAnalysis is calculating or when no row
         ' is selected.
         If Not PlantAnalysis._calculating Then
-            If GetSelectionListView().SelectedItems.Count > 0 Then
+            If SelectionListView().SelectedItems.Count > 0 Then
                 ' The first column holds the plant index into MWP_Anlagen.HeatPumps. CInt
                 ' throws if that text is not a number.
-                temp = CInt(GetSelectionListView().SelectedItems(0).SubItems(0).Text)
+                temp = CInt(SelectionListView().SelectedItems(0).SubItems(0).Text)
 
                 ' A projektnummer of -1 adds the plant as a new heat pump. Any other value
                 ' appends a copy of the pump at nummerinwpeu and reapplies the grid filters.
@@ -24,7 +24,7 @@ Partial Public Class Hauptform
                 If MsgBox(StringResources.StringTable215(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Text) = MsgBoxResult.Yes Then
                     ' Tab indexes are zero-based, so ModeCode is used as a one-based tab
                     ' number.
-                    GetMainTabControl().SelectedIndex = Utilities2.ModeCode - 1
+                    TabControl1().SelectedIndex = Utilities2.ModeCode - 1
                     ' PumpCount is read after the add or copy above, so it already includes
                     ' the new entry.
                     CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CALDEFEN_Waermepumpe.PumpCount, False)
@@ -36,7 +36,7 @@ Partial Public Class Hauptform
     Private Sub FilterKeyPressForFirstBox(sender As Object, e As KeyPressEventArgs)
         ' KeyPress fires before the character reaches the box, so the check sees the text as
         ' it was before this key.
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetNumberTextBox().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), NumberTextBox().Text) Then
             e.KeyChar = ControlChars.NullChar    'unterdrückt Eingabe
         End If
     End Sub
@@ -64,25 +64,25 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub FilterKeyPressForSearchBox(sender As Object, e As KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetValueTextBox().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), ValueTextBox().Text) Then
             e.KeyChar = ControlChars.NullChar    'unterdrückt Eingabe
         End If
     End Sub
 
     Private Sub SyncSliderValues(sender As Object, e As EventArgs)
         ' While the checkbox is cleared, the second picker is kept equal to the first one.
-        If Not EnabledCheckBox().Checked Then
-            DatePicker().Value = GetDatePicker().Value
+        If Not CheckBox6().Checked Then
+            DateTimePicker2().Value = dateTimePicker1().Value
         End If
 
         ' Only the first parameter set receives the new start date.
-        FormDataStore.Parameters(0).StartDate = GetDatePicker().Value
+        FormDataStore.Parameters(0).StartDate = dateTimePicker1().Value
         FormDataStore.SelectYearItem()
-        FormDataStore.UpdateControlsForYear(GetDatePicker().Value)
+        FormDataStore.UpdateControlsForYear(dateTimePicker1().Value)
     End Sub
 
     Private Sub FilterKeyPressForAmountBox(sender As Object, e As KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), AmountTextBox().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox30().Text) Then
             e.KeyChar = ControlChars.NullChar    'unterdrückt Eingabe
         End If
     End Sub
@@ -109,25 +109,25 @@ Partial Public Class Hauptform
     Private Sub UpdateButtonStates(sender As Object, e As EventArgs)
         ' Browse and Copy work on any selection. Edit and Delete need exactly one selected
         ' row. All four are disabled when nothing is selected.
-        If GetDetailListView().SelectedItems.Count > 0 Then
-            GetBrowseButton().Enabled = True
-            GetEditButton().Enabled = True
-            GetDeleteButton().Enabled = True
-            GetCopyButton().Enabled = True
-            If GetDetailListView().SelectedIndices.Count > 1 Then
-                GetBrowseButton().Enabled = True
-                GetEditButton().Enabled = False
-                GetDeleteButton().Enabled = False
+        If DetailListView().SelectedItems.Count > 0 Then
+            Button20().Enabled = True
+            EditButton().Enabled = True
+            DeleteButton().Enabled = True
+            CopyButton().Enabled = True
+            If DetailListView().SelectedIndices.Count > 1 Then
+                Button20().Enabled = True
+                EditButton().Enabled = False
+                DeleteButton().Enabled = False
             Else
-                GetBrowseButton().Enabled = True
-                GetEditButton().Enabled = True
-                GetDeleteButton().Enabled = True
+                Button20().Enabled = True
+                EditButton().Enabled = True
+                DeleteButton().Enabled = True
             End If
         Else
-            GetBrowseButton().Enabled = False
-            GetEditButton().Enabled = False
-            GetDeleteButton().Enabled = False
-            GetCopyButton().Enabled = False
+            Button20().Enabled = False
+            EditButton().Enabled = False
+            DeleteButton().Enabled = False
+            CopyButton().Enabled = False
         End If
     End Sub
 
@@ -138,11 +138,11 @@ Partial Public Class Hauptform
     Private Sub SyncListEnabledState(sender As Object, e As EventArgs)
         ' These are two separate checks, not an If/Else. The second one reads Enabled again
         ' after ResetMainForm, so both calls run if the reset disables the list.
-        If GetDetailListView().Enabled Then
+        If DetailListView().Enabled Then
             Utilities2.ResetMainForm()
         End If
 
-        If Not GetDetailListView().Enabled Then
+        If Not DetailListView().Enabled Then
             Utilities2.SetFormStatus(True, True, String.Empty)
         End If
     End Sub
@@ -153,58 +153,58 @@ Partial Public Class Hauptform
     Private Sub FillEmptyFieldDefault1(sender As Object, e As EventArgs)
         ' An empty field gets the shared default text, so it is never left blank after this
         ' handler. The same default is used by all FillEmptyFieldDefault handlers.
-        If GetDescriptionTextBox().Text = "" Then
-            GetDescriptionTextBox().Text = StringTable2.GetString(643547201)
+        If DescriptionTextBox().Text = "" Then
+            DescriptionTextBox().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault2(sender As Object, e As EventArgs)
-        If GetNameTextBox2().Text = "" Then
-            GetNameTextBox2().Text = StringTable2.GetString(643547201)
+        If NameTextBox2().Text = "" Then
+            NameTextBox2().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault3(sender As Object, e As EventArgs)
-        If EmailTextBox().Text = "" Then
-            EmailTextBox().Text = StringTable2.GetString(643547201)
+        If TextBox31().Text = "" Then
+            TextBox31().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault4(sender As Object, e As EventArgs)
-        If GetNumberTextBox().Text = "" Then
-            GetNumberTextBox().Text = StringTable2.GetString(643547201)
+        If NumberTextBox().Text = "" Then
+            NumberTextBox().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault5(sender As Object, e As EventArgs)
-        If GetPasswordTextBox().Text = "" Then
-            GetPasswordTextBox().Text = StringTable2.GetString(643547201)
+        If PasswordTextBox().Text = "" Then
+            PasswordTextBox().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault6(sender As Object, e As EventArgs)
-        If InputTextBox().Text = "" Then
-            InputTextBox().Text = StringTable2.GetString(643547201)
+        If TextBox26().Text = "" Then
+            TextBox26().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault7(sender As Object, e As EventArgs)
-        If SearchTextBox().Text = "" Then
-            SearchTextBox().Text = StringTable2.GetString(643547201)
+        If TextBox27().Text = "" Then
+            TextBox27().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FilterKeyPressAtCaret(sender As Object, e As KeyPressEventArgs)
         ' The caret position is passed as a Byte, so CByte raises an OverflowException once
         ' the caret is past position 255.
-        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), FilterTextBox().Text, CByte(FilterTextBox().SelectionStart)) Then
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), TextBox33().Text, CByte(TextBox33().SelectionStart)) Then
             e.KeyChar = ControlChars.NullChar    'unterdrückt Eingabe
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault8(sender As Object, e As EventArgs)
-        If FilterTextBox().Text = "" Then
-            FilterTextBox().Text = StringTable2.GetString(643547201)
+        If TextBox33().Text = "" Then
+            TextBox33().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
@@ -216,7 +216,7 @@ Partial Public Class Hauptform
 
     Private Sub OpenListTwoSelected(sender As Object, e As EventArgs)
         ' Requires a selection. SelectedIndices(0) throws when the list has no selected row.
-        MaintenanceListModule.ShowMaintenanceDialog(2, False, GetMaintenanceListView2().SelectedIndices(0) + 1)
+        MaintenanceListModule.ShowMaintenanceDialog(2, False, MaintenanceListView2().SelectedIndices(0) + 1)
     End Sub
 
     Private Sub AddNewEntryToListThree(sender As Object, e As EventArgs)
@@ -224,35 +224,35 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenListThreeSelected(sender As Object, e As EventArgs)
-        MaintenanceListModule.ShowMaintenanceDialog(3, False, GetMaintenanceListView3().SelectedIndices(0) + 1)
+        MaintenanceListModule.ShowMaintenanceDialog(3, False, MaintenanceListView3().SelectedIndices(0) + 1)
     End Sub
 
     Private Sub OpenListTwoByKey(sender As Object, e As EventArgs)
         ' The key of the hour item is in the fifth column. Its text must parse as a Long, and
         ' a row must be selected.
-        MaintenanceListModule.RemoveHourItem(CLng(GetMaintenanceListView2().SelectedItems(0).SubItems(4).Text))
+        MaintenanceListModule.RemoveHourItem(CLng(MaintenanceListView2().SelectedItems(0).SubItems(4).Text))
     End Sub
 
     Private Sub EnableListTwoButtons(sender As Object, e As EventArgs)
         ' This handler only enables the buttons. Nothing here disables them again when the
         ' selection becomes empty.
-        If GetMaintenanceListView2().SelectedItems.Count > 0 Then
-            GetMaintenanceButton2().Enabled = True
-            GetButton09().Enabled = True
+        If MaintenanceListView2().SelectedItems.Count > 0 Then
+            MaintenanceButton2().Enabled = True
+            Button9().Enabled = True
         End If
     End Sub
 
     Private Sub EnableListThreeButtons(sender As Object, e As EventArgs)
-        If GetMaintenanceListView3().SelectedItems.Count > 0 Then
-            GetButton03().Enabled = True
-            GetButton022().Enabled = True
+        If MaintenanceListView3().SelectedItems.Count > 0 Then
+            Button3().Enabled = True
+            Button22().Enabled = True
         End If
     End Sub
 
     Private Sub EnableListFourButtons(sender As Object, e As EventArgs)
-        If ItemListView().SelectedItems.Count > 0 Then
-            GetButton04().Enabled = True
-            GetButton05().Enabled = True
+        If ListView10().SelectedItems.Count > 0 Then
+            Button4().Enabled = True
+            Button5().Enabled = True
         End If
     End Sub
 
@@ -261,8 +261,8 @@ Partial Public Class Hauptform
 
     Private Sub OpenListTwoOnMouse(sender As Object, e As MouseEventArgs)
         ' The selection check keeps a click on empty space from indexing an empty selection.
-        If GetMaintenanceListView2().SelectedItems.Count > 0 Then
-            MaintenanceListModule.ShowMaintenanceDialog(2, False, GetMaintenanceListView2().SelectedIndices(0) + 1)
+        If MaintenanceListView2().SelectedItems.Count > 0 Then
+            MaintenanceListModule.ShowMaintenanceDialog(2, False, MaintenanceListView2().SelectedIndices(0) + 1)
         End If
     End Sub
 
@@ -270,8 +270,8 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenListThreeOnMouse(sender As Object, e As MouseEventArgs)
-        If GetMaintenanceListView3().SelectedItems.Count > 0 Then
-            MaintenanceListModule.ShowMaintenanceDialog(3, False, GetMaintenanceListView3().SelectedIndices(0) + 1)
+        If MaintenanceListView3().SelectedItems.Count > 0 Then
+            MaintenanceListModule.ShowMaintenanceDialog(3, False, MaintenanceListView3().SelectedIndices(0) + 1)
         End If
     End Sub
 
@@ -279,18 +279,18 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenListOneOnMouse(sender As Object, e As MouseEventArgs)
-        If ItemListView().SelectedItems.Count > 0 Then
-            MaintenanceListModule.ShowMaintenanceDialog(1, False, ItemListView().SelectedIndices(0) + 1)
+        If ListView10().SelectedItems.Count > 0 Then
+            MaintenanceListModule.ShowMaintenanceDialog(1, False, ListView10().SelectedIndices(0) + 1)
         End If
     End Sub
 
     Private Sub OpenListOneByKey(sender As Object, e As EventArgs)
         ' The key of the cost item is in the third column. Its text must parse as a Long.
-        MaintenanceListModule.RemoveCostItem(CLng(ItemListView().SelectedItems(0).SubItems(2).Text))
+        MaintenanceListModule.RemoveCostItem(CLng(ListView10().SelectedItems(0).SubItems(2).Text))
     End Sub
 
     Private Sub OpenListOneSelected(sender As Object, e As EventArgs)
-        MaintenanceListModule.ShowMaintenanceDialog(1, False, ItemListView().SelectedIndices(0) + 1)
+        MaintenanceListModule.ShowMaintenanceDialog(1, False, ListView10().SelectedIndices(0) + 1)
     End Sub
 
     Private Sub AddNewEntryToListOne(sender As Object, e As EventArgs)
@@ -298,11 +298,11 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub EnableListFiveButtons(sender As Object, e As EventArgs)
-        If GetListView01().SelectedItems.Count > 0 Then
-            GetButton10().Enabled = True
-            GetButton112().Enabled = True
-            GetButton12().Enabled = True
-            GetButton14().Enabled = True
+        If ListView1().SelectedItems.Count > 0 Then
+            button10().Enabled = True
+            Button112().Enabled = True
+            Button12().Enabled = True
+            button14().Enabled = True
         End If
     End Sub
 
@@ -311,15 +311,15 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenListFiveSelected(sender As Object, e As EventArgs)
-        If GetListView01().SelectedItems.Count > 0 Then
+        If ListView1().SelectedItems.Count > 0 Then
             ' The first column holds the profile id.
-            ProfileStore.SelectProfile(CInt(GetListView01().SelectedItems(0).Text), True, False)
+            ProfileStore.SelectProfile(CInt(ListView1().SelectedItems(0).Text), True, False)
         End If
     End Sub
 
     Private Sub OpenListFiveOnMouse(sender As Object, e As MouseEventArgs)
-        If GetListView01().SelectedItems.Count > 0 Then
-            ProfileStore.SelectProfile(CInt(GetListView01().SelectedItems(0).Text), True, False)
+        If ListView1().SelectedItems.Count > 0 Then
+            ProfileStore.SelectProfile(CInt(ListView1().SelectedItems(0).Text), True, False)
         End If
     End Sub
 
@@ -331,16 +331,16 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub UpdateListFiveItem(sender As Object, e As EventArgs)
-        If GetListView01().SelectedItems.Count > 0 Then
+        If ListView1().SelectedItems.Count > 0 Then
             ' Passes the id from the first column and the text of the third column, the same
             ' values used by the detail dialog and the export.
-            ProfileStore.DeleteRecord(CInt(GetListView01().SelectedItems(0).Text), GetListView01().SelectedItems(0).SubItems(2).Text)
+            ProfileStore.DeleteRecord(CInt(ListView1().SelectedItems(0).Text), ListView1().SelectedItems(0).SubItems(2).Text)
         End If
     End Sub
 
     Private Sub ApplyListFiveEntry(sender As Object, e As EventArgs)
-        If GetListView01().SelectedItems.Count > 0 Then
-            DetailDialogs.ShowDetailDialog(CInt(GetListView01().SelectedItems(0).Text), GetListView01().SelectedItems(0).SubItems(2).Text, GetListView01().SelectedItems(0).SubItems(3).Text)
+        If ListView1().SelectedItems.Count > 0 Then
+            DetailDialogs.ShowDetailDialog(CInt(ListView1().SelectedItems(0).Text), ListView1().SelectedItems(0).SubItems(2).Text, ListView1().SelectedItems(0).SubItems(3).Text)
         End If
     End Sub
 
@@ -384,27 +384,27 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ResetSelectionAndInform(sender As Object, e As EventArgs)
-        GetMainTabControl().SelectedIndex = 0
+        TabControl1().SelectedIndex = 0
         MsgBox(StringResources.StringTable076(FormTextLoader.StepCounter), MsgBoxStyle.Information, Text)
     End Sub
 
     Private Sub SaveSnapshotToBitmap(sender As Object, e As EventArgs)
         ' The file part is appended directly to the application directory, with no separator
         ' added in between.
-        GetResultChart().SaveImage(My.Application.Info.DirectoryPath & StringTable2.GetString(643501336), System.Drawing.Imaging.ImageFormat.Bmp)
+        Chart1().SaveImage(My.Application.Info.DirectoryPath & StringTable2.GetString(643501336), System.Drawing.Imaging.ImageFormat.Bmp)
     End Sub
 
     Private Sub ToggleFormatFields(sender As Object, e As EventArgs)
         ' Category 0 fixes the amount to 100 and the limit to 10000000 and locks both boxes.
         ' Other categories unlock the boxes but keep whatever text they hold.
-        If CategoryComboBox().SelectedIndex = 0 Then
-            AmountTextBox().Text = Format(100, StringTable2.GetString(643501319))
-            AmountTextBox().Enabled = False
-            GetLimitTextBox().Text = Format(10000000, StringTable2.GetString(643530951))
-            GetLimitTextBox().Enabled = False
+        If ComboBox9().SelectedIndex = 0 Then
+            TextBox30().Text = Format(100, StringTable2.GetString(643501319))
+            TextBox30().Enabled = False
+            LimitTextBox().Text = Format(10000000, StringTable2.GetString(643530951))
+            LimitTextBox().Enabled = False
         Else
-            AmountTextBox().Enabled = True
-            GetLimitTextBox().Enabled = True
+            TextBox30().Enabled = True
+            LimitTextBox().Enabled = True
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Partial Public Class Hauptform
     Private Sub LoadItemDetails(sender As Object, e As EventArgs)
         ' Requires a selected row. The id comes from the first column and the name from the
         ' third.
-        DatabaseExport.ExportTableToFile(CInt(GetListView01().SelectedItems(0).Text), GetListView01().SelectedItems(0).SubItems(2).Text)
+        DatabaseExport.ExportTableToFile(CInt(ListView1().SelectedItems(0).Text), ListView1().SelectedItems(0).SubItems(2).Text)
     End Sub
 
     Private Sub ClearDetailsOne(sender As Object, e As EventArgs)
@@ -439,30 +439,30 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ShowItemInfo(sender As Object, e As EventArgs)
-        If GetUpdateListView().SelectedItems.Count > 0 Then
+        If UpdateListView().SelectedItems.Count > 0 Then
             ' The id of the update entry is in the fourth column.
-            DatabaseUpdater.ShowDetailDialog(CInt(GetUpdateListView().SelectedItems(0).SubItems(3).Text))
+            DatabaseUpdater.ShowDetailDialog(CInt(UpdateListView().SelectedItems(0).SubItems(3).Text))
         End If
     End Sub
 
     Private Sub ShowItemInfoOnActivate(sender As Object, e As EventArgs)
-        If GetUpdateListView().SelectedItems.Count > 0 Then
-            DatabaseUpdater.ShowDetailDialog(CInt(GetUpdateListView().SelectedItems(0).SubItems(3).Text))
+        If UpdateListView().SelectedItems.Count > 0 Then
+            DatabaseUpdater.ShowDetailDialog(CInt(UpdateListView().SelectedItems(0).SubItems(3).Text))
         End If
     End Sub
 
     Private Sub FocusSelectedItems(sender As Object, e As EventArgs)
-        GetUpdateListView().FullRowSelect = True
-        GetUpdateListView().HideSelection = False
-        If GetUpdateListView().SelectedIndices.Count > 0 Then
+        UpdateListView().FullRowSelect = True
+        UpdateListView().HideSelection = False
+        If UpdateListView().SelectedIndices.Count > 0 Then
             ' Only one ListView item can be focused, so with several rows selected the last
             ' one in the loop keeps the focus.
-            For Each item As ListViewItem In GetUpdateListView().SelectedItems
+            For Each item As ListViewItem In UpdateListView().SelectedItems
                 item.Focused = True
             Next
-            GetUpdateButton().Enabled = True
+            UpdateButton().Enabled = True
         Else
-            GetUpdateButton().Enabled = False
+            UpdateButton().Enabled = False
         End If
     End Sub
 
@@ -472,11 +472,11 @@ Partial Public Class Hauptform
     Private Sub ShowScaledValue(sender As Object, e As EventArgs)
         ' / is floating-point division, so a track value of 37 is shown as 3.7 before
         ' formatting.
-        GetLabel032().Text = Format(GetTrackBar01().Value / 10, StringTable2.GetString(643515915))
+        label32().Text = Format(trackBar1().Value / 10, StringTable2.GetString(643515915))
     End Sub
 
     Private Sub ResetTrackValue(sender As Object, e As EventArgs)
-        GetTrackBar01().Value = 0
+        trackBar1().Value = 0
     End Sub
 
     Private Sub OpenReportOne(sender As Object, e As EventArgs)
@@ -494,66 +494,66 @@ Partial Public Class Hauptform
     Private Sub DisableAllOptionsForModeOne(sender As Object, e As EventArgs)
         ' Each mode handler acts only when its own radio button is checked, so a call for the
         ' button being cleared changes nothing. Mode one disables every option control.
-        If GetOptionRadioButton1().Checked Then
-            GetOptionControl1().Enabled = False
-            GetNumberTextBox().Enabled = False
-            GetButton4().Enabled = False
-            GetOptionControl2().Enabled = False
-            GetOverrideCheckBox().Enabled = False
-            GetOverrideTextBox().Enabled = False
-            GetOptionControl3().Enabled = False
-            GetOptionControl4().Enabled = False
-            GetCheckBox01().Enabled = False
-            GetAutoSaveCheckBox().Enabled = False
-            GetShowHiddenCheckBox().Enabled = False
-            GetPanel02().Enabled = False
-            GetPanel1().Enabled = False
-            GetOptionControl5().Enabled = False
+        If OptionRadioButton1().Checked Then
+            OptionControl1().Enabled = False
+            NumberTextBox().Enabled = False
+            Button4().Enabled = False
+            OptionControl2().Enabled = False
+            OverrideCheckBox().Enabled = False
+            OverrideTextBox().Enabled = False
+            OptionControl3().Enabled = False
+            OptionControl4().Enabled = False
+            CheckBox1().Enabled = False
+            AutoSaveCheckBox().Enabled = False
+            ShowHiddenCheckBox().Enabled = False
+            Panel2().Enabled = False
+            panel1().Enabled = False
+            OptionControl5().Enabled = False
         End If
     End Sub
 
     Private Sub EnableModeTwoOptions(sender As Object, e As EventArgs)
         ' Mode two enables only the number box, Button4 and Panel1.
-        If GetOptionRadioButton2().Checked Then
-            GetOptionControl1().Enabled = False
-            GetNumberTextBox().Enabled = True
-            GetButton4().Enabled = True
-            GetOptionControl2().Enabled = False
-            GetOverrideCheckBox().Enabled = False
-            GetOverrideTextBox().Enabled = False
-            GetOptionControl3().Enabled = False
-            GetOptionControl4().Enabled = False
-            GetCheckBox01().Enabled = False
-            GetAutoSaveCheckBox().Enabled = False
-            GetShowHiddenCheckBox().Enabled = False
-            GetPanel02().Enabled = False
-            GetPanel1().Enabled = True
-            GetOptionControl5().Enabled = False
+        If OptionRadioButton2().Checked Then
+            OptionControl1().Enabled = False
+            NumberTextBox().Enabled = True
+            Button4().Enabled = True
+            OptionControl2().Enabled = False
+            OverrideCheckBox().Enabled = False
+            OverrideTextBox().Enabled = False
+            OptionControl3().Enabled = False
+            OptionControl4().Enabled = False
+            CheckBox1().Enabled = False
+            AutoSaveCheckBox().Enabled = False
+            ShowHiddenCheckBox().Enabled = False
+            Panel2().Enabled = False
+            panel1().Enabled = True
+            OptionControl5().Enabled = False
         End If
     End Sub
 
     Private Sub EnableModeOneOptions(sender As Object, e As EventArgs)
         ' This mode is the reverse of mode two: everything except the number box, Button4 and
         ' Panel1 is enabled.
-        If GetOptionRadioButton3().Checked Then
-            GetOptionControl1().Enabled = True
-            GetNumberTextBox().Enabled = False
-            GetButton4().Enabled = False
-            GetOptionControl2().Enabled = True
-            GetOverrideCheckBox().Enabled = True
-            GetOverrideTextBox().Enabled = True
-            GetOptionControl3().Enabled = True
-            GetOptionControl4().Enabled = True
-            GetCheckBox01().Enabled = True
-            GetAutoSaveCheckBox().Enabled = True
-            GetShowHiddenCheckBox().Enabled = True
-            GetPanel02().Enabled = True
-            GetPanel1().Enabled = False
-            GetOptionControl5().Enabled = True
+        If OptionRadioButton3().Checked Then
+            OptionControl1().Enabled = True
+            NumberTextBox().Enabled = False
+            Button4().Enabled = False
+            OptionControl2().Enabled = True
+            OverrideCheckBox().Enabled = True
+            OverrideTextBox().Enabled = True
+            OptionControl3().Enabled = True
+            OptionControl4().Enabled = True
+            CheckBox1().Enabled = True
+            AutoSaveCheckBox().Enabled = True
+            ShowHiddenCheckBox().Enabled = True
+            Panel2().Enabled = True
+            panel1().Enabled = False
+            OptionControl5().Enabled = True
         End If
         ' Runs on every call, whether or not the radio button is checked, and after the
         ' enabled states have been set.
-        FormDataStore.UpdateControlsForYear(GetDatePicker().Value)
+        FormDataStore.UpdateControlsForYear(dateTimePicker1().Value)
     End Sub
 
     Private Sub ShowViewSettings(sender As Object, e As EventArgs)
@@ -562,7 +562,7 @@ Partial Public Class Hauptform
 
     Private Sub SortByComboSelection(sender As Object, e As EventArgs)
         ' Entries are reloaded in the chosen sort order before the list view is redrawn.
-        PlantRecordStore.LoadEntries(GetSortComboBox().SelectedIndex)
+        PlantRecordStore.LoadEntries(SortComboBox().SelectedIndex)
         PlantRecordStore.RefreshListView()
     End Sub
 
@@ -575,31 +575,31 @@ Partial Public Class Hauptform
 
     Private Sub SyncOptionalPanelVisibility(sender As Object, e As EventArgs)
         ' The label and the combo box are shown only while the checkbox is checked.
-        GetFirstLabel().Visible = GetSecondCheckBox().Checked
-        GetFirstComboBox().Visible = GetSecondCheckBox().Checked
+        Label3().Visible = SecondCheckBox().Checked
+        ComboBox2().Visible = SecondCheckBox().Checked
     End Sub
 
     Private Sub SyncDependentEnabled(sender As Object, e As EventArgs)
         ' The override value can be typed only while the override checkbox is cleared.
-        GetOverrideTextBox().Enabled = Not GetOverrideCheckBox().Checked
+        OverrideTextBox().Enabled = Not OverrideCheckBox().Checked
     End Sub
 
     Private Sub FilterKeyPressForDecimalBox(sender As Object, e As KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetLimitTextBox().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), LimitTextBox().Text) Then
             e.KeyChar = ControlChars.NullChar    'unterdrückt Eingabe
         End If
     End Sub
 
     Private Sub FillEmptyFieldDefault9(sender As Object, e As EventArgs)
-        If GetLimitTextBox().Text = "" Then
-            GetLimitTextBox().Text = StringTable2.GetString(643547201)
+        If LimitTextBox().Text = "" Then
+            LimitTextBox().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub ShowRowOperationPrompt(sender As Object, e As EventArgs)
         ' Needs more than one selected row. With a single row or no row selected, only the
         ' information message is shown.
-        If GetDetailListView().SelectedIndices.Count > 1 Then
+        If DetailListView().SelectedIndices.Count > 1 Then
             MaintenanceSheet.FillDetailsView(False)
         Else
             MsgBox(StringResources.StringTable077(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & StringResources.StringTable078(FormTextLoader.StepCounter) & StringTable2.GetString(643533007) & StringResources.StringTable079(FormTextLoader.StepCounter), MsgBoxStyle.Information, Text)
@@ -611,19 +611,19 @@ Partial Public Class Hauptform
 
     Private Sub ReloadOnModeFive(sender As Object, e As EventArgs)
         ' Recalculates only while the sixth tab (index 5) is active.
-        If GetMainTabControl().SelectedIndex = 5 Then
+        If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
     Private Sub ReloadOnModeFiveAlt(sender As Object, e As EventArgs)
-        If GetMainTabControl().SelectedIndex = 5 Then
+        If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
     Private Sub ReloadOnModeFiveThird(sender As Object, e As EventArgs)
-        If GetMainTabControl().SelectedIndex = 5 Then
+        If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
@@ -647,8 +647,8 @@ Partial Public Class Hauptform
     Private Sub ShowIconStyleZero(sender As Object, e As EventArgs)
         ' Each Show handler acts only for a checked item. It sets the picture and stores the
         ' style number, 0 to 3.
-        If GetMenuItem03().Checked Then
-            GetIconPictureBox().Image = AppResources.GetBitmap46()
+        If MenuItem03().Checked Then
+            PictureBox2().Image = AppResources.GetBitmap46()
             DatabaseSettings.Settings.SelectedOption = 0
         End If
     End Sub
@@ -656,16 +656,16 @@ Partial Public Class Hauptform
     Private Sub SelectIconStyleZero(sender As Object, e As EventArgs)
         ' Makes style zero the only checked item of the three. Unlike styles one and two, it
         ' leaves MenuItem08, MenuItem09 and the status item unchanged.
-        If Not GetMenuItem03().Checked Then
-            GetIconStyleMenuItem1().Checked = False
-            GetIconStyleMenuItem2().Checked = False
-            GetMenuItem03().Checked = True
+        If Not MenuItem03().Checked Then
+            DeutschToolStripMenuItem().Checked = False
+            EnglischToolStripMenuItem().Checked = False
+            MenuItem03().Checked = True
         End If
     End Sub
 
     Private Sub ShowIconStyleOne(sender As Object, e As EventArgs)
-        If GetIconStyleMenuItem1().Checked Then
-            GetIconPictureBox().Image = AppResources.GetBitmap34()
+        If DeutschToolStripMenuItem().Checked Then
+            PictureBox2().Image = AppResources.GetBitmap34()
             DatabaseSettings.Settings.SelectedOption = 1
         End If
     End Sub
@@ -673,37 +673,37 @@ Partial Public Class Hauptform
     Private Sub SelectIconStyleOne(sender As Object, e As EventArgs)
         ' Makes style one the only checked style and also clears MenuItem08, MenuItem09 and
         ' the status item.
-        If Not GetIconStyleMenuItem1().Checked Then
-            GetIconStyleMenuItem2().Checked = False
-            GetMenuItem03().Checked = False
-            GetIconStyleMenuItem1().Checked = True
-            GetMenuItem08().Checked = False
-            GetMenuItem09().Checked = False
-            GetStatusMenuItem().Checked = False
+        If Not DeutschToolStripMenuItem().Checked Then
+            EnglischToolStripMenuItem().Checked = False
+            MenuItem03().Checked = False
+            DeutschToolStripMenuItem().Checked = True
+            polnischToolStripMenuItem().Checked = False
+            frenchToolStripMenuItem().Checked = False
+            tschechischToolStripMenuItem().Checked = False
         End If
     End Sub
 
     Private Sub ShowIconStyleTwo(sender As Object, e As EventArgs)
-        If GetIconStyleMenuItem2().Checked Then
-            GetIconPictureBox().Image = AppResources.GetBitmap76()
+        If EnglischToolStripMenuItem().Checked Then
+            PictureBox2().Image = AppResources.GetBitmap76()
             DatabaseSettings.Settings.SelectedOption = 2
         End If
     End Sub
 
     Private Sub SelectIconStyleTwo(sender As Object, e As EventArgs)
-        If Not GetIconStyleMenuItem2().Checked Then
-            GetMenuItem03().Checked = False
-            GetIconStyleMenuItem1().Checked = False
-            GetIconStyleMenuItem2().Checked = True
-            GetMenuItem08().Checked = False
-            GetMenuItem09().Checked = False
-            GetStatusMenuItem().Checked = False
+        If Not EnglischToolStripMenuItem().Checked Then
+            MenuItem03().Checked = False
+            DeutschToolStripMenuItem().Checked = False
+            EnglischToolStripMenuItem().Checked = True
+            polnischToolStripMenuItem().Checked = False
+            frenchToolStripMenuItem().Checked = False
+            tschechischToolStripMenuItem().Checked = False
         End If
     End Sub
 
     Private Sub ShowIconStyleThree(sender As Object, e As EventArgs)
-        If GetMenuItem08().Checked Then
-            GetIconPictureBox().Image = AppResources.GetBitmap65()
+        If polnischToolStripMenuItem().Checked Then
+            PictureBox2().Image = AppResources.GetBitmap65()
             DatabaseSettings.Settings.SelectedOption = 3
         End If
     End Sub

@@ -6,21 +6,21 @@ Partial Public Class Hauptform
         ' new item in the group has to be added to every SelectMode handler of this group. The
         ' guard leaves an already checked item alone, so clicking it again never leaves the group
         ' with nothing checked.
-        If Not GetMenuItem08().Checked Then
-            GetMenuItem03().Checked = False
-            GetMenuItem04().Checked = False
-            GetMenuItem05().Checked = False
-            GetMenuItem08().Checked = True
-            GetMenuItem09().Checked = False
-            GetStatusMenuItem().Checked = False
+        If Not polnischToolStripMenuItem().Checked Then
+            MenuItem03().Checked = False
+            DeutschToolStripMenuItem().Checked = False
+            EnglischToolStripMenuItem().Checked = False
+            polnischToolStripMenuItem().Checked = True
+            frenchToolStripMenuItem().Checked = False
+            tschechischToolStripMenuItem().Checked = False
         End If
     End Sub
 
     Private Sub EnableImageModeA(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' This only acts when the item ends up checked, so clearing MenuItem01 changes nothing
         ' here. DisableImageModeA then writes the picture and UseFirstImage for MenuItem02.
-        If GetMenuItem01().Checked Then
-            GetPictureBox1().Image = AppResources.GetBitmap02()
+        If MenuItem01().Checked Then
+            PictureBox1().Image = AppResources.GetBitmap02()
             DatabaseSettings.Settings.IsAlternate = True
         End If
     End Sub
@@ -28,23 +28,23 @@ Partial Public Class Hauptform
     Private Sub SelectModeTwo(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' MenuItem01 and MenuItem02 form a two-item exclusive pair. Checking one always clears the
         ' other.
-        If Not GetMenuItem01().Checked Then
-            GetMenuItem02().Checked = False
-            GetMenuItem01().Checked = True
+        If Not MenuItem01().Checked Then
+            MenuItem02().Checked = False
+            MenuItem01().Checked = True
         End If
     End Sub
 
     Private Sub DisableImageModeA(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetMenuItem02().Checked Then
-            GetPictureBox1().Image = AppResources.GetBitmap33()
+        If MenuItem02().Checked Then
+            PictureBox1().Image = AppResources.GetBitmap33()
             DatabaseSettings.Settings.IsAlternate = False
         End If
     End Sub
 
     Private Sub SelectModeThree(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not GetMenuItem02().Checked Then
-            GetMenuItem01().Checked = False
-            GetMenuItem02().Checked = True
+        If Not MenuItem02().Checked Then
+            MenuItem01().Checked = False
+            MenuItem02().Checked = True
         End If
     End Sub
 
@@ -52,18 +52,18 @@ Partial Public Class Hauptform
         ' Both states are recomputed from the radios' current values, so the result does not
         ' depend on which radio raised the event. SyncGroupEnabledB and SyncGroupEnabledC repeat
         ' the same two lines.
-        GetTextBox012().Enabled = GetRadioButton03().Checked
-        GetLinkLabel01().Enabled = GetRadioButton02().Checked
+        TextBox12().Enabled = RadioButton3().Checked
+        linkLabel1().Enabled = RadioButton2().Checked
     End Sub
 
     Private Sub SyncGroupEnabledB(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetTextBox012().Enabled = GetRadioButton03().Checked
-        GetLinkLabel01().Enabled = GetRadioButton02().Checked
+        TextBox12().Enabled = RadioButton3().Checked
+        linkLabel1().Enabled = RadioButton2().Checked
     End Sub
 
     Private Sub SyncGroupEnabledC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetTextBox012().Enabled = GetRadioButton03().Checked
-        GetLinkLabel01().Enabled = GetRadioButton02().Checked
+        TextBox12().Enabled = RadioButton3().Checked
+        linkLabel1().Enabled = RadioButton2().Checked
     End Sub
 
     Private Sub HandleLinkLabelNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
@@ -98,7 +98,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub SyncBoxEnabledFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetLinkLabel03().Enabled = GetCheckBox022().Checked
+        linkLabel3().Enabled = checkBox22().Checked
     End Sub
 
     Private Sub NoOpHandlerB(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -153,20 +153,20 @@ Partial Public Class Hauptform
     Private Sub EnableImageModeFour(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' ImageStyle 4 belongs to MenuItem09 and 5 to StatusMenuItem. Each handler writes its
         ' number only while its own item is checked.
-        If GetMenuItem09().Checked Then
-            GetPictureBox2().Image = AppResources.GetBitmap43()
+        If frenchToolStripMenuItem().Checked Then
+            PictureBox2().Image = AppResources.GetBitmap43()
             DatabaseSettings.Settings.SelectedOption = 4
         End If
     End Sub
 
     Private Sub SelectModeFour(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not GetMenuItem09().Checked Then
-            GetMenuItem03().Checked = False
-            GetMenuItem04().Checked = False
-            GetMenuItem05().Checked = False
-            GetMenuItem08().Checked = False
-            GetMenuItem09().Checked = True
-            GetStatusMenuItem().Checked = False
+        If Not frenchToolStripMenuItem().Checked Then
+            MenuItem03().Checked = False
+            DeutschToolStripMenuItem().Checked = False
+            EnglischToolStripMenuItem().Checked = False
+            polnischToolStripMenuItem().Checked = False
+            frenchToolStripMenuItem().Checked = True
+            tschechischToolStripMenuItem().Checked = False
         End If
     End Sub
 
@@ -181,7 +181,7 @@ Partial Public Class Hauptform
     Private Sub FilterKeyByValidatorA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' KeyPress fires before the character is inserted, so the validator sees the text as it
         ' was and the new key separately.
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetTextBox04().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox4().Text) Then
             ' Character 0 is not inserted by the text box, so a rejected key is dropped. The same
             ' two steps guard the other comma and signed fields below.
             e.KeyChar = ChrW(0)
@@ -191,20 +191,20 @@ Partial Public Class Hauptform
     Private Sub DefaultTextIfEmptyA(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' An emptied box gets the shared default text back instead of staying blank. Every numeric
         ' box in this part uses the same default.
-        If GetTextBox04().Text = "" Then
-            GetTextBox04().Text = StringTable2.GetString(643547201)
+        If TextBox4().Text = "" Then
+            TextBox4().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FilterKeyByValidatorB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetTextBox03().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox3().Text) Then
             e.KeyChar = ChrW(0)
         End If
     End Sub
 
     Private Sub DefaultTextIfEmptyB(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetTextBox03().Text = "" Then
-            GetTextBox03().Text = StringTable2.GetString(643547201)
+        If TextBox3().Text = "" Then
+            TextBox3().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
@@ -236,8 +236,8 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub DefaultTextIfEmptyC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetNotesTextBox().Text = "" Then
-            GetNotesTextBox().Text = StringTable2.GetString(643547201)
+        If TextBox21().Text = "" Then
+            TextBox21().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
@@ -261,26 +261,26 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub FilterKeyByValidatorC(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetSearchTextBox2().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), SearchTextBox2().Text) Then
             e.KeyChar = ChrW(0)
         End If
     End Sub
 
     Private Sub DefaultTextIfEmptyD(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetSearchTextBox2().Text = "" Then
-            GetSearchTextBox2().Text = StringTable2.GetString(643547201)
+        If SearchTextBox2().Text = "" Then
+            SearchTextBox2().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FilterKeyByValidatorD(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), GetZipTextBox().Text) Then
+        If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), ZipTextBox().Text) Then
             e.KeyChar = ChrW(0)
         End If
     End Sub
 
     Private Sub DefaultTextIfEmptyE(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetZipTextBox().Text = "" Then
-            GetZipTextBox().Text = StringTable2.GetString(643547201)
+        If ZipTextBox().Text = "" Then
+            ZipTextBox().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
@@ -300,7 +300,7 @@ Partial Public Class Hauptform
     Private Sub SetAokFlagFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The flag mirrors the menu check every time this runs, so both True and False are
         ' written.
-        ConfigManager.Config.ShowMessages = GetExportMenuItem().Checked
+        ConfigManager.Config.ShowMessages = aktiviertToolStripMenuItem().Checked
     End Sub
 
     Private Sub LoadConfigWithFlags(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -358,20 +358,20 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub EnableImageModeFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetStatusMenuItem().Checked Then
-            GetPictureBox2().Image = AppResources.GetBitmap72()
+        If tschechischToolStripMenuItem().Checked Then
+            PictureBox2().Image = AppResources.GetBitmap72()
             DatabaseSettings.Settings.SelectedOption = 5
         End If
     End Sub
 
     Private Sub SelectModeFive(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not GetStatusMenuItem().Checked Then
-            GetMenuItem03().Checked = False
-            GetMenuItem04().Checked = False
-            GetMenuItem05().Checked = False
-            GetMenuItem08().Checked = False
-            GetMenuItem09().Checked = False
-            GetStatusMenuItem().Checked = True
+        If Not tschechischToolStripMenuItem().Checked Then
+            MenuItem03().Checked = False
+            DeutschToolStripMenuItem().Checked = False
+            EnglischToolStripMenuItem().Checked = False
+            polnischToolStripMenuItem().Checked = False
+            frenchToolStripMenuItem().Checked = False
+            tschechischToolStripMenuItem().Checked = True
         End If
     End Sub
 
@@ -379,32 +379,32 @@ Partial Public Class Hauptform
         ' The link is marked visited only after Process.Start returns. If the start throws, the
         ' link stays unvisited.
         Process.Start(StringTable2.GetString(643501160))
-        GetSupportLinkLabel().LinkVisited = True
+        SupportLinkLabel().LinkVisited = True
     End Sub
 
     Private Sub FilterKeyByValidatorE(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
         ' The caret position must stay between 0 and 255. Further right, CByte throws an
         ' OverflowException before the validator runs.
-        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetTextBox1().Text, CByte(GetTextBox1().SelectionStart)) Then
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), TextBox1().Text, CByte(TextBox1().SelectionStart)) Then
             e.KeyChar = ChrW(0)
         End If
     End Sub
 
     Private Sub DefaultTextIfEmptyF(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetTextBox1().Text = "" Then
-            GetTextBox1().Text = StringTable2.GetString(643547201)
+        If TextBox1().Text = "" Then
+            TextBox1().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
     Private Sub FilterKeyByValidatorF(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
-        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), GetTextBox2().Text, CByte(GetTextBox2().SelectionStart)) Then
+        If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), TextBox2().Text, CByte(TextBox2().SelectionStart)) Then
             e.KeyChar = ChrW(0)
         End If
     End Sub
 
     Private Sub DefaultTextIfEmptyG(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetTextBox2().Text = "" Then
-            GetTextBox2().Text = StringTable2.GetString(643547201)
+        If TextBox2().Text = "" Then
+            TextBox2().Text = StringTable2.GetString(643547201)
         End If
     End Sub
 
@@ -415,75 +415,75 @@ Partial Public Class Hauptform
         ' Every storage call here adds 1 to the zero-based list position, and RowActionB passes 0
         ' on its own, so storage numbers are one-based. SelectedIndices(0) throws when no row is
         ' selected.
-        Dim index As Integer = GetListView12().SelectedIndices(0) + 1
+        Dim index As Integer = ListView12().SelectedIndices(0) + 1
         HeatStorageService.SwapStorageUnits(index, True)
         ' The row is reselected only after the refresh, so the selection is set on the list as it
         ' stands after the swap.
         HeatStorageService.RefreshStorageListView(True)
-        GetListView12().Select()
+        ListView12().Select()
         ' Items(index - 2) is the row just above the original selection, because index is
         ' one-based. For example, zero-based row 3 gives index 4 and reselects row 2. With row 0
         ' selected, the position would be -1 and throw. UpdateRowButtonStates disables Button52 in
         ' exactly that case.
-        GetListView12().Items(index - 2).Selected = True
+        ListView12().Items(index - 2).Selected = True
     End Sub
 
     Private Sub SelectPreviousRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim index As Integer = GetListView12().SelectedIndices(0) + 1
+        Dim index As Integer = ListView12().SelectedIndices(0) + 1
         HeatStorageService.SwapStorageUnits(index, False)
         HeatStorageService.RefreshStorageListView(True)
-        GetListView12().Select()
+        ListView12().Select()
         ' Items(index) is the row just below the original selection. For example, zero-based row 3
         ' gives index 4 and reselects row 4. On the last row this position is past the end and
         ' throws. UpdateRowButtonStates disables Button42 in exactly that case.
-        GetListView12().Items(index).Selected = True
+        ListView12().Items(index).Selected = True
     End Sub
 
     Private Sub HandleRowMouseDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         ' A mouse down with no selected row makes SelectedIndices(0) throw.
-        HeatStorageService.ShowStorageEditor(GetListView12().SelectedIndices(0) + 1)
+        HeatStorageService.ShowStorageEditor(ListView12().SelectedIndices(0) + 1)
     End Sub
 
     Private Sub UpdateRowButtonStates(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetListView12().SelectedItems.Count > 0 Then
-            GetButton2().Enabled = True
-            GetButton1().Enabled = True
+        If ListView12().SelectedItems.Count > 0 Then
+            Button2().Enabled = True
+            Button1().Enabled = True
             ' Button52 is enabled for any row after the first, and Button42 for any row before the
             ' last. For example, with 4 items and row 3 selected, 3 + 1 < 4 is False, so Button42
             ' is disabled.
-            If GetListView12().SelectedIndices(0) > 0 Then
-                GetButton52().Enabled = True
+            If ListView12().SelectedIndices(0) > 0 Then
+                button52().Enabled = True
             Else
-                GetButton52().Enabled = False
+                button52().Enabled = False
             End If
-            If GetListView12().SelectedIndices(0) + 1 < GetListView12().Items.Count Then
-                GetButton42().Enabled = True
+            If ListView12().SelectedIndices(0) + 1 < ListView12().Items.Count Then
+                Button42().Enabled = True
             Else
-                GetButton42().Enabled = False
+                Button42().Enabled = False
             End If
         Else
             ' With nothing selected, all four buttons are disabled together.
-            GetButton2().Enabled = False
-            GetButton1().Enabled = False
-            GetButton52().Enabled = False
-            GetButton42().Enabled = False
+            Button2().Enabled = False
+            Button1().Enabled = False
+            button52().Enabled = False
+            Button42().Enabled = False
         End If
     End Sub
 
     Private Sub RemoveSelectedRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' SelectedIndices(0) throws when no row is selected, so this needs a selection.
-        HeatStorageService.RemoveStorageUnit(GetListView12().SelectedIndices(0) + 1)
-        GetListView12().Select()
+        HeatStorageService.RemoveStorageUnit(ListView12().SelectedIndices(0) + 1)
+        ListView12().Select()
         ' Button2 and Button1 are disabled only once no storage units remain. Otherwise they keep
         ' their current state.
         If FormDataStore.Parameters(0).StorageCount = 0 Then
-            GetButton2().Enabled = False
-            GetButton1().Enabled = False
+            Button2().Enabled = False
+            Button1().Enabled = False
         End If
     End Sub
 
     Private Sub RowActionA(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        HeatStorageService.ShowStorageEditor(GetListView12().SelectedIndices(0) + 1)
+        HeatStorageService.ShowStorageEditor(ListView12().SelectedIndices(0) + 1)
     End Sub
 
     Private Sub RowActionB(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -494,36 +494,36 @@ Partial Public Class Hauptform
     Private Sub ApplyScheduleIfIndex5(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The calculation runs only while entry 5 is selected. Any other index leaves the results
         ' as they are.
-        If GetSelectionControl().SelectedIndex = 5 Then
+        If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
     Private Sub SinkSelectRowA(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetProfileGrid().SelectedRows.Count > 0 Then
+        If ProfileGrid().SelectedRows.Count > 0 Then
             ' The profile id comes from the first cell. There is no IsNumeric check here as in the
             ' plant grid, so that cell must hold a number.
-            MSenken.DeleteProfile(CInt(GetProfileGrid().SelectedRows(0).Cells(0).Value))
+            MSenken.DeleteProfile(CInt(ProfileGrid().SelectedRows(0).Cells(0).Value))
         End If
     End Sub
 
     Private Sub SinkSelectRowB(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetProfileGrid().SelectedRows.Count > 0 Then
-            MSenken.AddProfileCopy(CInt(GetProfileGrid().SelectedRows(0).Cells(0).Value))
+        If ProfileGrid().SelectedRows.Count > 0 Then
+            MSenken.AddProfileCopy(CInt(ProfileGrid().SelectedRows(0).Cells(0).Value))
         End If
     End Sub
 
     Private Sub SinkCellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        If GetProfileGrid().SelectedRows.Count > 0 Then
+        If ProfileGrid().SelectedRows.Count > 0 Then
             ' This opens the clicked row from e.RowIndex rather than SelectedRows(0). The count
             ' check only requires that some row is selected.
-            MSenken.ShowProfileDialog(CInt(GetProfileGrid().Rows(e.RowIndex).Cells(0).Value))
+            MSenken.ShowProfileDialog(CInt(ProfileGrid().Rows(e.RowIndex).Cells(0).Value))
         End If
     End Sub
 
     Private Sub SinkSelectRowC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetProfileGrid().SelectedRows.Count > 0 Then
-            MSenken.ShowProfileDialog(CInt(GetProfileGrid().SelectedRows(0).Cells(0).Value))
+        If ProfileGrid().SelectedRows.Count > 0 Then
+            MSenken.ShowProfileDialog(CInt(ProfileGrid().SelectedRows(0).Cells(0).Value))
         End If
     End Sub
 
@@ -537,16 +537,16 @@ Partial Public Class Hauptform
 
     Private Sub UpdateVisibilityFromChecks(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Nothing is updated while FirstCheckBox is disabled, not even the toggle's visibility.
-        If GetFirstCheckBox().Enabled Then
+        If FirstCheckBox().Enabled Then
             ' The toggle is shown only while at least one of the three boxes is checked. While
             ' hidden, its Checked value is still passed to the chart below.
-            If Not GetOptionCheckBox().Checked And Not GetCheckBox4().Checked And Not GetFirstCheckBox().Checked Then
-                GetToggleCheckBox().Visible = False
+            If Not OptionCheckBox().Checked And Not checkBox4().Checked And Not FirstCheckBox().Checked Then
+                ChkSimpleView().Visible = False
             Else
-                GetToggleCheckBox().Visible = True
+                ChkSimpleView().Visible = True
             End If
             ' The chart receives the inverse of the toggle's check state as its first argument.
-            ChartRenderer.ConfigureLineChart(Not GetToggleCheckBox().Checked, GetOptionCheckBox().Checked, GetCheckBox4().Checked, GetFirstCheckBox().Checked, GetChart1())
+            ChartRenderer.ConfigureLineChart(Not ChkSimpleView().Checked, OptionCheckBox().Checked, checkBox4().Checked, FirstCheckBox().Checked, Chart1())
         End If
     End Sub
 
@@ -563,33 +563,33 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ApplyScheduleIfIndex5B(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetSelectionControl().SelectedIndex = 5 Then
+        If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
     Private Sub ShowLoadProfileA(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetDataGridView3().SelectedRows.Count > 0 Then
+        If dataGridView3().SelectedRows.Count > 0 Then
             ' IsNumeric is False for an empty cell (Nothing or DBNull) and for non-numeric text.
             ' CInt below is therefore only reached with a convertible value.
-            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
-                CALDEFEN_Anlagen.RemovePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value), True)
+            If IsNumeric(dataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.RemovePlant(CInt(dataGridView3().SelectedRows(0).Cells(0).Value), True)
             End If
         End If
     End Sub
 
     Private Sub ShowLoadProfileB(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetDataGridView3().SelectedRows.Count > 0 Then
-            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
-                CALDEFEN_Anlagen.RecalculatePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value))
+        If dataGridView3().SelectedRows.Count > 0 Then
+            If IsNumeric(dataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.RecalculatePlant(CInt(dataGridView3().SelectedRows(0).Cells(0).Value))
             End If
         End If
     End Sub
 
     Private Sub ShowLoadProfileC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetDataGridView3().SelectedRows.Count > 0 Then
-            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
-                CALDEFEN_Anlagen.DuplicatePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value))
+        If dataGridView3().SelectedRows.Count > 0 Then
+            If IsNumeric(dataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.DuplicatePlant(CInt(dataGridView3().SelectedRows(0).Cells(0).Value))
             End If
         End If
     End Sub
@@ -598,9 +598,9 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ShowLoadProfileD(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        If GetDataGridView3().SelectedRows.Count > 0 Then
-            If IsNumeric(GetDataGridView3().SelectedRows(0).Cells(0).Value) Then
-                CALDEFEN_Anlagen.RecalculatePlant(CInt(GetDataGridView3().SelectedRows(0).Cells(0).Value))
+        If dataGridView3().SelectedRows.Count > 0 Then
+            If IsNumeric(dataGridView3().SelectedRows(0).Cells(0).Value) Then
+                CALDEFEN_Anlagen.RecalculatePlant(CInt(dataGridView3().SelectedRows(0).Cells(0).Value))
             End If
         End If
     End Sub
@@ -612,7 +612,7 @@ Partial Public Class Hauptform
     Private Sub OpenRecordA(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' SelectedRows(0) throws when GetThirdGrid has no selected row.
         ' OpenRecordOnCellDoubleClick checks for a selection first.
-        HeatPumpGridLoader.AddPlantAsHeatPump(CInt(GetThirdGrid().SelectedRows(0).Cells(0).Value), False, True)
+        HeatPumpGridLoader.AddPlantAsHeatPump(CInt(ThirdGrid().SelectedRows(0).Cells(0).Value), False, True)
     End Sub
 
     Private Sub SetRecordsFlagOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -620,8 +620,8 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenRecordOnCellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If GetThirdGrid().SelectedRows.Count > 0 Then
-            HeatPumpGridLoader.AddPlantAsHeatPump(CInt(GetThirdGrid().SelectedRows(0).Cells(0).Value), True, True)
+        If ThirdGrid().SelectedRows.Count > 0 Then
+            HeatPumpGridLoader.AddPlantAsHeatPump(CInt(ThirdGrid().SelectedRows(0).Cells(0).Value), True, True)
         End If
     End Sub
 
@@ -629,44 +629,44 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub RunHeatPumpA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If GridView().SelectedRows.Count > 0 Then
+        If DataGridView5().SelectedRows.Count > 0 Then
             ' GridView and GetSecondGrid open the same editor and differ only in the last
             ' argument: True here, False for GetSecondGrid.
-            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GridView().SelectedRows(0).Cells(0).Value), True)
+            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(DataGridView5().SelectedRows(0).Cells(0).Value), True)
         End If
     End Sub
 
     Private Sub RunHeatPumpB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If GetSecondGrid().SelectedRows.Count > 0 Then
-            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value), False)
+        If SecondGrid().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(SecondGrid().SelectedRows(0).Cells(0).Value), False)
         End If
     End Sub
 
     Private Sub RunHeatPumpAndRefreshC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetSecondGrid().SelectedRows.Count > 0 Then
+        If SecondGrid().SelectedRows.Count > 0 Then
             ' ApplyFilters runs only after a row was copied. With no selection, nothing is called.
-            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value), False)
+            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(SecondGrid().SelectedRows(0).Cells(0).Value), False)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
 
     Private Sub RunHeatPumpD(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GridView().SelectedRows.Count > 0 Then
-            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(GridView().SelectedRows(0).Cells(0).Value), False)
+        If DataGridView5().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(DataGridView5().SelectedRows(0).Cells(0).Value), False)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
 
     Private Sub RunHeatPumpE(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetSecondGrid().SelectedRows.Count > 0 Then
-            CALDEFEN_Waermepumpe.RemovePump(CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value))
+        If SecondGrid().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.RemovePump(CInt(SecondGrid().SelectedRows(0).Cells(0).Value))
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
 
     Private Sub RunHeatPumpF(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GridView().SelectedRows.Count > 0 Then
-            CALDEFEN_Waermepumpe.RemovePump(CInt(GridView().SelectedRows(0).Cells(0).Value))
+        If DataGridView5().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.RemovePump(CInt(DataGridView5().SelectedRows(0).Cells(0).Value))
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
@@ -706,14 +706,14 @@ Partial Public Class Hauptform
             ' CommitEdit moves the edit still pending in the cell into its value before
             ' ApplyFilters reads the grid. Without it, the filter would see the value from before
             ' the click.
-            GetMainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
+            MainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
 
     Private Sub CommitAndRefreshOnColumnOneB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.ColumnIndex = 1 Then
-            GetMainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
+            MainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
@@ -721,7 +721,7 @@ Partial Public Class Hauptform
     Private Sub RunHeatPumpG(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' Unlike RunHeatPumpA, this has no selection check, so SelectedRows(0) throws when no row
         ' is selected.
-        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GridView().SelectedRows(0).Cells(0).Value), True)
+        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(DataGridView5().SelectedRows(0).Cells(0).Value), True)
     End Sub
 
     Private Sub NoOpHandlerN(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
@@ -729,7 +729,7 @@ Partial Public Class Hauptform
 
     Private Sub RunHeatPumpH(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The same precondition as RunHeatPumpG applies to GetSecondGrid.
-        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(GetSecondGrid().SelectedRows(0).Cells(0).Value), False)
+        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(SecondGrid().SelectedRows(0).Cells(0).Value), False)
     End Sub
 
 End Class

@@ -21,7 +21,7 @@ Module HeatPumpGridLoader
 
         Dim hf As Hauptform = ApplicationHost.GetForms().Hauptform()
 
-        With hf.GetMainGrid()
+        With hf.MainGrid()
             ResetManufacturerCounts()
             ReloadPlantData()
             .Rows.Clear()
@@ -43,7 +43,7 @@ Module HeatPumpGridLoader
 
         End With   'GetMainGrid
 
-        With hf.GetFifthComboBox()
+        With hf.ComboBox3()
             ' Filled only when empty, so a reload keeps the user's current filter choice.
             If .Items.Count = 0 Then
                 .Items.Add(StringTable2.chy(643497893))
@@ -53,7 +53,7 @@ Module HeatPumpGridLoader
             End If
         End With   'GetFifthComboBox
 
-        With hf.GetFourthComboBox()
+        With hf.ComboBox6()
             If .Items.Count = 0 Then
                 .Items.Add(StringTable2.chy(643497893))
                 .Items.Add(StringTable.TextTable079(FormTextLoader.StepCounter))
@@ -62,7 +62,7 @@ Module HeatPumpGridLoader
             End If
         End With   'GetFourthComboBox
 
-        With hf.GetThirdComboBox()
+        With hf.ComboBox5()
             If .Items.Count = 0 Then
                 .Items.Add(StringTable2.chy(643497893))
                 .Items.Add(StringTable.TextTable079(FormTextLoader.StepCounter))
@@ -71,7 +71,7 @@ Module HeatPumpGridLoader
             End If
         End With   'GetThirdComboBox
 
-        With hf.ComboBoxOne()
+        With hf.ComboBox17()
             If .Items.Count = 0 Then
                 .Items.Add(StringTable2.chy(643497893))
                 .Items.Add(StringTable.TextTable433(FormTextLoader.StepCounter))
@@ -120,34 +120,34 @@ Module HeatPumpGridLoader
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
             ' auswahl is the 1-based row position, 0 meaning none. The selection is restored by
             ' position after the rebuild, so it lands on whichever row then sits there.
-            If hf.GetSecondGrid().SelectedRows.Count > 0 Then auswahl = hf.GetSecondGrid().SelectedRows(0).Index + 1
+            If hf.SecondGrid().SelectedRows.Count > 0 Then auswahl = hf.SecondGrid().SelectedRows(0).Index + 1
 #Enable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
 
-            hf.GetSecondGrid().Rows.Clear()
+            hf.SecondGrid().Rows.Clear()
             For j = 1 To CALDEFEN_Waermepumpe.PumpCount
                 With CALDEFEN_Waermepumpe.PumpList(j)
                     If .IsSelected And Not .vorlage Then
                         ' Column 0 stores j, the index into PumpList; the copy routines read it
                         ' back from Cells(0).
-                        ApplicationHost.GetForms().Hauptform().GetSecondGrid().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
+                        ApplicationHost.GetForms().Hauptform().SecondGrid().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
                     End If
                 End With    'PumpList(j)
             Next j
 
             ' The buttons are disabled while the grid is empty, since no row can be selected.
-            If hf.GetSecondGrid().Rows.Count = 0 Then
-                hf.ButtonFive().Enabled = False
-                hf.GetSixthButton().Enabled = False
-                hf.ButtonTwo().Enabled = False
-                hf.ButtonNine().Enabled = False
+            If hf.SecondGrid().Rows.Count = 0 Then
+                hf.Button70().Enabled = False
+                hf.Button71().Enabled = False
+                hf.Button75().Enabled = False
+                hf.Button77().Enabled = False
             Else
-                hf.ButtonFive().Enabled = True
-                hf.GetSixthButton().Enabled = True
-                hf.ButtonTwo().Enabled = True
-                hf.ButtonNine().Enabled = True
+                hf.Button70().Enabled = True
+                hf.Button71().Enabled = True
+                hf.Button75().Enabled = True
+                hf.Button77().Enabled = True
                 ' The range check skips the restore when the list has shrunk below the old
                 ' position.
-                If auswahl > 0 And auswahl <= hf.GetSecondGrid().Rows.Count Then hf.GetSecondGrid().Rows(auswahl - 1).Selected = True
+                If auswahl > 0 And auswahl <= hf.SecondGrid().Rows.Count Then hf.SecondGrid().Rows(auswahl - 1).Selected = True
             End If
 
         End If  'art
@@ -158,30 +158,30 @@ Module HeatPumpGridLoader
 
             '1. Auswahlerfassung
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
-            If hf.GridView().SelectedRows.Count > 0 Then auswahl = hf.GridView().SelectedRows(0).Index + 1
+            If hf.DataGridView5().SelectedRows.Count > 0 Then auswahl = hf.DataGridView5().SelectedRows(0).Index + 1
 #Enable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
-            hf.GridView().Rows.Clear()
+            hf.DataGridView5().Rows.Clear()
             For j = 1 To CALDEFEN_Waermepumpe.PumpCount
                 With CALDEFEN_Waermepumpe.PumpList(j)
                     If .IsSelected And .vorlage Then
-                        ApplicationHost.GetForms().Hauptform().GridView().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
+                        ApplicationHost.GetForms().Hauptform().DataGridView5().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
                     End If
                 End With    'PumpList(j)
             Next j
 
             ' Same rule for the template grid and its buttons.
-            If hf.GridView().Rows.Count = 0 Then
-                hf.ButtonFour().Enabled = False
-                hf.ButtonSix().Enabled = False
-                hf.ButtonOne().Enabled = False
-                hf.ButtonEight().Enabled = False
+            If hf.DataGridView5().Rows.Count = 0 Then
+                hf.Button69().Enabled = False
+                hf.Button71().Enabled = False
+                hf.Button74().Enabled = False
+                hf.Button78().Enabled = False
             Else
-                hf.ButtonFour().Enabled = True
-                hf.ButtonSix().Enabled = True
-                hf.ButtonOne().Enabled = True
-                hf.ButtonEight().Enabled = True
+                hf.Button69().Enabled = True
+                hf.Button71().Enabled = True
+                hf.Button74().Enabled = True
+                hf.Button78().Enabled = True
 
-                If auswahl > 0 And auswahl <= hf.GridView().Rows.Count Then hf.GridView().Rows(auswahl - 1).Selected = True
+                If auswahl > 0 And auswahl <= hf.DataGridView5().Rows.Count Then hf.DataGridView5().Rows(auswahl - 1).Selected = True
 
             End If
 
@@ -199,29 +199,29 @@ Module HeatPumpGridLoader
             'auswahl  = ausgewählte Zeile
             'vertikal = ganz oben sichtbare Zeile
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
-            If hf.GetThirdGrid().SelectedRows.Count > 0 Then
-                auswahl = hf.GetThirdGrid().SelectedRows(0).Index + 1
-                vertikal = hf.GetThirdGrid().FirstDisplayedScrollingRowIndex
+            If hf.ThirdGrid().SelectedRows.Count > 0 Then
+                auswahl = hf.ThirdGrid().SelectedRows(0).Index + 1
+                vertikal = hf.ThirdGrid().FirstDisplayedScrollingRowIndex
             End If
 #Enable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
 
-            hf.GetThirdGrid().Rows.Clear()
+            hf.ThirdGrid().Rows.Clear()
             For j = 1 To MWP_Anlagen.HeatPumpCount
                 With MWP_Anlagen.HeatPumps(j)
                     ' Only plants that passed the filters and have projektnummer = -1 are shown.
                     If .gewaehlt And .projektnummer = -1 Then
 
-                        ApplicationHost.GetForms().Hauptform().GetThirdGrid().Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
+                        ApplicationHost.GetForms().Hauptform().ThirdGrid().Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
 
                     End If
                 End With    'HeatPumps(j)
             Next j
 
-            If hf.GetThirdGrid().Rows.Count = 0 Then
-                hf.ButtonSeven().Enabled = False
+            If hf.ThirdGrid().Rows.Count = 0 Then
+                hf.Button76().Enabled = False
             Else
-                hf.ButtonSeven().Enabled = True
-                If auswahl > 0 And auswahl <= hf.GetThirdGrid().Rows.Count Then hf.GetThirdGrid().Rows(auswahl - 1).Selected = True
+                hf.Button76().Enabled = True
+                If auswahl > 0 And auswahl <= hf.ThirdGrid().Rows.Count Then hf.ThirdGrid().Rows(auswahl - 1).Selected = True
             End If
 
         End If  'art = 3 oder art = 0
@@ -243,27 +243,27 @@ Module HeatPumpGridLoader
 
             With ApplicationHost.GetForms().Hauptform()
 
-                For j = 0 To .GetMainGrid().Rows.Count - 1
+                For j = 0 To .MainGrid().Rows.Count - 1
                     ' Column 0 holds the manufacturer index, not the row position, because the
                     ' grid is sorted by name. A checkbox that differs from the stored flag marks
                     ' the plant list for a rebuild.
-                    If .GetMainGrid()(1, j).Value <> ManufacturerList.Manufacturers(.GetMainGrid()(0, j).Value).beruecksichtigt Then
+                    If .MainGrid()(1, j).Value <> ManufacturerList.Manufacturers(.MainGrid()(0, j).Value).beruecksichtigt Then
                         plantListChanged = True
                     End If
-                    ManufacturerList.Manufacturers(.GetMainGrid()(0, j).Value).beruecksichtigt = .GetMainGrid()(1, j).Value
+                    ManufacturerList.Manufacturers(.MainGrid()(0, j).Value).beruecksichtigt = .MainGrid()(1, j).Value
                 Next j
 
                 ' Each filter index is compared before it is overwritten below. Swapping these
                 ' blocks would hide every change and leave the plant grid stale.
-                If Not .GetFifthComboBox().SelectedIndex = warmWaterFilter Then plantListChanged = True
-                If Not .GetFourthComboBox().SelectedIndex = heatingFilter Then plantListChanged = True
-                If Not .GetThirdComboBox().SelectedIndex = coolingFilter Then plantListChanged = True
-                If Not .ComboBoxOne().SelectedIndex = powerControlFilter Then plantListChanged = True
+                If Not .ComboBox3().SelectedIndex = warmWaterFilter Then plantListChanged = True
+                If Not .ComboBox6().SelectedIndex = heatingFilter Then plantListChanged = True
+                If Not .ComboBox5().SelectedIndex = coolingFilter Then plantListChanged = True
+                If Not .ComboBox17().SelectedIndex = powerControlFilter Then plantListChanged = True
 
-                warmWaterFilter = .GetFifthComboBox().SelectedIndex
-                heatingFilter = .GetFourthComboBox().SelectedIndex
-                coolingFilter = .GetThirdComboBox().SelectedIndex
-                powerControlFilter = .ComboBoxOne().SelectedIndex
+                warmWaterFilter = .ComboBox3().SelectedIndex
+                heatingFilter = .ComboBox6().SelectedIndex
+                coolingFilter = .ComboBox5().SelectedIndex
+                powerControlFilter = .ComboBox17().SelectedIndex
 
             End With   'hf
             ' Counts restart at zero for every manufacturer, including entry 0. They are rebuilt
@@ -341,9 +341,9 @@ Module HeatPumpGridLoader
             Next j
 
             With ApplicationHost.GetForms().Hauptform()
-                For i = 0 To .GetMainGrid().Rows.Count - 1
+                For i = 0 To .MainGrid().Rows.Count - 1
                     ' Column 3 gets the fresh count, looked up through column 0.
-                    .GetMainGrid()(3, i).Value = ManufacturerList.Manufacturers(.GetMainGrid()(0, i).Value).anzahleintraegeaktuell
+                    .MainGrid()(3, i).Value = ManufacturerList.Manufacturers(.MainGrid()(0, i).Value).anzahleintraegeaktuell
                 Next i
             End With   'hf
 
@@ -356,7 +356,7 @@ Module HeatPumpGridLoader
     End Sub
     Public Sub SetAllSelected(ByVal u As Boolean)
 
-        With ApplicationHost.GetForms().Hauptform().GetMainGrid()
+        With ApplicationHost.GetForms().Hauptform().MainGrid()
 
             ' While listsReady is False, any ApplyFilters call made as the checkboxes change
             ' returns at once. One full pass follows at the end.
@@ -471,7 +471,7 @@ Module HeatPumpGridLoader
         With ApplicationHost.GetForms().Hauptform()
             ' Requires a selected row, since SelectedRows(0) throws when none is selected.
             ' GridView lists templates, so this turns a template into a single module.
-            i = .GridView().SelectedRows(0).Cells(0).Value
+            i = .DataGridView5().SelectedRows(0).Cells(0).Value
         End With   'hf
 
         CALDEFEN_Waermepumpe.CurrentPump = Utilities.DeepClone(CALDEFEN_Waermepumpe.PumpList(i))
@@ -493,7 +493,7 @@ Module HeatPumpGridLoader
         With ApplicationHost.GetForms().Hauptform()
             ' Same precondition. GetSecondGrid lists single modules, so this turns a single module
             ' into a template.
-            i = .GetSecondGrid().SelectedRows(0).Cells(0).Value
+            i = .SecondGrid().SelectedRows(0).Cells(0).Value
         End With   'hf
 
         CALDEFEN_Waermepumpe.CurrentPump = Utilities.DeepClone(CALDEFEN_Waermepumpe.PumpList(i))
@@ -506,6 +506,32 @@ Module HeatPumpGridLoader
             CALDEFEN_Waermepumpe.PumpList(CALDEFEN_Waermepumpe.PumpCount) = Utilities.DeepClone(CALDEFEN_Waermepumpe.CurrentPump)
             ApplyFilters()
         End If
+
+    End Sub
+    Public Sub ShowTemplateDialog()
+
+        With ApplicationHost.GetForms().BRIRARIX_Waermepumpe_Vorlage
+            .FirstDataGridView.Rows.Clear()
+            .FirstDataGridView.Rows.Add(0, ManufacturerList.Manufacturers(0).beruecksichtigt, StringTable2.chy(643016894), ManufacturerList.Manufacturers(0).anzahleintraegeaktuell)
+            For j = 1 To ManufacturerList.ManufacturerCount
+                If Not ManufacturerList.Manufacturers(j).leer Then
+                    .FirstDataGridView.Rows.Add(j, ManufacturerList.Manufacturers(j).beruecksichtigt, ManufacturerList.Manufacturers(j).name, ManufacturerList.Manufacturers(j).anzahleintraegeaktuell)
+                End If
+            Next j
+
+            .SecondDataGridView.Rows.Clear()
+            For j = 1 To MWP_Anlagen.HeatPumpCount
+                With MWP_Anlagen.HeatPumps(j)
+                    If .gewaehlt And .projektnummer = -1 Then
+                        ApplicationHost.GetForms().BRIRARIX_Waermepumpe_Vorlage.SecondDataGridView.Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
+                    End If
+                End With    'HeatPumps(j)
+            Next j
+
+            If .ShowDialog() <> DialogResult.Cancel AndAlso .SecondDataGridView.SelectedRows.Count > 0 Then
+                AddPlantAsHeatPump(CInt(.SecondDataGridView.SelectedRows(0).Cells(0).Value), True, True)
+            End If
+        End With
 
     End Sub
 #Disable Warning IDE1006 ' Benennungsstile

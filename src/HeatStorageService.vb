@@ -105,7 +105,7 @@ Module HeatStorageService
 
         Dim lvi As ListView
 
-        lvi = ApplicationHost.GetForms().Hauptform().GetListView1()
+        lvi = ApplicationHost.GetForms().Hauptform().ListView1()
         ' A full rebuild clears columns and items, while refreshOnly keeps the columns and
         ' replaces only the rows.
         If refreshOnly = False Then

@@ -1002,7 +1002,7 @@ Partial Module InstallationReportWriter
             headerdata(anzm1, 1) = StringTable.TextTable406(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable405(StringTable.TableVersion)
             anzm1 = anzm1 + 1
 
-            ' The label is read from the cost form's label at report time. It shows whatever text
+            ' The label is read from the DetailsForm label at report time. It shows whatever text
             ' that control holds then.
             headerdata(anzm1, 1) = ApplicationHost.GetForms().DetailsForm.LabelEight.Text
 

@@ -90,6 +90,70 @@ Module MLastgangimport
         End With
     End Function
 
+    ''' <summary>
+    ''' Reads the chosen text file: one measurement per line, with date, time and value separated
+    ''' by semicolons (a decimal comma is accepted). _keyTable keeps the split fields per line and
+    ''' _normData the values, 1-based like the loops of ScaleValues.
+    ''' </summary>
+    Public Sub ReadFile(ByVal fileName As String)
+        Dim lines() As String
+        Dim fields() As String
+        _fileText = File.ReadAllText(fileName)
+        lines = Split(Replace(_fileText.Trim(), vbCr, String.Empty), vbLf)
+        ReDim _keyTable(UBound(lines), 2)
+        ReDim _normData(UBound(lines) + 1)
+        For i As Integer = 0 To UBound(lines)
+            fields = Split(lines(i), ";")
+            For j As Integer = 0 To Math.Min(UBound(fields), 2)
+                _keyTable(i, j) = Trim(fields(j))
+            Next
+            _normData(i + 1).datum = _keyTable(i, 0)
+            _normData(i + 1).Time = _keyTable(i, 1)
+            _normData(i + 1).wert = Val(Replace(_keyTable(i, 2) & String.Empty, ",", "."))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Asks for a file, reads and scales it, and adds it as a new profile in quarter hours. When
+    ''' profiles exist already, FLastgang_Abfrage_Addieren asks how to combine them; _counter 2
+    ''' (subtract) marks the new profile negativ for the summation. Lines whose date and time do
+    ''' not form a date are skipped.
+    ''' </summary>
+    Public Sub ImportFile()
+        Dim fileName As String = BrowseFile()
+        Dim moment As Date
+        If fileName = String.Empty Then Exit Sub
+        With ApplicationHost.GetForms.Hauptform
+            .ImportFileTextBox.Text = _safeFileName
+            .ImportPathTextBox.Text = _lastDirectory
+        End With
+        ReadFile(fileName)
+        ScaleValues()
+        _counter = 1
+        If _loadIndex > 0 Then ApplicationHost.GetForms.FLastgang_Abfrage_Addieren.ShowDialog()
+
+        _loadIndex += 1
+        ReDim Preserve _loadProfiles(_loadIndex)
+        With _loadProfiles(_loadIndex)
+            .wertheizungsumme = New Double(12, 31, 24, 3) {}
+            .wertheizunght = New Double(12, 31, 24, 3) {}
+            .wertheizungmt = New Double(12, 31, 24, 3) {}
+            .wertheizungnt = New Double(12, 31, 24, 3) {}
+            .wertww = New Double(12, 31, 24, 3) {}
+            .wertkaelte = New Double(12, 31, 24, 3) {}
+            .vorhanden = New Boolean(12, 31, 24, 3) {}
+            .bezeichnung = _safeFileName
+            .negativ = (_counter = 2)
+            For i As Long = 1 To UBound(_normData)
+                If IsDate(_normData(i).datum & " " & _normData(i).Time) Then
+                    moment = CDate(_normData(i).datum & " " & _normData(i).Time)
+                    .wertheizungsumme(moment.Month, moment.Day, moment.Hour, moment.Minute \ 15) += _normData(i).wert
+                    .vorhanden(moment.Month, moment.Day, moment.Hour, moment.Minute \ 15) = True
+                End If
+            Next
+        End With
+    End Sub
+
     Public Sub ResetData()
 
         'nimmt die tageszählpunktwerte auf, ev nur 0.25 element nehmen bei leistungsmittel

@@ -178,7 +178,7 @@ Module MSenken
 
         End If
 
-        With ApplicationHost.GetForms().kzm()
+        With ApplicationHost.GetForms().FWaermeSynth()
 
             ' While this box is unchecked, ReadFormIntoProfile returns at once. Recalculation
             ' therefore stays off while the controls below are filled from CurrentProfile, until
@@ -331,7 +331,7 @@ Module MSenken
 
         Dim hasArea As Integer
 
-        With ApplicationHost.GetForms().kzm()
+        With ApplicationHost.GetForms().FWaermeSynth()
 
             If .GetFlagCheckBox().Checked = False Then Exit Sub
 
@@ -343,15 +343,15 @@ Module MSenken
 
             If Not (.ShadeCheck().Checked = False) Then
 
-                CurrentProfile.branche = ApplicationHost.GetForms().kzm().GetValueCombo().SelectedIndex + 1
+                CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
 
                 Select Case CurrentProfile.branche
                     Case 2, 4
                         ' Combo position plus ActiveBuildingCount gives the global type number for
                         ' sectors 2 and 4. With a count of 5, SelectedIndex 0 gives gebaeudeart 6.
-                        CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
+                        CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
                     Case Else
-                        CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1
+                        CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1
                 End Select
 
                 HeatingActions.ResetHeatingDefaults()
@@ -411,13 +411,13 @@ Module MSenken
 
                     CurrentProfile.wohnflaeche = .DensityBox().Text
 
-                    CurrentProfile.branche = ApplicationHost.GetForms().kzm().GetValueCombo().SelectedIndex + 1
+                    CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
 
                     Select Case CurrentProfile.branche
                         Case 2, 4
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
                         Case Else
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1
                     End Select
 
                     .GetThirdCheckBox().Checked = IsLargeBuilding(CurrentProfile.wohnflaeche, CurrentProfile.gebaeudeart)
@@ -438,15 +438,15 @@ Module MSenken
                     CurrentProfile.wohnflaeche = .DensityBox().Text
                     CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
 
-                    CurrentProfile.standort_lage = ApplicationHost.GetForms().kzm().__naa8dbac8e0f0bf93359ff7f4().SelectedIndex + 1
+                    CurrentProfile.standort_lage = ApplicationHost.GetForms().FWaermeSynth().__naa8dbac8e0f0bf93359ff7f4().SelectedIndex + 1
 
-                    CurrentProfile.branche = ApplicationHost.GetForms().kzm().GetValueCombo().SelectedIndex + 1
+                    CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
 
                     Select Case CurrentProfile.branche
                         Case 2, 4
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
                         Case Else
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1
                     End Select
 
                     ' CInt rounds half to even, so 2.5 occupants are passed as 2.
@@ -469,21 +469,21 @@ Module MSenken
                     ' earlier block or the previous call stored.
                     Select Case CurrentProfile.branche
                         Case 2, 4
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
                         Case Else
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1
                     End Select
 
                     CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
-                    CurrentProfile.ww_zapfprofil = ApplicationHost.GetForms().kzm().GetCodeComboBox().SelectedIndex + 1
+                    CurrentProfile.ww_zapfprofil = ApplicationHost.GetForms().FWaermeSynth().GetCodeComboBox().SelectedIndex + 1
                     CurrentProfile.zirkulation = .GetThirdCheckBox().Checked
 
                     ' For sectors above 4 the automatic hot-water mode is dropped: the manual
                     ' option is selected and its value cleared.
                     If CurrentProfile.branche > 4 Then
 
-                        ApplicationHost.GetForms().kzm().WinterRadio().Checked = True
-                        ApplicationHost.GetForms().kzm().AreaBox().Text = String.Empty
+                        ApplicationHost.GetForms().FWaermeSynth().WinterRadio().Checked = True
+                        ApplicationHost.GetForms().FWaermeSynth().AreaBox().Text = String.Empty
 
                     Else
 
@@ -513,14 +513,14 @@ Module MSenken
                     CurrentProfile.wohnflaeche = .DensityBox().Text
                     CurrentProfile.RoomHeight = .__n4f398990c1db88ff8611ccba().Text
 
-                    CurrentProfile.branche = ApplicationHost.GetForms().kzm().GetValueCombo().SelectedIndex + 1
-                    CurrentProfile.standortplz = ApplicationHost.GetForms().kzm().__n9c2f524d29cdc23ddfa79ae1().Text
+                    CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
+                    CurrentProfile.standortplz = ApplicationHost.GetForms().FWaermeSynth().__n9c2f524d29cdc23ddfa79ae1().Text
 
                     Select Case CurrentProfile.branche
                         Case 2, 4
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
                         Case Else
-                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().kzm().MethodCombo().SelectedIndex + 1
+                            CurrentProfile.gebaeudeart = ApplicationHost.GetForms().FWaermeSynth().MethodCombo().SelectedIndex + 1
                     End Select
 
                     CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
@@ -548,16 +548,16 @@ Module MSenken
             .GetHelpLink().Enabled = Not (.GetEnableCheckBox().Checked)
             .GetThirdCheckBox().Enabled = Not (.GetSecondCheckBox().Checked)
 
-            CurrentProfile.branche = ApplicationHost.GetForms().kzm().GetValueCombo().SelectedIndex + 1
+            CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
 
             ' Sectors above 4 cannot select automatic hot-water demand.
             If CurrentProfile.branche > 4 Then
 
-                ApplicationHost.GetForms().kzm().SummerRadio().Enabled = False
+                ApplicationHost.GetForms().FWaermeSynth().SummerRadio().Enabled = False
 
             Else
 
-                ApplicationHost.GetForms().kzm().SummerRadio().Enabled = True
+                ApplicationHost.GetForms().FWaermeSynth().SummerRadio().Enabled = True
 
             End If
 
@@ -771,7 +771,7 @@ Module MSenken
     ''' </summary>
     Public Function ValidateInput() As String
 
-        With ApplicationHost.GetForms().kzm()
+        With ApplicationHost.GetForms().FWaermeSynth()
 
             If .GetStatusOneLabel().Text = String.Empty Then
 
@@ -836,7 +836,7 @@ Module MSenken
     ''' </summary>
     Public Sub SaveProfileFromForm(ByVal checkInput As Boolean)
 
-        With ApplicationHost.GetForms().kzm()
+        With ApplicationHost.GetForms().FWaermeSynth()
 
             If checkInput = True Then
 
@@ -910,7 +910,7 @@ Module MSenken
             MLastgangimport._loadProfiles(1) = CType(Utilities.DeepClone(CurrentProfile), waermelastgangtyp)
             DemandCalculator.CalculateBuildingDemand(1)
 
-            ApplicationHost.GetForms().kzm().Hide()
+            ApplicationHost.GetForms().FWaermeSynth().Hide()
 
         End If
 
@@ -931,7 +931,7 @@ Module MSenken
             Case 0
 
                 summaryText = StringTable2.chy(643609258)
-                ApplicationHost.GetForms().Hauptform().GetInfoLinkLabel().Text = summaryText
+                ApplicationHost.GetForms().Hauptform().InfoLinkLabel().Text = summaryText
 
             Case Else
 
@@ -998,75 +998,75 @@ Module MSenken
 
                 End With
 
-                ApplicationHost.GetForms().Hauptform().GetInfoLinkLabel().Text = summaryText
+                ApplicationHost.GetForms().Hauptform().InfoLinkLabel().Text = summaryText
 
-                ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Enabled = False
+                ApplicationHost.GetForms().Hauptform().OptionCheckBox().Enabled = False
 
                 ' A series box is shown and ticked only for a positive demand. A zero demand hides
                 ' it but leaves its Checked state unchanged.
                 If MLastgangimport._loadProfiles(index).heizungbedarf > 0 Then
 
-                    ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Visible = True
+                    ApplicationHost.GetForms().Hauptform().OptionCheckBox().Visible = True
 
-                    ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Checked = True
+                    ApplicationHost.GetForms().Hauptform().OptionCheckBox().Checked = True
 
                 Else
 
-                    ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Visible = False
+                    ApplicationHost.GetForms().Hauptform().OptionCheckBox().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Enabled = True
+                ApplicationHost.GetForms().Hauptform().OptionCheckBox().Enabled = True
 
-                ApplicationHost.GetForms().Hauptform().GetCheckBox4().Enabled = False
+                ApplicationHost.GetForms().Hauptform().checkBox4().Enabled = False
 
                 If MLastgangimport._loadProfiles(index).WaterDemand > 0 Then
 
-                    ApplicationHost.GetForms().Hauptform().GetCheckBox4().Visible = True
+                    ApplicationHost.GetForms().Hauptform().checkBox4().Visible = True
 
-                    ApplicationHost.GetForms().Hauptform().GetCheckBox4().Checked = True
+                    ApplicationHost.GetForms().Hauptform().checkBox4().Checked = True
 
                 Else
 
-                    ApplicationHost.GetForms().Hauptform().GetCheckBox4().Visible = False
+                    ApplicationHost.GetForms().Hauptform().checkBox4().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().Hauptform().GetCheckBox4().Enabled = True
+                ApplicationHost.GetForms().Hauptform().checkBox4().Enabled = True
 
-                ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Enabled = False
+                ApplicationHost.GetForms().Hauptform().FirstCheckBox().Enabled = False
 
                 If MLastgangimport._loadProfiles(index).kaeltebedarf > 0 Then
 
-                    ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Visible = True
+                    ApplicationHost.GetForms().Hauptform().FirstCheckBox().Visible = True
 
-                    ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Checked = True
+                    ApplicationHost.GetForms().Hauptform().FirstCheckBox().Checked = True
 
                 Else
 
-                    ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Visible = False
+                    ApplicationHost.GetForms().Hauptform().FirstCheckBox().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Enabled = True
+                ApplicationHost.GetForms().Hauptform().FirstCheckBox().Enabled = True
 
 
-                ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Enabled = False
+                ApplicationHost.GetForms().Hauptform().ChkSimpleView().Enabled = False
 
                 ' This box is shown only while at least one series is ticked.
-                If ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Checked Or ApplicationHost.GetForms().Hauptform().GetCheckBox4().Checked Or ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Checked Then
+                If ApplicationHost.GetForms().Hauptform().OptionCheckBox().Checked Or ApplicationHost.GetForms().Hauptform().checkBox4().Checked Or ApplicationHost.GetForms().Hauptform().FirstCheckBox().Checked Then
 
-                    ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Visible = True
+                    ApplicationHost.GetForms().Hauptform().ChkSimpleView().Visible = True
 
                 Else
 
-                    ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Visible = False
+                    ApplicationHost.GetForms().Hauptform().ChkSimpleView().Visible = False
 
                 End If
 
-                ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Enabled = True
+                ApplicationHost.GetForms().Hauptform().ChkSimpleView().Enabled = True
 
-                ChartRenderer.ConfigureLineChart(Not (ApplicationHost.GetForms().Hauptform().__naad3c2b7129c827add06c9eb().Checked), ApplicationHost.GetForms().Hauptform().GetOptionCheckBox().Checked, ApplicationHost.GetForms().Hauptform().GetCheckBox4().Checked, ApplicationHost.GetForms().Hauptform().GetFirstCheckBox().Checked, ApplicationHost.GetForms().Hauptform().__na616a9aa1aad50ac6c24fecd())
+                ChartRenderer.ConfigureLineChart(Not (ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked), ApplicationHost.GetForms().Hauptform().OptionCheckBox().Checked, ApplicationHost.GetForms().Hauptform().checkBox4().Checked, ApplicationHost.GetForms().Hauptform().FirstCheckBox().Checked, ApplicationHost.GetForms().Hauptform().Chart1())
 
         End Select
 
@@ -1080,7 +1080,7 @@ Module MSenken
 
         Dim position As Integer
 
-        With ApplicationHost.GetForms().Hauptform().GetSecondaryListView()
+        With ApplicationHost.GetForms().Hauptform().SecondaryListView()
 
             .Clear()
             .Columns.Clear()
@@ -1117,7 +1117,7 @@ Module MSenken
 
         End With
 
-        With ApplicationHost.GetForms().Hauptform().GetSecondListView()
+        With ApplicationHost.GetForms().Hauptform().ListView9()
 
             .Clear()
             .Columns.Clear()
@@ -1153,7 +1153,7 @@ Module MSenken
 
         End With
 
-        With ApplicationHost.GetForms().Hauptform().GetItemListView()
+        With ApplicationHost.GetForms().Hauptform().ListView10()
 
             .Clear()
             .Columns.Clear()
@@ -1204,7 +1204,7 @@ Module MSenken
         Dim position As Integer
 
 
-        With ApplicationHost.GetForms().kzm()
+        With ApplicationHost.GetForms().FWaermeSynth()
 
 
             If keepAge = False Then
@@ -1352,8 +1352,8 @@ Module MSenken
 
         If postalCode = String.Empty Or Len(postalCode) <> codeLength Then
 
-            ApplicationHost.GetForms().kzm().GetStatusOneLabel().Text = String.Empty
-            ApplicationHost.GetForms().kzm().GetDurationUnitLabel().Text = String.Empty
+            ApplicationHost.GetForms().FWaermeSynth().GetStatusOneLabel().Text = String.Empty
+            ApplicationHost.GetForms().FWaermeSynth().GetDurationUnitLabel().Text = String.Empty
             Exit Sub
 
         End If
@@ -1389,8 +1389,8 @@ Module MSenken
 
             Else
 
-                ApplicationHost.GetForms().kzm().GetStatusOneLabel().Text = String.Empty
-                ApplicationHost.GetForms().kzm().GetDurationUnitLabel().Text = String.Empty
+                ApplicationHost.GetForms().FWaermeSynth().GetStatusOneLabel().Text = String.Empty
+                ApplicationHost.GetForms().FWaermeSynth().GetDurationUnitLabel().Text = String.Empty
                 labelConnection.Close()
                 serverConnection.Close()
 
@@ -1409,22 +1409,22 @@ Module MSenken
                 stationIndex = reader.GetInt32(0)
 
                 CurrentProfile.wetterstation = stationIndex
-                ApplicationHost.GetForms().kzm().GetStatusOneLabel().Text = reader.GetString(1)
+                ApplicationHost.GetForms().FWaermeSynth().GetStatusOneLabel().Text = reader.GetString(1)
 
             End While
 
             reader.Close()
 
-            ApplicationHost.GetForms().kzm().GetDurationUnitLabel().Text = DatabaseLoader.MonthlyRecords(stationIndex).Name
-            ApplicationHost.GetForms().kzm().__nfaa6e924dcaed02916631f4e().SelectedItem = DatabaseLoader.MonthlyRecords(stationIndex).Name
+            ApplicationHost.GetForms().FWaermeSynth().GetDurationUnitLabel().Text = DatabaseLoader.MonthlyRecords(stationIndex).Name
+            ApplicationHost.GetForms().FWaermeSynth().__nfaa6e924dcaed02916631f4e().SelectedItem = DatabaseLoader.MonthlyRecords(stationIndex).Name
 
             ' The accepted code becomes the default for the first new profile.
             FormDataStore.Parameters(0).ProjectName = postalCode
 
         Catch ex As Exception
 
-            ApplicationHost.GetForms().kzm().GetStatusOneLabel().Text = String.Empty
-            ApplicationHost.GetForms().kzm().GetDurationUnitLabel().Text = String.Empty
+            ApplicationHost.GetForms().FWaermeSynth().GetStatusOneLabel().Text = String.Empty
+            ApplicationHost.GetForms().FWaermeSynth().GetDurationUnitLabel().Text = String.Empty
             labelConnection.Close()
             serverConnection.Close()
 
@@ -1531,29 +1531,29 @@ Module MSenken
 
             With ApplicationHost.GetForms().Hauptform()
 
-                .GetOptionCheckBox().Enabled = False
+                .OptionCheckBox().Enabled = False
 
                 If MLastgangimport._loadProfiles(MLastgangimport._loadIndex).heizungbedarf > 0 Then
 
-                    .GetOptionCheckBox().Checked = True
+                    .OptionCheckBox().Checked = True
 
                 End If
 
                 If MLastgangimport._loadProfiles(MLastgangimport._loadIndex).WaterDemand > 0 Then
 
-                    .GetCheckBox4().Checked = True
+                    .checkBox4().Checked = True
 
                 End If
 
                 If MLastgangimport._loadProfiles(MLastgangimport._loadIndex).kaeltebedarf > 0 Then
 
-                    .GetFirstCheckBox().Checked = True
+                    .FirstCheckBox().Checked = True
 
                 End If
 
-                .GetOptionCheckBox().Enabled = True
+                .OptionCheckBox().Enabled = True
 
-                ChartRenderer.ConfigureLineChart(Not (.__naad3c2b7129c827add06c9eb().Checked), .GetOptionCheckBox().Checked, .GetCheckBox4().Checked, .GetFirstCheckBox().Checked, .__na616a9aa1aad50ac6c24fecd())
+                ChartRenderer.ConfigureLineChart(Not (.ChkSimpleView().Checked), .OptionCheckBox().Checked, .checkBox4().Checked, .FirstCheckBox().Checked, .Chart1())
 
             End With
 

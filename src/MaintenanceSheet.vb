@@ -31,8 +31,8 @@ Module MaintenanceSheet
     Sub FillDetailsView(ByVal aktion As Boolean)
         Dim ursprung_typ As Integer
         If aktion = False Then
-            kopie_str_laengen = ReadSelectedKeys(ApplicationHost.GetForms().Hauptform.GetDetailListView())
-            kopie_str_id = ReadSelectedIndexes(ApplicationHost.GetForms().Hauptform.GetDetailListView())
+            kopie_str_laengen = ReadSelectedKeys(ApplicationHost.GetForms().Hauptform.DetailListView())
+            kopie_str_id = ReadSelectedIndexes(ApplicationHost.GetForms().Hauptform.DetailListView())
             Dim s As Integer = 1
             For i = s To UBound(kopie_str_id)
                 If i = 1 Then
@@ -481,11 +481,11 @@ Module MaintenanceSheet
         End Try
 
 
-        If ApplicationHost.GetForms().Hauptform.GetPeriodComboBox().SelectedIndex = 1 Then
+        If ApplicationHost.GetForms().Hauptform.PeriodComboBox().SelectedIndex = 1 Then
             PlantRecordStore.LoadEntries(1)
             PlantRecordStore.RefreshListView()
         Else
-            ApplicationHost.GetForms().Hauptform.GetPeriodComboBox().SelectedIndex = 1
+            ApplicationHost.GetForms().Hauptform.PeriodComboBox().SelectedIndex = 1
         End If
         MsgBox(StringResources.MsgCombinedPrefix(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & gesamt.Name & StringTable2.GetText(643501423) & StringResources.MsgCombinedSuffix(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform.Text)
 
@@ -494,8 +494,8 @@ Module MaintenanceSheet
 
     Sub ConfirmAndProcessSelected()
         Dim kopie_ziel_fkts As String = String.Empty
-        Dim ursprung_fkt_id_neu() As Long = ReadSelectedKeys(ApplicationHost.GetForms().Hauptform.GetDetailListView())
-        Dim ziel_fkt_id_neu() As Long = ReadSelectedIndexes(ApplicationHost.GetForms().Hauptform.GetDetailListView())
+        Dim ursprung_fkt_id_neu() As Long = ReadSelectedKeys(ApplicationHost.GetForms().Hauptform.DetailListView())
+        Dim ziel_fkt_id_neu() As Long = ReadSelectedIndexes(ApplicationHost.GetForms().Hauptform.DetailListView())
 
         For i = 1 To UBound(ziel_fkt_id_neu)
             kopie_ziel_fkts = kopie_ziel_fkts & StringTable2.GetText(643553676) & PlantRecordStore.Records(ziel_fkt_id_neu(i)).Name

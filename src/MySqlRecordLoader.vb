@@ -26,7 +26,7 @@ Module MySqlRecordLoader
         Dim command As New MySqlCommand
         Dim reader As MySqlDataReader
 
-        ApplicationHost.GetForms().Hauptform().GetTextBox4().Text = String.Empty
+        ApplicationHost.GetForms().Hauptform().TextBox4().Text = String.Empty
         conn.ConnectionString = Utilities2.ProfileName
         conn.Unicode = True
 
@@ -66,7 +66,7 @@ Module MySqlRecordLoader
                             ' to its previous Summary.
                             HauptMenuTemp(counter).Summary &= StringTable2.chy(643553676) & HauptMenuTemp(counter).Date & StringTable2.chy(643507085) & HauptMenuTemp(counter).Values(FormTextLoader.StepCounter)
                     End Select
-                    ApplicationHost.GetForms().Hauptform().GetTextBox4().Text &= HauptMenuTemp(counter).Summary
+                    ApplicationHost.GetForms().Hauptform().TextBox4().Text &= HauptMenuTemp(counter).Summary
                 End If
             Next
 

@@ -123,7 +123,7 @@ Module PlantAnalysis
     ''' </summary>
     Public Sub ReadCheckedItems()
         Dim i As Integer
-        With ApplicationHost.GetForms().Hauptform().GetListView2()
+        With ApplicationHost.GetForms().Hauptform().listView2()
             For i = 1 To .Items.Count
                 PriceTable.Records(i).IsChecked = .Items(i - 1).Checked
             Next
@@ -165,9 +165,9 @@ Module PlantAnalysis
             ' Plants with projektnummer -1 are skipped when either box is checked.
             If Not MWP_Anlagen.PartTypes(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art).beruecksichtigt _
                 OrElse Not ManufacturerList.Manufacturers(MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer).beruecksichtigt _
-                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().Hauptform().GetTemplatesCheckBox().Checked AndAlso MWP_Anlagen.HeatPumps(i).vorlage) _
-                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().Hauptform().GetProjectsCheckBox().Checked AndAlso Not MWP_Anlagen.HeatPumps(i).vorlage) _
-                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer = -1 AndAlso (ApplicationHost.GetForms().Hauptform().GetProjectsCheckBox().Checked Or ApplicationHost.GetForms().Hauptform().GetTemplatesCheckBox().Checked)) Then
+                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().Hauptform().TemplatesCheckBox().Checked AndAlso MWP_Anlagen.HeatPumps(i).vorlage) _
+                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer <> -1 AndAlso ApplicationHost.GetForms().Hauptform().ProjectsCheckBox().Checked AndAlso Not MWP_Anlagen.HeatPumps(i).vorlage) _
+                OrElse (MWP_Anlagen.HeatPumps(i).projektnummer = -1 AndAlso (ApplicationHost.GetForms().Hauptform().ProjectsCheckBox().Checked Or ApplicationHost.GetForms().Hauptform().TemplatesCheckBox().Checked)) Then
                 MWP_Anlagen.HeatPumps(i).zurberechnung = False
                 remaining -= 1
             ElseIf MWP_Anlagen.HeatPumps(i).bereitsberechnet Then
@@ -176,10 +176,10 @@ Module PlantAnalysis
                 ' CheckBox5 a deckungsanteilkaelte of at least 1.
                 If MWP_Anlagen.HeatPumps(i).liste_betriebsstundenschnitt > 0 Then
                     MWP_Anlagen.HeatPumps(i).gewaehlt = True
-                    If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox42().Checked Then
+                    If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().Hauptform().CheckBox42().Checked Then
                         MWP_Anlagen.HeatPumps(i).gewaehlt = False
                     End If
-                    If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox5().Checked Then
+                    If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().Hauptform().CheckBox5().Checked Then
                         MWP_Anlagen.HeatPumps(i).gewaehlt = False
                     End If
                 End If
@@ -223,14 +223,14 @@ Module PlantAnalysis
             If remaining = 0 Then Exit Sub
 
             _calculating = True
-            ApplicationHost.GetForms().Hauptform().GetGroupBox32().Enabled = False
+            ApplicationHost.GetForms().Hauptform().groupBox32().Enabled = False
             Utilities2.SetFormStatus(False, False, String.Empty)
-            ApplicationHost.GetForms().Hauptform().ProgressBar().Visible = True
-            ApplicationHost.GetForms().Hauptform().ProgressBar().Minimum = 0
+            ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Visible = True
+            ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Minimum = 0
             ' Maximum and Value both scale by Utilities2.StatusCode, so the bar advances one plant
             ' step at a time.
-            ApplicationHost.GetForms().Hauptform().ProgressBar().Maximum = remaining * Utilities2.StatusCode
-            ApplicationHost.GetForms().Hauptform().ProgressBar().Value = 0
+            ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Maximum = remaining * Utilities2.StatusCode
+            ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Value = 0
             ' The first estimate assumes one second per plant, until a measured average replaces
             ' it.
             remainingSeconds = remaining * 1
@@ -240,31 +240,31 @@ Module PlantAnalysis
                 ' Checking RadioButton1 stops the loop before the next plant; DoEvents below lets
                 ' that click be handled during the run. Plants not reached keep bereitsberechnet
                 ' unset, so the next run simulates them.
-                If ApplicationHost.GetForms().Hauptform().GetRadioButton1().Checked Then Exit For
+                If ApplicationHost.GetForms().Hauptform().RadioButton1().Checked Then Exit For
                 If MWP_Anlagen.HeatPumps(i).zurberechnung Then
                     calculated += 1
-                    ApplicationHost.GetForms().Hauptform().GetTextBox12().Text = StringResources.TextCalculating(FormTextLoader.StepCounter) & calculated & StringTable2.GetString(643507116) & remaining & StringTable2.GetString(643553676) & StringResources.TextHeatPump(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name & StringResources.TextManufacturer(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.name & StringTable2.GetString(643507108) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).thleistung & StringTable2.GetString(643507102) & StringResources.TextRemaining(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & remainingSeconds \ 60 & StringTable2.GetString(643529776) & StringResources.TextMinutes(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & remainingSeconds Mod 60 & StringTable2.GetString(643529776) & StringResources.TextSeconds(FormTextLoader.StepCounter)
-                    ApplicationHost.GetForms().Hauptform().ProgressBar().ToolTipText = StringResources.TextProgress(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & calculated & StringTable2.GetString(643507116) & remaining & StringResources.TextCurrent(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name
+                    ApplicationHost.GetForms().Hauptform().TextBox12().Text = StringResources.TextCalculating(FormTextLoader.StepCounter) & calculated & StringTable2.GetString(643507116) & remaining & StringTable2.GetString(643553676) & StringResources.TextHeatPump(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name & StringResources.TextManufacturer(FormTextLoader.StepCounter) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.name & StringTable2.GetString(643507108) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).thleistung & StringTable2.GetString(643507102) & StringResources.TextRemaining(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & remainingSeconds \ 60 & StringTable2.GetString(643529776) & StringResources.TextMinutes(FormTextLoader.StepCounter) & StringTable2.GetString(643529776) & remainingSeconds Mod 60 & StringTable2.GetString(643529776) & StringResources.TextSeconds(FormTextLoader.StepCounter)
+                    ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().ToolTipText = StringResources.TextProgress(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & calculated & StringTable2.GetString(643507116) & remaining & StringResources.TextCurrent(FormTextLoader.StepCounter) & StringTable2.GetString(643507085) & MWP_Anlagen.HeatPumps(i).einzelmodule(0).name
                     Application.DoEvents()
-                    PlantEnergyCalculator.SimulateAnnualBalance(i, Not ApplicationHost.GetForms().Hauptform().GetSimplifiedCheckBox().Checked, True, MWP_Anlagen.HeatPumps(i).fuehrungsart)
+                    PlantEnergyCalculator.SimulateAnnualBalance(i, Not ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked, True, MWP_Anlagen.HeatPumps(i).fuehrungsart)
 
                     ' The counts in subitem 1 of ListView2 (row art - 1) and ListView1 (the row
                     ' whose subitem 2 equals the manufacturer number) drop by one per finished
                     ' plant. Both must hold integer text for CInt.
-                    ApplicationHost.GetForms().Hauptform().GetListView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().GetListView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text) - 1)
-                    For row = 1 To ApplicationHost.GetForms().Hauptform().GetListView1().Items.Count
-                        If CInt(ApplicationHost.GetForms().Hauptform().GetListView1().Items(row - 1).SubItems(2).Text) = MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer Then
-                            ApplicationHost.GetForms().Hauptform().GetListView1().Items(row - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().GetListView1().Items(row - 1).SubItems(1).Text) - 1)
+                    ApplicationHost.GetForms().Hauptform().listView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().listView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text) - 1)
+                    For row = 1 To ApplicationHost.GetForms().Hauptform().ListView1().Items.Count
+                        If CInt(ApplicationHost.GetForms().Hauptform().ListView1().Items(row - 1).SubItems(2).Text) = MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer Then
+                            ApplicationHost.GetForms().Hauptform().ListView1().Items(row - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().ListView1().Items(row - 1).SubItems(1).Text) - 1)
                             Exit For
                         End If
                     Next
 
                     If MWP_Anlagen.HeatPumps(i).liste_betriebsstundenschnitt > 0 Then
                         MWP_Anlagen.HeatPumps(i).gewaehlt = True
-                        If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox42().Checked Then
+                        If MWP_Anlagen.HeatPumps(i).deckungsanteilwaermesystem(0) < 1 And ApplicationHost.GetForms().Hauptform().CheckBox42().Checked Then
                             MWP_Anlagen.HeatPumps(i).gewaehlt = False
                         End If
-                        If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().Hauptform().GetCheckBox5().Checked Then
+                        If MWP_Anlagen.HeatPumps(i).deckungsanteilkaelte(0) < 1 And ApplicationHost.GetForms().Hauptform().CheckBox5().Checked Then
                             MWP_Anlagen.HeatPumps(i).gewaehlt = False
                         End If
                     End If
@@ -281,7 +281,7 @@ Module PlantAnalysis
                         End If
                     End If
 
-                    ApplicationHost.GetForms().Hauptform().ProgressBar().Value = calculated * Utilities2.StatusCode
+                    ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Value = calculated * Utilities2.StatusCode
                     endTime = Now
                     ' DateDiff counts whole seconds. Example: 30 s after 3 of 10 plants gives 10 s
                     ' per plant and 70 s left, shown as 1 minute 10 seconds.
@@ -293,13 +293,13 @@ Module PlantAnalysis
 
             ' Restores the form once the loop ends, whether it ran to the end or was stopped by
             ' RadioButton1.
-            ApplicationHost.GetForms().Hauptform().GetTextBox12().Text = LookupTableLoader.LookupTable(5, FormTextLoader.StepCounter)
-            ApplicationHost.GetForms().Hauptform().ProgressBar().Visible = False
+            ApplicationHost.GetForms().Hauptform().TextBox12().Text = LookupTableLoader.LookupTable(5, FormTextLoader.StepCounter)
+            ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Visible = False
             ManufacturerList.RecalculateUnitCounts()
             AnlagenView.FillAnlagenListView()
             ManufacturerList.FillListView()
             Utilities2.ResetMainForm()
-            ApplicationHost.GetForms().Hauptform().GetGroupBox32().Enabled = True
+            ApplicationHost.GetForms().Hauptform().groupBox32().Enabled = True
             _calculating = False
         End If
     End Sub
@@ -313,11 +313,11 @@ Module PlantAnalysis
         Dim count As Integer
         ' The sorter is detached while rows are added, so the list is not re-sorted on every
         ' insert.
-        ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = Nothing
+        ApplicationHost.GetForms().Hauptform().SelectionListView().ListViewItemSorter = Nothing
         _sorter = Nothing
         Dim column As Integer
         Dim i As Integer
-        With ApplicationHost.GetForms().Hauptform().GetSelectionListView()
+        With ApplicationHost.GetForms().Hauptform().SelectionListView()
             ' ListView.Clear removes the columns as well as the items, so the header below is
             ' rebuilt on every call and follows the current wertkaelte.
             .Clear()
@@ -537,12 +537,12 @@ Module PlantAnalysis
             .EndUpdate()
 
             _sorter = New ListViewItemSorter()
-            ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = _sorter
+            ApplicationHost.GetForms().Hauptform().SelectionListView().ListViewItemSorter = _sorter
             ' 16 is the savings column. SortByColumn turns it into key column 17 and starts it
             ' descending.
             SortByColumn(16, True)
-            ApplicationHost.GetForms().Hauptform().GetConfirmButton().Enabled = False
-            ApplicationHost.GetForms().Hauptform().HelpButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().ConfirmButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().Button23().Enabled = False
         End With
     End Sub
 
@@ -571,7 +571,7 @@ Module PlantAnalysis
                     _sorter.SetSortOrder(SortOrder.Descending)
             End Select
         End If
-        ApplicationHost.GetForms().Hauptform().GetSelectionListView().Sort()
+        ApplicationHost.GetForms().Hauptform().SelectionListView().Sort()
     End Sub
 
     ''' <summary>
@@ -580,10 +580,10 @@ Module PlantAnalysis
     ''' appended. Every call re-sorts by savings, replacing any order the user chose.
     ''' </summary>
     Public Sub AddResultRow(ByVal plantIndex As Integer)
-        ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = Nothing
+        ApplicationHost.GetForms().Hauptform().SelectionListView().ListViewItemSorter = Nothing
         _sorter = Nothing
         Dim column As Integer
-        With ApplicationHost.GetForms().Hauptform().GetSelectionListView()
+        With ApplicationHost.GetForms().Hauptform().SelectionListView()
             .BeginUpdate()
             .Items.Add(CStr(MWP_Anlagen.HeatPumps(plantIndex).nummer))
             .Items(.Items.Count - 1).SubItems.Add(Format(MWP_Anlagen.HeatPumps(plantIndex).nummer, StringTable2.GetString(643506796)))
@@ -732,10 +732,10 @@ Module PlantAnalysis
             .EndUpdate()
 
             _sorter = New ListViewItemSorter()
-            ApplicationHost.GetForms().Hauptform().GetSelectionListView().ListViewItemSorter = _sorter
+            ApplicationHost.GetForms().Hauptform().SelectionListView().ListViewItemSorter = _sorter
             SortByColumn(16, True)
-            ApplicationHost.GetForms().Hauptform().GetConfirmButton().Enabled = False
-            ApplicationHost.GetForms().Hauptform().HelpButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().ConfirmButton().Enabled = False
+            ApplicationHost.GetForms().Hauptform().Button23().Enabled = False
         End With
     End Sub
 

@@ -1490,7 +1490,7 @@ CheckAmortisation:
             End If
             If listMode Then
                 ' The progress bar moves one step per simulated year.
-                ApplicationHost.GetForms().Hauptform().CalculationProgress().Value += 1
+                ApplicationHost.GetForms().Hauptform().ToolStripProgressBar1().Value += 1
             End If
         Next yr
         For m = 0 To HeatPumps(e).anzahleinzelmodule

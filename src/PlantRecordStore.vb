@@ -247,7 +247,7 @@ Module PlantRecordStore
             ' value LoadEntries keeps. Both sides are whole-number percentages as typed, for
             ' example 35 and 35.
             unchanged = CDbl(measure1) = oldMeasure1 And CDbl(measure2) = oldMeasure2 And CDbl(percent1) = oldPercent1
-            selectedDate = Hauptform.GetDatePicker().Value
+            selectedDate = Hauptform.dateTimePicker1().Value
             ' If nothing relevant changed, or the chosen date is after 2018, the stored fees,
             ' grants and bonuses are left as they are.
             If unchanged Or selectedDate.Year > 2018 Then
@@ -383,10 +383,10 @@ Module PlantRecordStore
         Dim reader As SQLiteDataReader
 
         If ask Then
-            If Hauptform.GetDetailListView().SelectedItems.Count > 0 Then
+            If Hauptform.DetailListView().SelectedItems.Count > 0 Then
                 ' The name in the question comes from the selected row, while entryId alone
                 ' decides what is deleted.
-                If MsgBox(StringResources.DeleteQuestionStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & Hauptform.GetDetailListView().SelectedItems(0).SubItems(1).Text & StringTable2.GetString(643501423) & StringResources.DeleteQuestionEnd(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Hauptform.Text) = MsgBoxResult.Yes Then
+                If MsgBox(StringResources.DeleteQuestionStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & Hauptform.DetailListView().SelectedItems(0).SubItems(1).Text & StringTable2.GetString(643501423) & StringResources.DeleteQuestionEnd(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Hauptform.Text) = MsgBoxResult.Yes Then
                 Else
                     Exit Sub
                 End If
@@ -428,14 +428,14 @@ Module PlantRecordStore
     Public Sub RefreshListView()
         ' The sorter is detached while rows are added, and a new one is attached at the end. The
         ' buttons are disabled because the selection is lost.
-        Hauptform.GetDetailListView().ListViewItemSorter = Nothing
+        Hauptform.DetailListView().ListViewItemSorter = Nothing
         PlantAnalysis._sorter = Nothing
-        Hauptform.GetBrowseButton().Enabled = False
-        Hauptform.GetEditButton().Enabled = False
-        Hauptform.GetDeleteButton().Enabled = False
+        Hauptform.Button20().Enabled = False
+        Hauptform.EditButton().Enabled = False
+        Hauptform.DeleteButton().Enabled = False
 
         Dim i As Integer
-        With Hauptform.GetDetailListView()
+        With Hauptform.DetailListView()
             .Clear()
             ' Clear also removes the columns, so this block runs on every refresh.
             If .Columns.Count = 0 Then
@@ -576,53 +576,53 @@ Module PlantRecordStore
 
         'Sorter initialisieren und auf List anwenden
         Sorter = New ListViewItemSorter
-        Hauptform.GetDetailListView().ListViewItemSorter = Sorter
+        Hauptform.DetailListView().ListViewItemSorter = Sorter
     End Sub
 
     Public Sub ShowSelectedDetails()
         Dim i As Integer
         With Hauptform
 
-            If .GetDetailListView().SelectedItems.Count > 0 Then
+            If .DetailListView().SelectedItems.Count > 0 Then
             Else
                 Exit Sub
             End If
 
-            .GetModeComboBox().Items.Clear()
+            .ModeComboBox().Items.Clear()
             For i = 1 To UBound(PriceTable.Records)
-                .GetModeComboBox().Items.Add(PriceTable.Records(i).Names(StringTable.TableVersion))
+                .ModeComboBox().Items.Add(PriceTable.Records(i).Names(StringTable.TableVersion))
             Next
 
             For i = 1 To UBound(Records)
                 ' The row is found by comparing the item text with the entry id. The first match
                 ' wins.
-                If .GetDetailListView().SelectedItems(0).Text = CStr(Records(i).EntryId) Then
-                    .GetUserTextBox().Text = Records(i).Name
-                    .GetTextBox01().Text = Records(i).Description
-                    .GetModeComboBox().Text = PriceTable.Records(Records(i).TypeIndex).Names(StringTable.TableVersion)
-                    .GetHostTextBox().Text = Format(Records(i).FirstMeasure, StringTable2.GetString(643486062))
-                    .GetFilterTextBox().Text = Format(Records(i).SecondMeasure, StringTable2.GetString(643486062))
-                    .GetPortTextBox().Text = Format(Records(i).FirstPercent * 100, StringTable2.GetString(643507242))
-                    .GetSearchTextBox().Text = Format(Records(i).SecondPercent * 100, StringTable2.GetString(643507242))
-                    .GetShareTextBox().Text = Format(Records(i).SharePercent * 100, StringTable2.GetString(643507242))
+                If .DetailListView().SelectedItems(0).Text = CStr(Records(i).EntryId) Then
+                    .UserTextBox().Text = Records(i).Name
+                    .TextBox1().Text = Records(i).Description
+                    .ModeComboBox().Text = PriceTable.Records(Records(i).TypeIndex).Names(StringTable.TableVersion)
+                    .HostTextBox().Text = Format(Records(i).FirstMeasure, StringTable2.GetString(643486062))
+                    .TextBox33().Text = Format(Records(i).SecondMeasure, StringTable2.GetString(643486062))
+                    .PortTextBox().Text = Format(Records(i).FirstPercent * 100, StringTable2.GetString(643507242))
+                    .TextBox27().Text = Format(Records(i).SecondPercent * 100, StringTable2.GetString(643507242))
+                    .ShareTextBox().Text = Format(Records(i).SharePercent * 100, StringTable2.GetString(643507242))
                     ' Above revision level 1, the numeric fields are read-only.
                     If Records(i).RevisionLevel > 1 Then
-                        .GetHostTextBox().Enabled = False
-                        .GetFilterTextBox().Enabled = False
-                        .GetPortTextBox().Enabled = False
-                        .GetSearchTextBox().Enabled = False
-                        .GetShareTextBox().Enabled = False
+                        .HostTextBox().Enabled = False
+                        .TextBox33().Enabled = False
+                        .PortTextBox().Enabled = False
+                        .TextBox27().Enabled = False
+                        .ShareTextBox().Enabled = False
                     Else
-                        .GetHostTextBox().Enabled = True
-                        .GetFilterTextBox().Enabled = True
-                        .GetPortTextBox().Enabled = True
-                        .GetSearchTextBox().Enabled = True
-                        .GetShareTextBox().Enabled = True
+                        .HostTextBox().Enabled = True
+                        .TextBox33().Enabled = True
+                        .PortTextBox().Enabled = True
+                        .TextBox27().Enabled = True
+                        .ShareTextBox().Enabled = True
                     End If
                     If Records(i).CategoryCode = 0 Then
-                        .GetNoProfileCheckBox().Checked = True
+                        .NoProfileCheckBox().Checked = True
                     Else
-                        .GetNoProfileCheckBox().Checked = False
+                        .NoProfileCheckBox().Checked = False
                     End If
                     Exit For
                 End If
@@ -633,34 +633,34 @@ Module PlantRecordStore
 
     Public Sub ShowListPanel()
         With Hauptform
-            .GetDetailListView().Enabled = True
-            .GetAddButton().Enabled = True
-            .GetPanel012().Visible = False
+            .DetailListView().Enabled = True
+            .AddButton().Enabled = True
+            .panel12().Visible = False
         End With
     End Sub
 
     Public Sub ClearForm()
         Dim i As Integer
         With Hauptform
-            .GetAddButton().Enabled = True
-            .GetModeComboBox().Items.Clear()
+            .AddButton().Enabled = True
+            .ModeComboBox().Items.Clear()
             ' The combo box order follows PriceTable.Records from index 1. ValidateAndSave depends
             ' on this when it uses SelectedIndex + 1.
             For i = 1 To UBound(PriceTable.Records)
-                .GetModeComboBox().Items.Add(PriceTable.Records(i).Names(StringTable.TableVersion))
+                .ModeComboBox().Items.Add(PriceTable.Records(i).Names(StringTable.TableVersion))
             Next
-            .GetUserTextBox().Text = String.Empty
-            .GetTextBox01().Text = String.Empty
-            .GetModeComboBox().Text = String.Empty
-            .GetHostTextBox().Text = String.Empty
-            .GetPortTextBox().Text = String.Empty
-            .GetFilterTextBox().Text = String.Empty
-            .GetSearchTextBox().Text = String.Empty
-            .GetShareTextBox().Text = String.Empty
-            Hauptform.ItemListView().Clear()
-            Hauptform.GetSecondListView().Clear()
-            Hauptform.GetThirdListView().Clear()
-            Hauptform.GetButton8().Text = String.Empty
+            .UserTextBox().Text = String.Empty
+            .TextBox1().Text = String.Empty
+            .ModeComboBox().Text = String.Empty
+            .HostTextBox().Text = String.Empty
+            .PortTextBox().Text = String.Empty
+            .TextBox33().Text = String.Empty
+            .TextBox27().Text = String.Empty
+            .ShareTextBox().Text = String.Empty
+            Hauptform.ListView10().Clear()
+            Hauptform.ListView9().Clear()
+            Hauptform.ThirdListView().Clear()
+            Hauptform.Button8().Text = String.Empty
         End With
     End Sub
 
@@ -682,68 +682,68 @@ Module PlantRecordStore
 
         With Hauptform
 
-            If .GetUserTextBox().TextLength > 0 Then
+            If .UserTextBox().TextLength > 0 Then
             Else
-                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetSubtitleLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldEmptyMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringTable2.GetString(643486043))
+                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label49().Text & StringTable2.GetString(643501428) & StringResources.FieldEmptyMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringTable2.GetString(643486043))
                 Exit Function
             End If
 
-            If .GetModeComboBox().SelectedIndex > -1 Then
+            If .ModeComboBox().SelectedIndex > -1 Then
             Else
                 MsgBox(StringResources.SelectTypeMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
-            If .GetHostTextBox().TextLength > 0 AndAlso IsNumeric(.GetHostTextBox().Text) Then
+            If .HostTextBox().TextLength > 0 AndAlso IsNumeric(.HostTextBox().Text) Then
             Else
-                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetErrorLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
+                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label52().Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
-            If .GetPortTextBox().TextLength > 0 AndAlso IsNumeric(.GetPortTextBox().Text) Then
+            If .PortTextBox().TextLength > 0 AndAlso IsNumeric(.PortTextBox().Text) Then
             Else
-                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetUnitLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
+                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .UnitLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
             ' Filter and Search must be above 0 because they are the divisors measure2 and
             ' percent2 below.
-            If .GetFilterTextBox().TextLength > 0 AndAlso IsNumeric(.GetFilterTextBox().Text) AndAlso CDbl(.GetFilterTextBox().Text) > 0 Then
+            If .TextBox33().TextLength > 0 AndAlso IsNumeric(.TextBox33().Text) AndAlso CDbl(.TextBox33().Text) > 0 Then
             Else
-                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetFilterLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
+                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label65().Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
-            If .GetSearchTextBox().TextLength > 0 AndAlso IsNumeric(.GetSearchTextBox().Text) AndAlso CDbl(.GetSearchTextBox().Text) > 0 Then
+            If .TextBox27().TextLength > 0 AndAlso IsNumeric(.TextBox27().Text) AndAlso CDbl(.TextBox27().Text) > 0 Then
             Else
-                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .GetPrefixLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldNotPositiveMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
+                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .PrefixLabel().Text & StringTable2.GetString(643501428) & StringResources.FieldNotPositiveMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
-            If .GetShareTextBox().TextLength > 0 AndAlso IsNumeric(.GetShareTextBox().Text) Then
+            If .ShareTextBox().TextLength > 0 AndAlso IsNumeric(.ShareTextBox().Text) Then
             Else
-                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .HintLabel.Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
+                MsgBox(StringResources.FieldMessageStart(FormTextLoader.StepCounter) & StringTable2.GetString(643501428) & .Label53.Text & StringTable2.GetString(643501428) & StringResources.FieldNotNumericMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.InputErrorTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
             ' The two percentages together must stay below 120. For example, 60 + 59 passes and 60
             ' + 60 is rejected.
-            If CSng(.GetSearchTextBox().Text) + CSng(.GetPortTextBox().Text) < 120 Then
+            If CSng(.TextBox27().Text) + CSng(.PortTextBox().Text) < 120 Then
             Else
                 MsgBox(StringResources.PercentSumMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.PlausibilityTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
-            If CSng(.GetShareTextBox().Text) <= 100 Then
+            If CSng(.ShareTextBox().Text) <= 100 Then
             Else
                 MsgBox(StringResources.SharePercentMessage(FormTextLoader.StepCounter), MsgBoxStyle.Information, StringResources.PlausibilityTitle(FormTextLoader.StepCounter))
                 Exit Function
             End If
 
-            measure1 = CDbl(.GetHostTextBox().Text)
-            measure2 = CDbl(.GetFilterTextBox().Text)
-            percent1 = CDbl(.GetPortTextBox().Text) / 100
-            percent2 = CDbl(.GetSearchTextBox().Text) / 100
+            measure1 = CDbl(.HostTextBox().Text)
+            measure2 = CDbl(.TextBox33().Text)
+            percent1 = CDbl(.PortTextBox().Text) / 100
+            percent2 = CDbl(.TextBox27().Text) / 100
 
             ' The two ratios must agree within 1 %. Example: 10 / 0.40 = 25 and 12 / 0.48 = 25
             ' pass. Against 25, only values strictly between 24.75 and 25.25 pass. Otherwise the
@@ -759,7 +759,7 @@ Module PlantRecordStore
             End If
 
             ' groupId 0 marks an entry without a profile.
-            If .GetNoProfileCheckBox().Checked Then
+            If .NoProfileCheckBox().Checked Then
                 groupId = 0
             Else
                 groupId = FormDataStore.State.ActiveId
@@ -771,18 +771,18 @@ Module PlantRecordStore
             ' reloaded.
             Select Case mode
                 Case 1
-                    SaveEntryWithChecks(CInt(CurrentId), .GetUserTextBox().Text, PriceTable.Records(.GetModeComboBox().SelectedIndex + 1).Id, CDec(.GetHostTextBox().Text), CDec(.GetFilterTextBox().Text), CDec(.GetPortTextBox().Text), CDec(.GetSearchTextBox().Text), 0, 0, 0, 0, 0, groupId, CSng(.GetShareTextBox().Text), .GetTextBox01().Text)
+                    SaveEntryWithChecks(CInt(CurrentId), .UserTextBox().Text, PriceTable.Records(.ModeComboBox().SelectedIndex + 1).Id, CDec(.HostTextBox().Text), CDec(.TextBox33().Text), CDec(.PortTextBox().Text), CDec(.TextBox27().Text), 0, 0, 0, 0, 0, groupId, CSng(.ShareTextBox().Text), .TextBox1().Text)
                 Case 2
-                    SaveEntryWithChecks(CInt(CurrentId), .GetUserTextBox().Text, PriceTable.Records(.GetModeComboBox().SelectedIndex + 1).Id, CDec(.GetHostTextBox().Text), CDec(.GetFilterTextBox().Text), CDec(.GetPortTextBox().Text), CDec(.GetSearchTextBox().Text), 0, 0, 0, 0, 0, groupId, CSng(.GetShareTextBox().Text), .GetTextBox01().Text)
+                    SaveEntryWithChecks(CInt(CurrentId), .UserTextBox().Text, PriceTable.Records(.ModeComboBox().SelectedIndex + 1).Id, CDec(.HostTextBox().Text), CDec(.TextBox33().Text), CDec(.PortTextBox().Text), CDec(.TextBox27().Text), 0, 0, 0, 0, 0, groupId, CSng(.ShareTextBox().Text), .TextBox1().Text)
                 Case 3
-                    DeleteEntry(CInt(Hauptform.GetDetailListView().SelectedItems(0).Text), True)
+                    DeleteEntry(CInt(Hauptform.DetailListView().SelectedItems(0).Text), True)
             End Select
 
         End With
 
         ShowListPanel()
         ' The period combo box index is used directly as the LoadEntries mode.
-        LoadEntries(Hauptform.GetPeriodComboBox().SelectedIndex)
+        LoadEntries(Hauptform.PeriodComboBox().SelectedIndex)
         RefreshListView()
 
         ValidateAndSave = True
@@ -956,7 +956,7 @@ Module PlantRecordStore
             End Select
         End If
 
-        Hauptform.GetDetailListView().Sort()
+        Hauptform.DetailListView().Sort()
     End Sub
 
     Public Sub FindSelectedIndex(ByVal list As ListView, ByVal flag As Boolean)

@@ -66,7 +66,7 @@ Module PriceConfigurator
 			txt = txt & StringResources.EfficiencyLabel(FormTextLoader.StepCounter) & ": " & Format(FormDataStore.Parameters(0).EfficiencyFactor, "n1")
 		End If
 
-		ApplicationHost.GetForms().Hauptform().GetLabel03().Text = txt
+		ApplicationHost.GetForms().Hauptform().Label3().Text = txt
 	End Sub
 
 	''' <summary>

@@ -18,7 +18,7 @@ Module PriceHelper
         End Select
         _ret += StringTable2.GetString(643498663)
 
-        My.Forms.Hauptform.GetLinkLabel03().Text = _ret
+        My.Forms.Hauptform.linkLabel3().Text = _ret
     End Sub
 
 #End Region

@@ -234,7 +234,7 @@ Module PriceTable
         Dim count As Integer
         Dim index As Integer
 
-        With ApplicationHost.GetForms().Hauptform.ResultsList
+        With ApplicationHost.GetForms().Hauptform.ListView1
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False
@@ -331,7 +331,7 @@ Module PriceTable
     ''' selected.
     ''' </summary>
     Public Sub ShowEditDialog()
-        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(10).Text)
+        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ListView1.SelectedItems(0).SubItems(10).Text)
 
         With ApplicationHost.GetForms().FPreisBrennstoff
             Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
@@ -343,8 +343,8 @@ Module PriceTable
             ' Shown as a percentage and divided by 100 in SaveEditedValues, so both sides must
             ' change together.
             .TextBox1.Text = Format(Records(index).InterestRate * 100, StringTable2.chy(643485114))
-            .Label3.Text = StringResources.dkp(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).Text & StringTable2.chy(643501707)
-            .Label6.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507116) & ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(1).Text
+            .Label3.Text = StringResources.dkp(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & ApplicationHost.GetForms().Hauptform.ListView1.SelectedItems(0).Text & StringTable2.chy(643501707)
+            .Label6.Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643507116) & ApplicationHost.GetForms().Hauptform.ListView1.SelectedItems(0).SubItems(1).Text
             .TextBox3.Text = Format(Records(index).BaseAmount, StringTable2.chy(643485096))
             .Label11.Text = StringTable2.chy(643485087) & Records(index).Code
             .TextBox4.Text = Format(Records(index).Factor, StringTable2.chy(643507242))
@@ -438,7 +438,7 @@ Module PriceTable
     ''' list, which reselects the first row.
     ''' </summary>
     Public Sub SaveEditedValues()
-        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ResultsList.SelectedItems(0).SubItems(10).Text)
+        Dim index As Integer = CInt(ApplicationHost.GetForms().Hauptform.ListView1.SelectedItems(0).SubItems(10).Text)
 
         With ApplicationHost.GetForms().FPreisBrennstoff
             ' CDbl throws on non-numeric text and nothing here catches it. Fields assigned before

@@ -304,28 +304,28 @@ NoTrefferSee:
         Utilities2.SetFormStatus(False, False, String.Empty)
 
         'Parameter ändern
-        Hauptform.Fortschrittsbalken.Visible = True
-        Hauptform.Fortschrittsbalken.Minimum = 0
-        Hauptform.Fortschrittsbalken.Maximum = 8
-        Hauptform.Fortschrittsbalken.Value = 0
+        Hauptform.ToolStripProgressBar1.Visible = True
+        Hauptform.ToolStripProgressBar1.Minimum = 0
+        Hauptform.ToolStripProgressBar1.Maximum = 8
+        Hauptform.ToolStripProgressBar1.Value = 0
 
         'Daten umladen
         ProjectLoader.LoadProject(auswahl)
-        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 2
         BannerRenderer.DrawBanner()
         MLastgangimport.ResetData()
-        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 2
         LoadProfileValues(FormDataStore.State.ActiveRunId)
-        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 2
 
-        ChartRenderer.ConfigureLineChart(Not Hauptform.Uhrdeaktivieren.Checked, Hauptform.Uhrprogramm.Checked, Hauptform.Uhrbetriebsmittel.Checked, Hauptform.Uhrwachstum.Checked, Hauptform.Uhrinitialisierung)
-        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 2
+        ChartRenderer.ConfigureLineChart(Not Hauptform.ChkSimpleView.Checked, Hauptform.OptionCheckBox.Checked, Hauptform.checkBox4.Checked, Hauptform.FirstCheckBox.Checked, Hauptform.Chart1)
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 2
 
-        If wert1 Then Hauptform.Reitermitteln.SelectedIndex = 1
+        If wert1 Then Hauptform.TabControl1.SelectedIndex = 1
 
         'beenden
         Utilities2.IsLoaded = False
-        Hauptform.Fortschrittsbalken.Visible = False
+        Hauptform.ToolStripProgressBar1.Visible = False
         Utilities2.ResetMainForm()
         RefreshList(True)
 
@@ -335,9 +335,9 @@ NoTrefferSee:
     Sub RecalculateProfile(ByVal auswahl As Integer)
         'Alte Werte löschen und neu speichern
         DeleteProfileValues(auswahl)
-        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 1
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
         SaveProfileValues(auswahl)
-        Hauptform.Fortschrittsbalken.Value = Hauptform.Fortschrittsbalken.Value + 1
+        Hauptform.ToolStripProgressBar1.Value = Hauptform.ToolStripProgressBar1.Value + 1
     End Sub
 
     Sub SaveProfileValues(ByVal auswahl As Integer)

@@ -23,18 +23,18 @@ Module ProxySettings
             builder.HttpUrl = StringTable2.chy(643501199)
             builder.HttpUser = StringTable2.chy(643501904)
             builder.HttpPassword = StringTable2.chy(643501890)
-            builder.ProxyHost = ApplicationHost.GetForms().kyz().__n643eae0a42678a1e856d016e().Text
+            builder.ProxyHost = ApplicationHost.GetForms().FProxy().__n643eae0a42678a1e856d016e().Text
             ' CInt throws on an empty or non-numeric port. That ends in the Catch and is reported
             ' like a failed connection.
-            builder.ProxyPort = CInt(ApplicationHost.GetForms().kyz().__n30c0bd1d4bdcc9748976ab17().Text)
-            builder.ProxyUser = ApplicationHost.GetForms().kyz().__n681f3ba6995e81650a65f1df().Text
-            builder.ProxyPassword = ApplicationHost.GetForms().kyz().__n7d8dc45e3c0ae472143a45d6().Text
+            builder.ProxyPort = CInt(ApplicationHost.GetForms().FProxy().__n30c0bd1d4bdcc9748976ab17().Text)
+            builder.ProxyUser = ApplicationHost.GetForms().FProxy().__n681f3ba6995e81650a65f1df().Text
+            builder.ProxyPassword = ApplicationHost.GetForms().FProxy().__n7d8dc45e3c0ae472143a45d6().Text
             ' Keeps the typed password even when it is not persisted.
             LastProxyPassword = builder.ProxyPassword
             ' The test string is built before the password may be cleared, so the connection test
             ' always uses the typed password.
             connectionString = builder.ToString()
-            If Not ApplicationHost.GetForms().kyz().__n6251caf7a40d844e6e843166().Checked Then
+            If Not ApplicationHost.GetForms().FProxy().__n6251caf7a40d844e6e843166().Checked Then
                 builder.ProxyPassword = String.Empty
                 storedString = builder.ToString()
             Else
@@ -49,10 +49,10 @@ Module ProxySettings
                     ' writes an empty password record.
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485322), builder.ProxyPassword, False)
                     ' Stored as the text of a Boolean; ShowProxyDialog reads it back with CBool.
-                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().kyz().__n6251caf7a40d844e6e843166().Checked), False)
+                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().FProxy().__n6251caf7a40d844e6e843166().Checked), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608578), storedString, False)
                     MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
-                    ApplicationHost.GetForms().kyz().Hide()
+                    ApplicationHost.GetForms().FProxy().Hide()
                 Else
                     MsgBox(StringResources.edt(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 End If
@@ -65,7 +65,7 @@ Module ProxySettings
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485354), CStr(builder.ProxyPort), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485338), builder.ProxyUser, False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485322), builder.ProxyPassword, False)
-                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().kyz().__n6251caf7a40d844e6e843166().Checked), False)
+                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().FProxy().__n6251caf7a40d844e6e843166().Checked), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608578), storedString, False)
                     MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
                 Else
@@ -74,7 +74,7 @@ Module ProxySettings
                 End If
                 ' In permanent mode the dialog closes on either outcome. An empty ProfileName is
                 ' what marks the failure.
-                ApplicationHost.GetForms().kyz().Hide()
+                ApplicationHost.GetForms().FProxy().Hide()
             End If
         Catch ex As Exception
             ' Mirrors the failure branches above: the same messages, and in permanent mode
@@ -84,7 +84,7 @@ Module ProxySettings
             Else
                 Utilities2.ProfileName = String.Empty
                 MsgBox(StringResources.eds(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
-                ApplicationHost.GetForms().kyz().Hide()
+                ApplicationHost.GetForms().FProxy().Hide()
             End If
         End Try
     End Sub
@@ -93,7 +93,7 @@ Module ProxySettings
     ''' Fields are prefilled from the same SQLite keys that TestAndSaveProxy writes.
     ''' </summary>
     Public Sub ShowProxyDialog(ByVal permanent As Boolean)
-        Dim dialog As WindowsApplication1.FProxy = ApplicationHost.GetForms().kyz()
+        Dim dialog As WindowsApplication1.FProxy = ApplicationHost.GetForms().FProxy()
         If Not permanent Then
             dialog.__ne87e630413e8d9bc1d566a5e().Text = StringResources.edv(FormTextLoader.StepCounter)
         Else
@@ -118,6 +118,6 @@ Module ProxySettings
     ''' </summary>
     Public Sub CancelProxyDialog()
         Utilities2.ProfileName = String.Empty
-        ApplicationHost.GetForms().kyz().Hide()
+        ApplicationHost.GetForms().FProxy().Hide()
     End Sub
 End Module

@@ -1281,28 +1281,28 @@ Module Scheduler
     ''' </summary>
     Public Sub ShowDateRangeDialog(ByVal year As Integer)
         With My.Forms.FBetriebsferien
-            .GetDatePicker1 = .GetDatePicker1
+            .DatePicker1 = .DatePicker1
 
             ' Widening both pickers first lets the year bounds below be set without MinDate ever
             ' exceeding MaxDate, whatever year the pickers held before. The year therefore has to
             ' lie within 1950 to 2050.
-            .GetDatePicker1.MinDate = DateSerial(1950, 1, 1)
-            .GetDatePicker1.MaxDate = DateSerial(2050, 12, 31)
+            .DatePicker1.MinDate = DateSerial(1950, 1, 1)
+            .DatePicker1.MaxDate = DateSerial(2050, 12, 31)
 
-            .GetDatePicker2.MinDate = DateSerial(1950, 1, 1)
-            .GetDatePicker2.MaxDate = DateSerial(2050, 12, 31)
+            .DatePicker2.MinDate = DateSerial(1950, 1, 1)
+            .DatePicker2.MaxDate = DateSerial(2050, 12, 31)
 
-            .GetDatePicker1.MinDate = DateSerial(year, 1, 1)
-            .GetDatePicker1.MaxDate = DateSerial(year, 12, 31)
+            .DatePicker1.MinDate = DateSerial(year, 1, 1)
+            .DatePicker1.MaxDate = DateSerial(year, 12, 31)
 
-            .GetDatePicker2.MinDate = DateSerial(year, 1, 1)
-            .GetDatePicker2.MaxDate = DateSerial(year, 12, 31)
+            .DatePicker2.MinDate = DateSerial(year, 1, 1)
+            .DatePicker2.MaxDate = DateSerial(year, 12, 31)
 
-            .GetDatePicker1.Value = DateSerial(year, 12, 27)
-            .GetDatePicker2.Value = DateSerial(year, 12, 31)
+            .DatePicker1.Value = DateSerial(year, 12, 27)
+            .DatePicker2.Value = DateSerial(year, 12, 31)
 
-            .GetTextBox1.Text = StringResources.DefaultPeriodName(FormTextLoader.StepCounter)
-            .GetLabel2.Text = StringTable2.GetText(643547201)
+            .TextBox1.Text = StringResources.DefaultPeriodName(FormTextLoader.StepCounter)
+            .Label2.Text = StringTable2.GetText(643547201)
 
             .Text = StringResources.NewPeriodTitle(FormTextLoader.StepCounter)
 
@@ -1312,26 +1312,26 @@ Module Scheduler
 
     Public Sub EditPeriod(ByVal period As Integer, ByVal year As Integer)
         With My.Forms.FBetriebsferien
-            .GetDatePicker1.MinDate = DateSerial(1950, 1, 1)
-            .GetDatePicker1.MaxDate = DateSerial(2050, 12, 31)
+            .DatePicker1.MinDate = DateSerial(1950, 1, 1)
+            .DatePicker1.MaxDate = DateSerial(2050, 12, 31)
 
-            .GetDatePicker2.MinDate = DateSerial(1950, 1, 1)
-            .GetDatePicker2.MaxDate = DateSerial(2050, 12, 31)
+            .DatePicker2.MinDate = DateSerial(1950, 1, 1)
+            .DatePicker2.MaxDate = DateSerial(2050, 12, 31)
 
             ' The stored dates are set while the range is still wide. A value outside the previous
             ' bounds is thus accepted before the pickers are narrowed to the given year.
-            .GetDatePicker1.Value = DateSerial(year, _session.Periods(period).StartMonth, _session.Periods(period).StartDay)
-            .GetDatePicker2.Value = DateSerial(year, _session.Periods(period).EndMonth, _session.Periods(period).EndDay)
+            .DatePicker1.Value = DateSerial(year, _session.Periods(period).StartMonth, _session.Periods(period).StartDay)
+            .DatePicker2.Value = DateSerial(year, _session.Periods(period).EndMonth, _session.Periods(period).EndDay)
 
-            .GetDatePicker1.MinDate = DateSerial(year, 1, 1)
-            .GetDatePicker1.MaxDate = DateSerial(year, 12, 31)
+            .DatePicker1.MinDate = DateSerial(year, 1, 1)
+            .DatePicker1.MaxDate = DateSerial(year, 12, 31)
 
-            .GetDatePicker2.MinDate = DateSerial(year, 1, 1)
-            .GetDatePicker2.MaxDate = DateSerial(year, 12, 31)
+            .DatePicker2.MinDate = DateSerial(year, 1, 1)
+            .DatePicker2.MaxDate = DateSerial(year, 12, 31)
 
-            .GetTextBox1.Text = _session.Periods(period).Label
+            .TextBox1.Text = _session.Periods(period).Label
             ' Label2 carries the number of the period being edited.
-            .GetLabel2.Text = CStr(period)
+            .Label2.Text = CStr(period)
 
             .Text = StringResources.EditPeriodTitle(FormTextLoader.StepCounter)
 
@@ -1366,7 +1366,7 @@ Module Scheduler
     ''' </summary>
     Public Sub SavePeriod(ByVal period As Integer)
         With My.Forms.FBetriebsferien
-            If .GetDatePicker1.Value > .GetDatePicker2.Value Then
+            If .DatePicker1.Value > .DatePicker2.Value Then
                 MsgBox(StringResources.InvalidRangeText(FormTextLoader.StepCounter), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
                 Exit Sub
             End If
@@ -1377,18 +1377,18 @@ Module Scheduler
                 _session.VacationPeriodCount += 1
                 ReDim Preserve _session.Periods(_session.VacationPeriodCount)
 
-                _session.Periods(_session.VacationPeriodCount).Label = My.Forms.FBetriebsferien.GetTextBox1.Text
-                _session.Periods(_session.VacationPeriodCount).StartDay = My.Forms.FBetriebsferien.GetDatePicker1.Value.Day
-                _session.Periods(_session.VacationPeriodCount).StartMonth = My.Forms.FBetriebsferien.GetDatePicker1.Value.Month
-                _session.Periods(_session.VacationPeriodCount).EndDay = My.Forms.FBetriebsferien.GetDatePicker2.Value.Day
-                _session.Periods(_session.VacationPeriodCount).EndMonth = My.Forms.FBetriebsferien.GetDatePicker2.Value.Month
+                _session.Periods(_session.VacationPeriodCount).Label = My.Forms.FBetriebsferien.TextBox1.Text
+                _session.Periods(_session.VacationPeriodCount).StartDay = My.Forms.FBetriebsferien.DatePicker1.Value.Day
+                _session.Periods(_session.VacationPeriodCount).StartMonth = My.Forms.FBetriebsferien.DatePicker1.Value.Month
+                _session.Periods(_session.VacationPeriodCount).EndDay = My.Forms.FBetriebsferien.DatePicker2.Value.Day
+                _session.Periods(_session.VacationPeriodCount).EndMonth = My.Forms.FBetriebsferien.DatePicker2.Value.Month
 
             Case Else
-                _session.Periods(period).Label = My.Forms.FBetriebsferien.GetTextBox1.Text
-                _session.Periods(period).StartDay = My.Forms.FBetriebsferien.GetDatePicker1.Value.Day
-                _session.Periods(period).StartMonth = My.Forms.FBetriebsferien.GetDatePicker1.Value.Month
-                _session.Periods(period).EndDay = My.Forms.FBetriebsferien.GetDatePicker2.Value.Day
-                _session.Periods(period).EndMonth = My.Forms.FBetriebsferien.GetDatePicker2.Value.Month
+                _session.Periods(period).Label = My.Forms.FBetriebsferien.TextBox1.Text
+                _session.Periods(period).StartDay = My.Forms.FBetriebsferien.DatePicker1.Value.Day
+                _session.Periods(period).StartMonth = My.Forms.FBetriebsferien.DatePicker1.Value.Month
+                _session.Periods(period).EndDay = My.Forms.FBetriebsferien.DatePicker2.Value.Day
+                _session.Periods(period).EndMonth = My.Forms.FBetriebsferien.DatePicker2.Value.Month
         End Select
     End Sub
 
@@ -2909,11 +2909,11 @@ Module Scheduler
     ''' </summary>
     Public Sub ShowSaveDialog()
         With My.Forms.FLastgangGeneratorAbfrageSpeichern
-            .GetValueTextBox.Text = StringResources.SaveAsText(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & _session.Title
-            .GetValueTextBox.Enabled = False
+            .ValueTextBox.Text = StringResources.SaveAsText(FormTextLoader.StepCounter) & StringTable2.GetText(643529776) & _session.Title
+            .ValueTextBox.Enabled = False
             .OptionOne.Checked = True
-            .GetOptionTwo.Checked = False
-            .GetOptionThree.Checked = False
+            .OptionTwo.Checked = False
+            .OptionThree.Checked = False
             .ShowDialog()
         End With
     End Sub

@@ -6,11 +6,11 @@ Friend Module StartupModule
     Public Sub RunStartupSequence()
 
         ' Fortschritt
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Minimum = 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Minimum = 1
         ' The bar runs from 1 to 25. There are at most 23 increments below, counting the two that
         ' only happen in some cases. Setting Value past Maximum throws
         ' ArgumentOutOfRangeException, so adding another step here needs a larger Maximum.
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Maximum = 25
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Maximum = 25
 
         ' laden der Pfade
         Utilities2.ServerAddress = StringTable2.chy(643610420) & Application.StartupPath & StringTable2.chy(643022467)
@@ -20,7 +20,7 @@ Friend Module StartupModule
 
         ConfigManager.LoadConfig()
 
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         ' DoEvents lets the progress form repaint between the blocking steps. The short sleep only
         ' gives it time to show.
         Application.DoEvents()
@@ -33,40 +33,40 @@ Friend Module StartupModule
         StringTable.LoadTextTables()
         TextTables.LoadAll()
 
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         ConfigManager.ApplyLanguage(ConfigManager.Config.SourceName)
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ConfigManager.ApplyFuelType(ConfigManager.Config.TargetName)
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ConfigManager.ApplyHeatingType(ConfigManager.Config.OptionalText)
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ConfigManager.UpdateMenuChecks()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         DatabaseHelper.RefreshStageView()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ' Fenstergröße wiederherstellen
         Utilities.DoNothing()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -100,32 +100,32 @@ Friend Module StartupModule
         ' Errors while deleting are swallowed, so a locked temp file never stops startup.
         DeleteTempFiles()
 
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ' Laden der Anlagen
         Utilities.StartAnlagen()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         AppDatabase.RunStartupChecks()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         ConfigManager.TryOpenSourceFile()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         If ConfigManager.Config.FileLoaded = True Then
 
-            With ApplicationHost.GetForms().Hauptform().GetGroupBox012()
+            With ApplicationHost.GetForms().Hauptform().groupBox12()
                 ' das Fenstertext wird angepasst
                 .Text &= StringResources.efq(FormTextLoader.StepCounter)
 
@@ -135,7 +135,7 @@ Friend Module StartupModule
         End If
         ' Walks the whole form tree before the data is loaded into the controls.
         CreateControlGraphics(ApplicationHost.GetForms().Hauptform())
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -143,28 +143,28 @@ Friend Module StartupModule
 
         If Utilities2.IsBusy = True Then
             ConfigReader.PromptUpdateAndExit()
-            ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+            ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End If
 
         TooltipSetup.ApplyTooltips()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         RecordLoader.Load()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         LookupTableLoader.LoadLookupTable()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         DatabaseSettings.LoadSettings()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -175,16 +175,16 @@ Friend Module StartupModule
 
         With ApplicationHost.GetForms().Hauptform()
             'aktuelles Datum einsetzen
-            .GetDatePicker().Value = Now
+            .dateTimePicker1().Value = Now
 
-            .GetSecondComboBox().Items.Clear()
+            .ComboBox1().Items.Clear()
             For i = 1 To 30
-                .GetSecondComboBox().Items.Add(CStr(i) & StringTable2.chy(643529776) & StringResources.efr(FormTextLoader.StepCounter))
+                .ComboBox1().Items.Add(CStr(i) & StringTable2.chy(643529776) & StringResources.efr(FormTextLoader.StepCounter))
             Next
         End With
 
         ' damit die Tabs weg gehen
-        For Each tabSeite As TabPage In ApplicationHost.GetForms().DetailsForm().MainTabControl().TabPages
+        For Each tabSeite As TabPage In ApplicationHost.GetForms().DetailsForm().MainTabControl().TabPages.Cast(Of TabPage)().ToArray()
             ApplicationHost.GetForms().DetailsForm().MainTabControl().TabPages.Remove(tabSeite)
 
             ' alle wegschmeißen und in sicherungs Liste aufnehmen
@@ -199,18 +199,18 @@ Friend Module StartupModule
         Utilities2.FillQuarterKeys()
 
         ViewStateManager.ChangeStep(0)
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ViewStateManager.ApplySelectionState()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         FormValidation.ApplyDisplayState(False)
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -227,7 +227,7 @@ Friend Module StartupModule
 
         If UBound(befehleallesarray) = 0 Then
             ProfileStore.SelectProfile(ProfileStore.FindLatestRecordId(), False, False)
-            ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+            ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Else
@@ -238,7 +238,7 @@ Friend Module StartupModule
 
         ' alle pools löschen
         Devart.Data.MySql.MySqlConnection.ClearAllPools()
-        ApplicationHost.GetForms().kza().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 

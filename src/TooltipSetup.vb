@@ -8,21 +8,21 @@ Module TooltipSetup
     ''' </summary>
     Public Sub ApplyTooltips()
         With My.Forms.Hauptform
-            .GetToolTip1.SetToolTip(.GetButton5, StringResources.TipButton5(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetButton4, StringResources.TipButton4(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetTextBox5, StringResources.TipTextBox5(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetTextBox6, StringResources.TipTextBox6(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Button5, StringResources.TipButton5(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Button4, StringResources.TipButton4(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.TextBox5, StringResources.TipTextBox5(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.TextBox6, StringResources.TipTextBox6(FormTextLoader.StepCounter))
             ' The cancel text is shared by two buttons.
-            .GetToolTip1.SetToolTip(.ThirdButton, StringResources.TipCancel(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.CancelButton, StringResources.TipCancel(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetButton8, StringResources.TipButton8(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetButton9, StringResources.TipButton9(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetOptionControl, StringResources.TipOption(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.FilterTextBox, StringResources.TipFilter(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Button2, StringResources.TipCancel(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Button19, StringResources.TipCancel(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Button8, StringResources.TipButton8(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Button9, StringResources.TipButton9(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.OptionControl, StringResources.TipOption(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.TextBox33, StringResources.TipFilter(FormTextLoader.StepCounter))
             ' One selection text covers the combo box, the check box and the label.
-            .GetToolTip1.SetToolTip(.GetFirstComboBox, StringResources.TipSelection(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetSecondCheckBox, StringResources.TipSelection(FormTextLoader.StepCounter))
-            .GetToolTip1.SetToolTip(.GetFirstLabel, StringResources.TipSelection(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.ComboBox2, StringResources.TipSelection(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.SecondCheckBox, StringResources.TipSelection(FormTextLoader.StepCounter))
+            .ToolTip1.SetToolTip(.Label3, StringResources.TipSelection(FormTextLoader.StepCounter))
         End With
         With My.Forms.FPreisBrennstoff
             .ToolTip1.SetToolTip(.TextBox2, StringResources.TipPrice(FormTextLoader.StepCounter))

@@ -168,14 +168,14 @@ Friend Module Utilities2
     ''' </summary>
     Public Sub ResetMainForm()
         With ApplicationHost.GetForms.Hauptform
-            .StatusLabel.Text = StringResources.dgh(FormTextLoader.StepCounter)
-            .StatusLabel.Image = AppResources.GetBitmap18
-            .GetButton4.Enabled = True
-            .GetButton5.Enabled = True
-            .ClearButton.Enabled = True
-            .GetButton6.Enabled = True
+            .ToolStripStatusLabel1.Text = StringResources.dgh(FormTextLoader.StepCounter)
+            .ToolStripStatusLabel1.Image = AppResources.GetBitmap18
+            .Button4.Enabled = True
+            .Button5.Enabled = True
+            .Button3.Enabled = True
+            .Button6.Enabled = True
             .ControlBox = True
-            .GetMenuStrip1.Enabled = True
+            .MenuStrip1.Enabled = True
         End With
     End Sub
 
@@ -187,38 +187,38 @@ Friend Module Utilities2
     Public Sub SetFormStatus(ByVal yes As Boolean, ByVal myes As Boolean, ByVal tstrx As String)
         With ApplicationHost.GetForms.Hauptform
             If yes = False Then
-                .StatusLabel.Text = StringResources.dgi(FormTextLoader.StepCounter)
+                .ToolStripStatusLabel1.Text = StringResources.dgi(FormTextLoader.StepCounter)
                 .ControlBox = False
-                .GetMenuStrip1.Enabled = False
+                .MenuStrip1.Enabled = False
             Else
-                .StatusLabel.Text = StringResources.dgj(FormTextLoader.StepCounter)
+                .ToolStripStatusLabel1.Text = StringResources.dgj(FormTextLoader.StepCounter)
                 .ControlBox = True
-                .GetMenuStrip1.Enabled = False
+                .MenuStrip1.Enabled = False
                 If myes = True Then .ControlBox = False
             End If
             ' A non-empty tstrx replaces the chosen status text. VB compares Nothing as equal to
             ' String.Empty, so Nothing keeps the chosen text.
             If tstrx <> String.Empty Then
-                .StatusLabel.Text = tstrx
+                .ToolStripStatusLabel1.Text = tstrx
             End If
-            .StatusLabel.Image = AppResources.GetBitmap20
-            .GetButton4.Enabled = False
-            .GetButton5.Enabled = False
-            .ClearButton.Enabled = False
-            .GetButton6.Enabled = False
+            .ToolStripStatusLabel1.Image = AppResources.GetBitmap20
+            .Button4.Enabled = False
+            .Button5.Enabled = False
+            .Button3.Enabled = False
+            .Button6.Enabled = False
         End With
     End Sub
 
     Public Sub ShowReadyState()
         With ApplicationHost.GetForms.Hauptform
-            .StatusLabel.Text = StringResources.dgj(FormTextLoader.StepCounter)
-            .StatusLabel.Image = AppResources.GetBitmap19
-            .GetButton4.Enabled = True
-            .GetButton5.Enabled = True
-            .ClearButton.Enabled = True
-            .GetButton6.Enabled = True
+            .ToolStripStatusLabel1.Text = StringResources.dgj(FormTextLoader.StepCounter)
+            .ToolStripStatusLabel1.Image = AppResources.GetBitmap19
+            .Button4.Enabled = True
+            .Button5.Enabled = True
+            .Button3.Enabled = True
+            .Button6.Enabled = True
             .ControlBox = True
-            .GetMenuStrip1.Enabled = True
+            .MenuStrip1.Enabled = True
         End With
     End Sub
 

@@ -10,19 +10,19 @@ Module ViewStateManager
         ProfileStore.RefreshList(True)
 
         mainf = ApplicationHost.GetForms().Hauptform()
-        mainf.GetButton5().Visible = False
-        mainf.GetButton4().Visible = False
-        mainf.ProgressBar().Visible = False
+        mainf.Button5().Visible = False
+        mainf.Button4().Visible = False
+        mainf.ToolStripProgressBar1().Visible = False
 
         ' The first LookupTable index is the step from 0 to 5. The second is StepCounter.
-        mainf.GetTextBox12().Text = LookupTableLoader.LookupTable(0, FormTextLoader.StepCounter)
+        mainf.TextBox12().Text = LookupTableLoader.LookupTable(0, FormTextLoader.StepCounter)
 
-        If mainf.GetListView01().SelectedItems.Count > 0 Then
-            mainf.GetButton10().Enabled = True
-            mainf.GetButton112().Enabled = True
+        If mainf.ListView1().SelectedItems.Count > 0 Then
+            mainf.button10().Enabled = True
+            mainf.Button112().Enabled = True
         Else
-            mainf.GetButton10().Enabled = False
-            mainf.GetButton112().Enabled = False
+            mainf.button10().Enabled = False
+            mainf.Button112().Enabled = False
         End If
         mainf = Nothing
     End Sub
@@ -31,10 +31,10 @@ Module ViewStateManager
         Dim mainf As Hauptform
 
         mainf = ApplicationHost.GetForms().Hauptform()
-        mainf.GetButton5().Visible = True
-        mainf.GetButton4().Visible = True
-        mainf.ProgressBar().Visible = False
-        mainf.GetTextBox12().Text = LookupTableLoader.LookupTable(1, FormTextLoader.StepCounter)
+        mainf.Button5().Visible = True
+        mainf.Button4().Visible = True
+        mainf.ToolStripProgressBar1().Visible = False
+        mainf.TextBox12().Text = LookupTableLoader.LookupTable(1, FormTextLoader.StepCounter)
         mainf = Nothing
     End Sub
 
@@ -42,10 +42,10 @@ Module ViewStateManager
         Dim mainf As Hauptform
 
         mainf = ApplicationHost.GetForms().Hauptform()
-        mainf.GetButton5().Visible = True
-        mainf.GetButton4().Visible = True
-        mainf.ProgressBar().Visible = False
-        mainf.GetTextBox12().Text = LookupTableLoader.LookupTable(2, FormTextLoader.StepCounter)
+        mainf.Button5().Visible = True
+        mainf.Button4().Visible = True
+        mainf.ToolStripProgressBar1().Visible = False
+        mainf.TextBox12().Text = LookupTableLoader.LookupTable(2, FormTextLoader.StepCounter)
         mainf = Nothing
     End Sub
 
@@ -53,10 +53,10 @@ Module ViewStateManager
         Dim mainf As Hauptform
 
         mainf = ApplicationHost.GetForms().Hauptform()
-        mainf.GetButton5().Visible = True
-        mainf.GetButton4().Visible = True
-        mainf.ProgressBar().Visible = False
-        mainf.GetTextBox12().Text = LookupTableLoader.LookupTable(3, FormTextLoader.StepCounter)
+        mainf.Button5().Visible = True
+        mainf.Button4().Visible = True
+        mainf.ToolStripProgressBar1().Visible = False
+        mainf.TextBox12().Text = LookupTableLoader.LookupTable(3, FormTextLoader.StepCounter)
         mainf = Nothing
     End Sub
 
@@ -69,10 +69,10 @@ Module ViewStateManager
         mainf = ApplicationHost.GetForms().Hauptform()
 
         If Not invisible Then
-            mainf.GetButton5().Visible = True
-            mainf.GetButton4().Visible = True
-            mainf.ProgressBar().Visible = False
-            mainf.GetTextBox12().Text = LookupTableLoader.LookupTable(4, FormTextLoader.StepCounter)
+            mainf.Button5().Visible = True
+            mainf.Button4().Visible = True
+            mainf.ToolStripProgressBar1().Visible = False
+            mainf.TextBox12().Text = LookupTableLoader.LookupTable(4, FormTextLoader.StepCounter)
         End If
         mainf = Nothing
 
@@ -118,7 +118,7 @@ Module ViewStateManager
 
         ' ComputeHourOffset runs in both branches. When the box is checked, the offset is reported
         ' and then forced to 1, and the start date moves to 1 January of SelectedYear.
-        If mainf.__naad3c2b7129c827add06c9eb().Checked = False Then
+        If mainf.ChkSimpleView().Checked = False Then
             FormDataStore.ComputeHourOffset()
         Else
             FormDataStore.ComputeHourOffset()
@@ -130,15 +130,15 @@ Module ViewStateManager
 
             FormDataStore.HourOffset = 1
             FormDataStore.Parameters(0).StartDate = DateSerial(CInt(CStr(FormDataStore.SelectedYear)), 1, 1)
-            ApplicationHost.GetForms().Hauptform().GetDatePicker().Value = FormDataStore.Parameters(0).StartDate
+            ApplicationHost.GetForms().Hauptform().dateTimePicker1().Value = FormDataStore.Parameters(0).StartDate
         End If
 
         ' StatusCode is the number of year segments. It is the combo index plus 1, plus one more
         ' when an unforced offset above 1 makes the first year partial.
-        If mainf.__naad3c2b7129c827add06c9eb().Checked = False And FormDataStore.HourOffset > 1 Then
-            Utilities2.StatusCode = CByte(mainf.GetSecondComboBox().SelectedIndex + 2)
+        If mainf.ChkSimpleView().Checked = False And FormDataStore.HourOffset > 1 Then
+            Utilities2.StatusCode = CByte(mainf.ComboBox1().SelectedIndex + 2)
         Else
-            Utilities2.StatusCode = CByte(mainf.GetSecondComboBox().SelectedIndex + 1)
+            Utilities2.StatusCode = CByte(mainf.ComboBox1().SelectedIndex + 1)
         End If
 
         ' MonthLengths uses indices 1 to StatusCode. ReDim clears the earlier contents.
@@ -162,14 +162,14 @@ Module ViewStateManager
 
         Next
 
-        mainf.GetButton5().Visible = False
-        mainf.GetButton4().Visible = True
-        mainf.GetToolTip1().SetToolTip(mainf.GetButton32(), StringResources.MessageTable061(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & FormDataStore.Parameters(0).SystemType & StringTable2.chy(643529776) & StringResources.MessageTable062(FormTextLoader.StepCounter))
-        mainf.ProgressBar().Visible = False
-        mainf.GetSelectionListView().Items.Clear()
-        mainf.GetConfirmButton().Enabled = False
-        mainf.HelpButton().Enabled = False
-        mainf.GetButton32().Text = StringResources.MessageTable063(FormTextLoader.StepCounter)
+        mainf.Button5().Visible = False
+        mainf.Button4().Visible = True
+        mainf.ToolTip1().SetToolTip(mainf.button32(), StringResources.MessageTable061(FormTextLoader.StepCounter) & StringTable2.chy(643529776) & FormDataStore.Parameters(0).SystemType & StringTable2.chy(643529776) & StringResources.MessageTable062(FormTextLoader.StepCounter))
+        mainf.ToolStripProgressBar1().Visible = False
+        mainf.SelectionListView().Items.Clear()
+        mainf.ConfirmButton().Enabled = False
+        mainf.Button23().Enabled = False
+        mainf.button32().Text = StringResources.MessageTable063(FormTextLoader.StepCounter)
 
         DateTemp = Now
         MWP_Anlagen.LoadHeatPumps(True, True)
@@ -233,7 +233,7 @@ Module ViewStateManager
 
         FormDataStore.InitializeArrays()
 
-        mainf.GetTextBox12().Text = LookupTableLoader.LookupTable(5, FormTextLoader.StepCounter)
+        mainf.TextBox12().Text = LookupTableLoader.LookupTable(5, FormTextLoader.StepCounter)
 
 
         mainf = Nothing
@@ -326,15 +326,15 @@ Module ViewStateManager
             ' check fails. Otherwise the missing-items dialog lists the entries.
             If Utilities2.Footers(1) = String.Empty And Utilities2.Headers(1) = String.Empty Then
                 If FormValidation.ApplyDisplayState(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(0).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().TabControl1().TabPages(0).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.ValidateInputs(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(1).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().TabControl1().TabPages(1).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.UpdateImportButtons(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(2).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().TabControl1().TabPages(2).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.ValidateOptions(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(3).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().TabControl1().TabPages(3).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 ElseIf FormValidation.CheckEnabledState(False) = False Then
-                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().__na91de0d0cfec3f133b83ca2f().TabPages(4).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
+                    MsgBox(StringResources.MessageTable064(FormTextLoader.StepCounter) & StringTable2.chy(643501428) & ApplicationHost.GetForms().Hauptform().TabControl1().TabPages(4).Text & StringTable2.chy(643478403), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                 End If
             Else
                 ShowMissingItemsDialog()

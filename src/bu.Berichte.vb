@@ -9,13 +9,13 @@ Partial Module FormTextLoader
     Sub LocalizeReportSelectionFirst()
         With FBerichtAuswahl
             .HeaderLabel.Text = StringTable2.chy(643432281)
-            .GroupBox25.Text = StringTable2.chy(643431982)
+            .ReportOption1.Text = StringTable2.chy(643431982)
             .ReportOption2.Text = StringTable2.chy(643432083)
             .ReportOption3.Text = StringTable2.chy(643428678)
             .ReportOption4.Text = StringTable2.chy(643428827)
             .ReportOption5.Text = StringTable2.chy(643428795)
             .ReportOption6.Text = StringTable2.chy(643428458)
-            .GroupBox6.Text = StringTable2.chy(643428399)
+            .ReportOption7.Text = StringTable2.chy(643428399)
             .ReportOption8.Text = StringTable2.chy(643428590)
             .ReportOption9.Text = StringTable2.chy(643429239)
             .ReportOption10.Text = StringTable2.chy(643429124)
@@ -29,16 +29,16 @@ Partial Module FormTextLoader
             .OptionGroup2.Text = StringTable2.chy(643429623)
             .OptionGroup3.Text = StringTable2.chy(643447075)
             .OptionGroup4.Text = StringTable2.chy(643434268)
-            .GroupBox21.Text = StringTable2.chy(643429522)
+            .OptionGroup7.Text = StringTable2.chy(643429522)
             .OptionGroup6.Text = StringTable2.chy(643430265)
             .ReportOption17.Text = StringTable2.chy(643430252)
-            .GroupBox24.Text = StringTable2.chy(643430155)
-            .GroupBox9.Text = StringTable2.chy(643430360)
-            .GroupBox27.Text = StringTable2.chy(643430299)
-            .GroupBox28.Text = StringTable2.chy(643430014)
+            .ReportOption16.Text = StringTable2.chy(643430155)
+            .ActionButton4.Text = StringTable2.chy(643430360)
+            .OptionGroup5.Text = StringTable2.chy(643430299)
+            .ActionButton2.Text = StringTable2.chy(643430014)
             .OptionGroup8.Text = StringTable2.chy(643429997)
             .ActionButton5.Text = StringTable2.chy(643429977)
-            ' ActionButton3, ActionButton7 and ActionButton9 reuse the GroupBox28 key (643430014
+            ' ActionButton3, ActionButton7 and ActionButton9 reuse the ActionButton2 key (643430014
             ' here). ActionButton5, ActionButton6 and ActionButton8 share one key of their own. So
             ' each trio always shows identical text, and the other two variants keep the same
             ' pairing. Giving one button its own key breaks that link.
@@ -60,13 +60,13 @@ Partial Module FormTextLoader
     Sub LocalizeReportSelectionSecond()
         With FBerichtAuswahl
             .HeaderLabel.Text = StringTable2.chy(643430091)
-            .GroupBox25.Text = StringTable2.chy(643426584)
+            .ReportOption1.Text = StringTable2.chy(643426584)
             .ReportOption2.Text = StringTable2.chy(643426788)
             .ReportOption3.Text = StringTable2.chy(643426743)
             .ReportOption4.Text = StringTable2.chy(643426700)
             .ReportOption5.Text = StringTable2.chy(643426405)
             .ReportOption6.Text = StringTable2.chy(643426355)
-            .GroupBox6.Text = StringTable2.chy(643426331)
+            .ReportOption7.Text = StringTable2.chy(643426331)
             .ReportOption8.Text = StringTable2.chy(643426554)
             .ReportOption9.Text = StringTable2.chy(643426514)
             .ReportOption10.Text = StringTable2.chy(643426466)
@@ -80,13 +80,13 @@ Partial Module FormTextLoader
             .OptionGroup2.Text = StringTable2.chy(643426867)
             .OptionGroup3.Text = StringTable2.chy(643426818)
             .OptionGroup4.Text = StringTable2.chy(643448050)
-            .GroupBox21.Text = StringTable2.chy(643427042)
+            .OptionGroup7.Text = StringTable2.chy(643427042)
             .OptionGroup6.Text = StringTable2.chy(643427020)
             .ReportOption17.Text = StringTable2.chy(643427006)
-            .GroupBox24.Text = StringTable2.chy(643426980)
-            .GroupBox9.Text = StringTable2.chy(643426960)
-            .GroupBox27.Text = StringTable2.chy(643427704)
-            .GroupBox28.Text = StringTable2.chy(643427680)
+            .ReportOption16.Text = StringTable2.chy(643426980)
+            .ActionButton4.Text = StringTable2.chy(643426960)
+            .OptionGroup5.Text = StringTable2.chy(643427704)
+            .ActionButton2.Text = StringTable2.chy(643427680)
             .OptionGroup8.Text = StringTable2.chy(643427665)
             .ActionButton5.Text = StringTable2.chy(643463092)
             .ActionButton3.Text = StringTable2.chy(643427680)
@@ -107,13 +107,13 @@ Partial Module FormTextLoader
     Sub LocalizeReportSelectionThird()
         With FBerichtAuswahl
             .HeaderLabel.Text = StringTable2.chy(643427771)
-            .GroupBox25.Text = StringTable2.chy(643427496)
+            .ReportOption1.Text = StringTable2.chy(643427496)
             .ReportOption2.Text = StringTable2.chy(643428133)
             .ReportOption3.Text = StringTable2.chy(643428318)
             .ReportOption4.Text = StringTable2.chy(643428235)
             .ReportOption5.Text = StringTable2.chy(643427926)
             .ReportOption6.Text = StringTable2.chy(643428083)
-            .GroupBox6.Text = StringTable2.chy(643428016)
+            .ReportOption7.Text = StringTable2.chy(643428016)
             .ReportOption8.Text = StringTable2.chy(643424629)
             .ReportOption9.Text = StringTable2.chy(643424528)
             .ReportOption10.Text = StringTable2.chy(643424739)
@@ -127,13 +127,13 @@ Partial Module FormTextLoader
             .OptionGroup2.Text = StringTable2.chy(643425175)
             .OptionGroup3.Text = StringTable2.chy(643446006)
             .OptionGroup4.Text = StringTable2.chy(643445253)
-            .GroupBox21.Text = StringTable2.chy(643424854)
+            .OptionGroup7.Text = StringTable2.chy(643424854)
             .OptionGroup6.Text = StringTable2.chy(643424825)
             .ReportOption17.Text = StringTable2.chy(643424812)
-            .GroupBox24.Text = StringTable2.chy(643425005)
-            .GroupBox9.Text = StringTable2.chy(643424974)
-            .GroupBox27.Text = StringTable2.chy(643424937)
-            .GroupBox28.Text = StringTable2.chy(643424922)
+            .ReportOption16.Text = StringTable2.chy(643425005)
+            .ActionButton4.Text = StringTable2.chy(643424974)
+            .OptionGroup5.Text = StringTable2.chy(643424937)
+            .ActionButton2.Text = StringTable2.chy(643424922)
             .OptionGroup8.Text = StringTable2.chy(643424901)
             .ActionButton5.Text = StringTable2.chy(643425651)
             .ActionButton3.Text = StringTable2.chy(643424922)
@@ -154,59 +154,59 @@ Partial Module FormTextLoader
     ''' </summary>
     Sub LocalizeOperatingHolidaysFirst()
         With FBetriebsferien
-            .GetGroupBox1.Text = StringTable2.chy(643551504)
-            .GetGroupBox2.Text = StringTable2.chy(643551710)
-            .GetLabel1.Text = StringTable2.chy(643551669)
-            .GetButton1.Text = StringTable2.chy(643551643)
+            .GroupBox1.Text = StringTable2.chy(643551504)
+            .GroupBox2.Text = StringTable2.chy(643551710)
+            .Label1.Text = StringTable2.chy(643551669)
+            .Button1.Text = StringTable2.chy(643551643)
             ' GetButton2 uses the same key as the checklist's GetButton2 in every variant, e.g.
             ' 643551626 in both first variants. GetButton1 shares its key with the overhaul
             ' dialog's GetButton1 in the first, third and fifth variants. Changing one of these
             ' table entries relabels buttons on both dialogs.
-            .GetButton2.Text = StringTable2.chy(643551626)
+            .Button2.Text = StringTable2.chy(643551626)
             .Text = StringTable2.chy(643551319)
         End With
     End Sub
 
     Sub LocalizeOperatingHolidaysSecond()
         With FBetriebsferien
-            .GetGroupBox1.Text = StringTable2.chy(643425743)
-            .GetGroupBox2.Text = StringTable2.chy(643425726)
-            .GetLabel1.Text = StringTable2.chy(643425705)
-            .GetButton1.Text = StringTable2.chy(643474878)
-            .GetButton2.Text = StringTable2.chy(643474891)
+            .GroupBox1.Text = StringTable2.chy(643425743)
+            .GroupBox2.Text = StringTable2.chy(643425726)
+            .Label1.Text = StringTable2.chy(643425705)
+            .Button1.Text = StringTable2.chy(643474878)
+            .Button2.Text = StringTable2.chy(643474891)
             .Text = StringTable2.chy(643443502)
         End With
     End Sub
 
     Sub LocalizeOperatingHolidaysThird()
         With FBetriebsferien
-            .GetGroupBox1.Text = StringTable2.chy(643425679)
-            .GetGroupBox2.Text = StringTable2.chy(643425380)
-            .GetLabel1.Text = StringTable2.chy(643425349)
-            .GetButton1.Text = StringTable2.chy(643425290)
-            .GetButton2.Text = StringTable2.chy(643421771)
+            .GroupBox1.Text = StringTable2.chy(643425679)
+            .GroupBox2.Text = StringTable2.chy(643425380)
+            .Label1.Text = StringTable2.chy(643425349)
+            .Button1.Text = StringTable2.chy(643425290)
+            .Button2.Text = StringTable2.chy(643421771)
             .Text = StringTable2.chy(643444397)
         End With
     End Sub
 
     Sub LocalizeOperatingHolidaysFourth()
         With FBetriebsferien
-            .GetGroupBox1.Text = StringTable2.chy(643425531)
-            .GetGroupBox2.Text = StringTable2.chy(643425511)
-            .GetLabel1.Text = StringTable2.chy(643425489)
-            .GetButton1.Text = StringTable2.chy(643425457)
-            .GetButton2.Text = StringTable2.chy(643419047)
+            .GroupBox1.Text = StringTable2.chy(643425531)
+            .GroupBox2.Text = StringTable2.chy(643425511)
+            .Label1.Text = StringTable2.chy(643425489)
+            .Button1.Text = StringTable2.chy(643425457)
+            .Button2.Text = StringTable2.chy(643419047)
             .Text = StringTable2.chy(643425441)
         End With
     End Sub
 
     Sub LocalizeOperatingHolidaysFifth()
         With FBetriebsferien
-            .GetGroupBox1.Text = StringTable2.chy(643425423)
-            .GetGroupBox2.Text = StringTable2.chy(643426170)
-            .GetLabel1.Text = StringTable2.chy(643426135)
-            .GetButton1.Text = StringTable2.chy(643426086)
-            .GetButton2.Text = StringTable2.chy(643419761)
+            .GroupBox1.Text = StringTable2.chy(643425423)
+            .GroupBox2.Text = StringTable2.chy(643426170)
+            .Label1.Text = StringTable2.chy(643426135)
+            .Button1.Text = StringTable2.chy(643426086)
+            .Button2.Text = StringTable2.chy(643419761)
             .Text = StringTable2.chy(643422758)
         End With
     End Sub

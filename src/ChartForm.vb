@@ -1,0 +1,2 @@
+Public Class ChartForm
+End Class

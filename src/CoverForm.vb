@@ -1,0 +1,2 @@
+Public Class CoverForm
+End Class

@@ -1,0 +1,3 @@
+Public Class FLastgaenge
+
+End Class

@@ -1,0 +1,3 @@
+Public Class FLastgaengeStrom
+
+End Class

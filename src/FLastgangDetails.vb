@@ -1,0 +1,3 @@
+Public Class FLastgangDetails
+
+End Class

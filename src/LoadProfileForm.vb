@@ -1,0 +1,2 @@
+Public Class LoadProfileForm
+End Class

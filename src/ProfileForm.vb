@@ -1,0 +1,3 @@
+Public Class ProfileForm
+
+End Class

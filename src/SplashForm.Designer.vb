@@ -1,0 +1,62 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class SplashForm
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.SplashLabel = New System.Windows.Forms.Label()
+        Me.__n167ef3c78b767b6db8ac1d6d = New System.Windows.Forms.ProgressBar()
+        Me.SuspendLayout()
+        '
+        'SplashLabel
+        '
+        Me.SplashLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SplashLabel.Location = New System.Drawing.Point(12, 20)
+        Me.SplashLabel.Name = "SplashLabel"
+        Me.SplashLabel.Size = New System.Drawing.Size(376, 90)
+        Me.SplashLabel.TabIndex = 0
+        Me.SplashLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        '
+        '__n167ef3c78b767b6db8ac1d6d
+        '
+        Me.__n167ef3c78b767b6db8ac1d6d.Location = New System.Drawing.Point(12, 125)
+        Me.__n167ef3c78b767b6db8ac1d6d.Name = "__n167ef3c78b767b6db8ac1d6d"
+        Me.__n167ef3c78b767b6db8ac1d6d.Size = New System.Drawing.Size(376, 20)
+        Me.__n167ef3c78b767b6db8ac1d6d.TabIndex = 1
+        '
+        'SplashForm
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(400, 160)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.__n167ef3c78b767b6db8ac1d6d)
+        Me.Controls.Add(Me.SplashLabel)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Name = "SplashForm"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents SplashLabel As System.Windows.Forms.Label
+    Friend WithEvents __n167ef3c78b767b6db8ac1d6d As System.Windows.Forms.ProgressBar
+End Class

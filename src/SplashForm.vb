@@ -1,0 +1,2 @@
+Public Class SplashForm
+End Class

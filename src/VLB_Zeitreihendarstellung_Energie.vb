@@ -1,0 +1,2 @@
+Public Class VLB_Zeitreihendarstellung_Energie
+End Class

@@ -1,0 +1,2 @@
+Public Class kyw
+End Class

@@ -1,0 +1,2 @@
+Public Class kzb
+End Class

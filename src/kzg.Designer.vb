@@ -1,0 +1,55 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class kzg
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim ChartArea1 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
+        Dim Legend1 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
+        Me.__n68cce751ab9db0f207970d20 = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        CType(Me.__n68cce751ab9db0f207970d20, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        '__n68cce751ab9db0f207970d20
+        '
+        ChartArea1.Name = "ChartArea1"
+        Me.__n68cce751ab9db0f207970d20.ChartAreas.Add(ChartArea1)
+        Legend1.Name = "Legend1"
+        Me.__n68cce751ab9db0f207970d20.Legends.Add(Legend1)
+        Me.__n68cce751ab9db0f207970d20.Location = New System.Drawing.Point(12, 12)
+        Me.__n68cce751ab9db0f207970d20.Name = "__n68cce751ab9db0f207970d20"
+        Me.__n68cce751ab9db0f207970d20.Size = New System.Drawing.Size(776, 296)
+        Me.__n68cce751ab9db0f207970d20.TabIndex = 0
+        '
+        'kzg
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(800, 320)
+        Me.Controls.Add(Me.__n68cce751ab9db0f207970d20)
+        Me.Name = "kzg"
+        Me.Text = "kzg"
+        CType(Me.__n68cce751ab9db0f207970d20, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents __n68cce751ab9db0f207970d20 As System.Windows.Forms.DataVisualization.Charting.Chart
+End Class

@@ -1,0 +1,2 @@
+Public Class kzg
+End Class
