@@ -373,7 +373,7 @@ Partial Class BRIRARIX_Waermepumpe
         Me.Name = "BRIRARIX_Waermepumpe"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = ""
+        Me.Text = "Wärmepumpe"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -218,7 +218,7 @@ Partial Class BRIRARIX_Waermespeicher_Vorlage
         Me.Name = "BRIRARIX_Waermespeicher_Vorlage"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = ""
+        Me.Text = "Wärmespeichervorlage"
         CType(Me.GetTopDataGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetBottomDataGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TableLayoutPanel1.ResumeLayout(False)

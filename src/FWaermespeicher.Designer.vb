@@ -217,7 +217,7 @@ Partial Class FWaermespeicher
         Me.Name = "FWaermespeicher"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = ""
+        Me.Text = "Wärmespeicher"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -157,18 +157,12 @@ Partial Class Hauptform
     Friend WithEvents DetailListView As System.Windows.Forms.ListView
     Friend WithEvents Gebaeudeliste As System.Windows.Forms.ListView
     Friend WithEvents ListViewAnlagen As System.Windows.Forms.ListView
-    Friend WithEvents ListViewHersteller As System.Windows.Forms.ListView
     Friend WithEvents MaintenanceListView2 As System.Windows.Forms.ListView
     Friend WithEvents MaintenanceListView3 As System.Windows.Forms.ListView
     Friend WithEvents SecondaryListView As System.Windows.Forms.ListView
     Friend WithEvents SelectionListView As System.Windows.Forms.ListView
     Friend WithEvents ThirdListView As System.Windows.Forms.ListView
     Friend WithEvents UpdateListView As System.Windows.Forms.ListView
-    Friend WithEvents __n227e496cdf8ccba0270c71e8 As System.Windows.Forms.DataGridView
-    Friend WithEvents MainGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ProfileGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents SecondGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ThirdGrid As System.Windows.Forms.DataGridView
     Friend WithEvents BannerPictureBox As System.Windows.Forms.PictureBox
     Friend WithEvents MenuItem01 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem02 As System.Windows.Forms.ToolStripMenuItem

@@ -500,30 +500,30 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub SinkSelectRowA(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If ProfileGrid().SelectedRows.Count > 0 Then
+        If dataGridView4().SelectedRows.Count > 0 Then
             ' The profile id comes from the first cell. There is no IsNumeric check here as in the
             ' plant grid, so that cell must hold a number.
-            MSenken.DeleteProfile(CInt(ProfileGrid().SelectedRows(0).Cells(0).Value))
+            MSenken.DeleteProfile(CInt(dataGridView4().SelectedRows(0).Cells(0).Value))
         End If
     End Sub
 
     Private Sub SinkSelectRowB(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If ProfileGrid().SelectedRows.Count > 0 Then
-            MSenken.AddProfileCopy(CInt(ProfileGrid().SelectedRows(0).Cells(0).Value))
+        If dataGridView4().SelectedRows.Count > 0 Then
+            MSenken.AddProfileCopy(CInt(dataGridView4().SelectedRows(0).Cells(0).Value))
         End If
     End Sub
 
     Private Sub SinkCellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        If ProfileGrid().SelectedRows.Count > 0 Then
+        If dataGridView4().SelectedRows.Count > 0 Then
             ' This opens the clicked row from e.RowIndex rather than SelectedRows(0). The count
             ' check only requires that some row is selected.
-            MSenken.ShowProfileDialog(CInt(ProfileGrid().Rows(e.RowIndex).Cells(0).Value))
+            MSenken.ShowProfileDialog(CInt(dataGridView4().Rows(e.RowIndex).Cells(0).Value))
         End If
     End Sub
 
     Private Sub SinkSelectRowC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If ProfileGrid().SelectedRows.Count > 0 Then
-            MSenken.ShowProfileDialog(CInt(ProfileGrid().SelectedRows(0).Cells(0).Value))
+        If dataGridView4().SelectedRows.Count > 0 Then
+            MSenken.ShowProfileDialog(CInt(dataGridView4().SelectedRows(0).Cells(0).Value))
         End If
     End Sub
 
@@ -612,7 +612,7 @@ Partial Public Class Hauptform
     Private Sub OpenRecordA(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' SelectedRows(0) throws when GetThirdGrid has no selected row.
         ' OpenRecordOnCellDoubleClick checks for a selection first.
-        HeatPumpGridLoader.AddPlantAsHeatPump(CInt(ThirdGrid().SelectedRows(0).Cells(0).Value), False, True)
+        HeatPumpGridLoader.AddPlantAsHeatPump(CInt(dataGridView7().SelectedRows(0).Cells(0).Value), False, True)
     End Sub
 
     Private Sub SetRecordsFlagOff(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -620,8 +620,8 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenRecordOnCellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If ThirdGrid().SelectedRows.Count > 0 Then
-            HeatPumpGridLoader.AddPlantAsHeatPump(CInt(ThirdGrid().SelectedRows(0).Cells(0).Value), True, True)
+        If dataGridView7().SelectedRows.Count > 0 Then
+            HeatPumpGridLoader.AddPlantAsHeatPump(CInt(dataGridView7().SelectedRows(0).Cells(0).Value), True, True)
         End If
     End Sub
 
@@ -637,15 +637,15 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub RunHeatPumpB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
-        If SecondGrid().SelectedRows.Count > 0 Then
-            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(SecondGrid().SelectedRows(0).Cells(0).Value), False)
+        If dataGridView6().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(dataGridView6().SelectedRows(0).Cells(0).Value), False)
         End If
     End Sub
 
     Private Sub RunHeatPumpAndRefreshC(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If SecondGrid().SelectedRows.Count > 0 Then
+        If dataGridView6().SelectedRows.Count > 0 Then
             ' ApplyFilters runs only after a row was copied. With no selection, nothing is called.
-            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(SecondGrid().SelectedRows(0).Cells(0).Value), False)
+            CALDEFEN_Waermepumpe.AppendPumpCopy(CInt(dataGridView6().SelectedRows(0).Cells(0).Value), False)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
@@ -658,8 +658,8 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub RunHeatPumpE(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If SecondGrid().SelectedRows.Count > 0 Then
-            CALDEFEN_Waermepumpe.RemovePump(CInt(SecondGrid().SelectedRows(0).Cells(0).Value))
+        If dataGridView6().SelectedRows.Count > 0 Then
+            CALDEFEN_Waermepumpe.RemovePump(CInt(dataGridView6().SelectedRows(0).Cells(0).Value))
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
@@ -706,14 +706,14 @@ Partial Public Class Hauptform
             ' CommitEdit moves the edit still pending in the cell into its value before
             ' ApplyFilters reads the grid. Without it, the filter would see the value from before
             ' the click.
-            MainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
+            dataGridView2().CommitEdit(DataGridViewDataErrorContexts.Commit)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
 
     Private Sub CommitAndRefreshOnColumnOneB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.ColumnIndex = 1 Then
-            MainGrid().CommitEdit(DataGridViewDataErrorContexts.Commit)
+            dataGridView2().CommitEdit(DataGridViewDataErrorContexts.Commit)
             HeatPumpGridLoader.ApplyFilters()
         End If
     End Sub
@@ -729,7 +729,7 @@ Partial Public Class Hauptform
 
     Private Sub RunHeatPumpH(ByVal sender As System.Object, ByVal e As System.EventArgs)
         ' The same precondition as RunHeatPumpG applies to GetSecondGrid.
-        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(SecondGrid().SelectedRows(0).Cells(0).Value), False)
+        CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(dataGridView6().SelectedRows(0).Cells(0).Value), False)
     End Sub
 
 End Class

@@ -21,7 +21,7 @@ Module HeatPumpGridLoader
 
         Dim hf As Hauptform = ApplicationHost.GetForms().Hauptform()
 
-        With hf.MainGrid()
+        With hf.dataGridView2()
             ResetManufacturerCounts()
             ReloadPlantData()
             .Rows.Clear()
@@ -120,22 +120,22 @@ Module HeatPumpGridLoader
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
             ' auswahl is the 1-based row position, 0 meaning none. The selection is restored by
             ' position after the rebuild, so it lands on whichever row then sits there.
-            If hf.SecondGrid().SelectedRows.Count > 0 Then auswahl = hf.SecondGrid().SelectedRows(0).Index + 1
+            If hf.dataGridView6().SelectedRows.Count > 0 Then auswahl = hf.dataGridView6().SelectedRows(0).Index + 1
 #Enable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
 
-            hf.SecondGrid().Rows.Clear()
+            hf.dataGridView6().Rows.Clear()
             For j = 1 To CALDEFEN_Waermepumpe.PumpCount
                 With CALDEFEN_Waermepumpe.PumpList(j)
                     If .IsSelected And Not .vorlage Then
                         ' Column 0 stores j, the index into PumpList; the copy routines read it
                         ' back from Cells(0).
-                        ApplicationHost.GetForms().Hauptform().SecondGrid().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
+                        ApplicationHost.GetForms().Hauptform().dataGridView6().Rows.Add(j, .name, .thleistung, .CoefficientOfPerformance, .investdetail(0).kosten(0), .wartungdetail(0).kosten(0), .coleistung, .CoolingEfficiency, .modulierbarbis, .macht_warmwasser, .macht_ht, .hersteller.name)
                     End If
                 End With    'PumpList(j)
             Next j
 
             ' The buttons are disabled while the grid is empty, since no row can be selected.
-            If hf.SecondGrid().Rows.Count = 0 Then
+            If hf.dataGridView6().Rows.Count = 0 Then
                 hf.Button70().Enabled = False
                 hf.Button71().Enabled = False
                 hf.Button75().Enabled = False
@@ -147,7 +147,7 @@ Module HeatPumpGridLoader
                 hf.Button77().Enabled = True
                 ' The range check skips the restore when the list has shrunk below the old
                 ' position.
-                If auswahl > 0 And auswahl <= hf.SecondGrid().Rows.Count Then hf.SecondGrid().Rows(auswahl - 1).Selected = True
+                If auswahl > 0 And auswahl <= hf.dataGridView6().Rows.Count Then hf.dataGridView6().Rows(auswahl - 1).Selected = True
             End If
 
         End If  'art
@@ -199,29 +199,29 @@ Module HeatPumpGridLoader
             'auswahl  = ausgewählte Zeile
             'vertikal = ganz oben sichtbare Zeile
 #Disable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
-            If hf.ThirdGrid().SelectedRows.Count > 0 Then
-                auswahl = hf.ThirdGrid().SelectedRows(0).Index + 1
-                vertikal = hf.ThirdGrid().FirstDisplayedScrollingRowIndex
+            If hf.dataGridView7().SelectedRows.Count > 0 Then
+                auswahl = hf.dataGridView7().SelectedRows(0).Index + 1
+                vertikal = hf.dataGridView7().FirstDisplayedScrollingRowIndex
             End If
 #Enable Warning BC42016 ' Konvertierung von "Boolean" in "Integer".
 
-            hf.ThirdGrid().Rows.Clear()
+            hf.dataGridView7().Rows.Clear()
             For j = 1 To MWP_Anlagen.HeatPumpCount
                 With MWP_Anlagen.HeatPumps(j)
                     ' Only plants that passed the filters and have projektnummer = -1 are shown.
                     If .gewaehlt And .projektnummer = -1 Then
 
-                        ApplicationHost.GetForms().Hauptform().ThirdGrid().Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
+                        ApplicationHost.GetForms().Hauptform().dataGridView7().Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
 
                     End If
                 End With    'HeatPumps(j)
             Next j
 
-            If hf.ThirdGrid().Rows.Count = 0 Then
+            If hf.dataGridView7().Rows.Count = 0 Then
                 hf.Button76().Enabled = False
             Else
                 hf.Button76().Enabled = True
-                If auswahl > 0 And auswahl <= hf.ThirdGrid().Rows.Count Then hf.ThirdGrid().Rows(auswahl - 1).Selected = True
+                If auswahl > 0 And auswahl <= hf.dataGridView7().Rows.Count Then hf.dataGridView7().Rows(auswahl - 1).Selected = True
             End If
 
         End If  'art = 3 oder art = 0
@@ -243,14 +243,14 @@ Module HeatPumpGridLoader
 
             With ApplicationHost.GetForms().Hauptform()
 
-                For j = 0 To .MainGrid().Rows.Count - 1
+                For j = 0 To .dataGridView2().Rows.Count - 1
                     ' Column 0 holds the manufacturer index, not the row position, because the
                     ' grid is sorted by name. A checkbox that differs from the stored flag marks
                     ' the plant list for a rebuild.
-                    If .MainGrid()(1, j).Value <> ManufacturerList.Manufacturers(.MainGrid()(0, j).Value).beruecksichtigt Then
+                    If .dataGridView2()(1, j).Value <> ManufacturerList.Manufacturers(.dataGridView2()(0, j).Value).beruecksichtigt Then
                         plantListChanged = True
                     End If
-                    ManufacturerList.Manufacturers(.MainGrid()(0, j).Value).beruecksichtigt = .MainGrid()(1, j).Value
+                    ManufacturerList.Manufacturers(.dataGridView2()(0, j).Value).beruecksichtigt = .dataGridView2()(1, j).Value
                 Next j
 
                 ' Each filter index is compared before it is overwritten below. Swapping these
@@ -341,9 +341,9 @@ Module HeatPumpGridLoader
             Next j
 
             With ApplicationHost.GetForms().Hauptform()
-                For i = 0 To .MainGrid().Rows.Count - 1
+                For i = 0 To .dataGridView2().Rows.Count - 1
                     ' Column 3 gets the fresh count, looked up through column 0.
-                    .MainGrid()(3, i).Value = ManufacturerList.Manufacturers(.MainGrid()(0, i).Value).anzahleintraegeaktuell
+                    .dataGridView2()(3, i).Value = ManufacturerList.Manufacturers(.dataGridView2()(0, i).Value).anzahleintraegeaktuell
                 Next i
             End With   'hf
 
@@ -356,7 +356,7 @@ Module HeatPumpGridLoader
     End Sub
     Public Sub SetAllSelected(ByVal u As Boolean)
 
-        With ApplicationHost.GetForms().Hauptform().MainGrid()
+        With ApplicationHost.GetForms().Hauptform().dataGridView2()
 
             ' While listsReady is False, any ApplyFilters call made as the checkboxes change
             ' returns at once. One full pass follows at the end.
@@ -493,7 +493,7 @@ Module HeatPumpGridLoader
         With ApplicationHost.GetForms().Hauptform()
             ' Same precondition. GetSecondGrid lists single modules, so this turns a single module
             ' into a template.
-            i = .SecondGrid().SelectedRows(0).Cells(0).Value
+            i = .dataGridView6().SelectedRows(0).Cells(0).Value
         End With   'hf
 
         CALDEFEN_Waermepumpe.CurrentPump = Utilities.DeepClone(CALDEFEN_Waermepumpe.PumpList(i))

@@ -149,7 +149,7 @@ Module WeekPlanHelpers
         Next
 
         objLastgangGeneratorWochen = Nothing
-        ' These read back the Label301-Label307 texts written above, so they must run after the label loop.
+        ' These read back the Label301-307 texts written above, so they must run after the label loop.
         UpdatePriceLabel()
         UpdateDepositLabel()
     End Sub

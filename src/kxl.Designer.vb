@@ -205,7 +205,7 @@ Partial Class kxl
         Me.Name = "kxl"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = ""
+        Me.Text = "Fernwärmeanbindung"
         Me.TableLayoutPanel1.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -147,7 +147,7 @@ Partial Class kxo
         Me.Name = "kxo"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = ""
+        Me.Text = "Zusatzdaten"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
