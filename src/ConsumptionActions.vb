@@ -1,6 +1,6 @@
 Module ConsumptionActions
   Public Sub TransferConsumptionResult()
-    ApplicationHost.GetForms.FWaermeSynth.GetConsumptionTextBox().Text = ApplicationHost.GetForms.FHilfsrechner_Verbrauch.GetResultTextBox().Text
+    ApplicationHost.GetForms.FWaermeSynth.WattBox().Text = ApplicationHost.GetForms.FHilfsrechner_Verbrauch.GetResultTextBox().Text
   End Sub
 
   ''' <summary>

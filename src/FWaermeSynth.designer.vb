@@ -1,12 +1,28 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Class FWaermeSynth
     Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
 
     'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
     'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
     'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me._components = New System.ComponentModel.Container()
+        Me.components = New System.ComponentModel.Container()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FWaermeSynth))
         Me.GetMainGroup = New System.Windows.Forms.GroupBox()
         Me.HiddenCombo = New System.Windows.Forms.ComboBox()
@@ -33,7 +49,7 @@ Partial Class FWaermeSynth
         Me.GetValueLabel = New System.Windows.Forms.Label()
         Me.GetApplyButton = New System.Windows.Forms.Button()
         Me.GetResetButton = New System.Windows.Forms.Button()
-        Me.HelpTooltip = New System.Windows.Forms.ToolTip(Me._components)
+        Me.HelpTooltip = New System.Windows.Forms.ToolTip(Me.components)
         Me.GetAdvancedGroup = New System.Windows.Forms.GroupBox()
         Me.GetColdLabel = New System.Windows.Forms.Label()
         Me.GetHeatLabel = New System.Windows.Forms.Label()
@@ -44,7 +60,7 @@ Partial Class FWaermeSynth
         Me.GetColdRadio = New System.Windows.Forms.RadioButton()
         Me.GetThresholdText = New System.Windows.Forms.TextBox()
         Me.GetThresholdLabel = New System.Windows.Forms.Label()
-        Me.GetStatusTooltip = New System.Windows.Forms.ToolTip(Me._components)
+        Me.GetStatusTooltip = New System.Windows.Forms.ToolTip(Me.components)
         Me.GetStatusGroup = New System.Windows.Forms.GroupBox()
         Me.GetDurationLabel = New System.Windows.Forms.Label()
         Me.GetDurationUnitLabel = New System.Windows.Forms.Label()
@@ -131,9 +147,12 @@ Partial Class FWaermeSynth
         Me.ConstructionBoilerLabel = New System.Windows.Forms.Label()
         Me.SunRadio = New System.Windows.Forms.RadioButton()
         Me.SettingsGroup = New System.Windows.Forms.GroupBox()
+        Me.RangeInfoText = New System.Windows.Forms.TextBox()
+        Me.ProfileCombo = New System.Windows.Forms.ComboBox()
         Me.GetMainGroup.SuspendLayout()
         Me.GetFooterPanel.SuspendLayout()
         Me.GetTopPanel.SuspendLayout()
+        Me.GetBottomPanel.SuspendLayout()
         Me.GetOptionsGroup2.SuspendLayout()
         Me.GetSettingsGroup.SuspendLayout()
         Me.GetAdvancedGroup.SuspendLayout()
@@ -278,10 +297,19 @@ Partial Class FWaermeSynth
         '
         'GetBottomPanel
         '
+        Me.GetBottomPanel.Controls.Add(Me.RangeInfoText)
         Me.GetBottomPanel.Location = New System.Drawing.Point(6, 61)
         Me.GetBottomPanel.Name = "GetBottomPanel"
         Me.GetBottomPanel.Size = New System.Drawing.Size(181, 80)
         Me.GetBottomPanel.TabIndex = 18
+        '
+        'RangeInfoText
+        '
+        Me.RangeInfoText.Location = New System.Drawing.Point(3, 3)
+        Me.RangeInfoText.Multiline = True
+        Me.RangeInfoText.Name = "RangeInfoText"
+        Me.RangeInfoText.Size = New System.Drawing.Size(175, 74)
+        Me.RangeInfoText.TabIndex = 0
         '
         'GetOptionRadio
         '
@@ -325,6 +353,7 @@ Partial Class FWaermeSynth
         Me.GetOptionsGroup2.Controls.Add(Me.GetUnitLabel2)
         Me.GetOptionsGroup2.Controls.Add(Me.GetPresetCombo)
         Me.GetOptionsGroup2.Controls.Add(Me.GetHeaderLabel)
+        Me.GetOptionsGroup2.Controls.Add(Me.ProfileCombo)
         Me.GetOptionsGroup2.Location = New System.Drawing.Point(1099, 694)
         Me.GetOptionsGroup2.Name = "GetOptionsGroup2"
         Me.GetOptionsGroup2.Size = New System.Drawing.Size(55, 25)
@@ -341,6 +370,15 @@ Partial Class FWaermeSynth
         Me.GetUnitLabel2.Size = New System.Drawing.Size(73, 13)
         Me.GetUnitLabel2.TabIndex = 6
         Me.GetUnitLabel2.Text = "Hersteller 2 *"
+        '
+        'ProfileCombo
+        '
+        Me.ProfileCombo.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.ProfileCombo.FormattingEnabled = True
+        Me.ProfileCombo.Location = New System.Drawing.Point(108, 70)
+        Me.ProfileCombo.Name = "ProfileCombo"
+        Me.ProfileCombo.Size = New System.Drawing.Size(200, 21)
+        Me.ProfileCombo.TabIndex = 52
         '
         'GetSettingsGroup
         '
@@ -1461,6 +1499,8 @@ Partial Class FWaermeSynth
         Me.GetFooterPanel.ResumeLayout(False)
         Me.GetTopPanel.ResumeLayout(False)
         Me.GetTopPanel.PerformLayout()
+        Me.GetBottomPanel.ResumeLayout(False)
+        Me.GetBottomPanel.PerformLayout()
         Me.GetOptionsGroup2.ResumeLayout(False)
         Me.GetOptionsGroup2.PerformLayout()
         Me.GetSettingsGroup.ResumeLayout(False)
@@ -1630,4 +1670,6 @@ Partial Class FWaermeSynth
     Friend WithEvents ConstructionBoilerLabel As System.Windows.Forms.Label
     Friend WithEvents SunRadio As System.Windows.Forms.RadioButton
     Friend WithEvents SettingsGroup As System.Windows.Forms.GroupBox
+    Friend WithEvents RangeInfoText As System.Windows.Forms.TextBox
+    Friend WithEvents ProfileCombo As System.Windows.Forms.ComboBox
 End Class

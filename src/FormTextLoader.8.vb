@@ -475,10 +475,10 @@ Partial Module FormTextLoader
             .GetCloseButton.Text = StringTable2.GetString(643520669)
             .GetFallbackRadio.Text = StringTable2.GetString(643528777)
             .GetRangeLabel.Text = StringTable2.GetString(643530933)
-            .GetSecondRadio.Text = StringTable2.GetString(643530919)
-            .GetThirdRadio.Text = StringTable2.GetString(643530901)
+            .MasterLabel.Text = StringTable2.GetString(643530919)
+            .NewEntryLabel.Text = StringTable2.GetString(643530901)
             .GetOptionRadio.Text = StringTable2.GetString(643528755)
-            .GetHintLabel.Text = StringTable2.GetString(643356664)
+            .HintLabel.Text = StringTable2.GetString(643356664)
             ' The header label and OptionsGroup2 read the ids of SecondLabel and SecondGroup in
             ' SetOptionsFormTextsVariant1.
             .GetHeaderLabel.Text = StringTable2.GetString(643548552)
@@ -494,7 +494,7 @@ Partial Module FormTextLoader
             .GetResetButton.Text = StringTable2.GetString(643551626)
             .GetAdvancedGroup.Text = StringTable2.GetString(643528908)
             .GetFlowLabel.Text = StringTable2.GetString(643530817)
-            .GetWarmRadio.Text = StringTable2.GetString(643528872)
+            .CostRadio.Text = StringTable2.GetString(643528872)
             .GetColdRadio.Text = StringTable2.GetString(643528855)
             .GetStatusGroup.Text = StringTable2.GetString(643548588)
             .GetDurationLabel.Text = StringTable2.GetString(643548573)
@@ -502,15 +502,15 @@ Partial Module FormTextLoader
             .GetStatusTwoLabel.Text = StringTable2.GetString(643544824)
             .GetOutputGroup.Text = StringTable2.GetString(643529596)
             .GetAutoRadio.Text = StringTable2.GetString(643531168)
-            .GetManualRadio.Text = StringTable2.GetString(643530879)
-            .GetInfoGroup.Text = StringTable2.GetString(643529552)
+            .ManualRadio.Text = StringTable2.GetString(643530879)
+            .ResultGroup.Text = StringTable2.GetString(643529552)
             ' TitleLabel and OutputGroup are reached directly rather than through Get accessors.
             ' OutputGroup is a separate member from GetOutputGroup and takes a different id.
             ' TitleLabel shares its id with the TitleLabel of SetOptionsFormTextsVariant1.
             .TitleLabel.Text = StringTable2.GetString(643515325)
-            .GetSummaryLabel.Text = StringTable2.GetString(643531270)
+            .DecimalsLabel.Text = StringTable2.GetString(643531270)
             .Text = StringTable2.GetString(643529824)
-            .GetExtraLabel.Text = StringTable2.GetString(643529337)
+            .ChartGroup.Text = StringTable2.GetString(643529337)
             .OutputGroup.Text = StringTable2.GetString(643356397)
         End With
     End Sub

@@ -576,7 +576,7 @@ Module FormValidation
 				Call FormValidation.StoreError(StringResources.SynthValueMessage(FormTextLoader.StepCounter))
 			End If
 
-			If .OutputCheckBox.Checked Then
+			If .ManualRadio.Checked Then
 				If .GetOutputText.Text <> String.Empty Then
 					If IsNumeric(.GetOutputText.Text) Then
 						missingCount = missingCount - 1

@@ -89,7 +89,7 @@ Fehler:
       neu = neu & StringTable2.GetText(643493510) & CStr(MSenken.CurrentProfile.heiz_detail_anteil_strom) & StringTable2.GetText(643493605)
     End If
 
-    ApplicationHost.GetForms.FWaermeSynth.GetHeatingDetailsTextBox().Text = neu
+    ApplicationHost.GetForms.FWaermeSynth.HelpLink().Text = neu
   End Sub
 
   Public Sub ResetHeatingDefaults()
@@ -113,8 +113,8 @@ Fehler:
     Dim rest(12) As Long
     Dim verteilung As Long = 999999999
 
-    If IsNumeric(ApplicationHost.GetForms.FWaermeSynth.GetAnnualDemandTextBox().Text) Then
-      ApplicationHost.GetForms.FHeizwaerme_Details.GetLabel15().Text = Format(Math.Max(0.0, Math.Floor(CLng(ApplicationHost.GetForms.FWaermeSynth.GetAnnualDemandTextBox().Text) / 8760.0 * ApplicationHost.GetForms.FHeizwaerme_Details.GetTrackBar4().Value / 100.0 * 10.0) / 10.0), StringTable2.GetText(643490148))
+    If IsNumeric(ApplicationHost.GetForms.FWaermeSynth.SeasonLabel().Text) Then
+      ApplicationHost.GetForms.FHeizwaerme_Details.GetLabel15().Text = Format(Math.Max(0.0, Math.Floor(CLng(ApplicationHost.GetForms.FWaermeSynth.SeasonLabel().Text) / 8760.0 * ApplicationHost.GetForms.FHeizwaerme_Details.GetTrackBar4().Value / 100.0 * 10.0) / 10.0), StringTable2.GetText(643490148))
     Else
       ' With a non-numeric annual demand, Label15 is left empty.
       ApplicationHost.GetForms.FHeizwaerme_Details.GetLabel15().Text = String.Empty

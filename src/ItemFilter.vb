@@ -1,6 +1,6 @@
 Module ItemFilter
 	Public Sub PopulateMatchingItems()
-		With ApplicationHost.GetForms().FWaermeSynth.__ncb0b728bea6435ca45cbe9ca
+		With ApplicationHost.GetForms().FWaermeSynth.GetValueCombo
 			Dim searchText$ = .Text.ToLower
 			.Items.Clear()
 			For Li% = 1 To DatabaseLoader.ProfileCount

@@ -72,6 +72,8 @@ Module MSenken
         Dim index As Integer
         Dim row As DataGridViewRow
 
+        ApplicationHost.GetForms().Hauptform().dataGridView4().Rows.Clear()
+
         For index = 1 To MLastgangimport._loadIndex
             With MLastgangimport._loadProfiles(index)
 
@@ -199,17 +201,17 @@ Module MSenken
             ' and all others 5.
             Select Case DatabaseHelper.StageIndex
                 Case 7
-                    .__n9c2f524d29cdc23ddfa79ae1().MaxLength = 6
+                    .ConsumptionBox().MaxLength = 6
                 Case 6
-                    .__n9c2f524d29cdc23ddfa79ae1().MaxLength = 4
+                    .ConsumptionBox().MaxLength = 4
                 Case Else
-                    .__n9c2f524d29cdc23ddfa79ae1().MaxLength = 5
+                    .ConsumptionBox().MaxLength = 5
             End Select
 
-            .__n9c2f524d29cdc23ddfa79ae1().Text = CurrentProfile.standortplz
+            .ConsumptionBox().Text = CurrentProfile.standortplz
 
             ' Sets wetterstation and the location labels before the calculation reads them.
-            LookupPostalCode(Trim(.__n9c2f524d29cdc23ddfa79ae1().Text))
+            LookupPostalCode(Trim(.ConsumptionBox().Text))
             ' keepAge True keeps the stored IsNewBuilding. The call resets the type combo to item
             ' 0, so the stored type can only be selected after it.
             FillBuildingTypes(CurrentProfile.branche, True)
@@ -225,7 +227,7 @@ Module MSenken
                     .MethodCombo().SelectedIndex = CurrentProfile.gebaeudeart - 1
             End Select
 
-            With .__naa8dbac8e0f0bf93359ff7f4()
+            With .ProductComboBox()
                 ' These items are added only once per dialog instance. standort_lage 1 to 5 maps
                 ' to items 0 to 4.
                 If .Items.Count = 0 Then
@@ -262,7 +264,7 @@ Module MSenken
             .CoolingCheck().Checked = CurrentProfile.wwbewohner_auto
 
             .DensityBox().Text = Format(CurrentProfile.wohnflaeche, ResourceLookup.chy(643499731))
-            .__n4f398990c1db88ff8611ccba().Text = Format(CurrentProfile.RoomHeight, ResourceLookup.chy(643499731))
+            .ResultBox().Text = Format(CurrentProfile.RoomHeight, ResourceLookup.chy(643499731))
             .HeatingCheck().Checked = CurrentProfile.raumhoehe_auto
 
             .WattBox().Text = Format(CurrentProfile.heizungbedarf, ResourceLookup.chy(643530951))
@@ -289,7 +291,7 @@ Module MSenken
 
             .GetManualPanel().Enabled = .WinterRadio().Checked
             .InsulatedCheck().Checked = CurrentProfile.wwbedarf_details_auto
-            .__n16336829bc0966d0eedb4a94().Enabled = Not (.InsulatedCheck().Checked)
+            .AreaLink().Enabled = Not (.InsulatedCheck().Checked)
 
             Select Case CurrentProfile.kaeltebedarf_auswahl
                 Case 1
@@ -373,7 +375,7 @@ Module MSenken
                 ' The automatic room height is 2.5. Room height and occupant count are written to
                 ' their text boxes before the demand blocks below, which read them back from
                 ' there.
-                .__n4f398990c1db88ff8611ccba().Text = 2.5
+                .ResultBox().Text = 2.5
 
             End If
 
@@ -438,7 +440,7 @@ Module MSenken
                     CurrentProfile.wohnflaeche = .DensityBox().Text
                     CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
 
-                    CurrentProfile.standort_lage = ApplicationHost.GetForms().FWaermeSynth().__naa8dbac8e0f0bf93359ff7f4().SelectedIndex + 1
+                    CurrentProfile.standort_lage = ApplicationHost.GetForms().FWaermeSynth().ProductComboBox().SelectedIndex + 1
 
                     CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
 
@@ -508,13 +510,13 @@ Module MSenken
                 ' the inner If.
                 If IsNumeric(.DensityBox().Text) = True Then If .DensityBox().Text > 0 Then hasArea = 1 Else hasArea = 0
 
-                If hasArea = 1 And IsNumeric(.TemperatureBox().Text) = True And IsNumeric(.__n4f398990c1db88ff8611ccba().Text) = True And .GetStatusOneLabel().Text <> String.Empty Then
+                If hasArea = 1 And IsNumeric(.TemperatureBox().Text) = True And IsNumeric(.ResultBox().Text) = True And .GetStatusOneLabel().Text <> String.Empty Then
 
                     CurrentProfile.wohnflaeche = .DensityBox().Text
-                    CurrentProfile.RoomHeight = .__n4f398990c1db88ff8611ccba().Text
+                    CurrentProfile.RoomHeight = .ResultBox().Text
 
                     CurrentProfile.branche = ApplicationHost.GetForms().FWaermeSynth().GetValueCombo().SelectedIndex + 1
-                    CurrentProfile.standortplz = ApplicationHost.GetForms().FWaermeSynth().__n9c2f524d29cdc23ddfa79ae1().Text
+                    CurrentProfile.standortplz = ApplicationHost.GetForms().FWaermeSynth().ConsumptionBox().Text
 
                     Select Case CurrentProfile.branche
                         Case 2, 4
@@ -525,11 +527,11 @@ Module MSenken
 
                     CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
 
-                    .__n0f4f033238c23fe7b310adad().Text = Format(CalcAnnualHeatDemand(CurrentProfile.gebaeudeart, CurrentProfile.wohnflaeche, CurrentProfile.RoomHeight, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.kaelte_detail_kaelte_temp, CurrentProfile.wetterstation, CurrentProfile.standortplz), ResourceLookup.chy(643530951))
+                    .SunCircuitLabel().Text = Format(CalcAnnualHeatDemand(CurrentProfile.gebaeudeart, CurrentProfile.wohnflaeche, CurrentProfile.RoomHeight, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.kaelte_detail_kaelte_temp, CurrentProfile.wetterstation, CurrentProfile.standortplz), ResourceLookup.chy(643530951))
 
                 Else
 
-                    .__n0f4f033238c23fe7b310adad().Text = String.Empty
+                    .SunCircuitLabel().Text = String.Empty
 
                 End If
 
@@ -537,14 +539,14 @@ Module MSenken
 
             ' Enablingverarbeitung
 
-            .__n4f398990c1db88ff8611ccba().Enabled = Not (.HeatingCheck().Checked)
+            .ResultBox().Enabled = Not (.HeatingCheck().Checked)
             .TemperatureBox().Enabled = Not (.CoolingCheck().Checked)
             .GetCodeComboBox().Enabled = Not (.GetExtraCheckBox().Checked)
             .GetAutoPanel().Enabled = .ShadeRadio().Checked
             .GetManualPanel().Enabled = .WinterRadio().Checked
             .GetContentPanel().Enabled = .GetModeRadioButton().Checked
             .HelpLink().Enabled = Not (.ShadeCheck().Checked)
-            .__n16336829bc0966d0eedb4a94().Enabled = Not (.InsulatedCheck().Checked)
+            .AreaLink().Enabled = Not (.InsulatedCheck().Checked)
             .GetHelpLink().Enabled = Not (.GetEnableCheckBox().Checked)
             .GetThirdCheckBox().Enabled = Not (.GetSecondCheckBox().Checked)
 
@@ -789,7 +791,7 @@ Module MSenken
 
             End If
 
-            If .HeatingCheck().Checked = False And IsNumeric(.__n4f398990c1db88ff8611ccba().Text) = False Then
+            If .HeatingCheck().Checked = False And IsNumeric(.ResultBox().Text) = False Then
 
                 ValidateInput = ResourceLookup.chy(643609307) + Left(.ValueLabel().Text, Len(.ValueLabel().Text) - 1) + ResourceLookup.chy(643609265)
                 Exit Function
@@ -812,7 +814,7 @@ Module MSenken
 
             If .WinterRadio().Checked = True And IsNumeric(.AreaBox().Text) = False Then
 
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.__ncac15a3732492da9b1772101().Text, Len(.__ncac15a3732492da9b1772101().Text)) + ResourceLookup.chy(643609265)
+                ValidateInput = ResourceLookup.chy(643609307) + Left(.ClimateGroup().Text, Len(.ClimateGroup().Text)) + ResourceLookup.chy(643609265)
                 Exit Function
 
             End If
@@ -853,10 +855,10 @@ Module MSenken
 
             CurrentProfile.bezeichnung = .InputBox().Text
             CurrentProfile.branche = .GetValueCombo().SelectedIndex + 1
-            CurrentProfile.standortplz = .__n9c2f524d29cdc23ddfa79ae1().Text
+            CurrentProfile.standortplz = .ConsumptionBox().Text
             ' The station combo decides the weather station here, overriding what LookupPostalCode
             ' stored. With nothing selected it becomes 0.
-            CurrentProfile.wetterstation = .__nfaa6e924dcaed02916631f4e().SelectedIndex + 1
+            CurrentProfile.wetterstation = .ProfileCombo().SelectedIndex + 1
             Select Case CurrentProfile.branche
                 Case 2, 4
                     CurrentProfile.gebaeudeart = .MethodCombo().SelectedIndex + 1 + DemandCalculator.ActiveBuildingCount
@@ -868,11 +870,11 @@ Module MSenken
             CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
             CurrentProfile.wwbewohner_auto = .CoolingCheck().Checked
             CurrentProfile.wohnflaeche = .DensityBox().Text
-            CurrentProfile.RoomHeight = .__n4f398990c1db88ff8611ccba().Text
+            CurrentProfile.RoomHeight = .ResultBox().Text
             CurrentProfile.raumhoehe_auto = .HeatingCheck().Checked
             CurrentProfile.heizungbedarf = .SeasonLabel().Text
             CurrentProfile.WaterDemand = .WinterLabel().Text
-            CurrentProfile.kaeltebedarf = .__n0f4f033238c23fe7b310adad().Text
+            CurrentProfile.kaeltebedarf = .SunCircuitLabel().Text
             CurrentProfile.heizungbedarf_auto = .SunRadio().Checked
             CurrentProfile.wwbedarf_auto = .SummerRadio().Checked
             ' If none of the three radios is checked, kaeltebedarf_auswahl keeps its previous
@@ -884,7 +886,7 @@ Module MSenken
             CurrentProfile.wwbedarf_details_auto = .InsulatedCheck().Checked
             CurrentProfile.kaeltebedarf_details_auto = .GetEnableCheckBox().Checked
 
-            CurrentProfile.standort_lage = .__naa8dbac8e0f0bf93359ff7f4().SelectedIndex + 1
+            CurrentProfile.standort_lage = .ProductComboBox().SelectedIndex + 1
             CurrentProfile.ww_zapfprofil = .GetCodeComboBox().SelectedIndex + 1
             CurrentProfile.ww_zapfprofil_auto = .GetExtraCheckBox().Checked
             CurrentProfile.zirkulation = .GetThirdCheckBox().Checked
@@ -1304,12 +1306,12 @@ Module MSenken
             If CurrentProfile.IsNewBuilding = False Then
 
                 .GetCancelButton().Text = ResourceLookup.chy(643610041)
-                .__n3f74703ca40ec80caec1994a().Text = ResourceLookup.chy(643529337)
+                .ChartGroup().Text = ResourceLookup.chy(643529337)
 
             ElseIf CurrentProfile.IsNewBuilding = True Then
 
                 .GetCancelButton().Text = ResourceLookup.chy(643610026)
-                .__n3f74703ca40ec80caec1994a().Text = ResourceLookup.chy(643610000)
+                .ChartGroup().Text = ResourceLookup.chy(643610000)
 
             End If
 
@@ -1416,7 +1418,7 @@ Module MSenken
             reader.Close()
 
             ApplicationHost.GetForms().FWaermeSynth().GetDurationUnitLabel().Text = DatabaseLoader.MonthlyRecords(stationIndex).Name
-            ApplicationHost.GetForms().FWaermeSynth().__nfaa6e924dcaed02916631f4e().SelectedItem = DatabaseLoader.MonthlyRecords(stationIndex).Name
+            ApplicationHost.GetForms().FWaermeSynth().ProfileCombo().SelectedItem = DatabaseLoader.MonthlyRecords(stationIndex).Name
 
             ' The accepted code becomes the default for the first new profile.
             FormDataStore.Parameters(0).ProjectName = postalCode
@@ -1520,6 +1522,7 @@ Module MSenken
     Public Sub OpenProfileEditor()
 
         ShowProfileSummary()
+        RefreshProfileRows()
 
         If MLastgangimport._loadIndex = 0 Then
 

@@ -28,9 +28,9 @@ Module TooltipSetup
             .ToolTip1.SetToolTip(.TextBox2, StringResources.TipPrice(FormTextLoader.StepCounter))
         End With
         With My.Forms.FWaermeSynth
-            .GetHelpTooltip.SetToolTip(.GetPresetCombo, StringResources.TipPreset(FormTextLoader.StepCounter))
-            .GetHelpTooltip.SetToolTip(.ProfileCombo, StringResources.TipProfile(FormTextLoader.StepCounter))
-            .GetHelpTooltip.SetToolTip(.InputBox, StringResources.TipInput(FormTextLoader.StepCounter))
+            .HelpTooltip.SetToolTip(.GetPresetCombo, StringResources.TipPreset(FormTextLoader.StepCounter))
+            .HelpTooltip.SetToolTip(.ProfileCombo, StringResources.TipProfile(FormTextLoader.StepCounter))
+            .HelpTooltip.SetToolTip(.InputBox, StringResources.TipInput(FormTextLoader.StepCounter))
         End With
         With My.Forms.OptionsForm
             ' Reuses the preset text from FWaermeSynth.

@@ -4,7 +4,7 @@ Module WarmwasserDialog
         With FWarmwasser_Details
             ' Store the spinner value first so the group box caption built next shows the new
             ' temperature.
-            MSenken.CurrentProfile.ww_detail_ww_temp = .NumericUpDownWW_Temperatur.Value
+            MSenken.CurrentProfile.ww_detail_ww_temp = .TrackBar1.Value
             UpdateWarmwasserLabel()
             MSenken.ReadFormIntoProfile()
             .Hide()
@@ -16,7 +16,7 @@ Module WarmwasserDialog
         With FWarmwasser_Details
             ' CInt rounds a fractional temperature to a whole number. A value outside the
             ' spinner's Minimum and Maximum throws here.
-            .NumericUpDownWW_Temperatur.Value = CInt(MSenken.CurrentProfile.ww_detail_ww_temp)
+            .TrackBar1.Value = CInt(MSenken.CurrentProfile.ww_detail_ww_temp)
             .ValueLabel.Text = MSenken.CurrentProfile.ww_detail_ww_temp & StringTable2.GetText(643529929)
             .ShowDialog()
         End With
@@ -25,7 +25,7 @@ Module WarmwasserDialog
     Public Sub UpdateWarmwasserLabel()
         Dim ww_temp_anz_formatiert As String = String.Empty
         ww_temp_anz_formatiert = ww_temp_anz_formatiert & StringTable2.GetText(643017001) & MSenken.CurrentProfile.ww_detail_ww_temp & StringTable2.GetText(643016972)
-        FSenken.GroupBoxWW_Temp.Text = ww_temp_anz_formatiert
+        FWaermeSynth.AreaGroup.Text = ww_temp_anz_formatiert
     End Sub
 
     ''' <summary>Initialisierung der Warmwassertemperatur</summary>

@@ -1,0 +1,2 @@
+Public Class AboutDialog
+End Class

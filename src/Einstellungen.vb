@@ -1,0 +1,2 @@
+Public Class Einstellungen
+End Class

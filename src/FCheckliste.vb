@@ -1,0 +1,2 @@
+Public Class FCheckliste
+End Class

@@ -1,0 +1,2 @@
+Public Class FFehleranzeige
+End Class

@@ -1,0 +1,2 @@
+Public Class FSprachauswahl
+End Class

@@ -1,0 +1,2 @@
+Public Class FUpdateHinweis
+End Class

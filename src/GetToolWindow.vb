@@ -1,0 +1,2 @@
+Public Class GetToolWindow
+End Class

@@ -1,0 +1,2 @@
+Public Class LocalizedForm
+End Class

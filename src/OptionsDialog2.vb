@@ -1,0 +1,2 @@
+Public Class OptionsDialog2
+End Class

@@ -1,0 +1,2 @@
+Public Class OptionsForm
+End Class

@@ -1,0 +1,2 @@
+Public Class kxv
+End Class
