@@ -2,7 +2,7 @@ Module SettingsDialogHelper
 
   Public Sub ShowSettingsDialog()
     Dim settingsForm As WindowsApplication1.FLastgangGeneratorProjekt
-    settingsForm = ApplicationHost.GetForms.ProjectSettingsForm
+    settingsForm = ApplicationHost.GetForms.FLastgangGeneratorProjekt
     With settingsForm
       ' Title and description are read from ProjectForm.Data, but saving writes them to
       ' Scheduler._session.
@@ -21,7 +21,7 @@ Module SettingsDialogHelper
   ''' </summary>
   Public Sub SaveSettingsAndClose()
     Dim settingsForm As WindowsApplication1.FLastgangGeneratorProjekt
-    settingsForm = ApplicationHost.GetForms.ProjectSettingsForm
+    settingsForm = ApplicationHost.GetForms.FLastgangGeneratorProjekt
     With settingsForm
       Scheduler.LoadSchedule(0)
       Scheduler._session.Title = .TextBox1.Text
