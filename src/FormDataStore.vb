@@ -835,7 +835,7 @@ Module FormDataStore
                     daysInMonth = 28
             End Select
             For day As Byte = 1 To daysInMonth
-                If month = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Month And day = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Day Then Exit For
+                If month = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Month And day = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value.Day Then Exit Sub
                 HourOffset += 24
             Next
         Next

@@ -1025,6 +1025,7 @@ Partial Class Hauptform
         '
         'aktiviertToolStripMenuItem
         '
+        Me.aktiviertToolStripMenuItem.CheckOnClick = True
         Me.aktiviertToolStripMenuItem.Name = "aktiviertToolStripMenuItem"
         Me.aktiviertToolStripMenuItem.Size = New System.Drawing.Size(180, 22)
         '

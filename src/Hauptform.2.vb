@@ -104,17 +104,17 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub OnMouseClickAction(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnMouseClickAction(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles ListView1.MouseClick
         PriceTable.ShowEditDialog()
     End Sub
 
-    Private Sub ApplyFilterChecks(sender As Object, e As System.EventArgs)
+    Private Sub ApplyFilterChecks(sender As Object, e As System.EventArgs) Handles ChkSimpleView.CheckedChanged
         ' The first chart argument is the negation of the invert box. The chart redraws only while
         ' that box is enabled.
         If ChkSimpleView.Enabled Then ChartRenderer.ConfigureLineChart(Not ChkSimpleView.Checked, OptionCheckBox.Checked, checkBox4.Checked, FirstCheckBox.Checked, Chart1)
     End Sub
 
-    Private Sub UpdateToggleText(sender As Object, e As System.EventArgs)
+    Private Sub UpdateToggleText(sender As Object, e As System.EventArgs) Handles RadioButton1.CheckedChanged
         If RadioButton1.Checked Then
             RadioButton1.Text = StringResources.StringTable069(FormTextLoader.StepCounter)
         Else
@@ -127,7 +127,7 @@ Partial Public Class Hauptform
     ''' button is shown only during that time and is reset to the unchecked text used by
     ''' UpdateToggleText.
     ''' </summary>
-    Private Sub RefreshWithControlsLocked(sender As Object, e As System.EventArgs)
+    Private Sub RefreshWithControlsLocked(sender As Object, e As System.EventArgs) Handles button34.Click
         button32.Enabled = False
         Button22.Enabled = False
         RadioButton1.Visible = True
@@ -142,7 +142,7 @@ Partial Public Class Hauptform
         CalculationControl.Enabled = True
     End Sub
 
-    Private Sub RefreshWithoutFlag(sender As Object, e As System.EventArgs)
+    Private Sub RefreshWithoutFlag(sender As Object, e As System.EventArgs) Handles CalculationControl.Click
         button32.Enabled = False
         Button22.Enabled = False
         RadioButton1.Visible = True
@@ -158,12 +158,12 @@ Partial Public Class Hauptform
 
 #Region "Haupttaskleiste"
 
-    Private Sub SortListByColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub SortListByColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles SelectionListView.ColumnClick
         ' Sorting is skipped for an empty list.
         If SelectionListView.Items.Count > 0 Then PlantAnalysis.SortByColumn(e.Column, False)
     End Sub
 
-    Private Sub OpenSelectedItemDialog(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OpenSelectedItemDialog(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles SelectionListView.MouseDoubleClick
         ' The first column's text is the index into HeatPumps, and CInt fails if it is not an
         ' integer. Unlike OpenSelectedItemDialogIfAny, this handler has no selection check.
         PlantAnalysis._savedCount = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
@@ -174,35 +174,35 @@ Partial Public Class Hauptform
         ApplicationHost.GetForms().DetailsForm.ShowDialog()
     End Sub
 
-    Private Sub OpenHelpLink(sender As Object, e As System.EventArgs)
+    Private Sub OpenHelpLink(sender As Object, e As System.EventArgs) Handles HilfeToolStripMenuItem1.Click
         System.Diagnostics.Process.Start(StringTable2.GetString(643501397))
     End Sub
 
-    Private Sub SelectPreviousPage(sender As Object, e As System.EventArgs)
+    Private Sub SelectPreviousPage(sender As Object, e As System.EventArgs) Handles Button25.Click
         ' Navigation is relative to ModeCode, not to the tab control's current index. Setting
         ' SelectedIndex raises Selecting, so ValidateTabSelection can still refuse the change.
         TabControl1.SelectedIndex = Utilities2.ModeCode - 1
     End Sub
 
-    Private Sub SelectNextPage(sender As Object, e As System.EventArgs)
+    Private Sub SelectNextPage(sender As Object, e As System.EventArgs) Handles Button24.Click
         TabControl1.SelectedIndex = Utilities2.ModeCode + 1
     End Sub
 
-    Private Sub FilterNumericInput(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterNumericInput(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox17.KeyPress
         ' Validation sees the text before this keystroke. Replacing the key with Chr(0) drops it.
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox17.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub RestoreDefaultTextIfEmpty1(sender As Object, e As System.EventArgs)
+    Private Sub RestoreDefaultTextIfEmpty1(sender As Object, e As System.EventArgs) Handles TextBox17.Leave
         ' Clearing the field restores the default text, so the field is never left empty.
         If TextBox17.Text = String.Empty Then TextBox17.Text = StringTable2.GetString(643547201)
     End Sub
 
-    Private Sub FilterTextInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox18.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox18.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub RestoreDefaultTextIfEmpty2(sender As Object, e As System.EventArgs)
+    Private Sub RestoreDefaultTextIfEmpty2(sender As Object, e As System.EventArgs) Handles TextBox18.Leave
         If TextBox18.Text = String.Empty Then TextBox18.Text = StringTable2.GetString(643547201)
     End Sub
 
@@ -230,7 +230,7 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub ValidateTabSelection(sender As Object, e As System.Windows.Forms.TabControlCancelEventArgs)
+    Private Sub ValidateTabSelection(sender As Object, e As System.Windows.Forms.TabControlCancelEventArgs) Handles TabControl1.Selecting
         Cursor.Current = Cursors.WaitCursor
         ' VB's Or does not short-circuit, so ChangeStep runs for the target tab even when
         ' ControlBox is hidden. The tab change is cancelled if either check fails.
@@ -238,7 +238,7 @@ Partial Public Class Hauptform
         Cursor.Current = Cursors.Arrow
     End Sub
 
-    Private Sub ToggleFirstSectionFields(sender As Object, e As System.EventArgs)
+    Private Sub ToggleFirstSectionFields(sender As Object, e As System.EventArgs) Handles CheckBox32.CheckedChanged
         ' While the box is checked, both combos are forced to their first entry and locked.
         ' Unchecking re-enables them but keeps that entry.
         If CheckBox32.Checked Then
@@ -252,7 +252,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub ToggleSecondSectionFields(sender As Object, e As System.EventArgs)
+    Private Sub ToggleSecondSectionFields(sender As Object, e As System.EventArgs) Handles CheckBox2.CheckedChanged
         If CheckBox2.Checked Then
             ComboBox3.SelectedIndex = 0
             ComboBox3.Enabled = False
@@ -264,7 +264,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub ToggleThirdSectionFields(sender As Object, e As System.EventArgs)
+    Private Sub ToggleThirdSectionFields(sender As Object, e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked Then
             ComboBox5.SelectedIndex = 0
             ComboBox5.Enabled = False
@@ -276,7 +276,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub FocusSelectedListItems(sender As Object, e As System.EventArgs)
+    Private Sub FocusSelectedListItems(sender As Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         ListView1.FullRowSelect = True
         ' HideSelection False keeps the selection highlighted after the list loses focus.
         ListView1.HideSelection = False
@@ -291,7 +291,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub OnListSelectionChanged(sender As Object, e As System.EventArgs)
+    Private Sub OnListSelectionChanged(sender As Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
         ' Every selection change that leaves a row selected opens the edit dialog.
         If ListView1.SelectedItems.Count > 0 Then PriceTable.ShowEditDialog()
     End Sub
@@ -300,25 +300,25 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub FilterTextInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox5.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox5.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInputWithSelection(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInputWithSelection(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox6.KeyPress
         ' CByte throws OverflowException once the caret is past position 255, so this field must
         ' stay within that length.
         If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), TextBox6.Text, CByte(TextBox6.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub ResetEmptyTextBox1(sender As Object, e As System.EventArgs)
+    Private Sub ResetEmptyTextBox1(sender As Object, e As System.EventArgs) Handles TextBox6.Leave
         If TextBox6.Text = String.Empty Then TextBox6.Text = StringTable2.GetString(643547201)
     End Sub
 
-    Private Sub ResetEmptyTextBox2(sender As Object, e As System.EventArgs)
+    Private Sub ResetEmptyTextBox2(sender As Object, e As System.EventArgs) Handles TextBox5.Leave
         If TextBox5.Text = String.Empty Then TextBox5.Text = StringTable2.GetString(643547201)
     End Sub
 
-    Private Sub FocusSelectedListItemsAndEnable(sender As Object, e As System.EventArgs)
+    Private Sub FocusSelectedListItemsAndEnable(sender As Object, e As System.EventArgs) Handles SelectionListView.SelectedIndexChanged
         SelectionListView.FullRowSelect = True
         SelectionListView.HideSelection = False
         If SelectionListView.SelectedIndices.Count > 0 Then
@@ -333,7 +333,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub OpenSelectedItemDialogIfAny(sender As Object, e As System.EventArgs)
+    Private Sub OpenSelectedItemDialogIfAny(sender As Object, e As System.EventArgs) Handles ConfirmButton.Click
         If SelectionListView.SelectedItems.Count > 0 Then
             PlantAnalysis._savedCount = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
             PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
@@ -342,7 +342,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub ShowInfoMessage(sender As Object, e As System.EventArgs)
+    Private Sub ShowInfoMessage(sender As Object, e As System.EventArgs) Handles button38.Click
         MsgBox(StringResources.StringTable071(FormTextLoader.StepCounter) & StringTable2.GetString(643501361), MsgBoxStyle.Information, Text)
     End Sub
 
@@ -350,14 +350,14 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub ResetDataOnRequest(sender As Object, e As System.EventArgs)
+    Private Sub ResetDataOnRequest(sender As Object, e As System.EventArgs) Handles Button21.Click
         FormDataStore.LoadFormFields()
     End Sub
 #End Region
 
 #Region "Controltaskleiste"
 
-    Private Sub RefreshOnItemChecked(sender As Object, e As ItemCheckedEventArgs)
+    Private Sub RefreshOnItemChecked(sender As Object, e As ItemCheckedEventArgs) Handles listView2.ItemChecked
         ' Check changes made while the list is disabled do not trigger a recalculation.
         If listView2.Enabled Then
             PlantAnalysis.ReadCheckedItems()
@@ -366,7 +366,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub UpdateVisibilityOnCheck1(sender As Object, e As System.EventArgs)
+    Private Sub UpdateVisibilityOnCheck1(sender As Object, e As System.EventArgs) Handles OptionCheckBox.CheckedChanged
         If OptionCheckBox.Enabled Then
             ' The invert box is hidden when none of the three series boxes is checked. The chart
             ' still redraws with the current values.
@@ -379,7 +379,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub UpdateVisibilityOnCheck2(sender As Object, e As System.EventArgs)
+    Private Sub UpdateVisibilityOnCheck2(sender As Object, e As System.EventArgs) Handles checkBox4.CheckedChanged
         If checkBox4.Enabled Then
             If Not OptionCheckBox.Checked And Not checkBox4.Checked And Not FirstCheckBox.Checked Then
                 ChkSimpleView.Visible = False
@@ -394,21 +394,21 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub FilterTextInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles DescriptionTextBox.KeyPress
         ' The same 255-character caret limit applies here because of CByte.
         If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), DescriptionTextBox.Text, CByte(DescriptionTextBox.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles NameTextBox2.KeyPress
         ' The same 255-character caret limit applies here because of CByte.
         If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), NameTextBox2.Text, CByte(NameTextBox2.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub SortListByDefaultColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs)
+    Private Sub SortListByDefaultColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
         ManufacturerList.SortListByColumn(0, False)
     End Sub
 
-    Private Sub RefreshOnItemChecked2(sender As Object, e As ItemCheckedEventArgs)
+    Private Sub RefreshOnItemChecked2(sender As Object, e As ItemCheckedEventArgs) Handles ListView1.ItemChecked
         ' Check changes made while the list is disabled do not trigger a recalculation.
         If ListView1.Enabled Then
             ManufacturerList.StoreCheckedItems()
@@ -425,7 +425,7 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub BeginSelectionEdit(sender As Object, e As System.EventArgs)
+    Private Sub BeginSelectionEdit(sender As Object, e As System.EventArgs) Handles DeleteButton.Click
         Utilities2.SetFormStatus(True, False, String.Empty)
         ' Without a selection, CurrentId keeps its previous value.
         If DetailListView.SelectedItems.Count > 0 Then PlantRecordStore.CurrentId = CLng(DetailListView.SelectedItems(0).Text)
@@ -443,7 +443,7 @@ Partial Public Class Hauptform
         Utilities2.ResetMainForm()
     End Sub
 
-    Private Sub EndEditIfValid(sender As Object, e As System.EventArgs)
+    Private Sub EndEditIfValid(sender As Object, e As System.EventArgs) Handles Button18.Click
         ' The Add button and combo box are re-enabled only after a successful save. A failed
         ' validation leaves the edit state in place.
         If PlantRecordStore.ValidateAndSave(PlantRecordStore.RowCount) Then
@@ -453,7 +453,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub CompleteSelectionEdit(sender As Object, e As System.EventArgs)
+    Private Sub CompleteSelectionEdit(sender As Object, e As System.EventArgs) Handles Button19.Click
         ' With RowCount 1, the current entry is deleted before the form is cleared.
         ' BeginSelectionEdit sets RowCount to 3, so that path skips the deletion.
         If PlantRecordStore.RowCount = 1 Then PlantRecordStore.DeleteEntry(CInt(PlantRecordStore.CurrentId), False)
@@ -464,43 +464,43 @@ Partial Public Class Hauptform
         EntryComboBox.Enabled = True
     End Sub
 
-    Private Sub FilterTextInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles HostTextBox.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), HostTextBox.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInput7(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput7(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles PortTextBox.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), PortTextBox.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInput8(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput8(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox33.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox33.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInput9(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput9(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox27.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox27.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterAsciiInput1(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterAsciiInput1(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox47.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterAsciiInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterAsciiInput2(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox29.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterAsciiInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterAsciiInput3(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox28.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterAsciiInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterAsciiInput4(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles textBox19.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterAsciiInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterAsciiInput5(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles textBox20.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInput10(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput10(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox21.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox21.Text) Then e.KeyChar = Nothing
     End Sub
 
@@ -508,35 +508,35 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub SyncEnabledWithCheckbox(sender As Object, e As System.EventArgs)
+    Private Sub SyncEnabledWithCheckbox(sender As Object, e As System.EventArgs) Handles FirstRadioButton.CheckedChanged
         Panel2.Enabled = FirstRadioButton.Checked
     End Sub
 
-    Private Sub FilterAsciiInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterAsciiInput6(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles textBox34.KeyPress
         If Not FormValidation.IsNumericKey(Asc(e.KeyChar)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub FilterTextInput11(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub FilterTextInput11(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox27.KeyPress
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox27.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub ApplyActionOne(sender As Object, e As System.EventArgs)
+    Private Sub ApplyActionOne(sender As Object, e As System.EventArgs) Handles Button44.Click
         ManufacturerList.CheckAllItems()
     End Sub
 
-    Private Sub ApplyActionTwo(sender As Object, e As System.EventArgs)
+    Private Sub ApplyActionTwo(sender As Object, e As System.EventArgs) Handles Button45.Click
         ManufacturerList.UncheckAllItems()
     End Sub
 
-    Private Sub ApplyActionThree(sender As Object, e As System.EventArgs)
+    Private Sub ApplyActionThree(sender As Object, e As System.EventArgs) Handles Button46.Click
         ManufacturerList.CheckItemsWith37()
     End Sub
 
-    Private Sub ApplyActionFour(sender As Object, e As System.EventArgs)
+    Private Sub ApplyActionFour(sender As Object, e As System.EventArgs) Handles Button47.Click
         AnlagenView.CheckAllItems()
     End Sub
 
-    Private Sub ApplyActionFive(sender As Object, e As System.EventArgs)
+    Private Sub ApplyActionFive(sender As Object, e As System.EventArgs) Handles Button48.Click
         AnlagenView.UncheckAllItems()
     End Sub
 

@@ -14,7 +14,7 @@ ByVal e As DataGridViewCellEventArgs)
     ''' <summary>
     ''' Sender and event data are ignored, so every event wired here triggers the same filter pass.
     ''' </summary>
-    Private Sub HandleFormEventThree(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleFormEventThree(ByVal sender As Object, ByVal e As System.EventArgs) Handles ComboBox17.SelectedIndexChanged
         ' Makes the heat pump table apply its current filters again.
         HeatPumpGridLoader.ApplyFilters()
     End Sub
