@@ -6,7 +6,7 @@ Module AnlagenView
     ''' </summary>
     Public Sub FillAnlagenListView()
         Dim i As Integer
-        With Hauptform.ListViewAnlagen
+        With Hauptform.listView2
             ' Clear removes the columns as well as the items, so the setup block below runs on
             ' every call.
             .Clear()
@@ -51,7 +51,7 @@ Module AnlagenView
         ManufacturerList.RecalculateUnitCounts() 'Für alle neu!!
         Dim i As Integer
         For i = 1 To MWP_Anlagen.PartTypeCount
-            Hauptform.ListViewAnlagen.Items.Item(i - 1).SubItems(1).Text = MWP_Anlagen.PartTypes(i).unberechnet
+            Hauptform.listView2.Items.Item(i - 1).SubItems(1).Text = MWP_Anlagen.PartTypes(i).unberechnet
         Next
         For i = 1 To Hauptform.ListView1.Items.Count
             ' Each manufacturer row is looked up by the key held in sub-item 2.
@@ -60,7 +60,7 @@ Module AnlagenView
     End Sub
 
     Public Sub CheckAllItems()
-        With Hauptform.ListViewAnlagen
+        With Hauptform.listView2
             .Enabled = False
             Dim i As Integer
             For i = 0 To .Items.Count - 1
@@ -76,7 +76,7 @@ Module AnlagenView
     End Sub
 
     Public Sub UncheckAllItems()
-        With Hauptform.ListViewAnlagen
+        With Hauptform.listView2
             .Enabled = False
             Dim i As Integer
             For i = 0 To .Items.Count - 1

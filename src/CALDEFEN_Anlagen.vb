@@ -860,12 +860,12 @@ Module CALDEFEN_Anlagen
             command.CommandText = "Select * FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & yd
             reader = command.ExecuteReader()
             Do While reader.Read
-                j = reader.GetInt32(0)
-                CurrentPortfolio.anlagen(j).atyp = reader.GetInt32(1)
-                CurrentPortfolio.anlagen(j).gruppe = reader.GetInt32(2)
-                CurrentPortfolio.anlagen(j).vierertyp = reader.GetInt32(3)
-                CurrentPortfolio.anlagen(j).ist_child_von = reader.GetInt32(4)
-                CurrentPortfolio.anlagen(j).aktiviert = reader.GetBoolean(5)
+                j = reader.GetInt32(1)
+                CurrentPortfolio.anlagen(j).atyp = reader.GetInt32(2)
+                CurrentPortfolio.anlagen(j).gruppe = reader.GetInt32(3)
+                CurrentPortfolio.anlagen(j).vierertyp = reader.GetInt32(4)
+                CurrentPortfolio.anlagen(j).ist_child_von = reader.GetInt32(5)
+                CurrentPortfolio.anlagen(j).aktiviert = reader.GetBoolean(6)
             Loop
             reader.Close()
 

@@ -326,7 +326,7 @@ Module CALDEFEN_Waermepumpe
     End Sub
 
     Sub UpdatePriceSummary()
-        If Not IsNumeric(BRIRARIX_Waermepumpe_Details.TextBox1006.Text) Or Not IsNumeric(BRIRARIX_Waermepumpe_Details.TextBox2006.Text) Then
+        If (BRIRARIX_Waermepumpe_Details.TextBox1006.Text <> "" And Not IsNumeric(BRIRARIX_Waermepumpe_Details.TextBox1006.Text)) Or (BRIRARIX_Waermepumpe_Details.TextBox2006.Text <> "" And Not IsNumeric(BRIRARIX_Waermepumpe_Details.TextBox2006.Text)) Then
             MsgBox("Eingabefehler! Es können nur Zahlen verwendet werden!", MsgBoxStyle.Critical, BRIRARIX_Waermepumpe.Text)
         Else
             If BRIRARIX_Waermepumpe_Details.TextBox1006.Text <> "" And BRIRARIX_Waermepumpe_Details.TextBox2006.Text <> "" Then

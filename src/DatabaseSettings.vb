@@ -12,13 +12,13 @@ Module DatabaseSettings
 	''' </summary>
 	Public Structure StoredSettings
 		''' <summary>
-		''' Values 0 to 3, one per chart option menu item: 0 MenuItem03, 1 MenuItemOption1, 2
-		''' MenuItemOption2, 3 MenuItem08.
+		''' Values 0 to 3, one per chart option menu item: 0 MenuItem03, 1 DeutschToolStripMenuItem, 2
+		''' EnglischToolStripMenuItem, 3 polnischToolStripMenuItem.
 		''' </summary>
 		Dim SelectedOption As Integer
 
 		''' <summary>
-		''' False pairs with MenuItem02, True with MenuItemAlternate.
+		''' False pairs with MenuItem02, True with MenuItem01.
 		''' </summary>
 		Dim IsAlternate As Boolean
 	End Structure

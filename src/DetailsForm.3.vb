@@ -142,7 +142,7 @@ Partial Public Class DetailsForm
                         FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
         If ThirdRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
                         FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub

@@ -389,7 +389,7 @@ Module DetailsModule
                 Dim znr As Integer = Year(FormDataStore.Parameters(0).StartDate)
                 If znr < 2015 Then
                     If IsNumeric((.GetGrantTextBox.Text)) Then
-                        wei = CLng((CLng(.GetGrantTextBox.Text)) * (0.95 ^ (2013 - Year(Now))))
+                        wei = CLng((CLng(.GetGrantTextBox.Text)) / (0.95 ^ Math.Max(znr - 2013, 0)))
                         sc.CommandText = StringTable2.GetString(643488446) & wei & StringTable2.GetString(643488483) & PlantRecordStore.CurrentId & StringTable2.GetString(643501819)
                     Else
                         sc.CommandText = StringTable2.GetString(643488407) & PlantRecordStore.CurrentId & StringTable2.GetString(643501819)

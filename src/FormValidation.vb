@@ -436,25 +436,25 @@ Module FormValidation
 		Select Case keyCode
 			Case 8, 48 To 57
 
-			' A comma is accepted only while the text holds no "."; one match is enough to refuse
+			' A comma is accepted only while the text holds no comma; one match is enough to refuse
 			' it.
 			Case 44						'Kommazahlen/Reele Zahlen
 
-				'Punkt check
+				'Komma check
 				separatorCount = 0
 				position = 1
-				' The loop stops at the second match or when no further "." is found; only whether
+				' The loop stops at the second match or when no further comma is found; only whether
 				' the count is above zero is used.
 				Do While separatorCount <> 2
-					If InStr(position, currentText, ".") > 0 Then
-						position = InStr(position, currentText, ".") + 1
+					If InStr(position, currentText, ",") > 0 Then
+						position = InStr(position, currentText, ",") + 1
 						separatorCount = separatorCount + 1
 					Else
 						Exit Do
 					End If
 
 				Loop
-				'Punkt check end
+				'Komma check end
 
 				If separatorCount > 0 Then
 					IsValidCommaInput = False
@@ -475,7 +475,7 @@ Module FormValidation
 	Public Function IsValidSignedInput(ByVal keyCode As Integer, ByVal currentText As String, ByVal cursorPosition As Byte) As Object
 
 
-		'Punkt/Minus Check für die Funktion die Reelle Zahlen überprüft
+		'Komma/Minus Check für die Funktion die Reelle Zahlen überprüft
 		Dim separatorCount As Integer
 		Dim position As Integer
 
@@ -483,22 +483,22 @@ Module FormValidation
 		Select Case keyCode
 			Case 8, 48 To 57
 
-			' Same rule as IsValidCommaInput: a comma is refused once the text holds a ".".
+			' Same rule as IsValidCommaInput: a comma is refused once the text holds a comma.
 			Case 44						'Kommazahlen/Reele Zahlen
 
-				'Punkt check
+				'Komma check
 				separatorCount = 0
 				position = 1
 				Do While separatorCount <> 2
-					If InStr(position, currentText, ".") > 0 Then
-						position = InStr(position, currentText, ".") + 1
+					If InStr(position, currentText, ",") > 0 Then
+						position = InStr(position, currentText, ",") + 1
 						separatorCount = separatorCount + 1
 					Else
 						Exit Do
 					End If
 
 				Loop
-				'Punkt check end
+				'Komma check end
 
 				If separatorCount > 0 Then
 					IsValidSignedInput = False

@@ -488,6 +488,8 @@ Partial Class Hauptform
         Me.dataGridViewTextBoxColumn7 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dataGridViewTextBoxColumn12 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.dataGridViewTextBoxColumn15 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.plantCommissioningColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.plantPowerColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.button83 = New System.Windows.Forms.Button()
         Me.button84 = New System.Windows.Forms.Button()
         Me.button85 = New System.Windows.Forms.Button()
@@ -553,7 +555,6 @@ Partial Class Hauptform
         Me.ConnectionGroupBox = New System.Windows.Forms.GroupBox()
         Me.MainGroupBox = New System.Windows.Forms.GroupBox()
         Me.TreeGroupBox = New System.Windows.Forms.GroupBox()
-        Me.ListViewAnlagen = New System.Windows.Forms.ListView()
         Me.HostTextBox = New System.Windows.Forms.TextBox()
         Me.PortTextBox = New System.Windows.Forms.TextBox()
         Me.AddButton = New System.Windows.Forms.Button()
@@ -4252,7 +4253,7 @@ Partial Class Hauptform
         Me.dataGridView3.AllowUserToAddRows = False
         Me.dataGridView3.AllowUserToDeleteRows = False
         Me.dataGridView3.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dataGridViewTextBoxColumn5, Me.dataGridViewCheckBoxColumn4, Me.dataGridViewTextBoxColumn6, Me.dataGridViewTextBoxColumn7, Me.dataGridViewTextBoxColumn12, Me.dataGridViewTextBoxColumn15})
+        Me.dataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.dataGridViewTextBoxColumn5, Me.dataGridViewCheckBoxColumn4, Me.dataGridViewTextBoxColumn6, Me.dataGridViewTextBoxColumn7, Me.dataGridViewTextBoxColumn12, Me.dataGridViewTextBoxColumn15, Me.plantCommissioningColumn, Me.plantPowerColumn})
         Me.dataGridView3.Location = New System.Drawing.Point(6, 19)
         Me.dataGridView3.MultiSelect = False
         Me.dataGridView3.Name = "dataGridView3"
@@ -4284,6 +4285,8 @@ Partial Class Hauptform
         'dataGridViewTextBoxColumn15
         '
         Me.dataGridViewTextBoxColumn15.Name = "dataGridViewTextBoxColumn15"
+        Me.plantCommissioningColumn.Name = "plantCommissioningColumn"
+        Me.plantPowerColumn.Name = "plantPowerColumn"
         '
         'button83
         '
@@ -4860,7 +4863,6 @@ Partial Class Hauptform
         '
         'pnlOptionsA
         '
-        Me.pnlOptionsA.Controls.Add(Me.ListViewAnlagen)
         Me.pnlOptionsA.Controls.Add(Me.HostTextBox)
         Me.pnlOptionsA.Controls.Add(Me.PortTextBox)
         Me.pnlOptionsA.Controls.Add(Me.AddButton)
@@ -4887,17 +4889,6 @@ Partial Class Hauptform
         Me.pnlOptionsA.Name = "pnlOptionsA"
         Me.pnlOptionsA.Size = New System.Drawing.Size(512, 373)
         Me.pnlOptionsA.TabIndex = 1
-        '
-        'ListViewAnlagen
-        '
-        Me.ListViewAnlagen.FullRowSelect = True
-        Me.ListViewAnlagen.HideSelection = False
-        Me.ListViewAnlagen.Location = New System.Drawing.Point(3, 3)
-        Me.ListViewAnlagen.Name = "ListViewAnlagen"
-        Me.ListViewAnlagen.Size = New System.Drawing.Size(260, 120)
-        Me.ListViewAnlagen.TabIndex = 0
-        Me.ListViewAnlagen.UseCompatibleStateImageBehavior = False
-        Me.ListViewAnlagen.View = System.Windows.Forms.View.Details
         '
         'HostTextBox
         '
@@ -6455,7 +6446,6 @@ Partial Class Hauptform
     Friend WithEvents ConnectionGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents MainGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents TreeGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents ListViewAnlagen As System.Windows.Forms.ListView
     Friend WithEvents HostTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PortTextBox As System.Windows.Forms.TextBox
     Friend WithEvents AddButton As System.Windows.Forms.Button
@@ -6620,5 +6610,7 @@ Partial Class Hauptform
     Friend WithEvents __n81c53efe04cf75ecc62d2cba As System.Windows.Forms.CheckBox
     Friend WithEvents __n8d0c59d6c005263ea312d4c7 As System.Windows.Forms.CheckBox
     Friend WithEvents InfoLabel As System.Windows.Forms.Label
+    Friend WithEvents plantCommissioningColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents plantPowerColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 
 End Class

@@ -655,7 +655,7 @@ Partial Public Class Hauptform
 
     Private Sub SelectIconStyleZero(sender As Object, e As EventArgs) Handles MenuItem03.Click
         ' Makes style zero the only checked item of the three. Unlike styles one and two, it
-        ' leaves MenuItem08, MenuItem09 and the status item unchanged.
+        ' leaves polnischToolStripMenuItem, frenchToolStripMenuItem and tschechischToolStripMenuItem unchanged.
         If Not MenuItem03().Checked Then
             DeutschToolStripMenuItem().Checked = False
             EnglischToolStripMenuItem().Checked = False
@@ -671,7 +671,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub SelectIconStyleOne(sender As Object, e As EventArgs) Handles DeutschToolStripMenuItem.Click
-        ' Makes style one the only checked style and also clears MenuItem08, MenuItem09 and
+        ' Makes style one the only checked style and also clears polnischToolStripMenuItem, frenchToolStripMenuItem and
         ' the status item.
         If Not DeutschToolStripMenuItem().Checked Then
             EnglischToolStripMenuItem().Checked = False

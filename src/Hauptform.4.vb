@@ -151,7 +151,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub EnableImageModeFour(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frenchToolStripMenuItem.CheckedChanged
-        ' ImageStyle 4 belongs to MenuItem09 and 5 to StatusMenuItem. Each handler writes its
+        ' ImageStyle 4 belongs to frenchToolStripMenuItem and 5 to tschechischToolStripMenuItem. Each handler writes its
         ' number only while its own item is checked.
         If frenchToolStripMenuItem().Checked Then
             PictureBox2().Image = AppResources.GetBitmap43()
@@ -610,7 +610,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenRecordA(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button67.Click
-        ' SelectedRows(0) throws when GetThirdGrid has no selected row.
+        ' SelectedRows(0) throws when dataGridView7 has no selected row.
         ' OpenRecordOnCellDoubleClick checks for a selection first.
         HeatPumpGridLoader.AddPlantAsHeatPump(CInt(dataGridView7().SelectedRows(0).Cells(0).Value), False, True)
     End Sub
@@ -630,8 +630,8 @@ Partial Public Class Hauptform
 
     Private Sub RunHeatPumpA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView5.CellMouseDoubleClick
         If DataGridView5().SelectedRows.Count > 0 Then
-            ' GridView and GetSecondGrid open the same editor and differ only in the last
-            ' argument: True here, False for GetSecondGrid.
+            ' DataGridView5 and dataGridView6 open the same editor and differ only in the last
+            ' argument: True here, False for dataGridView6.
             CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(DataGridView5().SelectedRows(0).Cells(0).Value), True)
         End If
     End Sub
@@ -728,7 +728,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub RunHeatPumpH(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button70.Click
-        ' The same precondition as RunHeatPumpG applies to GetSecondGrid.
+        ' The same precondition as RunHeatPumpG applies to dataGridView6.
         CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(dataGridView6().SelectedRows(0).Cells(0).Value), False)
     End Sub
 

@@ -41,7 +41,7 @@ Module HeatPumpGridLoader
             ' row index.
             .Sort(.Columns(2), System.ComponentModel.ListSortDirection.Ascending)
 
-        End With   'GetMainGrid
+        End With   'dataGridView2
 
         With hf.ComboBox3()
             ' Filled only when empty, so a reload keeps the user's current filter choice.
@@ -51,7 +51,7 @@ Module HeatPumpGridLoader
                 .Items.Add(StringTable.TextTable080(FormTextLoader.StepCounter))
                 .SelectedIndex = 0
             End If
-        End With   'GetFifthComboBox
+        End With   'ComboBox3
 
         With hf.ComboBox6()
             If .Items.Count = 0 Then
@@ -60,7 +60,7 @@ Module HeatPumpGridLoader
                 .Items.Add(StringTable.TextTable080(FormTextLoader.StepCounter))
                 .SelectedIndex = 0
             End If
-        End With   'GetFourthComboBox
+        End With   'ComboBox6
 
         With hf.ComboBox5()
             If .Items.Count = 0 Then
@@ -69,7 +69,7 @@ Module HeatPumpGridLoader
                 .Items.Add(StringTable.TextTable080(FormTextLoader.StepCounter))
                 .SelectedIndex = 0
             End If
-        End With   'GetThirdComboBox
+        End With   'ComboBox5
 
         With hf.ComboBox17()
             If .Items.Count = 0 Then
@@ -79,7 +79,7 @@ Module HeatPumpGridLoader
                 .Items.Add(StringTable.TextTable435(FormTextLoader.StepCounter))
                 .SelectedIndex = 0
             End If
-        End With   'ComboBoxOne
+        End With   'ComboBox17
 
         ' Set only after the combo boxes hold their items, because ApplyFilters reads their
         ' SelectedIndex and does nothing while listsReady is False.
@@ -370,7 +370,7 @@ Module HeatPumpGridLoader
 
             ApplyFilters()
 
-        End With   'GetMainGrid
+        End With   'dataGridView2
 
     End Sub
     Public Sub AddPlantAsHeatPump(ByVal aa As Integer, ByVal bb As Boolean, ByVal cc As Boolean)
@@ -470,7 +470,7 @@ Module HeatPumpGridLoader
 
         With ApplicationHost.GetForms().Hauptform()
             ' Requires a selected row, since SelectedRows(0) throws when none is selected.
-            ' GridView lists templates, so this turns a template into a single module.
+            ' DataGridView5 lists templates, so this turns a template into a single module.
             i = .DataGridView5().SelectedRows(0).Cells(0).Value
         End With   'hf
 
@@ -491,7 +491,7 @@ Module HeatPumpGridLoader
         Dim i As Integer
 
         With ApplicationHost.GetForms().Hauptform()
-            ' Same precondition. GetSecondGrid lists single modules, so this turns a single module
+            ' Same precondition. dataGridView6 lists single modules, so this turns a single module
             ' into a template.
             i = .dataGridView6().SelectedRows(0).Cells(0).Value
         End With   'hf

@@ -105,7 +105,7 @@ Module HeatStorageService
 
         Dim lvi As ListView
 
-        lvi = ApplicationHost.GetForms().Hauptform().ListView1()
+        lvi = ApplicationHost.GetForms().Hauptform().ListView12()
         ' A full rebuild clears columns and items, while refreshOnly keeps the columns and
         ' replaces only the rows.
         If refreshOnly = False Then
@@ -429,6 +429,7 @@ Module HeatStorageService
             fwa.Hide()
             fwa = Nothing
         Catch
+            If z > 0 AndAlso Val(fwa.GetLabel31().Text) = 0 Then FormDataStore.Parameters(0).StorageStateIndex -= 1
             MsgBox(StringResources.MessageTable225(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
 
 

@@ -188,6 +188,7 @@ Partial Module InstallationReportWriter
                 table1.AddCell(cell)
             Next
         Next
+        doc.Add(table1)
 
         '----------------------
         ' Leerzeile einfügen
@@ -298,7 +299,6 @@ Partial Module InstallationReportWriter
                 table3.AddCell(cell)
             Next
         Next
-        ' Only this results table is added to the document.
         doc.Add(table3)
         '--------------------
         ' Grafik einfügen

@@ -257,6 +257,7 @@ Partial Module InstallationReportWriter
             Case Else
                 RegularFont = _regularFont
         End Select
+        BoldFont = _boldFont.BaseFont
         'Einsetzen einiger Textvariablen
         HeaderLine1Text = StringTable.TextTable125(StringTable.TableVersion)
         HeaderLine2Text = StringTable.TextTable126(StringTable.TableVersion)
@@ -342,6 +343,7 @@ Partial Module InstallationReportWriter
             Case 0 'Case 0 is PDF
                 ' Counted before ComputeReportPeriod and before any section is written.
                 _optionCount = CountSelectedOptions()
+                TotalPages = _optionCount : PageCount = _optionCount : env = _optionCount : PageTotal = _optionCount
                 'Variable für Reihenfolgenfesstellung, wenn Zuordnung gewählt wurde
                 ComputeReportPeriod()
                 ' At most 19 steps follow (18 always, plus one at the single-module page section),

@@ -694,6 +694,7 @@ annicomm:
             Dim weightSum As Double
             For point As Integer = 1 To HeatPumps(plantIndex).einzelmodule(moduleIndex).wanzahlmess
 
+                If distances(point) = 0 Then weightedSum = HeatPumps(plantIndex).einzelmodule(moduleIndex).wmess(point).leistung : weightSum = 1 : distances(0) = 1 : Exit For
                 weightedSum += HeatPumps(plantIndex).einzelmodule(moduleIndex).wmess(point).leistung / distances(point)
                 weightSum += distances(0) / distances(point)
             Next
@@ -739,6 +740,7 @@ annicomm:
             Dim weightSum As Double
             For point As Integer = 1 To HeatPumps(plantIndex).einzelmodule(moduleIndex).wanzahlmess
 
+                If distances(point) = 0 Then weightedSum = HeatPumps(plantIndex).einzelmodule(moduleIndex).wmess(point).cop : weightSum = 1 : distances(0) = 1 : Exit For
                 weightedSum += HeatPumps(plantIndex).einzelmodule(moduleIndex).wmess(point).cop / distances(point)
                 weightSum += distances(0) / distances(point)
 
@@ -809,6 +811,7 @@ annicomm:
             Dim weightedSum As Double
             Dim weightSum As Double
             For point As Integer = 1 To HeatPumps(plantIndex).einzelmodule(moduleIndex).kanzahlmess
+                If distances(point) = 0 Then weightedSum = HeatPumps(plantIndex).einzelmodule(moduleIndex).kmess(point).leistung : weightSum = 1 : distances(0) = 1 : Exit For
                 weightedSum += HeatPumps(plantIndex).einzelmodule(moduleIndex).kmess(point).leistung / distances(point)
                 weightSum += distances(0) / distances(point)
             Next
@@ -845,6 +848,7 @@ annicomm:
             Dim weightedSum As Double
             Dim weightSum As Double
             For point As Integer = 1 To HeatPumps(plantIndex).einzelmodule(moduleIndex).kanzahlmess
+                If distances(point) = 0 Then weightedSum = HeatPumps(plantIndex).einzelmodule(moduleIndex).kmess(point).cop : weightSum = 1 : distances(0) = 1 : Exit For
                 weightedSum += HeatPumps(plantIndex).einzelmodule(moduleIndex).kmess(point).cop / distances(point)
                 weightSum += distances(0) / distances(point)
             Next

@@ -33,11 +33,11 @@ Module PlantAnalysis
             MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(0).stromfremdeinsatz(0, year) += MWP_Anlagen.HeatPumps(plantIndex).einzelmodule(0).stromfremdeinsatz(hour, year)
             MWP_Anlagen.HeatPumps(plantIndex).summewaermeeinspeisung(year) += MWP_Anlagen.HeatPumps(plantIndex).waermeeinspeisung(hour, year)
             ' Boiler heat counts only portfolio units with gruppe = 1, adding their et(11) and
-            ' et(17) generation for the hour.
+            ' et(17) generation for the hour; et(17) exists only for boilers with hot water.
             For unit = 1 To CALDEFEN_Anlagen.CurrentPortfolio.anzahlanlagen
                 If CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).gruppe = 1 Then
                     MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).EnergyFlows(11).erzeugung(year, hour)
-                    MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).EnergyFlows(17).erzeugung(year, hour)
+                    If CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).output(17).aktiv Then MWP_Anlagen.HeatPumps(plantIndex).summewaermekessel(year) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(unit).EnergyFlows(17).erzeugung(year, hour)
                 End If
             Next
         Next
@@ -118,14 +118,14 @@ Module PlantAnalysis
     End Sub
 
     ''' <summary>
-    ''' Copies the ListView2 check marks into PriceTable.Records, item i - 1 to record i. The list
-    ''' and the records must be in the same order, with at least as many records as items.
+    ''' Copies the ListView2 check marks into MWP_Anlagen.PartTypes, item i - 1 to part type i. The
+    ''' list and the part types must be in the same order, as FillAnlagenListView fills them.
     ''' </summary>
     Public Sub ReadCheckedItems()
         Dim i As Integer
         With ApplicationHost.GetForms().Hauptform().listView2()
             For i = 1 To .Items.Count
-                PriceTable.Records(i).IsChecked = .Items(i - 1).Checked
+                MWP_Anlagen.PartTypes(i).beruecksichtigt = .Items(i - 1).Checked
             Next
         End With
     End Sub
@@ -196,7 +196,7 @@ Module PlantAnalysis
                 ' MaxVariants remain. On equal distance, the lower index is dropped first.
                 Do While remaining > FormDataStore.Parameters(0).MaxVariants
                     farthest = 0
-                    maxDifference = 0
+                    maxDifference = -1
                     For i = 1 To MWP_Anlagen.HeatPumpCount
                         If MWP_Anlagen.HeatPumps(i).zurberechnung Then
                             Select Case MWP_Anlagen.HeatPumps(i).einzelmodule(0).leistungsregelung

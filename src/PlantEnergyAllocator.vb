@@ -79,10 +79,10 @@ Module PlantEnergyAllocator
 
                                     'Kessel:
                                     Case 1
+                                        ' A boiler without hot water (no output 17) is passed over.
                                         ' Only the unused share of the hour can run, and z is the
-                                        ' fraction of the hour needed, capped at that share. If
-                                        ' warmwasser_leistung is zero the Else branch is taken, so
-                                        ' positive demand never divides by zero.
+                                        ' fraction of the hour needed, capped at that share.
+                                        If Not .output(EU.wa).aktiv Then Continue For
                                         .reststunde(konzept, monat) = 1 - .teilbetrieb(konzept, monat)
 
                                         If waermesaldoww <= .reststunde(konzept, monat) * .basiskessel.warmwasser_leistung Then

@@ -347,7 +347,7 @@ nachber:
                         ' total.
                         HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1) = betrag
                         HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1) = Math.Min(HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1), betrag)
-                        HeatPumps(e).ersparnis += HeatPumps(e).zuschlag(u, z).Items(1).Amounts(1)
+                        HeatPumps(e).ersparnis += HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1)
                         HeatPumps(e).zuschlag(u, z).Items(1).Amounts(0) = HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1)
                         HeatPumps(e).zuschlag(u, z).Items(0).Amounts(z - ae + 1) = HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1)
                         HeatPumps(e).zuschlag(u, z).Items(0).Amounts(0) = HeatPumps(e).zuschlag(u, z).Items(1).Amounts(z - ae + 1)
@@ -1217,6 +1217,7 @@ naechstermesswert:
                 ' lowers the sum. Unmet cooling counts only positive values.
                 HeatPumps(e).summeheizungungedeckt(yr) += HeatPumps(e).waermesaldoheizung(h, yr)
                 HeatPumps(e).summewwungedeckt(yr) += HeatPumps(e).waermesaldoww(h, yr)
+                HeatPumps(e).kaeltesaldo(h, yr) = HeatPumps(e).waermesaldokaelte(h, yr)
                 HeatPumps(e).summekaelteungedeckt(yr) += Math.Max(HeatPumps(e).kaeltesaldo(h, yr), 0)
                 hourCounter += 1
                 ' The pump's electricity cost is not in kostenmit yet. It is added in the tariff

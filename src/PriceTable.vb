@@ -529,7 +529,7 @@ Module PriceTable
             .TextBox3.Text = Format(entry.BaseAmount, StringTable2.chy(643499764))
             .TextBox4.Text = Format(entry.Factor, StringTable2.chy(643499764))
             .TextBox5.Text = Format(entry.Density, StringTable2.chy(643499764))
-            .TextBox7.Text = Format(entry.Surcharge * 100, StringTable2.chy(643499764))
+            .TextBox7.Text = Format(If(CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive, entry.Surcharge * 100, entry.Surcharge), StringTable2.chy(643499764))
             .TextBox6.Text = Format(entry.Tax, StringTable2.chy(643499764))
 
             If DatabaseHelper.StageIndex = 1 Then

@@ -523,9 +523,9 @@ NoTrefferSee:
                         .standort_lage = leserLastgangEingeben.GetInt32(34)
                         .ww_zapfprofil = leserLastgangEingeben.GetInt32(35)
                         .ww_zapfprofil_auto = leserLastgangEingeben.GetBoolean(36)
-                        .IsNewBuilding = leserLastgangEingeben.GetBoolean(37)
-                        .zirkulation = leserLastgangEingeben.GetBoolean(38)
-                        .zirkulation_auto = leserLastgangEingeben.GetBoolean(39)
+                        .IsNewBuilding = leserLastgangEingeben.GetBoolean(39)
+                        .zirkulation = leserLastgangEingeben.GetBoolean(37)
+                        .zirkulation_auto = leserLastgangEingeben.GetBoolean(38)
                         .heiz_detail_anteil_strom = leserLastgangEingeben.GetInt32(40)
                     End With
                 Loop

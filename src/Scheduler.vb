@@ -2299,6 +2299,7 @@ Module Scheduler
             MsgBox(StringTable2.GetText(643470438), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
             MessageBox.Show(ex.Message)
             connection.Close()
+            Exit Sub
         End Try
 
         connection.Close()
@@ -2398,7 +2399,7 @@ Module Scheduler
         If Year(_savedSettings(1).LastModified) < 2022 And (DatabaseHelper.StageIndex <> _savedSettings(1).ModeIndex Or FormTextLoader.StepCounter <> _savedSettings(1).ModeCount) Then
             DatabaseHelper.SaveStageRecord(1)
         End If
-        If Year(_savedSettings(2).LastModified) < 2022 And (DatabaseHelper.StageIndex <> _savedSettings(2).ModeIndex Or FormTextLoader.StepCounter <> _savedSettings(2).ModeCount) Then
+        If _savedSettingsCount > 1 AndAlso (Year(_savedSettings(2).LastModified) < 2022 And (DatabaseHelper.StageIndex <> _savedSettings(2).ModeIndex Or FormTextLoader.StepCounter <> _savedSettings(2).ModeCount)) Then
             DatabaseHelper.SaveStageRecord(2)
         End If
     End Sub

@@ -42,9 +42,9 @@ Module TariffZoneLoader
                 ' Rows are stored in reader order, not at their TNr. z counts rows from 1.
                 z = z + 1
                 With TariffZones(z)
-                    .Number = dbReader.GetInt32(1)
-                    .Rate = dbReader.GetDouble(2)
-                    .Description = dbReader.GetString(3)
+                    .Number = dbReader.GetInt32(0)
+                    .Rate = dbReader.GetDouble(1)
+                    .Description = dbReader.GetString(2)
                 End With
             End While
             dbReader.Close()

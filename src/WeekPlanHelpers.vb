@@ -257,6 +257,7 @@ Module WeekPlanHelpers
                 objLastgangGeneratorWochen.TextBox2.Text = profile.Code
                 objLastgangGeneratorWochen.CheckBox25.Checked = profile.IsActive
                 objLastgangGeneratorWochen.TrackBar8.Value = CInt(profile.Rate * 100)
+                objLastgangGeneratorWochen.TrackBar9.Value = CInt(profile.Percent * 100)
 
                 For i = 1 To 7
                     bars = objLastgangGeneratorWochen.Controls.Find("TrackBar" & i, True)

@@ -83,4 +83,14 @@ Public Class FormValidationTests
         End Using
     End Sub
 
+    <Fact>
+    Public Sub CommaBoxTakesASecondCommaNever()
+        Using dialog As New FZuschlag()
+            Dim box = dialog.AmountTextBox
+            box.Text = "1,2"
+            Assert.False(Typed(box, ","c))
+            Assert.True(Typed(box, "3"c))
+        End Using
+    End Sub
+
 End Class

@@ -69,6 +69,40 @@ Public Class HolidayTests
     End Sub
 
     <Fact>
+    Public Sub LoadProfileCalendarMarksPublicAndExcludedDaysOfTheRegion()
+        Dim stage = DatabaseHelper.StageIndex
+        Try
+            Scheduler._session = New SessionState
+            Scheduler._session.Year = 2024
+            Scheduler._updatingUi = True
+            DatabaseHelper.StageIndex = 1
+            Scheduler.LoadHolidays(GermanHolidays.Region.Bayern, False)
+            Dim d = Scheduler._session.Holidays
+            Assert.True(d(1, 6).IsHoliday And d(1, 6).IsPublic)
+            Assert.True(d(5, 30).IsHoliday And d(5, 30).IsPublic)
+            ' Easter Sunday and the custom days are shown, but not as public holidays.
+            Assert.True(d(3, 31).IsHoliday)
+            Assert.False(d(3, 31).IsPublic)
+            Assert.True(d(12, 24).IsHoliday)
+            Assert.False(d(12, 24).IsPublic)
+            Assert.False(d(3, 12).IsHoliday)
+            Assert.False(d(1, 6).IsSelected)
+            Scheduler.LoadHolidays(GermanHolidays.Region.Berlin, False)
+            Assert.False(Scheduler._session.Holidays(1, 6).IsHoliday)
+            Assert.False(Scheduler._session.Holidays(5, 30).IsHoliday)
+            ' Stage 7 takes the Czech list.
+            DatabaseHelper.StageIndex = 7
+            Scheduler.LoadHolidays(GermanHolidays.Region.Bayern, False)
+            Assert.True(Scheduler._session.Holidays(7, 6).IsPublic)
+            Assert.True(Scheduler._session.Holidays(12, 24).IsPublic)
+            Assert.False(Scheduler._session.Holidays(10, 3).IsHoliday)
+        Finally
+            DatabaseHelper.StageIndex = stage
+            Scheduler._updatingUi = False
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub CzechListIsObservedThroughTheGermanNumbers()
         ' LoadCzechHolidays walks the Czech enum and asks IsCzechHolidayObserved with its numbers,
         ' so every Czech day (1 to 13) must count.

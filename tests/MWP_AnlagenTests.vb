@@ -109,4 +109,15 @@ Public Class MWP_AnlagenTests
         Assert.False(MWP_Anlagen.HeatPumps(1).einzelmodule(0).muss_heizstab_haben)
     End Sub
 
+    <Fact>
+    Public Sub ExactMeasurementPointGivesItsOwnValues()
+        ' -1 °C outside at 35 °C flow is the first heating point; 30 °C at 10 °C the first cooling point.
+        SetUpModule(1, -1, {Nothing, Point(-1, 35, 8, 3), Point(3, 35, 4, 5)}, {Nothing, Point(30, 10, 6, 4), Point(35, 10, 5, 3)})
+        Assert.Equal(8, MWP_Anlagen.CalculateHeatOutput(1, 1, 1, 1, 35, False), 9)
+        Assert.Equal(3, MWP_Anlagen.CalculateCop(1, 1, 1, 1, 35), 9)
+        FormDataStore.Parameters(0).ResultSeriesA(2) = 30
+        Assert.Equal(6, MWP_Anlagen.CalculateCoolingOutput(1, 1, 2, 1, 10), 9)
+        Assert.Equal(4, MWP_Anlagen.CalculateEerValue(1, 1, 2, 1, 10), 9)
+    End Sub
+
 End Class

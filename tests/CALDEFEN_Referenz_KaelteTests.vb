@@ -1,0 +1,49 @@
+Public Class CALDEFEN_Referenz_KaelteTests
+
+    ' A reference cooling is typed into the dialog kxq and stored by its OK as a new plant; the
+    ' plant list's edit action opens it again with those values and OK overwrites it in place.
+    <Fact>
+    Public Sub CoolingIsEnteredThroughTheDialogAndEditedAgain()
+        PlantDialogWorld.SetUp()
+        Dim dialog = ApplicationHost.GetForms().kxq
+        PlantDialogWorld.WhileShown(dialog, Sub() CALDEFEN_Referenz_Kaelte.ShowRefrigerationForm(True, True, 11, 0),
+            Sub(f)
+                Assert.Equal("18", dialog.__nf42b594d02de6dbfc4a861ff.Text)
+                dialog.__n76bbc9c68b1ace0c7f5ecbec.Text = "Kaltwassersatz"
+                dialog.__n2b8c56784d01ac9de07daa5c.Text = "50"
+                dialog.__nf42b594d02de6dbfc4a861ff.Text = "21"
+                dialog.__na34f7ef2937a82db95cbff96.Text = "4"
+                dialog.__n33732c277a5fd3a2eee09188.Text = "9000"
+                dialog.__nc5eae36cadb7bac4b3f266ab.SelectedIndex = 0
+                dialog.OkButton.PerformClick()
+            End Sub)
+        Assert.False(dialog.Visible)
+        With CALDEFEN_Anlagen.CurrentPortfolio
+            Assert.Equal(1, .anzahlanlagen)
+            Assert.Equal("Kaltwassersatz", .anlagen(1).name)
+            Assert.Equal(2, .anlagen(1).gruppe)
+            Assert.Equal(11, .anlagen(1).atyp)
+            Assert.Equal(9000, .anlagen(1).investdetail(1).kosten(0))
+            Assert.Equal(1, .anlagen(1).inbetriebnahme_art)
+            Assert.Equal("Carrier 13 und Carrier 20", .anlagen(1).outputs_str(1))
+            Assert.Equal(50, .anlagen(1).basisreferenzkaelte.grundpreis_jaehrlich(0))
+            Assert.Equal(0.21, .anlagen(1).basisreferenzkaelte.arbeitspreis(0), 9)
+            Assert.Equal(0.04, .anlagen(1).basisreferenzkaelte.steigerungsrate, 9)
+        End With
+
+        PlantDialogWorld.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
+            Sub(f)
+                Assert.Equal("Kaltwassersatz", dialog.__n76bbc9c68b1ace0c7f5ecbec.Text)
+                Assert.Equal("21", dialog.__nf42b594d02de6dbfc4a861ff.Text)
+                Assert.Equal("9000", dialog.__n33732c277a5fd3a2eee09188.Text)
+                dialog.__n33732c277a5fd3a2eee09188.Text = "9500"
+                dialog.OkButton.PerformClick()
+            End Sub)
+        With CALDEFEN_Anlagen.CurrentPortfolio
+            Assert.Equal(1, .anzahlanlagen)
+            Assert.Equal("Kaltwassersatz", .anlagen(1).name)
+            Assert.Equal(9500, .anlagen(1).investdetail(1).kosten(0))
+        End With
+    End Sub
+
+End Class

@@ -1,0 +1,74 @@
+Public Class HeatStorageServiceTests
+
+    Private Shared Sub SetUp()
+        PlantDialogWorld.SetUp()
+        ReDim FormDataStore.Parameters(1)
+        ReDim FormDataStore.Parameters(0).ZoneModels(0)
+        HeatStorageService.RefreshStorageListView(False)
+    End Sub
+
+    ' The storage list's add action opens FWaermespeicher with the defaults; the values typed are
+    ' stored by OK as unit 1 and listed in ListView12, the list the storage buttons read; its edit
+    ' action opens unit 1 again and OK overwrites it.
+    <Fact>
+    Public Sub StorageUnitIsEnteredThroughTheDialogAndEditedAgain()
+        SetUp()
+        Dim dialog = ApplicationHost.GetForms().FWaermespeicher
+        PlantDialogWorld.WhileShown(dialog, Sub() HeatStorageService.ShowStorageEditor(0),
+            Sub(f)
+                Assert.Equal("1,500", dialog.GetTextBox7.Text)
+                Assert.Equal("340", dialog.GetTextBox15.Text)
+                dialog.GetTextBox1.Text = "Puffer"
+                dialog.GetTextBox3.Text = "Keller"
+                dialog.GetTextBox7.Text = "2000"
+                dialog.GetTextBox4.Text = "800"
+                dialog.GetTextBox6.Text = "100"
+                Assert.Equal("700", dialog.GetTextBox15.Text)
+                dialog.GetTextBox5.Text = "2.5"
+                dialog.OkButton.PerformClick()
+            End Sub)
+        Assert.False(dialog.Visible)
+        With FormDataStore.Parameters(0)
+            Assert.Equal(1, .StorageStateIndex)
+            Assert.Equal("Puffer", .ZoneModels(1).Name)
+            Assert.Equal("Keller", .ZoneModels(1).Location)
+            Assert.Equal(2000, .ZoneModels(1).Volume)
+            Assert.Equal(800, .ZoneModels(1).Diameter)
+            Assert.Equal(100, .ZoneModels(1).Insulation)
+            Assert.Equal(700, .ZoneModels(1).Height)
+            Assert.Equal(2.5, .ZoneModels(1).HeatLoss)
+        End With
+        Dim list = ApplicationHost.GetForms().Hauptform.ListView12
+        Assert.Equal(1, list.Items.Count)
+        Assert.Equal("Puffer", list.Items(0).SubItems(1).Text)
+        Assert.Equal("2,000 €", list.Items(0).SubItems(3).Text)
+
+        PlantDialogWorld.WhileShown(dialog, Sub() HeatStorageService.ShowStorageEditor(1),
+            Sub(f)
+                Assert.Equal("Puffer", dialog.GetTextBox1.Text)
+                Assert.Equal("2,000", dialog.GetTextBox7.Text)
+                Assert.Equal("700", dialog.GetTextBox15.Text)
+                dialog.GetTextBox7.Text = "2500"
+                dialog.OkButton.PerformClick()
+            End Sub)
+        Assert.Equal(1, FormDataStore.Parameters(0).StorageStateIndex)
+        Assert.Equal(2500, FormDataStore.Parameters(0).ZoneModels(1).Volume)
+        Assert.Equal("Puffer", FormDataStore.Parameters(0).ZoneModels(1).Name)
+        Assert.Equal("2,500 €", list.Items(0).SubItems(3).Text)
+    End Sub
+
+    ' A new unit whose input does not parse is not added: the message shows and the list stays.
+    <Fact>
+    Public Sub NewUnitWithBadInputIsNotAdded()
+        SetUp()
+        ModalDialogs.Run(Sub() HeatStorageService.ShowStorageEditor(0))
+        ApplicationHost.GetForms().FWaermespeicher.GetTextBox7.Text = "viel"
+
+        Dim shown = ModalDialogs.Run(Sub() HeatStorageService.SaveStorageEditorValues())
+
+        Assert.Equal(1, shown)
+        Assert.Equal(0, FormDataStore.Parameters(0).StorageStateIndex)
+        Assert.Equal(0, ApplicationHost.GetForms().Hauptform.ListView12.Items.Count)
+    End Sub
+
+End Class

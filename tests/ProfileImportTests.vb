@@ -1,0 +1,98 @@
+Imports System.Globalization
+Imports System.IO
+Imports System.Resources
+Imports System.Threading
+
+' Import of a measured profile (MLastgangimport.ImportFile): the file is chosen in the file dialog
+' (answered here by typing its name), read, and its quarter-hour values become a new entry of the
+' profile arrays. The program is German, so the dates are read under de-DE.
+Public Class ProfileImportTests
+
+    Private Shared Function Inner(ex As Exception) As Exception
+        Do While ex.InnerException IsNot Nothing
+            ex = ex.InnerException
+        Loop
+        Return ex
+    End Function
+
+    Private Shared Sub Import(path As String)
+        Using answerer As New ModalAnswerer With {.FileName = path}
+            MLastgangimport.ImportFile()
+            Assert.Equal(0, answerer.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub MeasuredFileIsImportedAndASecondOneStopsAtTheAddSubtractDialog()
+        Dim culture = Thread.CurrentThread.CurrentCulture
+        Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
+        Try
+            ' A folder of its own: the file dialog opens there and has no other files to show.
+            Dim folder = Directory.CreateDirectory(Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())).FullName
+            Dim file = Path.Combine(folder, "jobprof-lastgang.txt")
+            MLastgangimport._lastDirectory = folder
+            System.IO.File.WriteAllLines(file, {"Datum;Zeit;kW", "01.01.2023;00:00;1,5", "01.01.2023;00:15;2,5", "01.01.2023;00:30; 3", "15.07.2023;13:45;4,25", "31.12.2023;23:45;7"})
+            MLastgangimport._loadIndex = 0
+            MWaerme.SelectedProfileId = 1
+            Import(file)
+            Assert.Equal(1, MLastgangimport._loadIndex)
+            With MLastgangimport._loadProfiles(1)
+                Assert.Equal("jobprof-lastgang.txt", .bezeichnung)
+                Assert.False(.negativ)
+                ' Each value lands in its hour and quarter; the header line is skipped.
+                Assert.Equal({1.5, 2.5, 3.0, 0.0}, Enumerable.Range(0, 4).Select(Function(q) .wertheizungsumme(1, 1, 0, q)))
+                Assert.Equal(4.25, .wertheizungsumme(7, 15, 13, 3))
+                Assert.Equal(7.0, .wertheizungsumme(12, 31, 23, 3))
+                Assert.Equal(18.25, .wertheizungsumme.Cast(Of Double)().Sum())
+                Assert.True(.vorhanden(7, 15, 13, 3))
+                Assert.False(.vorhanden(1, 1, 0, 3))
+            End With
+            Assert.Equal("jobprof-lastgang.txt", ApplicationHost.GetForms().Hauptform.ImportFileTextBox.Text)
+            Assert.Equal(Path.GetDirectoryName(file), ApplicationHost.GetForms().Hauptform.ImportPathTextBox.Text)
+
+            ' A second file asks FLastgang_Abfrage_Addieren whether to add or subtract it. That form's
+            ' designer loads images through AppResources, whose ResourceManager name is a hidden
+            ' string: the import stops there and adds nothing.
+            Dim stopped = Assert.Throws(Of InvalidOperationException)(Sub() Import(file))
+            Assert.IsType(Of MissingManifestResourceException)(Inner(stopped))
+            Assert.Equal(1, MLastgangimport._loadIndex)
+        Finally
+            Thread.CurrentThread.CurrentCulture = culture
+        End Try
+    End Sub
+
+    ' The summation of the profiles adds each one hour by hour, or subtracts it when the add/subtract
+    ' dialog marked it negativ (its option 2, _counter = 2).
+    <Fact>
+    Public Sub SummationSubtractsProfilesMarkedNegative()
+        ReDim MLastgangimport._loadProfiles(2)
+        For i = 1 To 2
+            With MLastgangimport._loadProfiles(i)
+                .wertheizungsumme = New Double(12, 31, 24, 3) {}
+                .wertheizunght = New Double(12, 31, 24, 3) {}
+                .wertheizungmt = New Double(12, 31, 24, 3) {}
+                .wertheizungnt = New Double(12, 31, 24, 3) {}
+                .wertww = New Double(12, 31, 24, 3) {}
+                .wertkaelte = New Double(12, 31, 24, 3) {}
+            End With
+        Next
+        ' 15 July 13:00 is hour 195 * 24 + 14 of the year; 31 December 23:00 is hour 8760.
+        MLastgangimport._loadProfiles(1).wertheizungsumme(7, 15, 13, 0) = 3
+        MLastgangimport._loadProfiles(1).wertheizungsumme(7, 15, 13, 3) = 4
+        MLastgangimport._loadProfiles(2).wertheizungsumme(7, 15, 13, 2) = 1.5
+        MLastgangimport._loadProfiles(1).wertww(12, 31, 23, 1) = 2
+        MLastgangimport._loadProfiles(2).wertww(12, 31, 23, 1) = 0.5
+        MLastgangimport._loadIndex = 2
+        MLastgangimport._loadProfiles(2).negativ = True
+        MWaerme.AccumulateHourlyLoads()
+        Assert.Equal(5.5, MWaerme.HeatingSumValues(195 * 24 + 14))
+        Assert.Equal(1.5, MWaerme.HotWaterValues(8760))
+        Assert.Equal(7.0, MWaerme.HeatingSumValues.Sum() + MWaerme.HotWaterValues.Sum())
+        MLastgangimport._loadProfiles(2).negativ = False
+        MWaerme.AccumulateHourlyLoads()
+        Assert.Equal(8.5, MWaerme.HeatingSumValues(195 * 24 + 14))
+        Assert.Equal(2.5, MWaerme.HotWaterValues(8760))
+        Assert.Equal(0.0, MWaerme.CoolingValues.Sum())
+    End Sub
+
+End Class

@@ -1,0 +1,50 @@
+Public Class WeekPlanHelpersTests
+
+    <Fact>
+    Public Sub EditingAPlanKeepsItsFieldsAndVacationWeight()
+        Dim plan As New Scheduler.Profile With {
+            .Code = "Jan", .Count = 2100, .Rate = 0.8, .Category = 2, .Kind = 3, .Percent = 0.5, .IsActive = True,
+            .Factors = {0, 0.2, 0.2, 0.2, 0.2, 0.1, 0.05, 0.05}, .MonthMask = New Boolean(12) {}, .DayMask = New Boolean(7) {}}
+        plan.MonthMask(1) = True
+        ' The seven profile names, which no code in the program fills; set for this test only.
+        Dim optionNames = {StringResources.ProfileOption1, StringResources.ProfileOption2, StringResources.ProfileOption3, StringResources.ProfileOption4, StringResources.ProfileOption5, StringResources.ProfileOption6, StringResources.ProfileOption7}
+        For Each names In optionNames
+            names(FormTextLoader.StepCounter) = "Profil"
+        Next
+        Try
+            EditAndStore(plan)
+        Finally
+            For Each names In optionNames
+                names(FormTextLoader.StepCounter) = Nothing
+            Next
+        End Try
+    End Sub
+
+    Private Shared Sub EditAndStore(plan As Scheduler.Profile)
+        ' The kWh labels start with a hidden-string text; the job parses them as numbers.
+        Dim form = ApplicationHost.GetForms().FLastgangGeneratorWochen
+        For i = 1 To 7
+            form.Controls.Find("Label3" & Format(i, "00"), True)(0).Text = "0"
+        Next
+        Scheduler._session.ProfileCount = 1
+        Scheduler._session.Regions = {Nothing, plan}
+
+        ' Both stop at the generator window, which cannot be made: its images come from
+        ' AppResources, whose resource name is a hidden string.
+        Assert.Throws(Of InvalidOperationException)(Sub() WeekPlanHelpers.ShowPlanEditor(plan, 1, False))
+        Assert.Equal(200, form.TrackBar1.Value)
+        Assert.Equal(80, form.TrackBar8.Value)
+        Assert.Equal(50, form.TrackBar9.Value)
+        Assert.Throws(Of InvalidOperationException)(Sub() WeekPlanHelpers.StorePlanFromForm(1))
+
+        With Scheduler._session
+            Assert.Equal(1, .ProfileCount)
+            Assert.Equal(0.5, .Regions(1).Percent)
+            Assert.Equal(0.8, .Regions(1).Rate)
+            Assert.Equal(0.2, .Regions(1).Factors(1), 3)
+            Assert.True(.Regions(1).MonthMask(1))
+            Assert.False(.Regions(1).MonthMask(2))
+        End With
+    End Sub
+
+End Class
