@@ -5,7 +5,7 @@ Partial Public Class Hauptform
     Friend WithEvents DataGridViewCheckBoxColumn9 As System.Windows.Forms.DataGridViewCheckBoxColumn
     Friend WithEvents DataGridViewCheckBoxColumn2 As System.Windows.Forms.DataGridViewCheckBoxColumn
 
-    Private Sub HandleNoOpEvent1(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent1(sender As Object, e As System.EventArgs) Handles ToolStripStatusLabel1.Click
 
     End Sub
 
@@ -100,7 +100,7 @@ Partial Public Class Hauptform
 
     End Sub
 
-    Private Sub HandleNoOpKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs)
+    Private Sub HandleNoOpKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
 
     End Sub
 
@@ -206,27 +206,27 @@ Partial Public Class Hauptform
         If TextBox18.Text = String.Empty Then TextBox18.Text = StringTable2.GetString(643547201)
     End Sub
 
-    Private Sub HandleNoOpEvent2(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent2(sender As Object, e As System.EventArgs) Handles ComboBox2.SelectedIndexChanged
 
     End Sub
 
-    Private Sub HandleNoOpEvent3(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent3(sender As Object, e As System.EventArgs) Handles ComboBox1.SelectedIndexChanged
 
     End Sub
 
-    Private Sub HandleNoOpEvent4(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent4(sender As Object, e As System.EventArgs) Handles ComboBox4.SelectedIndexChanged
 
     End Sub
 
-    Private Sub HandleNoOpEvent5(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent5(sender As Object, e As System.EventArgs) Handles TextBox17.TextChanged
 
     End Sub
 
-    Private Sub HandleNoOpEvent6(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent6(sender As Object, e As System.EventArgs) Handles TextBox18.TextChanged
 
     End Sub
 
-    Private Sub HandleNoOpEvent7(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent7(sender As Object, e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
 
     End Sub
 
@@ -296,7 +296,7 @@ Partial Public Class Hauptform
         If ListView1.SelectedItems.Count > 0 Then PriceTable.ShowEditDialog()
     End Sub
 
-    Private Sub HandleNoOpEvent8(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent8(sender As Object, e As System.EventArgs) Handles CheckBox25.CheckedChanged
 
     End Sub
 
@@ -346,7 +346,7 @@ Partial Public Class Hauptform
         MsgBox(StringResources.StringTable071(FormTextLoader.StepCounter) & StringTable2.GetString(643501361), MsgBoxStyle.Information, Text)
     End Sub
 
-    Private Sub HandleNoOpEvent9(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent9(sender As Object, e As System.EventArgs) Handles pictureBox16.Click
 
     End Sub
 
@@ -390,7 +390,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub HandleNoOpEvent10(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent10(sender As Object, e As System.EventArgs) Handles Chart1.Click
 
     End Sub
 
@@ -417,11 +417,11 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub HandleNoOpEvent11(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent11(sender As Object, e As System.EventArgs) Handles GroupBox3.Enter
 
     End Sub
 
-    Private Sub HandleNoOpEvent12(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent12(sender As Object, e As System.EventArgs) Handles Label8.Click
 
     End Sub
 
@@ -504,7 +504,7 @@ Partial Public Class Hauptform
         If Not FormValidation.IsValidCommaInput(Asc(e.KeyChar), TextBox21.Text) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub HandleNoOpEvent13(sender As Object, e As System.EventArgs)
+    Private Sub HandleNoOpEvent13(sender As Object, e As System.EventArgs) Handles TextBox21.TextChanged
 
     End Sub
 

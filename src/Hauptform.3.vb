@@ -93,7 +93,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub OnPlaceholderClick(sender As Object, e As EventArgs)
+    Private Sub OnPlaceholderClick(sender As Object, e As EventArgs) Handles label78.Click
     End Sub
 
     Private Sub FilterKeyPressForCodeBox(sender As Object, e As KeyPressEventArgs) Handles textBox37.KeyPress
@@ -466,7 +466,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub OnSettingsChangedNoop(sender As Object, e As EventArgs)
+    Private Sub OnSettingsChangedNoop(sender As Object, e As EventArgs) Handles checkBox17.CheckedChanged
     End Sub
 
     Private Sub ShowScaledValue(sender As Object, e As EventArgs) Handles trackBar1.ValueChanged
@@ -570,7 +570,7 @@ Partial Public Class Hauptform
         PlantAnalysis.RunCalculation(False, True)
     End Sub
 
-    Private Sub OnNoopTick(sender As Object, e As EventArgs)
+    Private Sub OnNoopTick(sender As Object, e As EventArgs) Handles checkBox24.CheckedChanged
     End Sub
 
     Private Sub SyncOptionalPanelVisibility(sender As Object, e As EventArgs) Handles SecondCheckBox.CheckedChanged
@@ -606,42 +606,42 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub OnNoopClickTwo(sender As Object, e As EventArgs)
+    Private Sub OnNoopClickTwo(sender As Object, e As EventArgs) Handles Button22.Click
     End Sub
 
-    Private Sub ReloadOnModeFive(sender As Object, e As EventArgs)
+    Private Sub ReloadOnModeFive(sender As Object, e As EventArgs) Handles TemplatesCheckBox.CheckedChanged
         ' Recalculates only while the sixth tab (index 5) is active.
         If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
-    Private Sub ReloadOnModeFiveAlt(sender As Object, e As EventArgs)
+    Private Sub ReloadOnModeFiveAlt(sender As Object, e As EventArgs) Handles ProjectsCheckBox.CheckedChanged
         If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
-    Private Sub ReloadOnModeFiveThird(sender As Object, e As EventArgs)
+    Private Sub ReloadOnModeFiveThird(sender As Object, e As EventArgs) Handles CheckBox42.CheckedChanged
         If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
     End Sub
 
-    Private Sub OnNoopLoadA(sender As Object, e As EventArgs)
+    Private Sub OnNoopLoadA(sender As Object, e As EventArgs) Handles UpdateToolStripMenuItem.Click
     End Sub
 
-    Private Sub OnNoopLoadB(sender As Object, e As EventArgs)
+    Private Sub OnNoopLoadB(sender As Object, e As EventArgs) Handles OptionenMenuItem.Click
     End Sub
 
-    Private Sub OnNoopLoadC(sender As Object, e As EventArgs)
+    Private Sub OnNoopLoadC(sender As Object, e As EventArgs) Handles HilfeToolStripMenuItem.Click
     End Sub
 
     Private Sub ShowAboutDialog(sender As Object, e As EventArgs) Handles VersionToolStripMenuItem.Click
         My.Forms.AboutDialog.ShowDialog()
     End Sub
 
-    Private Sub OnNoopLoadD(sender As Object, e As EventArgs)
+    Private Sub OnNoopLoadD(sender As Object, e As EventArgs) Handles BerichtsspracheToolStripMenuItem.Click
     End Sub
 
     Private Sub ShowIconStyleZero(sender As Object, e As EventArgs) Handles MenuItem03.CheckedChanged

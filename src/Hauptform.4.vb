@@ -61,12 +61,12 @@ Partial Public Class Hauptform
         linkLabel1().Enabled = RadioButton2().Checked
     End Sub
 
-    Private Sub SyncGroupEnabledC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SyncGroupEnabledC(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadioButton14.CheckedChanged
         TextBox12().Enabled = RadioButton3().Checked
         linkLabel1().Enabled = RadioButton2().Checked
     End Sub
 
-    Private Sub HandleLinkLabelNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub HandleLinkLabelNoOp(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel1.LinkClicked
     End Sub
 
     Private Sub RunToolAction(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel2.LinkClicked
@@ -94,20 +94,20 @@ Partial Public Class Hauptform
         MsgBox(message, MsgBoxStyle.Information, StringResources.StringTable100(FormTextLoader.StepCounter))
     End Sub
 
-    Private Sub NoOpHandlerA(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerA(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox8.CheckedChanged
     End Sub
 
     Private Sub SyncBoxEnabledFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles checkBox22.CheckedChanged
         linkLabel3().Enabled = checkBox22().Checked
     End Sub
 
-    Private Sub NoOpHandlerB(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerB(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pictureBox23.Click
     End Sub
 
-    Private Sub NoOpHandlerC(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerC(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBox13.SelectedIndexChanged
     End Sub
 
-    Private Sub NoOpHandlerD(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerD(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles comboBox12.SelectedIndexChanged
     End Sub
 
     Private Sub RunUpdateService(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel5.LinkClicked
@@ -253,7 +253,7 @@ Partial Public Class Hauptform
         ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501477), True, FormTextLoader.StepCounter)
     End Sub
 
-    Private Sub NoOpHandlerE(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerE(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles localizationToolStripMenuItem.Click
     End Sub
 
     Private Sub NavigateG(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles austriaToolStripMenuItem.Click
@@ -288,13 +288,13 @@ Partial Public Class Hauptform
         ExtraOptions.LoadOptions()
     End Sub
 
-    Private Sub NoOpHandlerF(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub NoOpHandlerF(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel3.LinkClicked
     End Sub
 
-    Private Sub NoOpHandlerG(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerG(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hinweiseBeimStartToolStripMenuItem.Click
     End Sub
 
-    Private Sub NoOpHandlerH(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub NoOpHandlerH(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel4.LinkClicked
     End Sub
 
     Private Sub SetAokFlagFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aktiviertToolStripMenuItem.CheckedChanged
@@ -318,7 +318,7 @@ Partial Public Class Hauptform
         ConfigManager.SaveSetting(StringTable2.GetString(643501489), StringTable2.GetString(643501463), True, FormTextLoader.StepCounter)
     End Sub
 
-    Private Sub NoOpHandlerI(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerI(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles currencyToolStripMenuItem.Click
     End Sub
 
     Private Sub ToggleFlagOff(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button58.Click
@@ -408,7 +408,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub NoOpHandlerJ(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerJ(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox1.Enter
     End Sub
 
     Private Sub SelectNextRow(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button52.Click
@@ -491,7 +491,7 @@ Partial Public Class Hauptform
         HeatStorageService.ShowStorageEditor(0)
     End Sub
 
-    Private Sub ApplyScheduleIfIndex5(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyScheduleIfIndex5(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox5.CheckedChanged
         ' The calculation runs only while entry 5 is selected. Any other index leaves the results
         ' as they are.
         If TabControl1().SelectedIndex = 5 Then
@@ -559,10 +559,10 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub NoOpHandlerK(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NoOpHandlerK(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles groupBox32.Enter
     End Sub
 
-    Private Sub ApplyScheduleIfIndex5B(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ApplyScheduleIfIndex5B(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChkSimpleView.CheckedChanged
         If TabControl1().SelectedIndex = 5 Then
             PlantAnalysis.RunCalculation(False, True)
         End If
@@ -594,7 +594,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub NoOpHandlerL(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub NoOpHandlerL(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView3.CellContentClick
     End Sub
 
     Private Sub ShowLoadProfileD(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView3.CellDoubleClick
@@ -625,7 +625,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub NoOpHandlerM(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub NoOpHandlerM(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView7.CellContentClick
     End Sub
 
     Private Sub RunHeatPumpA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView5.CellMouseDoubleClick
@@ -724,7 +724,7 @@ Partial Public Class Hauptform
         CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(DataGridView5().SelectedRows(0).Cells(0).Value), True)
     End Sub
 
-    Private Sub NoOpHandlerN(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub NoOpHandlerN(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView6.CellContentClick
     End Sub
 
     Private Sub RunHeatPumpH(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button70.Click

@@ -2,13 +2,13 @@ Partial Public Class Hauptform
     Inherits Form
 
     Private Sub HandleGridCellEvent(ByVal sender As Object, _
-ByVal e As DataGridViewCellEventArgs)
+ByVal e As DataGridViewCellEventArgs) Handles DataGridView5.CellContentClick
     End Sub
 
-    Private Sub HandleFormEventOne(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleFormEventOne(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupBox38.Enter
     End Sub
 
-    Private Sub HandleFormEventTwo(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleFormEventTwo(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label86.Click
     End Sub
 
     ''' <summary>
@@ -19,7 +19,7 @@ ByVal e As DataGridViewCellEventArgs)
         HeatPumpGridLoader.ApplyFilters()
     End Sub
 
-    Private Sub HandleFormEventFour(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub HandleFormEventFour(ByVal sender As Object, ByVal e As System.EventArgs) Handles Panel15.Click
     End Sub
 
 End Class

@@ -4,7 +4,7 @@ Public Class CALDEFEN_AnlagenTests
     Public Sub LoadPortfolioReadsThePlantListAsSavePlantDataWritesIt()
         ' Rows as SavePlantData writes them: household, plant index, atyp, gruppe, vierertyp,
         ' ist_child_von, aktiviert (CByte(True) = 255). Gruppe 3 rows bring their connection.
-        Utilities2.TimeText = ModalDialogs.NewDatabase(
+        Utilities2.TimeText = TestSupport.NewDatabase(
             "create table anlagenliste(haushaltnummer integer, anlagenummer integer, atyp integer, gruppe integer, vierertyp integer, ist_child_von integer, aktiviert integer)",
             "create table fernwaermeanbindung(haushaltnummer integer, anlagenummer integer, inbetriebnahme_art integer, inbetriebnahme_datum datetime, bezeichnung text, anschaffungskosten numeric, grundpreis_jaehrlich numeric, arbeitspreis numeric, steigerungsrate numeric, co2prokwherzeugung numeric, warmwasserbereitungintegriert numeric)",
             "insert into anlagenliste values(7, 1, 12, 3, 1, 0, 255)",
@@ -22,7 +22,7 @@ Public Class CALDEFEN_AnlagenTests
 
         ' LoadPortfolio ends with RefreshPlantGrid, which writes eight cells a row into
         ' Hauptform.dataGridView3; that grid has six columns, so the refresh itself may throw.
-        Dim shown = ModalDialogs.Run(Sub() Xunit.Record.Exception(Sub() CALDEFEN_Anlagen.LoadPortfolio()))
+        Dim shown = ModalAnswerer.Run(Sub() Xunit.Record.Exception(Sub() CALDEFEN_Anlagen.LoadPortfolio()))
 
         Assert.Equal(0, shown)
         With CALDEFEN_Anlagen.CurrentPortfolio

@@ -6,8 +6,8 @@ Public Class CALDEFEN_FernwaermeanbindungTests
     Public Sub ConnectionIsEnteredThroughTheDialogAndEditedAgain()
         PlantDialogWorld.SetUp()
         Dim dialog = ApplicationHost.GetForms().kxl
-        PlantDialogWorld.WhileShown(dialog, Sub() CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, True, 12, 0),
-            Sub(f)
+        ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, True, 12, 0),
+            Sub()
                 Assert.Equal("7", dialog.__ne0a69ec244ff3b384bc27e82.Text)
                 Assert.Equal(2, dialog.__n78ceffe687589b498037db67.SelectedIndex)
                 dialog.__n14f5819ded4a3f9e9158aa84.Text = "Stadtwerke"
@@ -38,8 +38,8 @@ Public Class CALDEFEN_FernwaermeanbindungTests
         End With
         Assert.Equal("Stadtwerke", ApplicationHost.GetForms().Hauptform.dataGridView3.Rows(0).Cells(2).Value)
 
-        PlantDialogWorld.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
-            Sub(f)
+        ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
+            Sub()
                 Assert.Equal("Stadtwerke", dialog.__n14f5819ded4a3f9e9158aa84.Text)
                 Assert.Equal("8.5", dialog.__ne0a69ec244ff3b384bc27e82.Text)
                 Assert.Equal(1, dialog.__n78ceffe687589b498037db67.SelectedIndex)

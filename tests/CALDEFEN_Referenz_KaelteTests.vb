@@ -6,8 +6,8 @@ Public Class CALDEFEN_Referenz_KaelteTests
     Public Sub CoolingIsEnteredThroughTheDialogAndEditedAgain()
         PlantDialogWorld.SetUp()
         Dim dialog = ApplicationHost.GetForms().kxq
-        PlantDialogWorld.WhileShown(dialog, Sub() CALDEFEN_Referenz_Kaelte.ShowRefrigerationForm(True, True, 11, 0),
-            Sub(f)
+        ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Referenz_Kaelte.ShowRefrigerationForm(True, True, 11, 0),
+            Sub()
                 Assert.Equal("18", dialog.__nf42b594d02de6dbfc4a861ff.Text)
                 dialog.__n76bbc9c68b1ace0c7f5ecbec.Text = "Kaltwassersatz"
                 dialog.__n2b8c56784d01ac9de07daa5c.Text = "50"
@@ -31,8 +31,8 @@ Public Class CALDEFEN_Referenz_KaelteTests
             Assert.Equal(0.04, .anlagen(1).basisreferenzkaelte.steigerungsrate, 9)
         End With
 
-        PlantDialogWorld.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
-            Sub(f)
+        ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
+            Sub()
                 Assert.Equal("Kaltwassersatz", dialog.__n76bbc9c68b1ace0c7f5ecbec.Text)
                 Assert.Equal("21", dialog.__nf42b594d02de6dbfc4a861ff.Text)
                 Assert.Equal("9000", dialog.__n33732c277a5fd3a2eee09188.Text)

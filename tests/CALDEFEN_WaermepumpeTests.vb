@@ -4,10 +4,6 @@
 ' nothing is found and the lookup's (0) throws, so opening and saving a pump stop there.
 Public Class CALDEFEN_WaermepumpeTests
 
-    Private Shared Function Point(outside As Double, flow As Double, output As Double, cop As Double) As MWP_Anlagen.wp_mess_typ
-        Return New MWP_Anlagen.wp_mess_typ With {.aussentemp = outside, .innentemp = flow, .leistung = output, .cop = cop}
-    End Function
-
     Private Shared Function Item(kind As Integer, cost As Double, hours As Long, active As Boolean) As CALDEFEN_Anlagen.wartunggeneraldetailtyp
         Return New CALDEFEN_Anlagen.wartunggeneraldetailtyp With {.Kind = kind, .kosten = {cost}, .stunden = hours, .aktiviert = active}
     End Function
@@ -148,8 +144,8 @@ Public Class CALDEFEN_WaermepumpeTests
         Dim editor = ApplicationHost.GetForms().BRIRARIX_Waermepumpe
         Dim details = ApplicationHost.GetForms().BRIRARIX_Waermepumpe_Details
         Using answerer As New ModalAnswerer
-            PlantDialogWorld.WhileShown(details, Sub() details.ShowDialog(),
-                Sub(f)
+            ModalAnswerer.WhileShown(details, Sub() details.ShowDialog(),
+                Sub()
                     details.TextBox1006.Text = "7.5"
                     details.TextBox2006.Text = "4.1"
                     details.TextBox1007.Text = "8"
@@ -164,8 +160,8 @@ Public Class CALDEFEN_WaermepumpeTests
             Assert.Equal("5", editor.CoolingPowerTextBox.Text)
             Assert.Equal("3", editor.TextBox8.Text)
 
-            PlantDialogWorld.WhileShown(details, Sub() details.ShowDialog(),
-                Sub(f)
+            ModalAnswerer.WhileShown(details, Sub() details.ShowDialog(),
+                Sub()
                     details.TextBox1006.Text = ""
                     details.TextBox2006.Text = ""
                     details.OK_Button.PerformClick()
@@ -175,8 +171,8 @@ Public Class CALDEFEN_WaermepumpeTests
             Assert.Equal("4.6", editor.TextBox3.Text)
 
             ' Text that is no number is refused with a message and the dialog stays open.
-            PlantDialogWorld.WhileShown(details, Sub() details.ShowDialog(),
-                Sub(f)
+            ModalAnswerer.WhileShown(details, Sub() details.ShowDialog(),
+                Sub()
                     details.TextBox1006.Text = "7,5x"
                     details.OK_Button.PerformClick()
                     Assert.True(details.Visible)

@@ -67,7 +67,7 @@ Public Class CalculationJobTests
         ' DetailsForm's designer loads AppResources.GetBitmap74, whose resource name is hidden:
         ' My.Forms cannot make the form.
         Dim failure = Assert.Throws(Of InvalidOperationException)(
-            Sub() CalculationWorld.Raise(form.SelectionListView, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)))
+            Sub() TestSupport.Raise(form.SelectionListView, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)))
         Assert.IsType(Of Resources.MissingManifestResourceException)(failure.InnerException)
         ' Before that the plant was simulated in full and its economics worked out.
         Dim plant = MWP_Anlagen.HeatPumps(1)

@@ -19,17 +19,14 @@ Friend Module CalculationWorld
         Return p
     End Function
 
-    Private Function Point(outside As Double, flow As Double, output As Double, cop As Double) As MWP_Anlagen.wp_mess_typ
-        Return New MWP_Anlagen.wp_mess_typ With {.aussentemp = outside, .innentemp = flow, .leistung = output, .cop = cop}
-    End Function
-
-    Friend Sub SetUp(ParamArray variants As MWP_Anlagen.wptyp())
-        ' A fresh, unopened main window (its lists keep handles and rows between tests).
-        ApplicationHost.GetForms().Hauptform = Nothing
-        Utilities2.StatusCode = 1
-        FormDataStore.HourOffset = 1
+    ' The calculation's time frame: years from hour offset of the selected year, flow temperatures of
+    ' 55/45/35 °C and a return of 18 °C in every hour, no demand, no tariff hours, no surcharge
+    ' schedule, and an old plant without cost.
+    Friend Sub SetUpYears(years As Byte, offset As Integer)
+        Utilities2.StatusCode = years
+        FormDataStore.HourOffset = offset
         FormDataStore.SelectedYear = Year(Now)
-        ReDim FormDataStore.Parameters(1)
+        ReDim FormDataStore.Parameters(years)
         With FormDataStore.Parameters(0)
             ReDim .ResultSeriesA(8760) : ReDim .ResultSeriesB(8760) : ReDim .ResultSeriesC(8760)
             ReDim .ResultSeriesD(8760) : ReDim .ResultSeriesH(8760) : ReDim .WeeklyProfile(8760)
@@ -40,6 +37,19 @@ Friend Module CalculationWorld
             .ZoneLoad = 55 : .ZoneLoss = 45 : .ZoneGain = 35 : .ZoneDemand = 50 : .ZoneSupply = 18
             .RunTimeSeconds = 500
             .PriceIncreaseFactor = 1
+        End With
+        ReDim MWaerme.YearlyNormalizedValues(8760, years)
+        ReDim LoadProfile.HourlyData(8760, years)
+        CashflowLoader.ScheduleLength = 0
+        CALDEFEN_Anlagen.PreviousPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp
+        ReDim CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, years, 8760)
+    End Sub
+
+    Friend Sub SetUp(ParamArray variants As MWP_Anlagen.wptyp())
+        ' A fresh, unopened main window (its lists keep handles and rows between tests).
+        ApplicationHost.GetForms().Hauptform = Nothing
+        SetUpYears(1, 1)
+        With FormDataStore.Parameters(0)
             .ObservationYears = 1
             .MaxVariants = 10
             .StartDate = New Date(Year(Now), 1, 1)
@@ -48,13 +58,10 @@ Friend Module CalculationWorld
             .CoefficientsA = {0} : .CoefficientsB = {0}
         End With
         FormDataStore.Parameters(1) = FormDataStore.Parameters(0)
-        ReDim MWaerme.YearlyNormalizedValues(8760, 1)
         For h = 1 To 8760
             MWaerme.YearlyNormalizedValues(h, 1).wertheizungnt = 5
         Next
         MWaerme.YearlyNormalizedValues(0, 0).wertheizungundwwsumme = 5 * 8760
-        ReDim LoadProfile.HourlyData(8760, 1)
-        CashflowLoader.ScheduleLength = 0
         ' Twenty carriers at price 1 (heating 11, hot water 17, CO2 20); the backup boiler of the
         ' project burns carrier 1 at 90 % for up to 20 kW of heating; the reference cooling that
         ' ApplyGroupRules adds to every portfolio serves carrier 13.
@@ -81,8 +88,6 @@ Friend Module CalculationWorld
                 .aktiv(h, 1) = True
             Next
         End With
-        CALDEFEN_Anlagen.PreviousPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp
-        ReDim CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 1, 8760)
         For h = 1 To 8760
             CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 1, h) = 0.5F
         Next
@@ -107,42 +112,6 @@ Friend Module CalculationWorld
             MWP_Anlagen.HeatPumps(i) = variants(i - 1)
             MWP_Anlagen.HeatPumps(i).nummer = i
         Next
-    End Sub
-
-    ' Raises an event of a control as a click or double click on it would, e.g. "OnClick".
-    Friend Sub Raise(target As Control, eventMethod As String, args As EventArgs)
-        Try
-            GetType(Control).GetMethod(eventMethod, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(target, New Object() {args})
-        Catch ex As Reflection.TargetInvocationException
-            Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(ex.InnerException).Throw()
-        End Try
-    End Sub
-
-    ' Runs action, during which the program opens dialog modally; each time the dialog shows,
-    ' user acts on it as a user would (fills its boxes, clicks a button that closes it).
-    Friend Sub WhileModal(dialog As Form, user As Action, action As Action)
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 50}
-        AddHandler timer.Tick,
-            Sub()
-                If Not dialog.Visible Then Return
-                timer.Stop()
-                Try
-                    user()
-                Catch ex As Exception
-                    failure = ex
-                    dialog.Hide()
-                End Try
-                timer.Start()
-            End Sub
-        timer.Start()
-        Try
-            action()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
     End Sub
 
 End Module

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ' The demand dialog FWaermeSynth filled as MSenken.ShowProfileDialog fills it, with the records the
 ' hidden SQL would load (building type, sector curve, weather station, hot-water day shape, postal
 ' region, climate hours) set in their module arrays. Its OK button runs SaveProfileFromForm, which
@@ -8,10 +6,6 @@ Imports System.Reflection
 ' (StringTable2.chy(643530536)) in the first hour of the heating pass and throws ArgumentException.
 ' What is computed before that stop is the hourly hot-water series.
 Public Class DemandSynthesisTests
-
-    Private Shared Sub Click(button As Button)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, New Object() {EventArgs.Empty})
-    End Sub
 
     Private Shared Function OpenDialog() As FWaermeSynth
         DemandCalculator.BuildingTypeCount = 1
@@ -87,8 +81,7 @@ Public Class DemandSynthesisTests
     ' the way, and returns the stored profile.
     Private Shared Function RunOk(form As FWaermeSynth) As MSenken.waermelastgangtyp
         Using answerer As New ModalAnswerer()
-            Dim stop1 = Assert.Throws(Of TargetInvocationException)(Sub() Click(form.GetApplyButton))
-            Assert.IsType(Of ArgumentException)(stop1.InnerException)
+            Assert.Throws(Of ArgumentException)(Sub() Click(form.GetApplyButton))
             Assert.Equal(1, answerer.Count)
         End Using
         Assert.Equal(1, MLastgangimport._loadIndex)

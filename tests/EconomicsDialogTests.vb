@@ -26,13 +26,12 @@ Public Class EconomicsDialogTests
         Dim dialog = ApplicationHost.GetForms().FPreisBrennstoff
         Dim opened = 0
         Dim failure = Assert.Throws(Of InvalidOperationException)(
-            Sub() CalculationWorld.WhileModal(dialog,
+            Sub() ModalAnswerer.WhileShown(dialog, Sub() PriceTable.PopulateListView(),
                 Sub()
                     opened += 1
                     dialog.TextBox2.Text = "2" : dialog.TextBox1.Text = "10"
                     dialog.OkButton.PerformClick()
-                End Sub,
-                Sub() PriceTable.PopulateListView()))
+                End Sub))
         Assert.Contains("modal", failure.Message)
         Assert.Equal(1, opened)
         Assert.Equal(2, PriceTable.Records(1).Prices(0))
@@ -57,13 +56,12 @@ Public Class EconomicsDialogTests
         ' 150 after every 1000 running hours, no downtime.
         MaintenanceListModule.BindHourList(New ListView(), 0, New CALDEFEN_Anlagen.wartunggeneraldetailtyp(0) {}, 1)
         Dim dialog = ApplicationHost.GetForms().FWartungGeneralDetail
-        CalculationWorld.WhileModal(dialog,
+        ModalAnswerer.WhileShown(dialog, Sub() MaintenanceListModule.ShowMaintenanceDialog(2, True, 0),
             Sub()
                 dialog.txtDescription.Text = "Service" : dialog.cboKind.SelectedIndex = 0
                 dialog.txtDuration.Text = "1000" : dialog.txtDowntime.Text = "0" : dialog.txtCost.Text = "150"
                 dialog.PhoneButton.PerformClick()
-            End Sub,
-            Sub() MaintenanceListModule.ShowMaintenanceDialog(2, True, 0))
+            End Sub)
         Assert.Equal(1, MaintenanceListModule.HourItemCount)
         Dim item = MaintenanceListModule.HourItems(1)
         Assert.Equal(1, item.Kind)
@@ -134,12 +132,11 @@ Public Class EconomicsDialogTests
 
         ' The band is opened from the surcharge list and its amount set to 250, indexed 0 %.
         Dim dialog = ApplicationHost.GetForms().FZuschlag
-        CalculationWorld.WhileModal(dialog,
+        ModalAnswerer.WhileShown(dialog, Sub() DatabaseUpdater.ShowDetailDialog(1),
             Sub()
                 dialog.AmountTextBox.Text = "250" : dialog.PercentTextBox.Text = "0"
                 dialog.OkButton.PerformClick()
-            End Sub,
-            Sub() DatabaseUpdater.ShowDetailDialog(1))
+            End Sub)
         Assert.Equal(250, CashflowLoader.Records(1).Tranches(1).Factor)
 
         Dim after = Granted()
@@ -157,13 +154,12 @@ Public Class EconomicsDialogTests
         ' The tariff dialog of the main window's menu: a base price of 120 a year and a demand
         ' price of 10 a year per kW of the year's peak are entered and confirmed.
         Dim dialog = ApplicationHost.GetForms().FStrompreisNeu
-        CalculationWorld.WhileModal(dialog,
+        ModalAnswerer.WhileShown(dialog, Sub() PriceConfigurator.ShowConfigDialog(),
             Sub()
                 dialog.GetBasePriceUnitComboBox().SelectedIndex = 0 : dialog.GetBasePriceTextBox().Text = "120"
                 dialog.GetConsumptionPriceUnitComboBox().SelectedIndex = 0 : dialog.GetConsumptionPriceTextBox().Text = "10"
                 dialog.DateLabel.PerformClick()
-            End Sub,
-            Sub() PriceConfigurator.ShowConfigDialog())
+            End Sub)
         Assert.False(dialog.Visible)
         With FormDataStore.Parameters(0)
             Assert.Equal(1, .ZoneSelectionA)

@@ -1,12 +1,10 @@
-Imports System.Reflection
-
 ' The KeyPress filters are driven as the program drives them: a key is raised on the form's text box,
 ' the form's handler asks FormValidation, and a refused key comes back as Chr(0).
 Public Class FormValidationTests
 
     Private Shared Function Typed(box As TextBox, key As Char) As Boolean
         Dim args As New KeyPressEventArgs(key)
-        GetType(Control).GetMethod("OnKeyPress", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(box, New Object() {args})
+        TestSupport.Raise(box, "OnKeyPress", args)
         Return args.KeyChar <> Chr(0)
     End Function
 
@@ -44,6 +42,10 @@ Public Class FormValidationTests
             Assert.False(Typed(box, "."c))
             Assert.False(Typed(box, "x"c))
             Assert.False(Typed(box, " "c))
+            ' A second comma is refused.
+            box.Text = "1,2"
+            Assert.False(Typed(box, ","c))
+            Assert.True(Typed(box, "3"c))
         End Using
     End Sub
 
@@ -80,16 +82,6 @@ Public Class FormValidationTests
             Assert.True(Typed(synth.InputBox, "-"c))
             Assert.True(Typed(synth.InputBox, ","c))
             Assert.True(Typed(synth.InputBox, " "c))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub CommaBoxTakesASecondCommaNever()
-        Using dialog As New FZuschlag()
-            Dim box = dialog.AmountTextBox
-            box.Text = "1,2"
-            Assert.False(Typed(box, ","c))
-            Assert.True(Typed(box, "3"c))
         End Using
     End Sub
 

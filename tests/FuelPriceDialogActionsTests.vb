@@ -25,7 +25,7 @@ Public Class FuelPriceDialogActionsTests
         list.Items.Add("Oel")
         list.Items(0).Selected = True
 
-        ModalDialogs.Run(Sub() FuelPriceDialogActions.ShowFuelPriceDetails())
+        ModalAnswerer.Run(Sub() FuelPriceDialogActions.ShowFuelPriceDetails())
         Dim details = ApplicationHost.GetForms().FPreisBrennstoffDetails
         Assert.Equal(125, details.PriceTrackBar1.Value)
         Assert.Equal(250, details.PriceTrackBar2.Value)

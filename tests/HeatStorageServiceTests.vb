@@ -14,8 +14,8 @@ Public Class HeatStorageServiceTests
     Public Sub StorageUnitIsEnteredThroughTheDialogAndEditedAgain()
         SetUp()
         Dim dialog = ApplicationHost.GetForms().FWaermespeicher
-        PlantDialogWorld.WhileShown(dialog, Sub() HeatStorageService.ShowStorageEditor(0),
-            Sub(f)
+        ModalAnswerer.WhileShown(dialog, Sub() HeatStorageService.ShowStorageEditor(0),
+            Sub()
                 Assert.Equal("1,500", dialog.GetTextBox7.Text)
                 Assert.Equal("340", dialog.GetTextBox15.Text)
                 dialog.GetTextBox1.Text = "Puffer"
@@ -43,8 +43,8 @@ Public Class HeatStorageServiceTests
         Assert.Equal("Puffer", list.Items(0).SubItems(1).Text)
         Assert.Equal("2,000 €", list.Items(0).SubItems(3).Text)
 
-        PlantDialogWorld.WhileShown(dialog, Sub() HeatStorageService.ShowStorageEditor(1),
-            Sub(f)
+        ModalAnswerer.WhileShown(dialog, Sub() HeatStorageService.ShowStorageEditor(1),
+            Sub()
                 Assert.Equal("Puffer", dialog.GetTextBox1.Text)
                 Assert.Equal("2,000", dialog.GetTextBox7.Text)
                 Assert.Equal("700", dialog.GetTextBox15.Text)
@@ -61,10 +61,10 @@ Public Class HeatStorageServiceTests
     <Fact>
     Public Sub NewUnitWithBadInputIsNotAdded()
         SetUp()
-        ModalDialogs.Run(Sub() HeatStorageService.ShowStorageEditor(0))
+        ModalAnswerer.Run(Sub() HeatStorageService.ShowStorageEditor(0))
         ApplicationHost.GetForms().FWaermespeicher.GetTextBox7.Text = "viel"
 
-        Dim shown = ModalDialogs.Run(Sub() HeatStorageService.SaveStorageEditorValues())
+        Dim shown = ModalAnswerer.Run(Sub() HeatStorageService.SaveStorageEditorValues())
 
         Assert.Equal(1, shown)
         Assert.Equal(0, FormDataStore.Parameters(0).StorageStateIndex)

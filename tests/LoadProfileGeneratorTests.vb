@@ -1,4 +1,3 @@
-Imports System.Reflection
 Imports System.Resources
 
 ' The synthetic electricity profile of issue 13. Its main form cannot be created: the designer of
@@ -10,10 +9,6 @@ Imports System.Resources
 ' tests set the session where the generator form would and run the module code that builds the inputs.
 Public Class LoadProfileGeneratorTests
 
-    Private Shared Sub Click(button As Button)
-        GetType(Control).GetMethod("OnClick", BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(button, New Object() {EventArgs.Empty})
-    End Sub
-
     Private Shared Sub NewSession(year As Integer, region As GermanHolidays.Region)
         Scheduler._session = New Scheduler.SessionState
         Scheduler._updatingUi = True
@@ -22,13 +17,6 @@ Public Class LoadProfileGeneratorTests
         Scheduler.ApplyYear(year, False)
         Scheduler.LoadHolidays(region, False)
     End Sub
-
-    Private Shared Function Inner(ex As Exception) As Exception
-        Do While ex.InnerException IsNot Nothing
-            ex = ex.InnerException
-        Loop
-        Return ex
-    End Function
 
     <Fact>
     Public Sub GenerationStopsAtTheGeneratorFormAfterYearStateAndVacationAreSet()
@@ -91,7 +79,7 @@ Public Class LoadProfileGeneratorTests
         Next
         plan.TrackBar8.Value = 100
         plan.TrackBar9.Value = 50
-        Dim clicked = Assert.Throws(Of TargetInvocationException)(Sub() Click(plan.Button1))
+        Dim clicked = Assert.Throws(Of InvalidOperationException)(Sub() Click(plan.Button1))
         Assert.IsType(Of MissingManifestResourceException)(Inner(clicked))
         Assert.Equal(1, Scheduler._session.ProfileCount)
         With Scheduler._session.Regions(1)
@@ -123,7 +111,7 @@ Public Class LoadProfileGeneratorTests
         dialog.DatePicker2.Value = New Date(2024, 8, 16)
         dialog.TextBox1.Text = "Betriebsferien"
         ' OK stores a new period, then refreshes the list on the generator form and stops there.
-        Dim stopped = Assert.Throws(Of TargetInvocationException)(Sub() Click(dialog.Button1))
+        Dim stopped = Assert.Throws(Of InvalidOperationException)(Sub() Click(dialog.Button1))
         Assert.IsType(Of MissingManifestResourceException)(Inner(stopped))
         Assert.Equal(1, Scheduler._session.VacationPeriodCount)
         With Scheduler._session.Periods(1)

@@ -3,10 +3,6 @@
 ' temperature of hour 1 in Parameters(0).ResultSeriesA.
 Public Class MWP_AnlagenTests
 
-    Private Shared Function Point(outside As Double, flow As Double, output As Double, cop As Double) As MWP_Anlagen.wp_mess_typ
-        Return New MWP_Anlagen.wp_mess_typ With {.aussentemp = outside, .innentemp = flow, .leistung = output, .cop = cop}
-    End Function
-
     Private Shared Sub SetUpModule(regelung As Integer, outside As Double, heat As MWP_Anlagen.wp_mess_typ(), cold As MWP_Anlagen.wp_mess_typ())
         ReDim FormDataStore.Parameters(0).ResultSeriesA(8760)
         FormDataStore.Parameters(0).ResultSeriesA(1) = outside

@@ -1,7 +1,6 @@
 ' The plant list as the hidden SQL of PriceTable and LoadPlantData would leave it: 20 energy
 ' carriers (record 18, district heat, at 0.07 rising 2 % a year) and 13 plant kinds, with an empty
-' portfolio, the currency € and the text tables as start-up loads them. WhileShown runs a step
-' inside a dialog opened by the program's own ShowDialog.
+' portfolio, the currency € and the text tables as start-up loads them.
 Friend Module PlantDialogWorld
 
     Friend Sub SetUp()
@@ -26,34 +25,6 @@ Friend Module PlantDialogWorld
         CatalogLoader.SelectedIndex = 1
         CALDEFEN_Anlagen.CurrentPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp
         ReDim CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0)
-    End Sub
-
-    ''' <summary>
-    ''' Runs step once the dialog is shown (a timer looks for it inside the dialog's own message
-    ''' loop); a dialog still open afterwards is closed, and an exception of the step is thrown
-    ''' again after ShowDialog returns.
-    ''' </summary>
-    Friend Sub WhileShown(dialog As Form, open As Action, [step] As Action(Of Form))
-        Dim failure As Exception = Nothing
-        Dim timer As New Timer With {.Interval = 20}
-        AddHandler timer.Tick, Sub()
-                                   If Not dialog.Visible Then Return
-                                   timer.Stop()
-                                   Try
-                                       [step](dialog)
-                                   Catch ex As Exception
-                                       failure = ex
-                                   End Try
-                                   If dialog.Visible Then dialog.Close()
-                               End Sub
-        timer.Start()
-        Try
-            open()
-        Finally
-            timer.Stop()
-            timer.Dispose()
-        End Try
-        If failure IsNot Nothing Then Throw New Exception("in the dialog", failure)
     End Sub
 
 End Module

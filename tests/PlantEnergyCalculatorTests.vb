@@ -2,30 +2,14 @@
 ' tariff set up as the hidden SQL and InitializeArrays would leave them.
 Public Class PlantEnergyCalculatorTests
 
-    Private Shared Function Point(outside As Double, flow As Double, output As Double, cop As Double) As MWP_Anlagen.wp_mess_typ
-        Return New MWP_Anlagen.wp_mess_typ With {.aussentemp = outside, .innentemp = flow, .leistung = output, .cop = cop}
-    End Function
-
     ' The given years from the start hour, one plant with one module. At 0 °C outside the two symmetric
     ' measurement points give 7 kW at COP 3.5 at every flow temperature; at 30 °C the cooling
     ' points give 8 kW at EER 3.
     Private Shared Sub SetUpPlant(years As Byte, offset As Integer)
         MWP_Anlagen.InitializeCoefficients()    ' as the start-up sequence does
-        Utilities2.StatusCode = years
-        FormDataStore.HourOffset = offset
-        FormDataStore.SelectedYear = Year(Now)
-        ReDim FormDataStore.Parameters(years)
+        CalculationWorld.SetUpYears(years, offset)
         With FormDataStore.Parameters(0)
-            ReDim .ResultSeriesA(8760) : ReDim .ResultSeriesB(8760) : ReDim .ResultSeriesC(8760)
-            ReDim .ResultSeriesD(8760) : ReDim .ResultSeriesH(8760) : ReDim .WeeklyProfile(8760)
-            For h = 0 To 8760
-                .ResultSeriesB(h) = 55 : .ResultSeriesC(h) = 45 : .ResultSeriesD(h) = 35 : .ResultSeriesH(h) = 18
-                .WeeklyProfile(h) = 1
-            Next
-            .ZoneLoad = 55 : .ZoneLoss = 45 : .ZoneGain = 35 : .ZoneDemand = 50 : .ZoneSupply = 18
             .StorageMode = 0
-            .RunTimeSeconds = 500
-            .PriceIncreaseFactor = 1
             .IterationCount = 1     ' yearly base price
             .RepetitionCount = 1    ' yearly demand price
         End With
@@ -37,13 +21,8 @@ Public Class PlantEnergyCalculatorTests
                 .CoefficientsB = {0, 10}
             End With
         Next
-        ReDim MWaerme.YearlyNormalizedValues(8760, years)
-        ReDim LoadProfile.HourlyData(8760, years)
-        CashflowLoader.ScheduleLength = 0
         PriceTable.RecordCount = 0
         CALDEFEN_Anlagen.CurrentPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp
-        CALDEFEN_Anlagen.PreviousPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp
-        ReDim CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, years, 8760)
 
         ReDim MWP_Anlagen.HeatPumps(1)
         MWP_Anlagen.HeatPumpCount = 1

@@ -8,13 +8,6 @@ Imports System.Threading
 ' profile arrays. The program is German, so the dates are read under de-DE.
 Public Class ProfileImportTests
 
-    Private Shared Function Inner(ex As Exception) As Exception
-        Do While ex.InnerException IsNot Nothing
-            ex = ex.InnerException
-        Loop
-        Return ex
-    End Function
-
     Private Shared Sub Import(path As String)
         Using answerer As New ModalAnswerer With {.FileName = path}
             MLastgangimport.ImportFile()

@@ -2,7 +2,7 @@ Public Class TariffZoneLoaderTests
 
     <Fact>
     Public Sub DialogListsTheZonesOfTheTable()
-        Utilities2.ServerAddress = ModalDialogs.NewDatabase(
+        Utilities2.ServerAddress = TestSupport.NewDatabase(
             "create table Tarifzone(TNr integer, Zone real, Bezeichnung text)",
             "insert into Tarifzone values(1, 0.05, 'Nord')",
             "insert into Tarifzone values(2, 0.07, 'Sued')")
@@ -11,7 +11,7 @@ Public Class TariffZoneLoaderTests
         CatalogLoader.Entries(1).Name = "EUR"
         FormDataStore.Parameters(0).mdTarifzone = 2
 
-        ModalDialogs.Run(Sub() TariffZoneLoader.ShowTariffZoneDialog())
+        ModalAnswerer.Run(Sub() TariffZoneLoader.ShowTariffZoneDialog())
 
         Assert.Equal(2, TariffZoneLoader.HighestZoneIndex)
         Assert.Equal(2, TariffZoneLoader.TariffZones(2).Number)
