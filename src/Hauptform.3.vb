@@ -208,7 +208,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub AddNewEntryToListTwo(sender As Object, e As EventArgs) Handles button26.Click
+    Private Sub AddNewEntryToListTwo(sender As Object, e As EventArgs) Handles Button8.Click
         ' New entries pass True with position 0. Existing rows pass False with their one-based
         ' position, for example the third row gives 3.
         MaintenanceListModule.ShowMaintenanceDialog(2, True, 0)
@@ -293,7 +293,7 @@ Partial Public Class Hauptform
         MaintenanceListModule.ShowMaintenanceDialog(1, False, ListView10().SelectedIndices(0) + 1)
     End Sub
 
-    Private Sub AddNewEntryToListOne(sender As Object, e As EventArgs) Handles button16.Click
+    Private Sub AddNewEntryToListOne(sender As Object, e As EventArgs) Handles Button6.Click
         MaintenanceListModule.ShowMaintenanceDialog(1, True, 0)
     End Sub
 
