@@ -53,9 +53,9 @@ Module AnlagenView
         For i = 1 To MWP_Anlagen.PartTypeCount
             Hauptform.listView2.Items.Item(i - 1).SubItems(1).Text = MWP_Anlagen.PartTypes(i).unberechnet
         Next
-        For i = 1 To Hauptform.ListView1.Items.Count
+        For i = 1 To Hauptform.ListViewHersteller.Items.Count
             ' Each manufacturer row is looked up by the key held in sub-item 2.
-            Hauptform.ListView1.Items(i - 1).SubItems(1).Text = ManufacturerList.Manufacturers(Hauptform.ListView1.Items(i - 1).SubItems(2).Text).unberechnetebhkw
+            Hauptform.ListViewHersteller.Items(i - 1).SubItems(1).Text = ManufacturerList.Manufacturers(Hauptform.ListViewHersteller.Items(i - 1).SubItems(2).Text).unberechnetebhkw
         Next
     End Sub
 

@@ -273,6 +273,7 @@ Partial Class Hauptform
         Me.groupBox9 = New System.Windows.Forms.GroupBox()
         Me.button10 = New System.Windows.Forms.Button()
         Me.listView2 = New System.Windows.Forms.ListView()
+        Me.ListViewHersteller = New System.Windows.Forms.ListView()
         Me.label23 = New System.Windows.Forms.Label()
         Me.textBox10 = New System.Windows.Forms.TextBox()
         Me.label24 = New System.Windows.Forms.Label()
@@ -2848,6 +2849,7 @@ Partial Class Hauptform
         Me.groupBox9.Controls.Add(Me.button13)
         Me.groupBox9.Controls.Add(Me.button14)
         Me.groupBox9.Controls.Add(Me.button15)
+        Me.groupBox9.Controls.Add(Me.ListViewHersteller)
         Me.groupBox9.Location = New System.Drawing.Point(6, 6)
         Me.groupBox9.Name = "groupBox9"
         Me.groupBox9.Size = New System.Drawing.Size(566, 326)
@@ -2871,6 +2873,17 @@ Partial Class Hauptform
         Me.listView2.TabIndex = 1
         Me.listView2.UseCompatibleStateImageBehavior = False
         Me.listView2.View = System.Windows.Forms.View.Details
+        '
+        'ListViewHersteller
+        '
+        Me.ListViewHersteller.FullRowSelect = True
+        Me.ListViewHersteller.HideSelection = False
+        Me.ListViewHersteller.Location = New System.Drawing.Point(310, 200)
+        Me.ListViewHersteller.Name = "ListViewHersteller"
+        Me.ListViewHersteller.Size = New System.Drawing.Size(250, 120)
+        Me.ListViewHersteller.TabIndex = 13
+        Me.ListViewHersteller.UseCompatibleStateImageBehavior = False
+        Me.ListViewHersteller.View = System.Windows.Forms.View.Details
         '
         'label23
         '
@@ -6612,5 +6625,6 @@ Partial Class Hauptform
     Friend WithEvents InfoLabel As System.Windows.Forms.Label
     Friend WithEvents plantCommissioningColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents plantPowerColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ListViewHersteller As System.Windows.Forms.ListView
 
 End Class

@@ -404,13 +404,13 @@ Partial Public Class Hauptform
         If Not FormValidation.IsValidSignedInput(Asc(e.KeyChar), NameTextBox2.Text, CByte(NameTextBox2.SelectionStart)) Then e.KeyChar = Nothing
     End Sub
 
-    Private Sub SortListByDefaultColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles ListView1.ColumnClick
+    Private Sub SortListByDefaultColumn(sender As Object, e As System.Windows.Forms.ColumnClickEventArgs) Handles ListViewHersteller.ColumnClick
         ManufacturerList.SortListByColumn(0, False)
     End Sub
 
-    Private Sub RefreshOnItemChecked2(sender As Object, e As ItemCheckedEventArgs) Handles ListView1.ItemChecked
+    Private Sub RefreshOnItemChecked2(sender As Object, e As ItemCheckedEventArgs) Handles ListViewHersteller.ItemChecked
         ' Check changes made while the list is disabled do not trigger a recalculation.
-        If ListView1.Enabled Then
+        If ListViewHersteller.Enabled Then
             ManufacturerList.StoreCheckedItems()
             PlantAnalysis.RunCalculation(False, True)
             AnlagenView.RefreshUnberechnetColumn()

@@ -20,7 +20,7 @@ Friend Module ManufacturerList
     ''' übernimmt Änderung
     ''' </summary>
     Public Sub CheckAllItems()
-        With ApplicationHost.GetForms().Hauptform().ListView1()
+        With ApplicationHost.GetForms().Hauptform().ListViewHersteller()
             ' The list is disabled while every box is set. The flags are stored and the
             ' calculation runs once afterward, not once per item.
             .Enabled = False
@@ -36,7 +36,7 @@ Friend Module ManufacturerList
     End Sub
 
     Public Sub UncheckAllItems()
-        With ApplicationHost.GetForms().Hauptform().ListView1()
+        With ApplicationHost.GetForms().Hauptform().ListViewHersteller()
             .Enabled = False
             For i = 0 To .Items.Count - 1
                 .Items(i).Checked = False
@@ -50,7 +50,7 @@ Friend Module ManufacturerList
     End Sub
 
     Public Sub StoreCheckedItems()
-        With ApplicationHost.GetForms().Hauptform().ListView1()
+        With ApplicationHost.GetForms().Hauptform().ListViewHersteller()
             For i = 0 To .Items.Count - 1
                 ' Column 2 holds the manufacturer number and is used directly as the array index.
                 ' This only reaches the right entry if each nummer equals its position in the
@@ -61,7 +61,7 @@ Friend Module ManufacturerList
     End Sub
 
     Public Sub CheckItemsWith37()
-        With ApplicationHost.GetForms().Hauptform().ListView1()
+        With ApplicationHost.GetForms().Hauptform().ListViewHersteller()
             .Enabled = False
             For i = 0 To .Items.Count - 1
                 .Items(i).Checked = False
@@ -82,7 +82,7 @@ Friend Module ManufacturerList
     Public Sub FillListView()
         Dim item As ListViewItem
 
-        With ApplicationHost.GetForms().Hauptform().ListView1()
+        With ApplicationHost.GetForms().Hauptform().ListViewHersteller()
             ' Clear removes the columns as well as the items, so the setup block below runs on
             ' every fill.
             .Clear()
@@ -141,7 +141,7 @@ Friend Module ManufacturerList
             ' ascending by name.
             CALDEFEN_Hersteller.ManufacturerStore = New ListViewItemSorter
 
-            ApplicationHost.GetForms().Hauptform().ListView1().ListViewItemSorter = CALDEFEN_Hersteller.ManufacturerStore
+            ApplicationHost.GetForms().Hauptform().ListViewHersteller().ListViewItemSorter = CALDEFEN_Hersteller.ManufacturerStore
             SortListByColumn(0, True)
         End With
     End Sub
@@ -177,7 +177,7 @@ Friend Module ManufacturerList
         End If
 
         ' die Liste wird sortiert
-        ApplicationHost.GetForms().Hauptform().ListView1().Sort()
+        ApplicationHost.GetForms().Hauptform().ListViewHersteller().Sort()
     End Sub
 
     ''' <summary>

@@ -248,13 +248,13 @@ Module PlantAnalysis
                     Application.DoEvents()
                     PlantEnergyCalculator.SimulateAnnualBalance(i, Not ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked, True, MWP_Anlagen.HeatPumps(i).fuehrungsart)
 
-                    ' The counts in subitem 1 of ListView2 (row art - 1) and ListView1 (the row
+                    ' The counts in subitem 1 of ListView2 (row art - 1) and ListViewHersteller (the row
                     ' whose subitem 2 equals the manufacturer number) drop by one per finished
                     ' plant. Both must hold integer text for CInt.
                     ApplicationHost.GetForms().Hauptform().listView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().listView2().Items(MWP_Anlagen.HeatPumps(i).einzelmodule(0).art - 1).SubItems(1).Text) - 1)
-                    For row = 1 To ApplicationHost.GetForms().Hauptform().ListView1().Items.Count
-                        If CInt(ApplicationHost.GetForms().Hauptform().ListView1().Items(row - 1).SubItems(2).Text) = MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer Then
-                            ApplicationHost.GetForms().Hauptform().ListView1().Items(row - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().ListView1().Items(row - 1).SubItems(1).Text) - 1)
+                    For row = 1 To ApplicationHost.GetForms().Hauptform().ListViewHersteller().Items.Count
+                        If CInt(ApplicationHost.GetForms().Hauptform().ListViewHersteller().Items(row - 1).SubItems(2).Text) = MWP_Anlagen.HeatPumps(i).einzelmodule(0).hersteller.nummer Then
+                            ApplicationHost.GetForms().Hauptform().ListViewHersteller().Items(row - 1).SubItems(1).Text = CStr(CInt(ApplicationHost.GetForms().Hauptform().ListViewHersteller().Items(row - 1).SubItems(1).Text) - 1)
                             Exit For
                         End If
                     Next

@@ -37,6 +37,11 @@ Public Class EconomicsDialogTests
         Assert.Equal(2, PriceTable.Records(1).Prices(0))
         Assert.Equal(0.1, PriceTable.Records(1).InterestRate, 9)
 
+        ' The calculation fills the manufacturer list, a list of its own: the prices keep theirs.
+        ManufacturerList.FillListView()
+        Assert.Equal("1", ApplicationHost.GetForms().Hauptform.ListView1.Items(0).SubItems(10).Text)
+        Assert.Equal(CStr(ManufacturerList.Manufacturers(0).nummer), ApplicationHost.GetForms().Hauptform.ListViewHersteller.Items(0).SubItems(2).Text)
+
         Dim after = Booked()
         ' The boiler burns 2 / 0.9 units an hour, now at 2 × 1.1 in the first project year.
         Assert.Equal(2 / 0.9 * 2.2, CALDEFEN_Anlagen.CurrentPortfolio.anlagen(1).kosten(kk.harbeit, 1, 100), 4)

@@ -21,7 +21,7 @@ Public Class PlantAnalysisTests
         Next
         MWP_Anlagen.HeatPumps(1).einzelmodule(0).thleistung = firstPower
         MWP_Anlagen.HeatPumps(2).einzelmodule(0).thleistung = secondPower
-        ApplicationHost.GetForms().Hauptform().ListView1().Clear()
+        ApplicationHost.GetForms().Hauptform().ListViewHersteller().Clear()
         AnlagenView.FillAnlagenListView()
     End Sub
 

@@ -1,0 +1,171 @@
+' The project jobs behind the licence check: new, open, save, delete, export/import (also from the
+' command line), database backup/restore and the project data dialog, on a scratch database.
+Public Class ProjectJobTests
+
+    Private Shared Sub SetUp()
+        StringTable.LoadTextTables()
+        FormTextLoader.StepCounter = 1
+        Utilities2.TimeText = NewDatabase()
+        ConfigManager.Config.FileLoaded = False
+        Utilities2.IsLoaded = False
+    End Sub
+
+    ' Opening a project (what a double click in the list calls): the old and the new project's
+    ' display states are written (hidden SQL: a message each), then greying the main window stops
+    ' at its AppResources status image. Behind it, LoadProject marks the project active before its row is read; that
+    ' query is hidden, so it stops with the database's message and the title stays as it was.
+    <Fact>
+    Public Sub OpeningAProjectStopsAtTheStatusImageAndItsHiddenQuery()
+        SetUp()
+        FormDataStore.State.ActiveRunId = 3
+        FormDataStore.State.IsValid = False
+        Dim form = ApplicationHost.GetForms().Hauptform
+        Using answerer As New ModalAnswerer
+            Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() ProfileStore.SelectProfile(7, True, False))
+            Assert.Equal(2, answerer.Count)
+        End Using
+        Assert.Equal(3, FormDataStore.State.ActiveRunId)
+        form.ProjectLabel.Text = "before"
+        Assert.Equal(1, ModalAnswerer.Run(Sub() ProjectLoader.LoadProject(7)))
+        Assert.Equal(7, FormDataStore.State.ActiveRunId)
+        Assert.True(FormDataStore.State.IsValid)
+        Assert.Equal("before", form.ProjectLabel.Text)
+    End Sub
+
+    ' File > Save writes the open project's inputs; without an open project (id 0) nothing is
+    ' saved. With one, the save first greys the main window, whose status image comes through
+    ' AppResources (not in the build): the job stops there, before any input is read or written.
+    <Fact>
+    Public Sub SavingTheProjectStopsAtTheStatusImage()
+        SetUp()
+        Dim form = ApplicationHost.GetForms().Hauptform
+        FormDataStore.State.ActiveRunId = 0
+        FormDataStore.State.IsValid = True
+        Assert.Equal(0, ModalAnswerer.Run(Sub() form.speichernToolStripMenuItem.PerformClick()))
+        FormDataStore.State.ActiveRunId = 7
+        Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() form.speichernToolStripMenuItem.PerformClick())
+        Assert.True(FormDataStore.State.IsValid)
+        Assert.Equal(7, FormDataStore.State.ActiveRunId)
+    End Sub
+
+    ' Project > New opens the small project dialog; its OK creates the project: the hidden
+    ' INSERT fails with the database's message and the list reload reports its hidden query.
+    ' With no new id (0) the program asks whether to quit (a closed box is not No) and opens the
+    ' small dialog once more, which is still shown: that ShowDialog fails.
+    <Fact>
+    Public Sub NewProjectStopsAtItsHiddenInsertAndReopensItsDialog()
+        SetUp()
+        Dim form = ApplicationHost.GetForms().Hauptform
+        Dim dialog = ApplicationHost.GetForms().FProjektDatenklein
+        Using answerer As New ModalAnswerer
+            Assert.Throws(Of InvalidOperationException)(
+                Sub() ModalAnswerer.WhileShown(dialog, Sub() form.toolStripMenuItem2.PerformClick(),
+                    Sub()
+                        Assert.Equal("0", dialog.GetArtTextBox().Text)
+                        dialog.GetTextBox1().Text = "Schule Nord"
+                        dialog.GetTextBox2().Text = "Bremen"
+                        Click(dialog.DatumTB)
+                    End Sub))
+            Assert.Equal(3, answerer.Count)
+        End Using
+        Assert.False(dialog.Visible)
+        dialog.Dispose()
+    End Sub
+
+    ' Project > Save as (the copy): the dialog comes filled with the current name; its OK takes
+    ' name and place into the project data, the hidden INSERT fails with the database's message,
+    ' the list reload reports its own and "created" is shown; resetting the main window then
+    ' stops at its AppResources image, before the dialog closes.
+    <Fact>
+    Public Sub SaveAsTakesTheNewNameAndStopsAtItsHiddenInsert()
+        SetUp()
+        ProjectForm.Data.Name = "Schule Nord"
+        ProjectForm.Data.Location = "Bremen"
+        Dim form = ApplicationHost.GetForms().Hauptform
+        Dim dialog = ApplicationHost.GetForms().FProjektDatenklein
+        Dim offered As String = Nothing
+        Using answerer As New ModalAnswerer
+            Assert.Throws(Of Resources.MissingManifestResourceException)(
+                Sub() ModalAnswerer.WhileShown(dialog, Sub() form.speichernUnterToolStripMenuItem.PerformClick(),
+                    Sub()
+                        offered = dialog.GetTextBox1().Text
+                        dialog.GetTextBox1().Text = "Schule Süd"
+                        dialog.GetTextBox2().Text = "Kiel"
+                        Click(dialog.DatumTB)
+                    End Sub))
+            Assert.Equal(3, answerer.Count)
+        End Using
+        Assert.EndsWith("Schule Nord", offered)
+        Assert.Equal("Schule Süd", ProjectForm.Data.Name)
+        Assert.Equal("Kiel", ProjectForm.Data.Location)
+        dialog.Dispose()
+    End Sub
+
+    ' Deleting: the open project is refused with a message before anything is asked.
+    <Fact>
+    Public Sub TheOpenProjectCannotBeDeleted()
+        SetUp()
+        FormDataStore.State.ActiveRunId = 7
+        Assert.Equal(1, ModalAnswerer.Run(Sub() ProfileStore.DeleteRecord(7, "Schule Nord")))
+    End Sub
+
+    ' Export, import (from the menu and from the command line), backup and restore all use
+    ' InstallationReportWriter's last folder; its start-up fails at the hidden PDF font names, so
+    ' each job stops before its file dialog or file.
+    <Fact>
+    Public Sub ExportImportBackupAndRestoreStopAtTheReportWritersFonts()
+        SetUp()
+        Dim form = ApplicationHost.GetForms().Hauptform
+        Assert.Throws(Of TypeInitializationException)(Sub() form.exportierenToolStripMenuItem.PerformClick())
+        Assert.Throws(Of TypeInitializationException)(Sub() form.importierenToolStripMenuItem.PerformClick())
+        Assert.Throws(Of TypeInitializationException)(Sub() DatabaseExport.ImportDataFile(IO.Path.GetTempFileName()))
+        Assert.Throws(Of TypeInitializationException)(Sub() form.alleExportierenToolStripMenuItem.PerformClick())
+        Assert.Throws(Of TypeInitializationException)(Sub() form.datenbankImportierenToolStripMenuItem.PerformClick())
+    End Sub
+
+    ' The project database named in the settings (start-up's TryOpenSourceFile; the suffix is a
+    ' hidden string): an existing file becomes the working database and the previous one is kept
+    ' as the second; a missing file changes nothing.
+    <Fact>
+    Public Sub DatabaseNamedInTheSettingsBecomesTheWorkingDatabase()
+        Dim file = IO.Path.GetTempFileName()
+        Utilities2.TimeText = "previous"
+        ConfigManager.Config.FileLoaded = False
+        ConfigManager.Config.FilePath = file & ".missing"
+        Assert.False(ConfigManager.TryOpenSourceFile())
+        Assert.Equal("previous", Utilities2.TimeText)
+        ConfigManager.Config.FilePath = file
+        Assert.True(ConfigManager.TryOpenSourceFile())
+        Assert.True(ConfigManager.Config.FileLoaded)
+        Assert.Equal("previous", Utilities2.DateText)
+        Assert.Equal(file, Utilities2.TimeText)
+    End Sub
+
+    ' The project data dialog: OK takes every box into the project data and renames the open
+    ' project (hidden UPDATE: the database's message, then the list's); redrawing the title
+    ' banner stops at its AppResources image, so the dialog stays open.
+    <Fact>
+    Public Sub ProjectDataOkTakesTheBoxesAndStopsAtTheBanner()
+        SetUp()
+        FormDataStore.State.ActiveRunId = 7
+        Dim dialog = ApplicationHost.GetForms().FProjektdaten
+        dialog.GetTextBox9().Text = "P-12"
+        dialog.GetNameTextBox().Text = "Schule Nord"
+        dialog.GetTextBox4().Text = "Bremen"
+        dialog.GetTextBox13().Text = "a@b.de"
+        dialog.GetRemarksTextBox().Text = "remark"
+        dialog.Show()
+        Using answerer As New ModalAnswerer
+            Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() Click(dialog.GetButton1()))
+            Assert.Equal(2, answerer.Count)
+        End Using
+        Assert.Equal("P-12", ProjectForm.Data.ProjectNumber)
+        Assert.Equal("Schule Nord", ProjectForm.Data.Name)
+        Assert.Equal("Bremen", ProjectForm.Data.Location)
+        Assert.Equal("a@b.de", ProjectForm.Data.Email)
+        Assert.Equal("remark", ProjectForm.Data.Remarks)
+        Assert.True(dialog.Visible)
+        dialog.Dispose()
+    End Sub
+
+End Class
