@@ -297,8 +297,8 @@ Partial Public Class Hauptform
         MaintenanceListModule.ShowMaintenanceDialog(1, True, 0)
     End Sub
 
-    Private Sub EnableListFiveButtons(sender As Object, e As EventArgs) Handles ListView1.SelectedIndexChanged
-        If ListView1().SelectedItems.Count > 0 Then
+    Private Sub EnableListFiveButtons(sender As Object, e As EventArgs) Handles Gebaeudeliste.SelectedIndexChanged
+        If Gebaeudeliste().SelectedItems.Count > 0 Then
             button10().Enabled = True
             Button112().Enabled = True
             Button12().Enabled = True
@@ -306,20 +306,20 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub SortListFiveByColumn(sender As Object, e As ColumnClickEventArgs) Handles ListView1.ColumnClick
+    Private Sub SortListFiveByColumn(sender As Object, e As ColumnClickEventArgs) Handles Gebaeudeliste.ColumnClick
         ProfileStore.SortByColumn(e.Column, False)
     End Sub
 
     Private Sub OpenListFiveSelected(sender As Object, e As EventArgs) Handles button10.Click
-        If ListView1().SelectedItems.Count > 0 Then
+        If Gebaeudeliste().SelectedItems.Count > 0 Then
             ' The first column holds the profile id.
-            ProfileStore.SelectProfile(CInt(ListView1().SelectedItems(0).Text), True, False)
+            ProfileStore.SelectProfile(CInt(Gebaeudeliste().SelectedItems(0).Text), True, False)
         End If
     End Sub
 
-    Private Sub OpenListFiveOnMouse(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick
-        If ListView1().SelectedItems.Count > 0 Then
-            ProfileStore.SelectProfile(CInt(ListView1().SelectedItems(0).Text), True, False)
+    Private Sub OpenListFiveOnMouse(sender As Object, e As MouseEventArgs) Handles Gebaeudeliste.MouseDoubleClick
+        If Gebaeudeliste().SelectedItems.Count > 0 Then
+            ProfileStore.SelectProfile(CInt(Gebaeudeliste().SelectedItems(0).Text), True, False)
         End If
     End Sub
 
@@ -331,16 +331,16 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub UpdateListFiveItem(sender As Object, e As EventArgs) Handles Button112.Click
-        If ListView1().SelectedItems.Count > 0 Then
+        If Gebaeudeliste().SelectedItems.Count > 0 Then
             ' Passes the id from the first column and the text of the third column, the same
             ' values used by the detail dialog and the export.
-            ProfileStore.DeleteRecord(CInt(ListView1().SelectedItems(0).Text), ListView1().SelectedItems(0).SubItems(2).Text)
+            ProfileStore.DeleteRecord(CInt(Gebaeudeliste().SelectedItems(0).Text), Gebaeudeliste().SelectedItems(0).SubItems(2).Text)
         End If
     End Sub
 
     Private Sub ApplyListFiveEntry(sender As Object, e As EventArgs) Handles Button12.Click
-        If ListView1().SelectedItems.Count > 0 Then
-            DetailDialogs.ShowDetailDialog(CInt(ListView1().SelectedItems(0).Text), ListView1().SelectedItems(0).SubItems(2).Text, ListView1().SelectedItems(0).SubItems(3).Text)
+        If Gebaeudeliste().SelectedItems.Count > 0 Then
+            DetailDialogs.ShowDetailDialog(CInt(Gebaeudeliste().SelectedItems(0).Text), Gebaeudeliste().SelectedItems(0).SubItems(2).Text, Gebaeudeliste().SelectedItems(0).SubItems(3).Text)
         End If
     End Sub
 
@@ -423,7 +423,7 @@ Partial Public Class Hauptform
     Private Sub LoadItemDetails(sender As Object, e As EventArgs) Handles button14.Click
         ' Requires a selected row. The id comes from the first column and the name from the
         ' third.
-        DatabaseExport.ExportTableToFile(CInt(ListView1().SelectedItems(0).Text), ListView1().SelectedItems(0).SubItems(2).Text)
+        DatabaseExport.ExportTableToFile(CInt(Gebaeudeliste().SelectedItems(0).Text), Gebaeudeliste().SelectedItems(0).SubItems(2).Text)
     End Sub
 
     Private Sub ClearDetailsOne(sender As Object, e As EventArgs) Handles importierenToolStripMenuItem.Click

@@ -476,7 +476,7 @@ Partial Public Class Hauptform
         ListView12().Select()
         ' Button2 and Button1 are disabled only once no storage units remain. Otherwise they keep
         ' their current state.
-        If FormDataStore.Parameters(0).StorageCount = 0 Then
+        If FormDataStore.Parameters(0).StorageStateIndex = 0 Then
             Button2().Enabled = False
             Button1().Enabled = False
         End If

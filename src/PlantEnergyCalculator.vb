@@ -258,9 +258,9 @@ nachber:
             HeatPumps(e).anzahlwaermespeicher = 0
         End If
         If FormDataStore.Parameters(0).StorageMode = 2 Then
-            HeatPumps(e).anzahlwaermespeicher = FormDataStore.Parameters(0).StorageCount
+            HeatPumps(e).anzahlwaermespeicher = FormDataStore.Parameters(0).StorageStateIndex
             ReDim HeatPumps(e).waermespeicher(HeatPumps(e).anzahlwaermespeicher)
-            For i = 1 To FormDataStore.Parameters(0).StorageCount
+            For i = 1 To FormDataStore.Parameters(0).StorageStateIndex
                 HeatPumps(e).waermespeicher(i).Name = FormDataStore.Parameters(0).ZoneModels(i).Name
                 HeatPumps(e).waermespeicher(i).Volume = FormDataStore.Parameters(0).ZoneModels(i).Volume
                 HeatPumps(e).waermespeicher(i).Diameter = FormDataStore.Parameters(0).ZoneModels(i).Diameter

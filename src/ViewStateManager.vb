@@ -17,7 +17,7 @@ Module ViewStateManager
         ' The first LookupTable index is the step from 0 to 5. The second is StepCounter.
         mainf.TextBox12().Text = LookupTableLoader.LookupTable(0, FormTextLoader.StepCounter)
 
-        If mainf.ListView1().SelectedItems.Count > 0 Then
+        If mainf.Gebaeudeliste().SelectedItems.Count > 0 Then
             mainf.button10().Enabled = True
             mainf.Button112().Enabled = True
         Else

@@ -57,6 +57,36 @@ Public Class HeatStorageServiceTests
         Assert.Equal("2,500 €", list.Items(0).SubItems(3).Text)
     End Sub
 
+    ' The remove button asks, removes the selected unit and disables the row buttons only once the
+    ' list is empty.
+    <Fact>
+    Public Sub RemoveButtonDisablesTheRowButtonsWithTheLastUnit()
+        SetUp()
+        With FormDataStore.Parameters(0)
+            .StorageStateIndex = 2
+            ReDim .ZoneModels(2)
+            .ZoneModels(1).Name = "Puffer"
+            .ZoneModels(2).Name = "Keller"
+        End With
+        HeatStorageService.RefreshStorageListView(False)
+        Dim form = ApplicationHost.GetForms().Hauptform
+        Assert.NotEqual(IntPtr.Zero, form.ListView12.Handle)
+        form.Button1.Enabled = True : form.Button2.Enabled = True
+
+        form.ListView12.Items(1).Selected = True
+        Assert.Equal(1, ModalAnswerer.Run(Sub() TestSupport.Raise(form.Button2, "OnClick", EventArgs.Empty)))
+        Assert.Equal(1, FormDataStore.Parameters(0).StorageStateIndex)
+        Assert.Equal("Puffer", form.ListView12.Items(0).SubItems(1).Text)
+        Assert.True(form.Button2.Enabled)
+        Assert.True(form.Button1.Enabled)
+
+        form.ListView12.Items(0).Selected = True
+        ModalAnswerer.Run(Sub() TestSupport.Raise(form.Button2, "OnClick", EventArgs.Empty))
+        Assert.Equal(0, form.ListView12.Items.Count)
+        Assert.False(form.Button2.Enabled)
+        Assert.False(form.Button1.Enabled)
+    End Sub
+
     ' A new unit whose input does not parse is not added: the message shows and the list stays.
     <Fact>
     Public Sub NewUnitWithBadInputIsNotAdded()

@@ -109,6 +109,23 @@ Public Class ProjectJobTests
         Assert.Equal(1, ModalAnswerer.Run(Sub() ProfileStore.DeleteRecord(7, "Schule Nord")))
     End Sub
 
+    ' Selecting a project in the list enables its buttons; the delete button passes the row's id
+    ' and name, and the open project is refused.
+    <Fact>
+    Public Sub DeleteButtonTakesTheProjectSelectedInTheList()
+        SetUp()
+        FormDataStore.State.ActiveRunId = 7
+        Dim form = ApplicationHost.GetForms().Hauptform
+        Assert.NotEqual(IntPtr.Zero, form.Gebaeudeliste.Handle)
+        form.Button112.Enabled = False
+        ' The row as RefreshList shows it after its hidden query: id, id, name.
+        form.Gebaeudeliste.Items.Clear()
+        form.Gebaeudeliste.Items.Add("7").SubItems.AddRange({"7", "Schule Nord"})
+        form.Gebaeudeliste.Items(0).Selected = True
+        Assert.True(form.Button112.Enabled)
+        Assert.Equal(1, ModalAnswerer.Run(Sub() TestSupport.Raise(form.Button112, "OnClick", EventArgs.Empty)))
+    End Sub
+
     ' Export, import (from the menu and from the command line), backup and restore all use
     ' InstallationReportWriter's last folder; its start-up fails at the hidden PDF font names, so
     ' each job stops before its file dialog or file.
