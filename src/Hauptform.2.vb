@@ -291,8 +291,8 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub OnListSelectionChanged(sender As Object, e As System.EventArgs) Handles ListView1.SelectedIndexChanged
-        ' Every selection change that leaves a row selected opens the edit dialog.
+    Private Sub OnListSelectionChanged(sender As Object, e As System.EventArgs) Handles ListView1.ItemActivate
+        ' Activating a selected row opens the edit dialog.
         If ListView1.SelectedItems.Count > 0 Then PriceTable.ShowEditDialog()
     End Sub
 

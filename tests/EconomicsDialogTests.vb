@@ -18,21 +18,20 @@ Public Class EconomicsDialogTests
         Dim before = Booked()
         Assert.Equal(2 / 0.9 * 1, CALDEFEN_Anlagen.CurrentPortfolio.anlagen(1).kosten(kk.harbeit, 1, 100), 4)
 
-        ' Filling the prices list of the main window selects its first row, and the selection
-        ' opens the edit dialog: price 2 per unit, rising 10 % a year, is entered and confirmed.
-        ' Saving stores the values and fills the list again, whose selection asks the still open
-        ' modal dialog to show once more: Hauptform's SelectedIndexChanged join of that list.
-        Assert.NotEqual(IntPtr.Zero, ApplicationHost.GetForms().Hauptform.ListView1.Handle)
+        ' Filling the prices list of the main window selects its first row; a click on it opens the
+        ' edit dialog: price 2 per unit, rising 10 % a year, is entered and confirmed.
+        Dim list = ApplicationHost.GetForms().Hauptform.ListView1
+        Assert.NotEqual(IntPtr.Zero, list.Handle)
         Dim dialog = ApplicationHost.GetForms().FPreisBrennstoff
         Dim opened = 0
-        Dim failure = Assert.Throws(Of InvalidOperationException)(
-            Sub() ModalAnswerer.WhileShown(dialog, Sub() PriceTable.PopulateListView(),
-                Sub()
-                    opened += 1
-                    dialog.TextBox2.Text = "2" : dialog.TextBox1.Text = "10"
-                    dialog.OkButton.PerformClick()
-                End Sub))
-        Assert.Contains("modal", failure.Message)
+        PriceTable.PopulateListView()
+        ModalAnswerer.WhileShown(dialog, Sub() TestSupport.Raise(list, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)),
+            Sub()
+                opened += 1
+                dialog.TextBox2.Text = "2" : dialog.TextBox1.Text = "10"
+                dialog.OkButton.PerformClick()
+            End Sub)
+        Assert.False(dialog.Visible)
         Assert.Equal(1, opened)
         Assert.Equal(2, PriceTable.Records(1).Prices(0))
         Assert.Equal(0.1, PriceTable.Records(1).InterestRate, 9)
