@@ -51,19 +51,19 @@ Module CALDEFEN_Fernwaermeanbindung
             .__n14f5819ded4a3f9e9158aa84.Text = CurrentConnection.bezeichnung   'Bezeichnung
             ' Index 0 of both price arrays must already exist, which ResetConnection or a stored
             ' connection guarantees.
-            .__n8ad6b4c823cbfc67014898c3.Text = Format(CurrentConnection.grundpreis_jaehrlich(0), ResourceLookup.chy(643499731))   ' Grundpreis
+            .__n8ad6b4c823cbfc67014898c3.Text = Format(CurrentConnection.grundpreis_jaehrlich(0), StringTable2.chy(643499731))   ' Grundpreis
             ' Shown scaled by 100, so 0.085 is displayed as 8.5. SaveConnectionForm divides by 100
             ' again.
-            .__ne0a69ec244ff3b384bc27e82.Text = Format(CurrentConnection.arbeitspreis(0) * 100, ResourceLookup.chy(643499731))   ' Arbeitspreis
-            .__naf9f9a30353d7914bdeea6d5.Text = Format(CurrentConnection.steigerungsrate * 100, ResourceLookup.chy(643499731))   ' Kostensteigerung
-            .__n53cec77add799cc04ffcc197.Text = Format(CurrentConnection.anschaffungskosten, ResourceLookup.chy(643499731))       ' Anschaffungskosten
+            .__ne0a69ec244ff3b384bc27e82.Text = Format(CurrentConnection.arbeitspreis(0) * 100, StringTable2.chy(643499731))   ' Arbeitspreis
+            .__naf9f9a30353d7914bdeea6d5.Text = Format(CurrentConnection.steigerungsrate * 100, StringTable2.chy(643499731))   ' Kostensteigerung
+            .__n53cec77add799cc04ffcc197.Text = Format(CurrentConnection.anschaffungskosten, StringTable2.chy(643499731))       ' Anschaffungskosten
             ' Items are added only once because the same form instance is reused.
             If .__n78ceffe687589b498037db67.Items.Count = 0 Then          ' Inbetriebnahmeart
-                .__n78ceffe687589b498037db67.Items.Add(ResourceLookup.chy(643496523)) ' jetzt
-                .__n78ceffe687589b498037db67.Items.Add(ResourceLookup.chy(643496470)) ' zukünftig
-                .__n78ceffe687589b498037db67.Items.Add(ResourceLookup.chy(643496662)) ' vergangen
-                .__n78ceffe687589b498037db67.Items.Add(ResourceLookup.chy(643496609)) ' manuell
-                .__n78ceffe687589b498037db67.Items.Add(ResourceLookup.chy(643497302))
+                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496523)) ' jetzt
+                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496470)) ' zukünftig
+                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496662)) ' vergangen
+                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496609)) ' manuell
+                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643497302))
             End If
 
             ' Clearing first makes the next assignment a change even when the index is the same.
@@ -147,7 +147,7 @@ Module CALDEFEN_Fernwaermeanbindung
             With .investdetail(1)
                 .aktiviert = True
                 .Kind = 1
-                .bezeichnung = ResourceLookup.chy(643561705)
+                .bezeichnung = StringTable2.chy(643561705)
                 ReDim .kosten(0)
                 .kosten(0) = CurrentConnection.anschaffungskosten
 
@@ -178,7 +178,7 @@ Module CALDEFEN_Fernwaermeanbindung
             ' Leistungszuweisung
             CALDEFEN_Anlagen.BuildPlantFlows(anlagennr)
 
-            .leistungzuranzeige = ResourceLookup.chy(643497217)      ' Zuweisung Leistung
+            .leistungzuranzeige = StringTable2.chy(643497217)      ' Zuweisung Leistung
         End With
 
         If ausDialog = True Then
@@ -226,7 +226,7 @@ Module CALDEFEN_Fernwaermeanbindung
     ' Neu laden
     Public Sub ResetConnection()
         CurrentConnection = New fernwaermeanbindungtyp
-        CurrentConnection.bezeichnung = ResourceLookup.chy(643561971)
+        CurrentConnection.bezeichnung = StringTable2.chy(643561971)
         ReDim CurrentConnection.grundpreis_jaehrlich(0)
         CurrentConnection.grundpreis_jaehrlich(0) = 0  ' Grundpreis
         ReDim CurrentConnection.arbeitspreis(0)

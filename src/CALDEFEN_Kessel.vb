@@ -127,19 +127,19 @@ Module CALDEFEN_Kessel
         End With
 
         With ApplicationHost.GetForms().kxo
-            .TextBox11.Text = Format(CurrentBoiler.einmalfoerderung, ResourceLookup.chy(643499731))
-            .TextBox12.Text = Format(CurrentBoiler.wartungkostenjahr, ResourceLookup.chy(643499731))
-            .TextBox21.Text = Format(CurrentBoiler.regelbarbisauf * 100, ResourceLookup.chy(643499731))
+            .TextBox11.Text = Format(CurrentBoiler.einmalfoerderung, StringTable2.chy(643499731))
+            .TextBox12.Text = Format(CurrentBoiler.wartungkostenjahr, StringTable2.chy(643499731))
+            .TextBox21.Text = Format(CurrentBoiler.regelbarbisauf * 100, StringTable2.chy(643499731))
 
             ' The draw is shown multiplied by 1000, so the default 0.031 appears as 31.
-            .TextBox22.Text = Format(CurrentBoiler.leistungsaufnahmestromstandby * 1000, ResourceLookup.chy(643499731))
-            .TextBox23.Text = Format(CurrentBoiler.leistungsaufnahmestrombetrieb * 1000, ResourceLookup.chy(643499731))
+            .TextBox22.Text = Format(CurrentBoiler.leistungsaufnahmestromstandby * 1000, StringTable2.chy(643499731))
+            .TextBox23.Text = Format(CurrentBoiler.leistungsaufnahmestrombetrieb * 1000, StringTable2.chy(643499731))
 
             'Warmwasser
             .CheckBox1.Checked = CurrentBoiler.warmwasserbereitungintegriert
-            .TextBox24.Text = Format(CurrentBoiler.warmwasser_leistung, ResourceLookup.chy(643499731))
-            .TextBox25.Text = Format(CurrentBoiler.warmwasser_nutzungsgradhi * 100, ResourceLookup.chy(643499731))
-            .TextBox26.Text = Format(CurrentBoiler.warmwasser_speicherkapazitaet, ResourceLookup.chy(643499731))
+            .TextBox24.Text = Format(CurrentBoiler.warmwasser_leistung, StringTable2.chy(643499731))
+            .TextBox25.Text = Format(CurrentBoiler.warmwasser_nutzungsgradhi * 100, StringTable2.chy(643499731))
+            .TextBox26.Text = Format(CurrentBoiler.warmwasser_speicherkapazitaet, StringTable2.chy(643499731))
         End With
 
 
@@ -251,7 +251,7 @@ Module CALDEFEN_Kessel
             With .investdetail(1)
                 .aktiviert = True
                 .Kind = 1
-                .bezeichnung = ResourceLookup.chy(643562781)
+                .bezeichnung = StringTable2.chy(643562781)
                 ReDim .kosten(0)
                 .kosten(0) = CurrentBoiler.anschaffungskosten
             End With
@@ -261,7 +261,7 @@ Module CALDEFEN_Kessel
             With .wartungdetail(1)
                 .aktiviert = True
                 .Kind = 2
-                .bezeichnung = ResourceLookup.chy(643497203)
+                .bezeichnung = StringTable2.chy(643497203)
                 ReDim .kosten(0)
                 .kosten(0) = CurrentBoiler.wartungkostenjahr
                 ' 8760 is the number of hours in a 365-day year.
@@ -298,14 +298,14 @@ Module CALDEFEN_Kessel
             '-------------------------------------------------------------------------------
             If CurrentBoiler.warmwasserbereitungintegriert = True Then
                 ' The display text joins heating and warm-water power when both exist.
-                .output_wert_str = Format(CurrentBoiler.leistung, ResourceLookup.chy(643535509)) & ResourceLookup.chy(643499403) & Format(CurrentBoiler.warmwasser_leistung, ResourceLookup.chy(643535509)) & ResourceLookup.chy(643498663)
+                .output_wert_str = Format(CurrentBoiler.leistung, StringTable2.chy(643535509)) & StringTable2.chy(643499403) & Format(CurrentBoiler.warmwasser_leistung, StringTable2.chy(643535509)) & StringTable2.chy(643498663)
             Else
-                .output_wert_str = Format(CurrentBoiler.leistung, ResourceLookup.chy(643535509))
+                .output_wert_str = Format(CurrentBoiler.leistung, StringTable2.chy(643535509))
             End If
 
             ' BuildPlantFlows runs only after all input and output flags are set.
             BuildPlantFlows(_ANa)
-            .leistungzuranzeige = Format(CurrentBoiler.leistung, ResourceLookup.chy(643497179))
+            .leistungzuranzeige = Format(CurrentBoiler.leistung, StringTable2.chy(643497179))
         End With
 
         If _Bearbeitung_anzeigen = True Then
@@ -353,7 +353,7 @@ Module CALDEFEN_Kessel
         Try
 
             'Suche in DB nach max-Faktoren
-            cm.CommandText = ResourceLookup.chy(643497156) & _ANl & ResourceLookup.chy(643501819)
+            cm.CommandText = StringTable2.chy(643497156) & _ANl & StringTable2.chy(643501819)
             r = cm.ExecuteReader
             While r.Read()
                 ' If several rows come back, the last one wins and the array is resized again.
@@ -365,7 +365,7 @@ Module CALDEFEN_Kessel
 
             cm.Connection = cn
             'Lade Wärmeverbraucherdetails, wenn Anlage Verbraucher ist
-            cm.CommandText = ResourceLookup.chy(643497088) & _ANl & ResourceLookup.chy(643497946)
+            cm.CommandText = StringTable2.chy(643497088) & _ANl & StringTable2.chy(643497946)
             r = cm.ExecuteReader
             While r.Read()
                 i += 1

@@ -47,18 +47,18 @@ Module CALDEFEN_Referenz_Kaelte
             .__n76bbc9c68b1ace0c7f5ecbec.Text = CurrentRefrigeration.bezeichnung
             ' Both price arrays must already exist. SetDefaultRefrigeration creates them for new
             ' entries.
-            .__n2b8c56784d01ac9de07daa5c.Text = Format(CurrentRefrigeration.grundpreis_jaehrlich(0), ResourceLookup.chy(643499731))
+            .__n2b8c56784d01ac9de07daa5c.Text = Format(CurrentRefrigeration.grundpreis_jaehrlich(0), StringTable2.chy(643499731))
             ' The stored work price is shown multiplied by 100, so 0.18 appears as 18.
-            .__nf42b594d02de6dbfc4a861ff.Text = Format(CurrentRefrigeration.arbeitspreis(0) * 100, ResourceLookup.chy(643499731))
-            .__na34f7ef2937a82db95cbff96.Text = Format(CurrentRefrigeration.steigerungsrate * 100, ResourceLookup.chy(643499731))
-            .__n33732c277a5fd3a2eee09188.Text = Format(CurrentRefrigeration.anschaffungskosten, ResourceLookup.chy(643499731))
+            .__nf42b594d02de6dbfc4a861ff.Text = Format(CurrentRefrigeration.arbeitspreis(0) * 100, StringTable2.chy(643499731))
+            .__na34f7ef2937a82db95cbff96.Text = Format(CurrentRefrigeration.steigerungsrate * 100, StringTable2.chy(643499731))
+            .__n33732c277a5fd3a2eee09188.Text = Format(CurrentRefrigeration.anschaffungskosten, StringTable2.chy(643499731))
             'inbetriebnahme
             If .__nc5eae36cadb7bac4b3f266ab.Items.Count = 0 Then
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(ResourceLookup.chy(643496523))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(ResourceLookup.chy(643496470))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(ResourceLookup.chy(643496662))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(ResourceLookup.chy(643496609))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(ResourceLookup.chy(643497302))
+                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496523))
+                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496470))
+                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496662))
+                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496609))
+                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643497302))
             End If
             ' Unlike the boiler dialog, the selection and date are always reset from
             ' CurrentRefrigeration.
@@ -128,7 +128,7 @@ Module CALDEFEN_Referenz_Kaelte
             With .investdetail(1)
                 .aktiviert = True
                 .Kind = 1
-                .bezeichnung = ResourceLookup.chy(643562781)
+                .bezeichnung = StringTable2.chy(643562781)
                 ReDim .kosten(0)
                 .kosten(0) = CurrentRefrigeration.anschaffungskosten
             End With
@@ -148,7 +148,7 @@ Module CALDEFEN_Referenz_Kaelte
 
             BuildPlantFlows(_ANa)
             ' A fixed resource text is shown instead of a power value.
-            .leistungzuranzeige = ResourceLookup.chy(643497217)
+            .leistungzuranzeige = StringTable2.chy(643497217)
         End With
 
         If _Bearbeitung_anzeigen = True Then
@@ -191,7 +191,7 @@ Module CALDEFEN_Referenz_Kaelte
 
     Public Sub SetDefaultRefrigeration()
         CurrentRefrigeration = Nothing
-        CurrentRefrigeration.bezeichnung = ResourceLookup.chy(643494218)
+        CurrentRefrigeration.bezeichnung = StringTable2.chy(643494218)
         ' Only index 0 is created here. The projection fills the remaining periods later.
         ReDim CurrentRefrigeration.grundpreis_jaehrlich(0)
         CurrentRefrigeration.grundpreis_jaehrlich(0) = 0.0

@@ -232,8 +232,8 @@ Module CALDEFEN_Waermepumpe
             For j_innentemp_id = 1 To UBound(j_innentemp)
                 For j_aussentemp_id = 1 To UBound(j_aussentemp)
                     tempid = tempid + 1
-                    tempkontrol = .Controls.Find(ResourceLookup.chy(643494333) & tempid, True)
-                    tempkontrol_1 = .Controls.Find(ResourceLookup.chy(643494333) & (tempid + 1000), True)
+                    tempkontrol = .Controls.Find(StringTable2.chy(643494333) & tempid, True)
+                    tempkontrol_1 = .Controls.Find(StringTable2.chy(643494333) & (tempid + 1000), True)
                     tempkontrol(0).Text = ""
                     tempkontrol_1(0).Text = ""
                     For i = 1 To CurrentPump.wanzahlmess
@@ -255,8 +255,8 @@ Module CALDEFEN_Waermepumpe
             For j_innentemp_id = 1 To UBound(j_innentemp)
                 For j_aussentemp_id = 1 To UBound(j_aussentemp)
                     tempid = tempid + 1
-                    tempkontrol = .Controls.Find(ResourceLookup.chy(643494333) & tempid, True)
-                    tempkontrol_1 = .Controls.Find(ResourceLookup.chy(643494333) & (tempid + 1000), True)
+                    tempkontrol = .Controls.Find(StringTable2.chy(643494333) & tempid, True)
+                    tempkontrol_1 = .Controls.Find(StringTable2.chy(643494333) & (tempid + 1000), True)
                     tempkontrol(0).Text = ""
                     tempkontrol_1(0).Text = ""
                     For i = 1 To CurrentPump.CoolingMeasurementCount
@@ -395,8 +395,8 @@ Module CALDEFEN_Waermepumpe
         For i = 1 To 66
             j_leistung = 0
             j_cop = 0
-            tempkontrol = BRIRARIX_Waermepumpe_Details.Controls.Find(ResourceLookup.chy(643493969) & Format(i, ResourceLookup.chy(643493958)), True)
-            tempkontrol_1 = BRIRARIX_Waermepumpe_Details.Controls.Find(ResourceLookup.chy(643493944) & Format(i, ResourceLookup.chy(643493958)), True)
+            tempkontrol = BRIRARIX_Waermepumpe_Details.Controls.Find(StringTable2.chy(643493969) & Format(i, StringTable2.chy(643493958)), True)
+            tempkontrol_1 = BRIRARIX_Waermepumpe_Details.Controls.Find(StringTable2.chy(643493944) & Format(i, StringTable2.chy(643493958)), True)
             If IsNumeric(tempkontrol(0).Text) Then
                 j_leistung = CDbl(tempkontrol(0).Text)
             End If
@@ -427,8 +427,8 @@ Module CALDEFEN_Waermepumpe
         For i = 1 To 10
             j_leistung = 0
             j_cop = 0
-            tempkontrol = BRIRARIX_Waermepumpe_Details.Controls.Find(ResourceLookup.chy(643493929) & Format(i, ResourceLookup.chy(643493958)), True)
-            tempkontrol_1 = BRIRARIX_Waermepumpe_Details.Controls.Find(ResourceLookup.chy(643493918) & Format(i, ResourceLookup.chy(643493958)), True)
+            tempkontrol = BRIRARIX_Waermepumpe_Details.Controls.Find(StringTable2.chy(643493929) & Format(i, StringTable2.chy(643493958)), True)
+            tempkontrol_1 = BRIRARIX_Waermepumpe_Details.Controls.Find(StringTable2.chy(643493918) & Format(i, StringTable2.chy(643493958)), True)
             If IsNumeric(tempkontrol(0).Text) Then
                 j_leistung = CDbl(tempkontrol(0).Text)
             End If
@@ -515,19 +515,19 @@ Module CALDEFEN_Waermepumpe
         Dim speicherid As Integer, pumpid As Integer
         Try
             verbindung.Open()
-            befehl.CommandText = ResourceLookup.chy(643493903) & CStr(rechnungid) & ";"
+            befehl.CommandText = StringTable2.chy(643493903) & CStr(rechnungid) & ";"
             zeile = befehl.ExecuteReader
             zeile.Close()
-            befehl.CommandText = ResourceLookup.chy(643494110) & CStr(rechnungid) & ResourceLookup.chy(643494060)
+            befehl.CommandText = StringTable2.chy(643494110) & CStr(rechnungid) & StringTable2.chy(643494060)
             zeile = befehl.ExecuteReader
             zeile.Close()
-            befehl.CommandText = ResourceLookup.chy(643494036) & CStr(rechnungid) & ResourceLookup.chy(643494060)
+            befehl.CommandText = StringTable2.chy(643494036) & CStr(rechnungid) & StringTable2.chy(643494060)
             zeile = befehl.ExecuteReader
             zeile.Close()
-            befehl.CommandText = ResourceLookup.chy(643494753) & CStr(rechnungid) & ResourceLookup.chy(643494060)
+            befehl.CommandText = StringTable2.chy(643494753) & CStr(rechnungid) & StringTable2.chy(643494060)
             zeile = befehl.ExecuteReader
             zeile.Close()
-            befehl.CommandText = ResourceLookup.chy(643494701) & CStr(rechnungid) & ResourceLookup.chy(643494060)
+            befehl.CommandText = StringTable2.chy(643494701) & CStr(rechnungid) & StringTable2.chy(643494060)
             zeile = befehl.ExecuteReader
             zeile.Close()
             verbindung.Close()
@@ -544,25 +544,25 @@ Module CALDEFEN_Waermepumpe
                         CALDEFEN_Hersteller.CurrentManufacturer = .hersteller
                         .hersteller.nummer = -CALDEFEN_Hersteller.SaveManufacturerAndGetId()
                     End If
-                    befehl.CommandText = ResourceLookup.chy(643494908) & Utilities2.NormalizeText(.name) &
-                        ResourceLookup.chy(643509791) & CStr(.Kind) &
-                        ResourceLookup.chy(643509791) & CStr(CByte(.macht_warmwasser)) &
-                        ResourceLookup.chy(643509791) & CStr(CByte(.macht_ht)) &
-                        ResourceLookup.chy(643509791) & Replace(Format(.heiz_atempmin, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                        ResourceLookup.chy(643509791) & Replace(Format(.heiz_atempmax, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                        ResourceLookup.chy(643509791) & Replace(Format(.heiz_itempmin, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                        ResourceLookup.chy(643509791) & Replace(Format(.heiz_itempmax, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                        ResourceLookup.chy(643509791) & Replace(Format(.heizstableistung, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                        ResourceLookup.chy(643509791) & Replace(Format(.modulierbarbis, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                        ResourceLookup.chy(643509791) & CStr(.hersteller.nummer) &
-                        ResourceLookup.chy(643509791) & CStr(speicherid) &
-                        ResourceLookup.chy(643509791) & CStr(.leistungsregelung) &
-                        ResourceLookup.chy(643509791) & CStr(.anzahlverdichter) &
-                        ResourceLookup.chy(643510001)
+                    befehl.CommandText = StringTable2.chy(643494908) & Utilities2.NormalizeText(.name) &
+                        StringTable2.chy(643509791) & CStr(.Kind) &
+                        StringTable2.chy(643509791) & CStr(CByte(.macht_warmwasser)) &
+                        StringTable2.chy(643509791) & CStr(CByte(.macht_ht)) &
+                        StringTable2.chy(643509791) & Replace(Format(.heiz_atempmin, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                        StringTable2.chy(643509791) & Replace(Format(.heiz_atempmax, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                        StringTable2.chy(643509791) & Replace(Format(.heiz_itempmin, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                        StringTable2.chy(643509791) & Replace(Format(.heiz_itempmax, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                        StringTable2.chy(643509791) & Replace(Format(.heizstableistung, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                        StringTable2.chy(643509791) & Replace(Format(.modulierbarbis, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                        StringTable2.chy(643509791) & CStr(.hersteller.nummer) &
+                        StringTable2.chy(643509791) & CStr(speicherid) &
+                        StringTable2.chy(643509791) & CStr(.leistungsregelung) &
+                        StringTable2.chy(643509791) & CStr(.anzahlverdichter) &
+                        StringTable2.chy(643510001)
                     zeile = befehl.ExecuteReader
                     zeile.Close()
 
-                    befehl.CommandText = ResourceLookup.chy(643497354)
+                    befehl.CommandText = StringTable2.chy(643497354)
                     zeile = befehl.ExecuteReader
                     Do While zeile.Read
                         neueid = zeile.GetInt32(0)
@@ -571,14 +571,14 @@ Module CALDEFEN_Waermepumpe
 
                     For i = 1 To .wanzahlmess
                         With .wmess(i)
-                            befehl.CommandText = ResourceLookup.chy(643494454) & CStr(speicherid) &
-                                ResourceLookup.chy(643509791) & CStr(neueid) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.aussentemp, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.innentemp, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.leistung, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.cop, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & 1 &
-                                ResourceLookup.chy(643510001)
+                            befehl.CommandText = StringTable2.chy(643494454) & CStr(speicherid) &
+                                StringTable2.chy(643509791) & CStr(neueid) &
+                                StringTable2.chy(643509791) & Replace(Format(.aussentemp, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & Replace(Format(.innentemp, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & Replace(Format(.leistung, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & Replace(Format(.cop, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & 1 &
+                                StringTable2.chy(643510001)
                         End With
                         zeile = befehl.ExecuteReader
                         zeile.Close()
@@ -586,14 +586,14 @@ Module CALDEFEN_Waermepumpe
 
                     For i = 1 To .CoolingMeasurementCount
                         With .kmess(i)
-                            befehl.CommandText = ResourceLookup.chy(643494454) & CStr(speicherid) &
-                                ResourceLookup.chy(643509791) & CStr(neueid) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.aussentemp, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.innentemp, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.leistung, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & Replace(Format(.cop, ResourceLookup.chy(643512411)), ResourceLookup.chy(643498903), ResourceLookup.chy(643532695)) &
-                                ResourceLookup.chy(643509791) & 2 &
-                                ResourceLookup.chy(643510001)
+                            befehl.CommandText = StringTable2.chy(643494454) & CStr(speicherid) &
+                                StringTable2.chy(643509791) & CStr(neueid) &
+                                StringTable2.chy(643509791) & Replace(Format(.aussentemp, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & Replace(Format(.innentemp, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & Replace(Format(.leistung, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & Replace(Format(.cop, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695)) &
+                                StringTable2.chy(643509791) & 2 &
+                                StringTable2.chy(643510001)
                         End With
                         zeile = befehl.ExecuteReader
                         zeile.Close()
@@ -602,9 +602,9 @@ Module CALDEFEN_Waermepumpe
                 verbindung.Close()
 
                 MaintenanceListModule.CostItems = PumpList(pumpid).investdetail
-                MaintenanceListModule.SaveCostItems(ResourceLookup.chy(643494608), neueid, speicherid)
+                MaintenanceListModule.SaveCostItems(StringTable2.chy(643494608), neueid, speicherid)
                 MaintenanceListModule.HourItems = PumpList(pumpid).wartungdetail
-                MaintenanceListModule.SaveHourItems(ResourceLookup.chy(643494590), neueid, speicherid)
+                MaintenanceListModule.SaveHourItems(StringTable2.chy(643494590), neueid, speicherid)
             Next pumpid
         Catch ex As Exception
             MessageBox.Show(ex.Message)
@@ -713,11 +713,11 @@ Module CALDEFEN_Waermepumpe
                 Loop
                 zeile_mess.Close()
 
-                MaintenanceListModule.LoadCostItems(ResourceLookup.chy(643494608), tempid)
+                MaintenanceListModule.LoadCostItems(StringTable2.chy(643494608), tempid)
                 PumpList(tempint).anzahlinvest = MaintenanceListModule.CostItemCount
                 PumpList(tempint).investdetail = CType(Utilities.DeepClone(MaintenanceListModule.CostItems), CALDEFEN_Anlagen.wartunggeneraldetailtyp())
 
-                MaintenanceListModule.LoadHourItems(ResourceLookup.chy(643494590), tempid)
+                MaintenanceListModule.LoadHourItems(StringTable2.chy(643494590), tempid)
                 PumpList(tempint).anzahlwartung = MaintenanceListModule.HourItemCount
                 PumpList(tempint).wartungdetail = CType(Utilities.DeepClone(MaintenanceListModule.HourItems), CALDEFEN_Anlagen.wartunggeneraldetailtyp())
 

@@ -401,7 +401,7 @@ Partial Class FLastgangGeneratorWochen
         Me.GroupBox7.Size = New System.Drawing.Size(176, 122)
         Me.GroupBox7.TabIndex = 160
         Me.GroupBox7.TabStop = False
-        Me.GroupBox7.Text = ResourceLookup.chy(643539677)
+        Me.GroupBox7.Text = StringTable2.chy(643539677)
         '
         'CheckBox25
         '
@@ -410,7 +410,7 @@ Partial Class FLastgangGeneratorWochen
         Me.CheckBox25.Name = "CheckBox25"
         Me.CheckBox25.Size = New System.Drawing.Size(83, 17)
         Me.CheckBox25.TabIndex = 162
-        Me.CheckBox25.Text = ResourceLookup.chy(643539136)
+        Me.CheckBox25.Text = StringTable2.chy(643539136)
         Me.CheckBox25.UseVisualStyleBackColor = True
         '
         'Label15
@@ -482,7 +482,7 @@ Partial Class FLastgangGeneratorWochen
         Me.GroupBox1.Size = New System.Drawing.Size(484, 391)
         Me.GroupBox1.TabIndex = 100
         Me.GroupBox1.TabStop = False
-        Me.GroupBox1.Text = ResourceLookup.chy(643539648)
+        Me.GroupBox1.Text = StringTable2.chy(643539648)
         '
         'GroupBox3
         '
@@ -528,7 +528,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(28, 12)
         Me.Label1.TabIndex = 41
-        Me.Label1.Text = ResourceLookup.chy(643544340)
+        Me.Label1.Text = StringTable2.chy(643544340)
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label6
@@ -538,7 +538,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label6.Name = "Label6"
         Me.Label6.Size = New System.Drawing.Size(102, 13)
         Me.Label6.TabIndex = 44
-        Me.Label6.Text = ResourceLookup.chy(643539598)
+        Me.Label6.Text = StringTable2.chy(643539598)
         '
         'Label25
         '
@@ -546,7 +546,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label25.Name = "Label25"
         Me.Label25.Size = New System.Drawing.Size(39, 12)
         Me.Label25.TabIndex = 42
-        Me.Label25.Text = ResourceLookup.chy(643544539)
+        Me.Label25.Text = StringTable2.chy(643544539)
         Me.Label25.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Label29
@@ -556,7 +556,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label29.Name = "Label29"
         Me.Label29.Size = New System.Drawing.Size(15, 13)
         Me.Label29.TabIndex = 40
-        Me.Label29.Text = ResourceLookup.chy(643549720)
+        Me.Label29.Text = StringTable2.chy(643549720)
         Me.Label29.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label30
@@ -582,7 +582,7 @@ Partial Class FLastgangGeneratorWochen
         Me.GroupBox2.Size = New System.Drawing.Size(158, 137)
         Me.GroupBox2.TabIndex = 130
         Me.GroupBox2.TabStop = False
-        Me.GroupBox2.Text = ResourceLookup.chy(643540339)
+        Me.GroupBox2.Text = StringTable2.chy(643540339)
         '
         'ComboBox3
         '
@@ -612,7 +612,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label20.Name = "Label20"
         Me.Label20.Size = New System.Drawing.Size(28, 12)
         Me.Label20.TabIndex = 41
-        Me.Label20.Text = ResourceLookup.chy(643544340)
+        Me.Label20.Text = StringTable2.chy(643544340)
         Me.Label20.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label24
@@ -622,7 +622,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(102, 13)
         Me.Label24.TabIndex = 44
-        Me.Label24.Text = ResourceLookup.chy(643539598)
+        Me.Label24.Text = StringTable2.chy(643539598)
         '
         'Label19
         '
@@ -630,7 +630,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label19.Name = "Label19"
         Me.Label19.Size = New System.Drawing.Size(39, 12)
         Me.Label19.TabIndex = 42
-        Me.Label19.Text = ResourceLookup.chy(643544539)
+        Me.Label19.Text = StringTable2.chy(643544539)
         Me.Label19.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Label12
@@ -640,7 +640,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(15, 13)
         Me.Label12.TabIndex = 40
-        Me.Label12.Text = ResourceLookup.chy(643549720)
+        Me.Label12.Text = StringTable2.chy(643549720)
         Me.Label12.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label7
@@ -659,7 +659,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label31.Name = "Label31"
         Me.Label31.Size = New System.Drawing.Size(26, 13)
         Me.Label31.TabIndex = 1
-        Me.Label31.Text = ResourceLookup.chy(643540320)
+        Me.Label31.Text = StringTable2.chy(643540320)
         '
         'CheckBox7
         '
@@ -677,7 +677,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(28, 13)
         Me.Label26.TabIndex = 1
-        Me.Label26.Text = ResourceLookup.chy(643540314)
+        Me.Label26.Text = StringTable2.chy(643540314)
         '
         'TrackBar7
         '
@@ -717,7 +717,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(22, 13)
         Me.Label21.TabIndex = 1
-        Me.Label21.Text = ResourceLookup.chy(643540300)
+        Me.Label21.Text = StringTable2.chy(643540300)
         '
         'Label33
         '
@@ -726,7 +726,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label33.Name = "Label33"
         Me.Label33.Size = New System.Drawing.Size(15, 13)
         Me.Label33.TabIndex = 12
-        Me.Label33.Text = ResourceLookup.chy(643549720)
+        Me.Label33.Text = StringTable2.chy(643549720)
         Me.Label33.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TrackBar6
@@ -748,7 +748,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label307.Name = "Label307"
         Me.Label307.Size = New System.Drawing.Size(39, 13)
         Me.Label307.TabIndex = 14
-        Me.Label307.Text = ResourceLookup.chy(643544539)
+        Me.Label307.Text = StringTable2.chy(643544539)
         Me.Label307.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'CheckBox5
@@ -766,7 +766,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label207.Name = "Label207"
         Me.Label207.Size = New System.Drawing.Size(28, 13)
         Me.Label207.TabIndex = 13
-        Me.Label207.Text = ResourceLookup.chy(643544340)
+        Me.Label207.Text = StringTable2.chy(643544340)
         Me.Label207.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label27
@@ -785,7 +785,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label2.Name = "Label2"
         Me.Label2.Size = New System.Drawing.Size(27, 13)
         Me.Label2.TabIndex = 1
-        Me.Label2.Text = ResourceLookup.chy(643540294)
+        Me.Label2.Text = StringTable2.chy(643540294)
         '
         'Label28
         '
@@ -794,7 +794,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label28.Name = "Label28"
         Me.Label28.Size = New System.Drawing.Size(15, 13)
         Me.Label28.TabIndex = 12
-        Me.Label28.Text = ResourceLookup.chy(643549720)
+        Me.Label28.Text = StringTable2.chy(643549720)
         Me.Label28.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TrackBar5
@@ -816,7 +816,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label306.Name = "Label306"
         Me.Label306.Size = New System.Drawing.Size(39, 13)
         Me.Label306.TabIndex = 14
-        Me.Label306.Text = ResourceLookup.chy(643544539)
+        Me.Label306.Text = StringTable2.chy(643544539)
         Me.Label306.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'CheckBox4
@@ -834,7 +834,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label206.Name = "Label206"
         Me.Label206.Size = New System.Drawing.Size(28, 13)
         Me.Label206.TabIndex = 13
-        Me.Label206.Text = ResourceLookup.chy(643544340)
+        Me.Label206.Text = StringTable2.chy(643544340)
         Me.Label206.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label22
@@ -853,7 +853,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label9.Name = "Label9"
         Me.Label9.Size = New System.Drawing.Size(21, 13)
         Me.Label9.TabIndex = 1
-        Me.Label9.Text = ResourceLookup.chy(643540280)
+        Me.Label9.Text = StringTable2.chy(643540280)
         '
         'Label23
         '
@@ -862,7 +862,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label23.Name = "Label23"
         Me.Label23.Size = New System.Drawing.Size(15, 13)
         Me.Label23.TabIndex = 12
-        Me.Label23.Text = ResourceLookup.chy(643549720)
+        Me.Label23.Text = StringTable2.chy(643549720)
         Me.Label23.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TrackBar4
@@ -884,7 +884,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label305.Name = "Label305"
         Me.Label305.Size = New System.Drawing.Size(39, 13)
         Me.Label305.TabIndex = 14
-        Me.Label305.Text = ResourceLookup.chy(643544539)
+        Me.Label305.Text = StringTable2.chy(643544539)
         Me.Label305.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'CheckBox3
@@ -902,7 +902,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label205.Name = "Label205"
         Me.Label205.Size = New System.Drawing.Size(28, 13)
         Me.Label205.TabIndex = 13
-        Me.Label205.Text = ResourceLookup.chy(643544340)
+        Me.Label205.Text = StringTable2.chy(643544340)
         Me.Label205.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label17
@@ -921,7 +921,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label3.Name = "Label3"
         Me.Label3.Size = New System.Drawing.Size(23, 13)
         Me.Label3.TabIndex = 1
-        Me.Label3.Text = ResourceLookup.chy(643540274)
+        Me.Label3.Text = StringTable2.chy(643540274)
         '
         'Label18
         '
@@ -930,7 +930,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label18.Name = "Label18"
         Me.Label18.Size = New System.Drawing.Size(15, 13)
         Me.Label18.TabIndex = 12
-        Me.Label18.Text = ResourceLookup.chy(643549720)
+        Me.Label18.Text = StringTable2.chy(643549720)
         Me.Label18.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TrackBar3
@@ -952,7 +952,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label304.Name = "Label304"
         Me.Label304.Size = New System.Drawing.Size(39, 13)
         Me.Label304.TabIndex = 14
-        Me.Label304.Text = ResourceLookup.chy(643544539)
+        Me.Label304.Text = StringTable2.chy(643544539)
         Me.Label304.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'CheckBox2
@@ -970,7 +970,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label204.Name = "Label204"
         Me.Label204.Size = New System.Drawing.Size(28, 13)
         Me.Label204.TabIndex = 13
-        Me.Label204.Text = ResourceLookup.chy(643544340)
+        Me.Label204.Text = StringTable2.chy(643544340)
         Me.Label204.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label10
@@ -989,7 +989,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label8.Name = "Label8"
         Me.Label8.Size = New System.Drawing.Size(28, 13)
         Me.Label8.TabIndex = 1
-        Me.Label8.Text = ResourceLookup.chy(643540260)
+        Me.Label8.Text = StringTable2.chy(643540260)
         '
         'Label11
         '
@@ -998,7 +998,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label11.Name = "Label11"
         Me.Label11.Size = New System.Drawing.Size(15, 13)
         Me.Label11.TabIndex = 12
-        Me.Label11.Text = ResourceLookup.chy(643549720)
+        Me.Label11.Text = StringTable2.chy(643549720)
         Me.Label11.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TrackBar2
@@ -1020,7 +1020,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label303.Name = "Label303"
         Me.Label303.Size = New System.Drawing.Size(39, 13)
         Me.Label303.TabIndex = 14
-        Me.Label303.Text = ResourceLookup.chy(643544539)
+        Me.Label303.Text = StringTable2.chy(643544539)
         Me.Label303.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Label201
@@ -1029,7 +1029,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label201.Name = "Label201"
         Me.Label201.Size = New System.Drawing.Size(28, 13)
         Me.Label201.TabIndex = 13
-        Me.Label201.Text = ResourceLookup.chy(643544340)
+        Me.Label201.Text = StringTable2.chy(643544340)
         Me.Label201.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label203
@@ -1038,7 +1038,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label203.Name = "Label203"
         Me.Label203.Size = New System.Drawing.Size(28, 13)
         Me.Label203.TabIndex = 13
-        Me.Label203.Text = ResourceLookup.chy(643544340)
+        Me.Label203.Text = StringTable2.chy(643544340)
         Me.Label203.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label4
@@ -1066,7 +1066,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label5.Name = "Label5"
         Me.Label5.Size = New System.Drawing.Size(15, 13)
         Me.Label5.TabIndex = 12
-        Me.Label5.Text = ResourceLookup.chy(643549720)
+        Me.Label5.Text = StringTable2.chy(643549720)
         Me.Label5.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label301
@@ -1075,7 +1075,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label301.Name = "Label301"
         Me.Label301.Size = New System.Drawing.Size(39, 13)
         Me.Label301.TabIndex = 14
-        Me.Label301.Text = ResourceLookup.chy(643544539)
+        Me.Label301.Text = StringTable2.chy(643544539)
         Me.Label301.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Label302
@@ -1084,7 +1084,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label302.Name = "Label302"
         Me.Label302.Size = New System.Drawing.Size(39, 13)
         Me.Label302.TabIndex = 14
-        Me.Label302.Text = ResourceLookup.chy(643544539)
+        Me.Label302.Text = StringTable2.chy(643544539)
         Me.Label302.TextAlign = System.Drawing.ContentAlignment.TopCenter
         '
         'Label13
@@ -1094,7 +1094,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label13.Name = "Label13"
         Me.Label13.Size = New System.Drawing.Size(15, 13)
         Me.Label13.TabIndex = 12
-        Me.Label13.Text = ResourceLookup.chy(643549720)
+        Me.Label13.Text = StringTable2.chy(643549720)
         Me.Label13.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'Label202
@@ -1103,7 +1103,7 @@ Partial Class FLastgangGeneratorWochen
         Me.Label202.Name = "Label202"
         Me.Label202.Size = New System.Drawing.Size(28, 13)
         Me.Label202.TabIndex = 13
-        Me.Label202.Text = ResourceLookup.chy(643544340)
+        Me.Label202.Text = StringTable2.chy(643544340)
         Me.Label202.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'TrackBar1

@@ -11,7 +11,7 @@ Partial Public Class FWaermeSynth
         If IsNumeric(SunBox.Text) Then
             ' CLng rounds a fraction to a whole number, so 1234.6 becomes 1235; a value outside
             ' the Long range throws instead.
-            SunBox.Text = Format(CLng(SunBox.Text), ResourceLookup.chy(643530951))
+            SunBox.Text = Format(CLng(SunBox.Text), StringTable2.chy(643530951))
             ' Replacing Text puts the caret at the start; moving it to the end lets typing
             ' continue where it was.
             SunBox.SelectionStart = Len(SunBox.Text)
@@ -28,7 +28,7 @@ Partial Public Class FWaermeSynth
     ''' </summary>
     Private Sub FormatSecondValue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AreaBox.TextChanged
         If IsNumeric(AreaBox.Text) Then
-            AreaBox.Text = Format(CLng(AreaBox.Text), ResourceLookup.chy(643530951))
+            AreaBox.Text = Format(CLng(AreaBox.Text), StringTable2.chy(643530951))
             AreaBox.SelectionStart = Len(AreaBox.Text)
             WinterLabel.Text = AreaBox.Text
         Else
@@ -38,7 +38,7 @@ Partial Public Class FWaermeSynth
 
     Private Sub FormatFirstValue(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SunBox.TextChanged
         If IsNumeric(SunBox.Text) Then
-            SunBox.Text = Format(CLng(SunBox.Text), ResourceLookup.chy(643530951))
+            SunBox.Text = Format(CLng(SunBox.Text), StringTable2.chy(643530951))
             SunBox.SelectionStart = Len(SunBox.Text)
             SunCircuitLabel.Text = SunBox.Text
         Else
@@ -138,7 +138,7 @@ Partial Public Class FWaermeSynth
         GetContentPanel.Enabled = (GetModeRadioButton.Checked = True)
         ' Manual mode replaces the mirrored value with fixed text from the resource table.
         If GetManualRadioButton.Checked Then
-            SunCircuitLabel.Text = ResourceLookup.chy(643547201)
+            SunCircuitLabel.Text = StringTable2.chy(643547201)
         End If
     End Sub
 

@@ -601,7 +601,7 @@ Partial Class FWaermeSynth
         Me.GetNoteLabel2.Name = "GetNoteLabel2"
         Me.GetNoteLabel2.Size = New System.Drawing.Size(107, 13)
         Me.GetNoteLabel2.TabIndex = 25
-        Me.GetNoteLabel2.Text = ResourceLookup.chy(643546740)
+        Me.GetNoteLabel2.Text = StringTable2.chy(643546740)
         Me.GetNoteLabel2.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
         'GetStatusOneLabel
@@ -643,7 +643,7 @@ Partial Class FWaermeSynth
         Me.GetOutputGroup.Size = New System.Drawing.Size(588, 58)
         Me.GetOutputGroup.TabIndex = 72
         Me.GetOutputGroup.TabStop = False
-        Me.GetOutputGroup.Text = ResourceLookup.chy(643529596)
+        Me.GetOutputGroup.Text = StringTable2.chy(643529596)
         '
         'GetAutoRadio
         '
@@ -653,7 +653,7 @@ Partial Class FWaermeSynth
         Me.GetAutoRadio.Size = New System.Drawing.Size(173, 17)
         Me.GetAutoRadio.TabIndex = 16
         Me.GetAutoRadio.TabStop = True
-        Me.GetAutoRadio.Text = ResourceLookup.chy(643531168)
+        Me.GetAutoRadio.Text = StringTable2.chy(643531168)
         Me.GetAutoRadio.UseVisualStyleBackColor = True
         '
         'ManualRadio
@@ -663,7 +663,7 @@ Partial Class FWaermeSynth
         Me.ManualRadio.Size = New System.Drawing.Size(148, 17)
         Me.ManualRadio.TabIndex = 15
         Me.ManualRadio.TabStop = True
-        Me.ManualRadio.Text = ResourceLookup.chy(643530879)
+        Me.ManualRadio.Text = StringTable2.chy(643530879)
         Me.ManualRadio.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.ManualRadio.UseVisualStyleBackColor = True
         '
@@ -684,7 +684,7 @@ Partial Class FWaermeSynth
         Me.GetOutputLabel.Name = "GetOutputLabel"
         Me.GetOutputLabel.Size = New System.Drawing.Size(27, 13)
         Me.GetOutputLabel.TabIndex = 13
-        Me.GetOutputLabel.Text = ResourceLookup.chy(643530847)
+        Me.GetOutputLabel.Text = StringTable2.chy(643530847)
         '
         'ResultGroup
         '
@@ -700,7 +700,7 @@ Partial Class FWaermeSynth
         Me.ResultGroup.Size = New System.Drawing.Size(675, 307)
         Me.ResultGroup.TabIndex = 73
         Me.ResultGroup.TabStop = False
-        Me.ResultGroup.Text = ResourceLookup.chy(643529552)
+        Me.ResultGroup.Text = StringTable2.chy(643529552)
         '
         'GetQuantityGroup
         '
@@ -842,7 +842,7 @@ Partial Class FWaermeSynth
         Me.ValueUnitLabel.Name = "ValueUnitLabel"
         Me.ValueUnitLabel.Size = New System.Drawing.Size(15, 13)
         Me.ValueUnitLabel.TabIndex = 148
-        Me.ValueUnitLabel.Text = ResourceLookup.chy(643529644)
+        Me.ValueUnitLabel.Text = StringTable2.chy(643529644)
         '
         'NoteLabel
         '

@@ -13,7 +13,7 @@ Public Class FWarmwasser_Details
     End Sub
     Private Sub TrackBar1_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TrackBar1.ValueChanged
         ' Follows every value change, scrolled or set in code.
-        Me.ValueTooltip.SetToolTip(Me.TrackBar1, CStr(Me.TrackBar1.Value) & ResourceLookup.chy(643529929))
-        Me.ValueLabel.Text = (Format(Me.TrackBar1.Value, ResourceLookup.chy(643529923)))
+        Me.ValueTooltip.SetToolTip(Me.TrackBar1, CStr(Me.TrackBar1.Value) & StringTable2.chy(643529929))
+        Me.ValueLabel.Text = (Format(Me.TrackBar1.Value, StringTable2.chy(643529923)))
     End Sub
 End Class

@@ -80,8 +80,8 @@ Partial Friend Module InstallationReportWriter
         End With
         ' Font style 1 is bold. The name comes only from einzelmodule(0), so the selected
         ' installation needs at least one entry or this index throws.
-        document.Add(New Paragraph(dr.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
-        document.Add(New Paragraph(dr.chy(643529776)))
+        document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
         ' Indexes are 1-based. CByte(chartIndex) throws an OverflowException once the list holds
         ' more than 255 items.
@@ -96,14 +96,14 @@ Partial Friend Module InstallationReportWriter
                     .Width = 2400
                     .Height = 800
                     .AntiAliasing = AntiAliasingStyles.Graphics
-                    .Titles.Item(0).Font = New System.Drawing.Font(dr.chy(643600894), 48, System.Drawing.FontStyle.Regular)
-                    .Series.Item(0).Font = New System.Drawing.Font(dr.chy(643600894), 24, System.Drawing.FontStyle.Bold)
-                    .ChartAreas.Item(0).AxisX.TitleFont = New System.Drawing.Font(dr.chy(643600894), 40, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisY.TitleFont = New System.Drawing.Font(dr.chy(643600894), 40, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisX.LabelStyle.Font = New System.Drawing.Font(dr.chy(643600894), 32, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisY.LabelStyle.Font = New System.Drawing.Font(dr.chy(643600894), 32, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisY.LabelStyle.Format = dr.chy(643530951)
-                    .Legends.Item(0).Font = New System.Drawing.Font(dr.chy(643600894), 32, System.Drawing.FontStyle.Regular)
+                    .Titles.Item(0).Font = New System.Drawing.Font(StringTable2.chy(643600894), 48, System.Drawing.FontStyle.Regular)
+                    .Series.Item(0).Font = New System.Drawing.Font(StringTable2.chy(643600894), 24, System.Drawing.FontStyle.Bold)
+                    .ChartAreas.Item(0).AxisX.TitleFont = New System.Drawing.Font(StringTable2.chy(643600894), 40, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisY.TitleFont = New System.Drawing.Font(StringTable2.chy(643600894), 40, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisX.LabelStyle.Font = New System.Drawing.Font(StringTable2.chy(643600894), 32, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisY.LabelStyle.Font = New System.Drawing.Font(StringTable2.chy(643600894), 32, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisY.LabelStyle.Format = StringTable2.chy(643530951)
+                    .Legends.Item(0).Font = New System.Drawing.Font(StringTable2.chy(643600894), 32, System.Drawing.FontStyle.Regular)
 
                     For pointIndex As Integer = 0 To .Series.Item(0).Points.Count - 1
 
@@ -183,14 +183,14 @@ Partial Friend Module InstallationReportWriter
                     .NewlineShowText(FooterRightText)
                     .EndText()
                 End With
-                document.Add(New Paragraph(dr.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
-                document.Add(New Paragraph(dr.chy(643529776)))
+                document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+                document.Add(New Paragraph(StringTable2.chy(643529776)))
                 document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
             End If
         Next
         ' Runs when the last page received no chart, including an empty list or a run where every
         ' build failed.
-        If pageHasContent = False Then document.Add(New Paragraph(dr.chy(643529776)))
+        If pageHasContent = False Then document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Close()
         ' Runs after Close, when the PDF has been fully written.
         BackupReportFile()
@@ -256,8 +256,8 @@ Partial Friend Module InstallationReportWriter
             .NewlineShowText(FooterRightText)
             .EndText()
         End With
-        document.Add(New Paragraph(dr.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
-        document.Add(New Paragraph(dr.chy(643529776)))
+        document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
         ' The loop bound and the chart source both come from this second list, and it is passed to
         ' the builder as well.
@@ -267,14 +267,14 @@ Partial Friend Module InstallationReportWriter
                     .Width = 2400
                     .Height = 800
                     .AntiAliasing = AntiAliasingStyles.Graphics
-                    .Titles.Item(0).Font = New System.Drawing.Font(dr.chy(643600894), 48, System.Drawing.FontStyle.Regular)
-                    .Series.Item(0).Font = New System.Drawing.Font(dr.chy(643600894), 24, System.Drawing.FontStyle.Bold)
-                    .ChartAreas.Item(0).AxisX.TitleFont = New System.Drawing.Font(dr.chy(643600894), 40, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisY.TitleFont = New System.Drawing.Font(dr.chy(643600894), 40, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisX.LabelStyle.Font = New System.Drawing.Font(dr.chy(643600894), 32, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisY.LabelStyle.Font = New System.Drawing.Font(dr.chy(643600894), 32, System.Drawing.FontStyle.Regular)
-                    .ChartAreas.Item(0).AxisY.LabelStyle.Format = dr.chy(643530951)
-                    .Legends.Item(0).Font = New System.Drawing.Font(dr.chy(643600894), 32, System.Drawing.FontStyle.Regular)
+                    .Titles.Item(0).Font = New System.Drawing.Font(StringTable2.chy(643600894), 48, System.Drawing.FontStyle.Regular)
+                    .Series.Item(0).Font = New System.Drawing.Font(StringTable2.chy(643600894), 24, System.Drawing.FontStyle.Bold)
+                    .ChartAreas.Item(0).AxisX.TitleFont = New System.Drawing.Font(StringTable2.chy(643600894), 40, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisY.TitleFont = New System.Drawing.Font(StringTable2.chy(643600894), 40, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisX.LabelStyle.Font = New System.Drawing.Font(StringTable2.chy(643600894), 32, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisY.LabelStyle.Font = New System.Drawing.Font(StringTable2.chy(643600894), 32, System.Drawing.FontStyle.Regular)
+                    .ChartAreas.Item(0).AxisY.LabelStyle.Format = StringTable2.chy(643530951)
+                    .Legends.Item(0).Font = New System.Drawing.Font(StringTable2.chy(643600894), 32, System.Drawing.FontStyle.Regular)
 
                     For pointIndex As Integer = 0 To .Series.Item(0).Points.Count - 1
 
@@ -338,12 +338,12 @@ Partial Friend Module InstallationReportWriter
                     .NewlineShowText(FooterRightText)
                     .EndText()
                 End With
-                document.Add(New Paragraph(dr.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
-                document.Add(New Paragraph(dr.chy(643529776)))
+                document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+                document.Add(New Paragraph(StringTable2.chy(643529776)))
                 document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
             End If
         Next
-        If pageHasContent = False Then document.Add(New Paragraph(dr.chy(643529776)))
+        If pageHasContent = False Then document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Close()
         BackupReportFile()
     End Sub
@@ -386,35 +386,35 @@ Partial Friend Module InstallationReportWriter
         ' Only einzelmodule(0) is read, here and in the rows below. The installation must have at
         ' least one entry.
         document.Add(New Paragraph(StringTable2.chy(643600859) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(RegularFont, 30, 1, BaseColor.LightGray)))
-        document.Add(New Paragraph(dr.chy(643529776)))
+        document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringResources.MessageTable078(FormTextLoader.StepCounter), New Font(RegularFont, 16, 0, BaseColor.BLACK)))
         ' The array bounds are 0 to 17 and 0 to 1. Row 0 and column 0 are never read, because the
         ' loops below start at 1.
         cells = New String(17, 1) {}
         cells(1, 1) = StringResources.MessageTable079(FormTextLoader.StepCounter)
-        cells(2, 1) = (dr.chy(643529776))
-        cells(3, 1) = (dr.chy(643529776))
+        cells(2, 1) = (StringTable2.chy(643529776))
+        cells(3, 1) = (StringTable2.chy(643529776))
         With WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount)
             cells(4, 1) = (String.Empty)
-            cells(5, 1) = (StringTable.TextTable092(StringTable.TableVersion) & dr.chy(643507085) & .einzelmodule(0).hersteller.name)
-            cells(6, 1) = (dr.chy(643529776))
-            cells(7, 1) = (StringResources.MessageTable080(FormTextLoader.StepCounter) & dr.chy(643507085) & .einzelmodule(0).name)
-            cells(8, 1) = (dr.chy(643529776))
-            cells(9, 1) = (StringResources.MessageTable081(FormTextLoader.StepCounter) & dr.chy(643507085) & WindowsApplication1.MWP_Anlagen.PartTypes(.einzelmodule(0).art).name(StringTable.TableVersion))
-            cells(10, 1) = (dr.chy(643529776))
+            cells(5, 1) = (StringTable.TextTable092(StringTable.TableVersion) & StringTable2.chy(643507085) & .einzelmodule(0).hersteller.name)
+            cells(6, 1) = (StringTable2.chy(643529776))
+            cells(7, 1) = (StringResources.MessageTable080(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & .einzelmodule(0).name)
+            cells(8, 1) = (StringTable2.chy(643529776))
+            cells(9, 1) = (StringResources.MessageTable081(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & WindowsApplication1.MWP_Anlagen.PartTypes(.einzelmodule(0).art).name(StringTable.TableVersion))
+            cells(10, 1) = (StringTable2.chy(643529776))
             ' The cooling value and EER share one row. The heating value and COP share row 13 in
             ' the same way.
-            cells(11, 1) = (StringResources.MessageTable082(FormTextLoader.StepCounter) & dr.chy(643507085) & Format(.einzelmodule(0).coleistung, dr.chy(643497179)) & dr.chy(643507841) & Format(.einzelmodule(0).eer, dr.chy(643506936)))
-            cells(12, 1) = (dr.chy(643529776))
-            cells(13, 1) = (StringResources.MessageTable083(FormTextLoader.StepCounter) & dr.chy(643507085) & Format(.einzelmodule(0).thleistung, dr.chy(643497179)) & dr.chy(643507841) & Format(.einzelmodule(0).cop, dr.chy(643506936)))
-            cells(14, 1) = (dr.chy(643529776))
-            cells(15, 1) = (dr.chy(643529776))
-            cells(14, 1) = (dr.chy(643529776))
+            cells(11, 1) = (StringResources.MessageTable082(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & Format(.einzelmodule(0).coleistung, StringTable2.chy(643497179)) & StringTable2.chy(643507841) & Format(.einzelmodule(0).eer, StringTable2.chy(643506936)))
+            cells(12, 1) = (StringTable2.chy(643529776))
+            cells(13, 1) = (StringResources.MessageTable083(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & Format(.einzelmodule(0).thleistung, StringTable2.chy(643497179)) & StringTable2.chy(643507841) & Format(.einzelmodule(0).cop, StringTable2.chy(643506936)))
+            cells(14, 1) = (StringTable2.chy(643529776))
+            cells(15, 1) = (StringTable2.chy(643529776))
+            cells(14, 1) = (StringTable2.chy(643529776))
             cells(15, 1) = (StringResources.MessageTable084(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & FormDataStore.State.DatabaseName & StringTable2.chy(643529776) & FormDataStore.State.DatabasePath)
             cells(16, 1) = (String.Empty)
             ' CStr of a date at midnight leaves out the time, so only the date shows, in the
             ' current culture's format.
-            cells(17, 1) = (StringResources.MessageTable085(FormTextLoader.StepCounter) & dr.chy(643507085) & CStr(Now.Date))
+            cells(17, 1) = (StringResources.MessageTable085(FormTextLoader.StepCounter) & StringTable2.chy(643507085) & CStr(Now.Date))
         End With
         ' A single-column table at 100 percent spans the full width between the page margins.
         table = New PdfPTable(1)

@@ -84,9 +84,9 @@ Module MSenken
                 row.Cells(1).Value = .bezeichnung
                 row.Cells(2).Value = DatabaseLoader.Profiles(.branche)._labels(FormTextLoader.StepCounter)
                 row.Cells(3).Value = DemandCalculator.BuildingTypes(.gebaeudeart).Codes(FormTextLoader.StepCounter)
-                row.Cells(4).Value = Format(.heizungbedarf, ResourceLookup.chy(643600873))
-                row.Cells(5).Value = Format(.WaterDemand, ResourceLookup.chy(643600873))
-                row.Cells(6).Value = Format(.kaeltebedarf, ResourceLookup.chy(643600873))
+                row.Cells(4).Value = Format(.heizungbedarf, StringTable2.chy(643600873))
+                row.Cells(5).Value = Format(.WaterDemand, StringTable2.chy(643600873))
+                row.Cells(6).Value = Format(.kaeltebedarf, StringTable2.chy(643600873))
                 ApplicationHost.GetForms().Hauptform().dataGridView4().Rows.Add(row)
 
             End With
@@ -152,7 +152,7 @@ Module MSenken
             ' Fields not set here keep whatever CurrentProfile held from the previous dialog.
             With CurrentProfile
                 ' The default name carries the next position; with 2 stored profiles it ends in 3.
-                .bezeichnung = StringTable.TextTable423(StringTable.TableVersion) + ResourceLookup.chy(643529776) & (MLastgangimport._loadIndex + 1)
+                .bezeichnung = StringTable.TextTable423(StringTable.TableVersion) + StringTable2.chy(643529776) & (MLastgangimport._loadIndex + 1)
                 .branche = 1
                 .gebaeudeart = 1
                 .wwbewohner_auto = True
@@ -232,11 +232,11 @@ Module MSenken
                 ' to items 0 to 4.
                 If .Items.Count = 0 Then
                     .Enabled = False
-                    .Items.Add(ResourceLookup.chy(643609207))
-                    .Items.Add(ResourceLookup.chy(643609176))
-                    .Items.Add(ResourceLookup.chy(643797799))
-                    .Items.Add(ResourceLookup.chy(643609158))
-                    .Items.Add(ResourceLookup.chy(643609142))
+                    .Items.Add(StringTable2.chy(643609207))
+                    .Items.Add(StringTable2.chy(643609176))
+                    .Items.Add(StringTable2.chy(643797799))
+                    .Items.Add(StringTable2.chy(643609158))
+                    .Items.Add(StringTable2.chy(643609142))
                     .Enabled = True
                 End If
                 .SelectedIndex = CurrentProfile.standort_lage - 1
@@ -245,11 +245,11 @@ Module MSenken
             With .GetCodeComboBox()
                 If .Items.Count = 0 Then
                     .Enabled = False
-                    .Items.Add(ResourceLookup.chy(643609117))
-                    .Items.Add(ResourceLookup.chy(643609099))
-                    .Items.Add(ResourceLookup.chy(643797799))
-                    .Items.Add(ResourceLookup.chy(643609338))
-                    .Items.Add(ResourceLookup.chy(643609321))
+                    .Items.Add(StringTable2.chy(643609117))
+                    .Items.Add(StringTable2.chy(643609099))
+                    .Items.Add(StringTable2.chy(643797799))
+                    .Items.Add(StringTable2.chy(643609338))
+                    .Items.Add(StringTable2.chy(643609321))
                     .Enabled = True
                 End If
                 ' ww_zapfprofil 0 gives SelectedIndex -1, which leaves no item selected.
@@ -260,16 +260,16 @@ Module MSenken
             .GetThirdCheckBox().Checked = CurrentProfile.zirkulation
             .GetSecondCheckBox().Checked = CurrentProfile.zirkulation_auto
 
-            .TemperatureBox().Text = Format(CurrentProfile.HotWaterOccupants, ResourceLookup.chy(643499731))
+            .TemperatureBox().Text = Format(CurrentProfile.HotWaterOccupants, StringTable2.chy(643499731))
             .CoolingCheck().Checked = CurrentProfile.wwbewohner_auto
 
-            .DensityBox().Text = Format(CurrentProfile.wohnflaeche, ResourceLookup.chy(643499731))
-            .ResultBox().Text = Format(CurrentProfile.RoomHeight, ResourceLookup.chy(643499731))
+            .DensityBox().Text = Format(CurrentProfile.wohnflaeche, StringTable2.chy(643499731))
+            .ResultBox().Text = Format(CurrentProfile.RoomHeight, StringTable2.chy(643499731))
             .HeatingCheck().Checked = CurrentProfile.raumhoehe_auto
 
-            .WattBox().Text = Format(CurrentProfile.heizungbedarf, ResourceLookup.chy(643530951))
-            .AreaBox().Text = Format(CurrentProfile.WaterDemand, ResourceLookup.chy(643530951))
-            .SunBox().Text = Format(CurrentProfile.kaeltebedarf, ResourceLookup.chy(643530951))
+            .WattBox().Text = Format(CurrentProfile.heizungbedarf, StringTable2.chy(643530951))
+            .AreaBox().Text = Format(CurrentProfile.WaterDemand, StringTable2.chy(643530951))
+            .SunBox().Text = Format(CurrentProfile.kaeltebedarf, StringTable2.chy(643530951))
 
             Select Case CurrentProfile.heizungbedarf_auto
                 Case True
@@ -489,7 +489,7 @@ Module MSenken
 
                     Else
 
-                        .WinterLabel().Text = Format(CalcHeatingEnergy(CurrentProfile.gebaeudeart, CurrentProfile.wohnflaeche, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.ww_zapfprofil, CurrentProfile.zirkulation, CurrentProfile.ww_detail_ww_temp), ResourceLookup.chy(643530951))
+                        .WinterLabel().Text = Format(CalcHeatingEnergy(CurrentProfile.gebaeudeart, CurrentProfile.wohnflaeche, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.ww_zapfprofil, CurrentProfile.zirkulation, CurrentProfile.ww_detail_ww_temp), StringTable2.chy(643530951))
 
                     End If
 
@@ -527,7 +527,7 @@ Module MSenken
 
                     CurrentProfile.HotWaterOccupants = .TemperatureBox().Text
 
-                    .SunCircuitLabel().Text = Format(CalcAnnualHeatDemand(CurrentProfile.gebaeudeart, CurrentProfile.wohnflaeche, CurrentProfile.RoomHeight, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.kaelte_detail_kaelte_temp, CurrentProfile.wetterstation, CurrentProfile.standortplz), ResourceLookup.chy(643530951))
+                    .SunCircuitLabel().Text = Format(CalcAnnualHeatDemand(CurrentProfile.gebaeudeart, CurrentProfile.wohnflaeche, CurrentProfile.RoomHeight, CInt(CurrentProfile.HotWaterOccupants), CurrentProfile.kaelte_detail_kaelte_temp, CurrentProfile.wetterstation, CurrentProfile.standortplz), StringTable2.chy(643530951))
 
                 Else
 
@@ -786,42 +786,42 @@ Module MSenken
 
                 ' The area and room-height messages drop the last character of their label; the
                 ' later messages use the label unchanged.
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.NoteLabel().Text, Len(.NoteLabel().Text) - 1) + ResourceLookup.chy(643609265)
+                ValidateInput = StringTable2.chy(643609307) + Left(.NoteLabel().Text, Len(.NoteLabel().Text) - 1) + StringTable2.chy(643609265)
                 Exit Function
 
             End If
 
             If .HeatingCheck().Checked = False And IsNumeric(.ResultBox().Text) = False Then
 
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.ValueLabel().Text, Len(.ValueLabel().Text) - 1) + ResourceLookup.chy(643609265)
+                ValidateInput = StringTable2.chy(643609307) + Left(.ValueLabel().Text, Len(.ValueLabel().Text) - 1) + StringTable2.chy(643609265)
                 Exit Function
 
             End If
 
             If .CoolingCheck().Checked = False And IsNumeric(.TemperatureBox().Text) = False Then
 
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.GetNoteLabel().Text, Len(.GetNoteLabel().Text)) + ResourceLookup.chy(643609265)
+                ValidateInput = StringTable2.chy(643609307) + Left(.GetNoteLabel().Text, Len(.GetNoteLabel().Text)) + StringTable2.chy(643609265)
                 Exit Function
 
             End If
 
             If .ShadeRadio().Checked = True And IsNumeric(.WattBox().Text) = False Then
 
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.ConstructionGroup().Text, Len(.ConstructionGroup().Text)) + ResourceLookup.chy(643609265)
+                ValidateInput = StringTable2.chy(643609307) + Left(.ConstructionGroup().Text, Len(.ConstructionGroup().Text)) + StringTable2.chy(643609265)
                 Exit Function
 
             End If
 
             If .WinterRadio().Checked = True And IsNumeric(.AreaBox().Text) = False Then
 
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.ClimateGroup().Text, Len(.ClimateGroup().Text)) + ResourceLookup.chy(643609265)
+                ValidateInput = StringTable2.chy(643609307) + Left(.ClimateGroup().Text, Len(.ClimateGroup().Text)) + StringTable2.chy(643609265)
                 Exit Function
 
             End If
 
             If .GetModeRadioButton().Checked = True And IsNumeric(.SunBox().Text) = False Then
 
-                ValidateInput = ResourceLookup.chy(643609307) + Left(.SunGroup().Text, Len(.SunGroup().Text)) + ResourceLookup.chy(643609265)
+                ValidateInput = StringTable2.chy(643609307) + Left(.SunGroup().Text, Len(.SunGroup().Text)) + StringTable2.chy(643609265)
                 Exit Function
 
             End If
@@ -932,17 +932,17 @@ Module MSenken
 
             Case 0
 
-                summaryText = ResourceLookup.chy(643609258)
+                summaryText = StringTable2.chy(643609258)
                 ApplicationHost.GetForms().Hauptform().InfoLinkLabel().Text = summaryText
 
             Case Else
 
                 With MLastgangimport._loadProfiles(index)
 
-                    summaryText = summaryText + .bezeichnung + ResourceLookup.chy(643609951) + .standortplz + ResourceLookup.chy(643529776) + GetCityByPostalCode(.standortplz)
-                    summaryText += ResourceLookup.chy(643533007)
+                    summaryText = summaryText + .bezeichnung + StringTable2.chy(643609951) + .standortplz + StringTable2.chy(643529776) + GetCityByPostalCode(.standortplz)
+                    summaryText += StringTable2.chy(643533007)
                     summaryText += StringTable.TextTable424(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + DatabaseLoader.Profiles(.branche)._labels(FormTextLoader.StepCounter)
-                    summaryText += ResourceLookup.chy(643553676)
+                    summaryText += StringTable2.chy(643553676)
 
                     Select Case .IsNewBuilding
 
@@ -956,45 +956,45 @@ Module MSenken
 
                     End Select
 
-                    summaryText += ResourceLookup.chy(643553676)
-                    summaryText += ResourceLookup.chy(643609920) + Format(.wohnflaeche, ResourceLookup.chy(643490148)) + ResourceLookup.chy(643609892)
-                    summaryText += ResourceLookup.chy(643553676)
-                    summaryText += ResourceLookup.chy(643609886) + Format(.HotWaterOccupants, ResourceLookup.chy(643490148))
+                    summaryText += StringTable2.chy(643553676)
+                    summaryText += StringTable2.chy(643609920) + Format(.wohnflaeche, StringTable2.chy(643490148)) + StringTable2.chy(643609892)
+                    summaryText += StringTable2.chy(643553676)
+                    summaryText += StringTable2.chy(643609886) + Format(.HotWaterOccupants, StringTable2.chy(643490148))
 
                     ' The same suffix follows each value that was computed automatically.
                     If .wwbewohner_auto = True Then
 
-                        summaryText += ResourceLookup.chy(643609862)
+                        summaryText += StringTable2.chy(643609862)
 
                     End If
 
-                    summaryText += ResourceLookup.chy(643553676)
-                    summaryText += StringTable.TextTable426(FormTextLoader.StepCounter) + ResourceLookup.chy(643507085) + Format(.heizungbedarf, ResourceLookup.chy(643600873))
+                    summaryText += StringTable2.chy(643553676)
+                    summaryText += StringTable.TextTable426(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + Format(.heizungbedarf, StringTable2.chy(643600873))
 
                     If .heizungbedarf_auto = True Then
 
-                        summaryText += ResourceLookup.chy(643609862)
+                        summaryText += StringTable2.chy(643609862)
 
                     End If
 
-                    summaryText += ResourceLookup.chy(643553676)
+                    summaryText += StringTable2.chy(643553676)
 
-                    summaryText += StringTable.TextTable427(FormTextLoader.StepCounter) + ResourceLookup.chy(643507085) + Format(.WaterDemand, ResourceLookup.chy(643600873))
+                    summaryText += StringTable.TextTable427(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + Format(.WaterDemand, StringTable2.chy(643600873))
 
                     If .wwbedarf_auto = True Then
 
-                        summaryText += ResourceLookup.chy(643609862)
+                        summaryText += StringTable2.chy(643609862)
 
                     End If
 
-                    summaryText += ResourceLookup.chy(643553676)
+                    summaryText += StringTable2.chy(643553676)
 
-                    summaryText += StringTable.TextTable397(FormTextLoader.StepCounter) + ResourceLookup.chy(643507085) + Format(.kaeltebedarf, ResourceLookup.chy(643600873))
+                    summaryText += StringTable.TextTable397(FormTextLoader.StepCounter) + StringTable2.chy(643507085) + Format(.kaeltebedarf, StringTable2.chy(643600873))
 
                     ' For cooling, only choice 1 counts as automatic.
                     If .kaeltebedarf_auswahl = 1 Then
 
-                        summaryText += ResourceLookup.chy(643609862)
+                        summaryText += StringTable2.chy(643609862)
 
                     End If
 
@@ -1104,7 +1104,7 @@ Module MSenken
 
                 For position = 1 To rowCount
 
-                    .Items.Add(Format(MWaerme.HeatingSumEntries(position).wert, ResourceLookup.chy(643488106)))
+                    .Items.Add(Format(MWaerme.HeatingSumEntries(position).wert, StringTable2.chy(643488106)))
                     .Items(position - 1).SubItems.Add(MWaerme.HeatingSumEntries(position).datum)
                     .Items(position - 1).SubItems.Add(MWaerme.HeatingSumEntries(position).zeit(StringTable.TableVersion))
 
@@ -1141,7 +1141,7 @@ Module MSenken
 
                 For position = 1 To rowCount
 
-                    .Items.Add(Format(MWaerme.HotWaterEntries(position).wert, ResourceLookup.chy(643488106)))
+                    .Items.Add(Format(MWaerme.HotWaterEntries(position).wert, StringTable2.chy(643488106)))
                     .Items(position - 1).SubItems.Add(MWaerme.HotWaterEntries(position).datum)
                     .Items(position - 1).SubItems.Add(MWaerme.HotWaterEntries(position).zeit(StringTable.TableVersion))
 
@@ -1177,7 +1177,7 @@ Module MSenken
 
                 For position = 1 To rowCount
 
-                    .Items.Add(Format(MWaerme.CoolingEntries(position).wert, ResourceLookup.chy(643488106)))
+                    .Items.Add(Format(MWaerme.CoolingEntries(position).wert, StringTable2.chy(643488106)))
                     .Items(position - 1).SubItems.Add(MWaerme.CoolingEntries(position).datum)
                     .Items(position - 1).SubItems.Add(MWaerme.CoolingEntries(position).zeit(StringTable.TableVersion))
 
@@ -1225,7 +1225,7 @@ Module MSenken
 
             If sector > 4 Or DatabaseHelper.StageIndex > 1 Then
 
-                .GetNoteLabel().Text = ResourceLookup.chy(643610093)
+                .GetNoteLabel().Text = StringTable2.chy(643610093)
                 .MethodCombo().Items.Clear()
 
                 ' bpp is indexed by the language step; bpu is a single text per type.
@@ -1251,7 +1251,7 @@ Module MSenken
 
             Else
 
-                .GetNoteLabel().Text = ResourceLookup.chy(643610071)
+                .GetNoteLabel().Text = StringTable2.chy(643610071)
                 .MethodCombo().Items.Clear()
 
                 Select Case sector
@@ -1305,13 +1305,13 @@ Module MSenken
 
             If CurrentProfile.IsNewBuilding = False Then
 
-                .GetCancelButton().Text = ResourceLookup.chy(643610041)
-                .ChartGroup().Text = ResourceLookup.chy(643529337)
+                .GetCancelButton().Text = StringTable2.chy(643610041)
+                .ChartGroup().Text = StringTable2.chy(643529337)
 
             ElseIf CurrentProfile.IsNewBuilding = True Then
 
-                .GetCancelButton().Text = ResourceLookup.chy(643610026)
-                .ChartGroup().Text = ResourceLookup.chy(643610000)
+                .GetCancelButton().Text = StringTable2.chy(643610026)
+                .ChartGroup().Text = StringTable2.chy(643610000)
 
             End If
 
@@ -1376,7 +1376,7 @@ Module MSenken
             End Select
 
             ' Doubling apostrophes is the SQL escape for a quote inside a string literal.
-            command.CommandText = ResourceLookup.chy(643497061) + DatabaseHelper.ModeHints(DatabaseHelper.StageIndex) + ResourceLookup.chy(643472043) + Replace(postalCode, "'", "''") + ResourceLookup.chy(643501819)
+            command.CommandText = StringTable2.chy(643497061) + DatabaseHelper.ModeHints(DatabaseHelper.StageIndex) + StringTable2.chy(643472043) + Replace(postalCode, "'", "''") + StringTable2.chy(643501819)
 
             reader = command.ExecuteReader
 
@@ -1401,7 +1401,7 @@ Module MSenken
             End If
 
 
-            command.CommandText = ResourceLookup.chy(643472020) + DatabaseHelper.ModeHints(DatabaseHelper.StageIndex) + ResourceLookup.chy(643472043) + Replace(postalCode, "'", "''") + ResourceLookup.chy(643501819)
+            command.CommandText = StringTable2.chy(643472020) + DatabaseHelper.ModeHints(DatabaseHelper.StageIndex) + StringTable2.chy(643472043) + Replace(postalCode, "'", "''") + StringTable2.chy(643501819)
 
             reader = command.ExecuteReader
 
@@ -1489,7 +1489,7 @@ Module MSenken
                     command.Connection = labelConnection
             End Select
 
-            command.CommandText = ResourceLookup.chy(643609717) + DatabaseHelper.ModeHints(DatabaseHelper.StageIndex) + ResourceLookup.chy(643472043) + Replace(postalCode, "'", "''") + ResourceLookup.chy(643501819)
+            command.CommandText = StringTable2.chy(643609717) + DatabaseHelper.ModeHints(DatabaseHelper.StageIndex) + StringTable2.chy(643472043) + Replace(postalCode, "'", "''") + StringTable2.chy(643501819)
 
             reader = command.ExecuteReader
 

@@ -309,7 +309,7 @@ Module MWP_Anlagen
 
             connection.Open()
             command.Connection = connection
-            command.CommandText = ResourceLookup.chy(643497061) & DatabaseHelper.LevelNamesB(DatabaseHelper.StageIndex) & ResourceLookup.chy(643016781)
+            command.CommandText = StringTable2.chy(643497061) & DatabaseHelper.LevelNamesB(DatabaseHelper.StageIndex) & StringTable2.chy(643016781)
             Dim reader As SQLite.SQLiteDataReader = command.ExecuteReader
             Do While reader.Read
                 ' The last row read wins. The array below is sized from this count, so the second
@@ -325,7 +325,7 @@ Module MWP_Anlagen
                 Exit Sub
             End If
             command.Connection = connection
-            command.CommandText = ResourceLookup.chy(643497033) & DatabaseHelper.LevelNamesB(DatabaseHelper.StageIndex) & ResourceLookup.chy(643016781)
+            command.CommandText = StringTable2.chy(643497033) & DatabaseHelper.LevelNamesB(DatabaseHelper.StageIndex) & StringTable2.chy(643016781)
             reader.Close()
             reader = command.ExecuteReader
             Do While reader.Read
@@ -825,7 +825,7 @@ annicomm:
             ' negative. The negative value is cached but fails the > 0 test, so every later call
             ' recomputes it and shows the message again.
             If weightedSum < 0 Then
-                MsgBox(ResourceLookup.chy(643016735))
+                MsgBox(StringTable2.chy(643016735))
             End If
             Return weightedSum
         End If

@@ -17,25 +17,3 @@ Module StringTable2
     End Function
 
 End Module
-
-''' <summary>
-''' The same hidden strings under the name the designers and reports use.
-''' </summary>
-Module ResourceLookup
-
-    Public Function chy(ByVal key As Integer) As String
-        Return StringTable2.chy(key)
-    End Function
-
-End Module
-
-''' <summary>
-''' The same hidden strings under the name the installation report uses.
-''' </summary>
-Module dr
-
-    Public Function chy(ByVal key As Integer) As String
-        Return StringTable2.chy(key)
-    End Function
-
-End Module

@@ -49,7 +49,7 @@ Public Class LoadProfileGeneratorTests
     ' texts it lists (StringResources.ProfileOption1-7) are declared but filled nowhere, so
     ' ComboBox.Items.Add(Nothing) throws (WeekPlanHelpers.vb:183). Choosing the holiday and vacation
     ' day then stops in UpdatePriceLabel/UpdateDepositLabel, which read the day's kWh label while it
-    ' still holds its hidden initial text (ResourceLookup.chy(643544539)). After the amount is typed
+    ' still holds its hidden initial text (StringTable2.chy(643544539)). After the amount is typed
     ' the balance fills those labels, and OK (StorePlanFromForm) stores the plan and stops at the
     ' generator's list.
     <Fact>
