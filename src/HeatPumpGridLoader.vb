@@ -508,32 +508,6 @@ Module HeatPumpGridLoader
         End If
 
     End Sub
-    Public Sub ShowTemplateDialog()
-
-        With ApplicationHost.GetForms().BRIRARIX_Waermepumpe_Vorlage
-            .FirstDataGridView.Rows.Clear()
-            .FirstDataGridView.Rows.Add(0, ManufacturerList.Manufacturers(0).beruecksichtigt, StringTable2.chy(643016894), ManufacturerList.Manufacturers(0).anzahleintraegeaktuell)
-            For j = 1 To ManufacturerList.ManufacturerCount
-                If Not ManufacturerList.Manufacturers(j).leer Then
-                    .FirstDataGridView.Rows.Add(j, ManufacturerList.Manufacturers(j).beruecksichtigt, ManufacturerList.Manufacturers(j).name, ManufacturerList.Manufacturers(j).anzahleintraegeaktuell)
-                End If
-            Next j
-
-            .SecondDataGridView.Rows.Clear()
-            For j = 1 To MWP_Anlagen.HeatPumpCount
-                With MWP_Anlagen.HeatPumps(j)
-                    If .gewaehlt And .projektnummer = -1 Then
-                        ApplicationHost.GetForms().BRIRARIX_Waermepumpe_Vorlage.SecondDataGridView.Rows.Add(j, .einzelmodule(1).name, .einzelmodule(1).hersteller.name, .einzelmodule(1).thleistung, .einzelmodule(1).coleistung, .einzelmodule(1).cop, .einzelmodule(1).eer, .dbkosteninvest, .dbkostenwartung, .einzelmodule(1).modulierbarbis, .einzelmodule(1).macht_warmwasser, .einzelmodule(1).macht_ht)
-                    End If
-                End With    'HeatPumps(j)
-            Next j
-
-            If .ShowDialog() <> DialogResult.Cancel AndAlso .SecondDataGridView.SelectedRows.Count > 0 Then
-                AddPlantAsHeatPump(CInt(.SecondDataGridView.SelectedRows(0).Cells(0).Value), True, True)
-            End If
-        End With
-
-    End Sub
 #Disable Warning IDE1006 ' Benennungsstile
     Private Structure TextPair
 #Enable Warning IDE1006 ' Benennungsstile
