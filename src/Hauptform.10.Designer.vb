@@ -1184,14 +1184,14 @@ Partial Class Hauptform
         'TabWillkommen
         '
         Me.TabWillkommen.Controls.Add(Me.GroupBox1)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox2)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox3)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox4)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox5)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox6)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox7)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox8)
-        Me.TabWillkommen.Controls.Add(Me.GroupBox14)
+        Me.TabLastgangimport.Controls.Add(Me.GroupBox2)
+        Me.TabWirtschaftsdaten.Controls.Add(Me.GroupBox3)
+        Me.TabLastgangimport.Controls.Add(Me.GroupBox4)
+        Me.TabLastgangimport.Controls.Add(Me.GroupBox5)
+        Me.TabLastgangimport.Controls.Add(Me.GroupBox6)
+        Me.tabMeineBHKW.Controls.Add(Me.GroupBox7)
+        Me.TabBHKWAuswahl.Controls.Add(Me.GroupBox8)
+        Me.tabBHKWDaten.Controls.Add(Me.GroupBox14)
         Me.TabWillkommen.AutoScroll = True
         Me.TabWillkommen.Location = New System.Drawing.Point(4, 22)
         Me.TabWillkommen.Name = "TabWillkommen"
@@ -1297,7 +1297,7 @@ Partial Class Hauptform
         Me.GroupBox2.Controls.Add(Me.Label25)
         Me.GroupBox2.Controls.Add(Me.TextBox18)
         Me.GroupBox2.Controls.Add(Me.Label26)
-        Me.GroupBox2.Location = New System.Drawing.Point(558, 6)
+        Me.GroupBox2.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox2.Name = "GroupBox2"
         Me.GroupBox2.Size = New System.Drawing.Size(492, 176)
         Me.GroupBox2.TabIndex = 1
@@ -1457,7 +1457,7 @@ Partial Class Hauptform
         Me.GroupBox3.Controls.Add(Me.Label8)
         Me.GroupBox3.Controls.Add(Me.TextBox21)
         Me.GroupBox3.Controls.Add(Me.Chart1)
-        Me.GroupBox3.Location = New System.Drawing.Point(6, 188)
+        Me.GroupBox3.Location = New System.Drawing.Point(6, 6)
         Me.GroupBox3.Name = "GroupBox3"
         Me.GroupBox3.Size = New System.Drawing.Size(552, 417)
         Me.GroupBox3.TabIndex = 2
@@ -1527,7 +1527,7 @@ Partial Class Hauptform
         Me.GroupBox4.Controls.Add(Me.CheckBox1)
         Me.GroupBox4.Controls.Add(Me.Button6)
         Me.GroupBox4.Controls.Add(Me.Button7)
-        Me.GroupBox4.Location = New System.Drawing.Point(564, 188)
+        Me.GroupBox4.Location = New System.Drawing.Point(630, 6)
         Me.GroupBox4.Name = "GroupBox4"
         Me.GroupBox4.Size = New System.Drawing.Size(536, 329)
         Me.GroupBox4.TabIndex = 3
@@ -1649,7 +1649,7 @@ Partial Class Hauptform
         '
         'GroupBox5
         '
-        Me.GroupBox5.Location = New System.Drawing.Point(1106, 188)
+        Me.GroupBox5.Location = New System.Drawing.Point(6, 289)
         Me.GroupBox5.Name = "GroupBox5"
         Me.GroupBox5.Size = New System.Drawing.Size(120, 40)
         Me.GroupBox5.TabIndex = 4
@@ -1669,7 +1669,7 @@ Partial Class Hauptform
         Me.GroupBox6.Controls.Add(Me.PictureBox8)
         Me.GroupBox6.Controls.Add(Me.PictureBox10)
         Me.GroupBox6.Controls.Add(Me.PictureBox9)
-        Me.GroupBox6.Location = New System.Drawing.Point(6, 611)
+        Me.GroupBox6.Location = New System.Drawing.Point(6, 188)
         Me.GroupBox6.Name = "GroupBox6"
         Me.GroupBox6.Size = New System.Drawing.Size(552, 95)
         Me.GroupBox6.TabIndex = 5
@@ -1780,7 +1780,7 @@ Partial Class Hauptform
         Me.GroupBox7.Controls.Add(Me.PictureBox11)
         Me.GroupBox7.Controls.Add(Me.Button8)
         Me.GroupBox7.Controls.Add(Me.Button9)
-        Me.GroupBox7.Location = New System.Drawing.Point(564, 611)
+        Me.GroupBox7.Location = New System.Drawing.Point(630, 893)
         Me.GroupBox7.Name = "GroupBox7"
         Me.GroupBox7.Size = New System.Drawing.Size(236, 57)
         Me.GroupBox7.TabIndex = 6
@@ -1828,7 +1828,7 @@ Partial Class Hauptform
         Me.GroupBox8.Controls.Add(Me.Label47)
         Me.GroupBox8.Controls.Add(Me.Label46)
         Me.GroupBox8.Controls.Add(Me.RadioButton11)
-        Me.GroupBox8.Location = New System.Drawing.Point(6, 712)
+        Me.GroupBox8.Location = New System.Drawing.Point(630, 582)
         Me.GroupBox8.Name = "GroupBox8"
         Me.GroupBox8.Size = New System.Drawing.Size(566, 132)
         Me.GroupBox8.TabIndex = 7
@@ -1970,7 +1970,7 @@ Partial Class Hauptform
         Me.GroupBox14.Controls.Add(Me.Label52)
         Me.GroupBox14.Controls.Add(Me.Label53)
         Me.GroupBox14.Controls.Add(Me.TextBox29)
-        Me.GroupBox14.Location = New System.Drawing.Point(578, 712)
+        Me.GroupBox14.Location = New System.Drawing.Point(630, 734)
         Me.GroupBox14.Name = "GroupBox14"
         Me.GroupBox14.Size = New System.Drawing.Size(526, 103)
         Me.GroupBox14.TabIndex = 8
@@ -2062,14 +2062,14 @@ Partial Class Hauptform
         '
         'TabLastgangimport
         '
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox16)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox17)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox19)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox18)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox23)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox15)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox30)
-        Me.TabLastgangimport.Controls.Add(Me.GroupBox38)
+        Me.TabWirtschaftsdaten.Controls.Add(Me.GroupBox16)
+        Me.TabBHKWAuswahl.Controls.Add(Me.GroupBox17)
+        Me.TabBHKWAuswahl.Controls.Add(Me.GroupBox19)
+        Me.TabBHKWAuswahl.Controls.Add(Me.GroupBox18)
+        Me.TabBHKWAuswahl.Controls.Add(Me.GroupBox23)
+        Me.TabBHKWAuswahl.Controls.Add(Me.GroupBox15)
+        Me.tabMeineBHKW.Controls.Add(Me.GroupBox30)
+        Me.tabMeineBHKW.Controls.Add(Me.GroupBox38)
         Me.TabLastgangimport.AutoScroll = True
         Me.TabLastgangimport.Location = New System.Drawing.Point(4, 22)
         Me.TabLastgangimport.Name = "TabLastgangimport"
@@ -2092,7 +2092,7 @@ Partial Class Hauptform
         Me.GroupBox16.Controls.Add(Me.Label59)
         Me.GroupBox16.Controls.Add(Me.TextBox31)
         Me.GroupBox16.Controls.Add(Me.Panel3)
-        Me.GroupBox16.Location = New System.Drawing.Point(6, 6)
+        Me.GroupBox16.Location = New System.Drawing.Point(630, 6)
         Me.GroupBox16.Name = "GroupBox16"
         Me.GroupBox16.Size = New System.Drawing.Size(490, 118)
         Me.GroupBox16.TabIndex = 0
@@ -2197,7 +2197,7 @@ Partial Class Hauptform
         Me.GroupBox17.Controls.Add(Me.Label64)
         Me.GroupBox17.Controls.Add(Me.PictureBox13)
         Me.GroupBox17.Controls.Add(Me.PictureBox15)
-        Me.GroupBox17.Location = New System.Drawing.Point(502, 6)
+        Me.GroupBox17.Location = New System.Drawing.Point(630, 519)
         Me.GroupBox17.Name = "GroupBox17"
         Me.GroupBox17.Size = New System.Drawing.Size(420, 57)
         Me.GroupBox17.TabIndex = 1
@@ -2242,7 +2242,7 @@ Partial Class Hauptform
         'GroupBox19
         '
         Me.GroupBox19.Controls.Add(Me.ListView10)
-        Me.GroupBox19.Location = New System.Drawing.Point(928, 6)
+        Me.GroupBox19.Location = New System.Drawing.Point(6, 338)
         Me.GroupBox19.Name = "GroupBox19"
         Me.GroupBox19.Size = New System.Drawing.Size(272, 145)
         Me.GroupBox19.TabIndex = 2
@@ -2264,7 +2264,7 @@ Partial Class Hauptform
         Me.GroupBox18.Controls.Add(Me.Button43)
         Me.GroupBox18.Controls.Add(Me.Button44)
         Me.GroupBox18.Controls.Add(Me.Button45)
-        Me.GroupBox18.Location = New System.Drawing.Point(6, 157)
+        Me.GroupBox18.Location = New System.Drawing.Point(630, 6)
         Me.GroupBox18.Name = "GroupBox18"
         Me.GroupBox18.Size = New System.Drawing.Size(560, 145)
         Me.GroupBox18.TabIndex = 3
@@ -2311,7 +2311,7 @@ Partial Class Hauptform
         Me.GroupBox23.Controls.Add(Me.CheckBox10)
         Me.GroupBox23.Controls.Add(Me.Label50)
         Me.GroupBox23.Controls.Add(Me.TextBox28)
-        Me.GroupBox23.Location = New System.Drawing.Point(572, 157)
+        Me.GroupBox23.Location = New System.Drawing.Point(6, 489)
         Me.GroupBox23.Name = "GroupBox23"
         Me.GroupBox23.Size = New System.Drawing.Size(484, 171)
         Me.GroupBox23.TabIndex = 4
@@ -2380,7 +2380,7 @@ Partial Class Hauptform
         Me.GroupBox15.Controls.Add(Me.Button48)
         Me.GroupBox15.Controls.Add(Me.Panel2)
         Me.GroupBox15.Controls.Add(Me.Panel4)
-        Me.GroupBox15.Location = New System.Drawing.Point(6, 334)
+        Me.GroupBox15.Location = New System.Drawing.Point(630, 157)
         Me.GroupBox15.Name = "GroupBox15"
         Me.GroupBox15.Size = New System.Drawing.Size(566, 356)
         Me.GroupBox15.TabIndex = 5
@@ -2597,7 +2597,7 @@ Partial Class Hauptform
         '
         Me.GroupBox30.Controls.Add(Me.Button74)
         Me.GroupBox30.Controls.Add(Me.Button75)
-        Me.GroupBox30.Location = New System.Drawing.Point(578, 334)
+        Me.GroupBox30.Location = New System.Drawing.Point(630, 491)
         Me.GroupBox30.Name = "GroupBox30"
         Me.GroupBox30.Size = New System.Drawing.Size(198, 48)
         Me.GroupBox30.TabIndex = 6
@@ -2623,7 +2623,7 @@ Partial Class Hauptform
         Me.GroupBox38.Controls.Add(Me.DataGridView5)
         Me.GroupBox38.Controls.Add(Me.Panel13)
         Me.GroupBox38.Controls.Add(Me.Panel15)
-        Me.GroupBox38.Location = New System.Drawing.Point(6, 696)
+        Me.GroupBox38.Location = New System.Drawing.Point(6, 463)
         Me.GroupBox38.Name = "GroupBox38"
         Me.GroupBox38.Size = New System.Drawing.Size(552, 414)
         Me.GroupBox38.TabIndex = 7
@@ -2818,14 +2818,14 @@ Partial Class Hauptform
         '
         'TabWirtschaftsdaten
         '
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox9)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox12)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox13)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox11)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox20)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox21)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox25)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.groupBox22)
+        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox9)
+        Me.TabWillkommen.Controls.Add(Me.groupBox12)
+        Me.TabWillkommen.Controls.Add(Me.groupBox13)
+        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox11)
+        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox20)
+        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox21)
+        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox25)
+        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox22)
         Me.TabWirtschaftsdaten.AutoScroll = True
         Me.TabWirtschaftsdaten.Location = New System.Drawing.Point(4, 22)
         Me.TabWirtschaftsdaten.Name = "TabWirtschaftsdaten"
@@ -2990,7 +2990,7 @@ Partial Class Hauptform
         Me.groupBox12.Controls.Add(Me.label40)
         Me.groupBox12.Controls.Add(Me.comboBox7)
         Me.groupBox12.Controls.Add(Me.textBox22)
-        Me.groupBox12.Location = New System.Drawing.Point(578, 6)
+        Me.groupBox12.Location = New System.Drawing.Point(630, 6)
         Me.groupBox12.Name = "groupBox12"
         Me.groupBox12.Size = New System.Drawing.Size(526, 149)
         Me.groupBox12.TabIndex = 1
@@ -3132,7 +3132,7 @@ Partial Class Hauptform
         Me.groupBox13.Controls.Add(Me.textBox24)
         Me.groupBox13.Controls.Add(Me.radioButton9)
         Me.groupBox13.Controls.Add(Me.label45)
-        Me.groupBox13.Location = New System.Drawing.Point(6, 338)
+        Me.groupBox13.Location = New System.Drawing.Point(6, 89)
         Me.groupBox13.Name = "groupBox13"
         Me.groupBox13.Size = New System.Drawing.Size(566, 68)
         Me.groupBox13.TabIndex = 2
@@ -3200,7 +3200,7 @@ Partial Class Hauptform
         Me.groupBox11.Controls.Add(Me.button32)
         Me.groupBox11.Controls.Add(Me.button31)
         Me.groupBox11.Controls.Add(Me.panel1)
-        Me.groupBox11.Location = New System.Drawing.Point(578, 338)
+        Me.groupBox11.Location = New System.Drawing.Point(6, 753)
         Me.groupBox11.Name = "groupBox11"
         Me.groupBox11.Size = New System.Drawing.Size(486, 132)
         Me.groupBox11.TabIndex = 3
@@ -3334,7 +3334,7 @@ Partial Class Hauptform
         Me.groupBox20.Controls.Add(Me.button36)
         Me.groupBox20.Controls.Add(Me.listView11)
         Me.groupBox20.Controls.Add(Me.button37)
-        Me.groupBox20.Location = New System.Drawing.Point(6, 476)
+        Me.groupBox20.Location = New System.Drawing.Point(630, 791)
         Me.groupBox20.Name = "groupBox20"
         Me.groupBox20.Size = New System.Drawing.Size(464, 145)
         Me.groupBox20.TabIndex = 4
@@ -3381,7 +3381,7 @@ Partial Class Hauptform
         Me.groupBox21.Controls.Add(Me.checkBox7)
         Me.groupBox21.Controls.Add(Me.pictureBox101)
         Me.groupBox21.Controls.Add(Me.pictureBox102)
-        Me.groupBox21.Location = New System.Drawing.Point(476, 476)
+        Me.groupBox21.Location = New System.Drawing.Point(6, 891)
         Me.groupBox21.Name = "groupBox21"
         Me.groupBox21.Size = New System.Drawing.Size(534, 95)
         Me.groupBox21.TabIndex = 5
@@ -3494,7 +3494,7 @@ Partial Class Hauptform
         Me.groupBox25.Controls.Add(Me.trackBar1)
         Me.groupBox25.Controls.Add(Me.checkBox17)
         Me.groupBox25.Controls.Add(Me.checkBox21)
-        Me.groupBox25.Location = New System.Drawing.Point(6, 627)
+        Me.groupBox25.Location = New System.Drawing.Point(630, 942)
         Me.groupBox25.Name = "groupBox25"
         Me.groupBox25.Size = New System.Drawing.Size(464, 93)
         Me.groupBox25.TabIndex = 6
@@ -3555,7 +3555,7 @@ Partial Class Hauptform
         Me.groupBox22.Controls.Add(Me.panel6)
         Me.groupBox22.Controls.Add(Me.panel7)
         Me.groupBox22.Controls.Add(Me.panel9)
-        Me.groupBox22.Location = New System.Drawing.Point(476, 627)
+        Me.groupBox22.Location = New System.Drawing.Point(6, 992)
         Me.groupBox22.Name = "groupBox22"
         Me.groupBox22.Size = New System.Drawing.Size(545, 425)
         Me.groupBox22.TabIndex = 7
@@ -3946,15 +3946,15 @@ Partial Class Hauptform
         '
         Me.TabBHKWAuswahl.Controls.Add(Me.groupBox24)
         Me.TabBHKWAuswahl.Controls.Add(Me.groupBox36)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox32)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox27)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox26)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox28)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox29)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox31)
+        Me.tabBHKWDaten.Controls.Add(Me.groupBox32)
+        Me.tabMeineBHKW.Controls.Add(Me.groupBox27)
+        Me.tabMeineBHKW.Controls.Add(Me.groupBox26)
+        Me.tabMeineBHKW.Controls.Add(Me.groupBox28)
+        Me.tabMeineBHKW.Controls.Add(Me.groupBox29)
+        Me.tabMeineBHKW.Controls.Add(Me.groupBox31)
         Me.TabBHKWAuswahl.Controls.Add(Me.groupBox10)
         Me.TabBHKWAuswahl.Controls.Add(Me.groupBox33)
-        Me.TabBHKWAuswahl.Controls.Add(Me.groupBox37)
+        Me.tabMeineBHKW.Controls.Add(Me.groupBox37)
         Me.TabBHKWAuswahl.AutoScroll = True
         Me.TabBHKWAuswahl.Location = New System.Drawing.Point(4, 22)
         Me.TabBHKWAuswahl.Name = "TabBHKWAuswahl"
@@ -3969,7 +3969,7 @@ Partial Class Hauptform
         Me.groupBox24.Controls.Add(Me.panel5)
         Me.groupBox24.Controls.Add(Me.panel10)
         Me.groupBox24.Controls.Add(Me.panel11)
-        Me.groupBox24.Location = New System.Drawing.Point(6, 6)
+        Me.groupBox24.Location = New System.Drawing.Point(630, 1041)
         Me.groupBox24.Name = "groupBox24"
         Me.groupBox24.Size = New System.Drawing.Size(479, 316)
         Me.groupBox24.TabIndex = 0
@@ -4170,7 +4170,7 @@ Partial Class Hauptform
         Me.groupBox36.Controls.Add(Me.button88)
         Me.groupBox36.Controls.Add(Me.button89)
         Me.groupBox36.Controls.Add(Me.button90)
-        Me.groupBox36.Location = New System.Drawing.Point(491, 6)
+        Me.groupBox36.Location = New System.Drawing.Point(630, 1363)
         Me.groupBox36.Name = "groupBox36"
         Me.groupBox36.Size = New System.Drawing.Size(552, 214)
         Me.groupBox36.TabIndex = 1
@@ -4256,7 +4256,7 @@ Partial Class Hauptform
         Me.groupBox32.Controls.Add(Me.button84)
         Me.groupBox32.Controls.Add(Me.button85)
         Me.groupBox32.Controls.Add(Me.button86)
-        Me.groupBox32.Location = New System.Drawing.Point(6, 328)
+        Me.groupBox32.Location = New System.Drawing.Point(630, 6)
         Me.groupBox32.Name = "groupBox32"
         Me.groupBox32.Size = New System.Drawing.Size(552, 214)
         Me.groupBox32.TabIndex = 2
@@ -4340,7 +4340,7 @@ Partial Class Hauptform
         Me.groupBox27.Controls.Add(Me.button63)
         Me.groupBox27.Controls.Add(Me.button64)
         Me.groupBox27.Controls.Add(Me.button65)
-        Me.groupBox27.Location = New System.Drawing.Point(564, 328)
+        Me.groupBox27.Location = New System.Drawing.Point(6, 6)
         Me.groupBox27.Name = "groupBox27"
         Me.groupBox27.Size = New System.Drawing.Size(552, 214)
         Me.groupBox27.TabIndex = 3
@@ -4409,7 +4409,7 @@ Partial Class Hauptform
         '
         'groupBox26
         '
-        Me.groupBox26.Location = New System.Drawing.Point(6, 548)
+        Me.groupBox26.Location = New System.Drawing.Point(630, 545)
         Me.groupBox26.Name = "groupBox26"
         Me.groupBox26.Size = New System.Drawing.Size(120, 40)
         Me.groupBox26.TabIndex = 4
@@ -4417,7 +4417,7 @@ Partial Class Hauptform
         'groupBox28
         '
         Me.groupBox28.Controls.Add(Me.listView15)
-        Me.groupBox28.Location = New System.Drawing.Point(132, 548)
+        Me.groupBox28.Location = New System.Drawing.Point(630, 591)
         Me.groupBox28.Name = "groupBox28"
         Me.groupBox28.Size = New System.Drawing.Size(272, 145)
         Me.groupBox28.TabIndex = 5
@@ -4437,7 +4437,7 @@ Partial Class Hauptform
         '
         Me.groupBox29.Controls.Add(Me.listView14)
         Me.groupBox29.Controls.Add(Me.checkBox30)
-        Me.groupBox29.Location = New System.Drawing.Point(410, 548)
+        Me.groupBox29.Location = New System.Drawing.Point(630, 742)
         Me.groupBox29.Name = "groupBox29"
         Me.groupBox29.Size = New System.Drawing.Size(388, 145)
         Me.groupBox29.TabIndex = 6
@@ -4464,7 +4464,7 @@ Partial Class Hauptform
         'groupBox31
         '
         Me.groupBox31.Controls.Add(Me.linkLabel7)
-        Me.groupBox31.Location = New System.Drawing.Point(804, 548)
+        Me.groupBox31.Location = New System.Drawing.Point(6, 883)
         Me.groupBox31.Name = "groupBox31"
         Me.groupBox31.Size = New System.Drawing.Size(122, 42)
         Me.groupBox31.TabIndex = 7
@@ -4479,7 +4479,7 @@ Partial Class Hauptform
         'groupBox10
         '
         Me.groupBox10.Controls.Add(Me.panel8)
-        Me.groupBox10.Location = New System.Drawing.Point(6, 699)
+        Me.groupBox10.Location = New System.Drawing.Point(6, 666)
         Me.groupBox10.Name = "groupBox10"
         Me.groupBox10.Size = New System.Drawing.Size(501, 81)
         Me.groupBox10.TabIndex = 8
@@ -4551,7 +4551,7 @@ Partial Class Hauptform
         'groupBox33
         '
         Me.groupBox33.Controls.Add(Me.panel12)
-        Me.groupBox33.Location = New System.Drawing.Point(513, 699)
+        Me.groupBox33.Location = New System.Drawing.Point(630, 720)
         Me.groupBox33.Name = "groupBox33"
         Me.groupBox33.Size = New System.Drawing.Size(132, 65)
         Me.groupBox33.TabIndex = 9
@@ -4577,7 +4577,7 @@ Partial Class Hauptform
         Me.groupBox37.Controls.Add(Me.pictureBox19)
         Me.groupBox37.Controls.Add(Me.dataGridView6)
         Me.groupBox37.Controls.Add(Me.tableLayoutPanel2)
-        Me.groupBox37.Location = New System.Drawing.Point(651, 699)
+        Me.groupBox37.Location = New System.Drawing.Point(630, 6)
         Me.groupBox37.Name = "groupBox37"
         Me.groupBox37.Size = New System.Drawing.Size(552, 479)
         Me.groupBox37.TabIndex = 10
@@ -4766,10 +4766,10 @@ Partial Class Hauptform
         'tabMeineBHKW
         '
         Me.tabMeineBHKW.Controls.Add(Me.groupBox39)
-        Me.tabMeineBHKW.Controls.Add(Me.pnlOptionsA)
-        Me.tabMeineBHKW.Controls.Add(Me.pnlOptionsB)
-        Me.tabMeineBHKW.Controls.Add(Me.pnlOptionsC)
-        Me.tabMeineBHKW.Controls.Add(Me.pnlStageExtra)
+        Me.TabLastgangimport.Controls.Add(Me.pnlOptionsA)
+        Me.TabBHKWAuswahl.Controls.Add(Me.pnlOptionsB)
+        Me.TabBHKWAuswahl.Controls.Add(Me.pnlOptionsC)
+        Me.tabBHKWDaten.Controls.Add(Me.pnlStageExtra)
         Me.tabMeineBHKW.AutoScroll = True
         Me.tabMeineBHKW.Location = New System.Drawing.Point(4, 22)
         Me.tabMeineBHKW.Name = "tabMeineBHKW"
@@ -4782,7 +4782,7 @@ Partial Class Hauptform
         '
         Me.groupBox39.Controls.Add(Me.dataGridView7)
         Me.groupBox39.Controls.Add(Me.panel14)
-        Me.groupBox39.Location = New System.Drawing.Point(6, 6)
+        Me.groupBox39.Location = New System.Drawing.Point(6, 226)
         Me.groupBox39.Name = "groupBox39"
         Me.groupBox39.Size = New System.Drawing.Size(552, 231)
         Me.groupBox39.TabIndex = 0
@@ -4898,7 +4898,7 @@ Partial Class Hauptform
         Me.pnlOptionsA.Controls.Add(Me.PasswordTextBox)
         Me.pnlOptionsA.Controls.Add(Me.__naff76b8d3673b36713f49258)
         Me.pnlOptionsA.Controls.Add(Me.FirstRadioButton)
-        Me.pnlOptionsA.Location = New System.Drawing.Point(564, 6)
+        Me.pnlOptionsA.Location = New System.Drawing.Point(6, 335)
         Me.pnlOptionsA.Name = "pnlOptionsA"
         Me.pnlOptionsA.Size = New System.Drawing.Size(512, 373)
         Me.pnlOptionsA.TabIndex = 1
@@ -5092,7 +5092,7 @@ Partial Class Hauptform
         Me.pnlOptionsB.Controls.Add(Me.CaptionControl06)
         Me.pnlOptionsB.Controls.Add(Me.CaptionControl07)
         Me.pnlOptionsB.Controls.Add(Me.CaptionControl08)
-        Me.pnlOptionsB.Location = New System.Drawing.Point(6, 385)
+        Me.pnlOptionsB.Location = New System.Drawing.Point(6, 1423)
         Me.pnlOptionsB.Name = "pnlOptionsB"
         Me.pnlOptionsB.Size = New System.Drawing.Size(467, 150)
         Me.pnlOptionsB.TabIndex = 2
@@ -5296,7 +5296,7 @@ Partial Class Hauptform
         Me.pnlOptionsC.Controls.Add(Me.SecondLabel2)
         Me.pnlOptionsC.Controls.Add(Me.CaptionControl24)
         Me.pnlOptionsC.Controls.Add(Me.CaptionControl25)
-        Me.pnlOptionsC.Location = New System.Drawing.Point(479, 385)
+        Me.pnlOptionsC.Location = New System.Drawing.Point(6, 1579)
         Me.pnlOptionsC.Name = "pnlOptionsC"
         Me.pnlOptionsC.Size = New System.Drawing.Size(467, 141)
         Me.pnlOptionsC.TabIndex = 3
@@ -5489,7 +5489,7 @@ Partial Class Hauptform
         Me.pnlStageExtra.Controls.Add(Me.CaptionControl40)
         Me.pnlStageExtra.Controls.Add(Me.CaptionControl41)
         Me.pnlStageExtra.Controls.Add(Me.CaptionControl42)
-        Me.pnlStageExtra.Location = New System.Drawing.Point(6, 541)
+        Me.pnlStageExtra.Location = New System.Drawing.Point(6, 733)
         Me.pnlStageExtra.Name = "pnlStageExtra"
         Me.pnlStageExtra.Size = New System.Drawing.Size(543, 153)
         Me.pnlStageExtra.TabIndex = 4
@@ -5896,12 +5896,12 @@ Partial Class Hauptform
         Me.MainGroupBox.Controls.Add(Me.OptionRadioButton3)
         Me.MainGroupBox.Controls.Add(Me.SortComboBox)
         Me.MainGroupBox.Controls.Add(Me.SupportLinkLabel)
-        Me.MainGroupBox.Controls.Add(Me.ImportFileTextBox)
-        Me.MainGroupBox.Controls.Add(Me.ImportPathTextBox)
+        Me.TabWirtschaftsdaten.Controls.Add(Me.ImportFileTextBox)
+        Me.TabWirtschaftsdaten.Controls.Add(Me.ImportPathTextBox)
         Me.MainGroupBox.Controls.Add(Me.InfoLinkLabel)
         Me.MainGroupBox.Controls.Add(Me.SecondaryListView)
         Me.MainGroupBox.Controls.Add(Me.TemplatesCheckBox)
-        Me.MainGroupBox.Location = New System.Drawing.Point(518, 6)
+        Me.MainGroupBox.Location = New System.Drawing.Point(630, 226)
         Me.MainGroupBox.Name = "MainGroupBox"
         Me.MainGroupBox.Size = New System.Drawing.Size(546, 502)
         Me.MainGroupBox.TabIndex = 1
@@ -6052,14 +6052,14 @@ Partial Class Hauptform
         '
         'ImportFileTextBox
         '
-        Me.ImportFileTextBox.Location = New System.Drawing.Point(365, 326)
+        Me.ImportFileTextBox.Location = New System.Drawing.Point(6, 429)
         Me.ImportFileTextBox.Name = "ImportFileTextBox"
         Me.ImportFileTextBox.Size = New System.Drawing.Size(100, 20)
         Me.ImportFileTextBox.TabIndex = 18
         '
         'ImportPathTextBox
         '
-        Me.ImportPathTextBox.Location = New System.Drawing.Point(6, 353)
+        Me.ImportPathTextBox.Location = New System.Drawing.Point(112, 429)
         Me.ImportPathTextBox.Name = "ImportPathTextBox"
         Me.ImportPathTextBox.Size = New System.Drawing.Size(100, 20)
         Me.ImportPathTextBox.TabIndex = 19
@@ -6110,7 +6110,7 @@ Partial Class Hauptform
         Me.TreeGroupBox.Controls.Add(Me.__n81c53efe04cf75ecc62d2cba)
         Me.TreeGroupBox.Controls.Add(Me.__n8d0c59d6c005263ea312d4c7)
         Me.TreeGroupBox.Controls.Add(Me.InfoLabel)
-        Me.TreeGroupBox.Location = New System.Drawing.Point(6, 514)
+        Me.TreeGroupBox.Location = New System.Drawing.Point(6, 381)
         Me.TreeGroupBox.Name = "TreeGroupBox"
         Me.TreeGroupBox.Size = New System.Drawing.Size(556, 346)
         Me.TreeGroupBox.TabIndex = 2
