@@ -1,2 +1,0 @@
-Public Class VLB_Zeitreihendarstellung_Energie
-End Class
