@@ -1,6 +1,65 @@
 Partial Friend Module StringResources
 
     Public Sub InitErrorCodes()
+        ' These texts are read by the program, but no fill code in the repository fills them. They are
+        ' hidden texts like every other caption, so under the hidden-string stand-in each is String.Empty.
+        For Each texts In New String()() {StringTable005, StringTable006, StringTable007, StringTable008, StringTable011, StringTable014, StringTable019, StringTable036, StringTable064, StringTable065,
+                                  StringTable067, StringTable068, StringTable069, StringTable070, StringTable071, StringTable072, StringTable073, StringTable074, StringTable075, StringTable076,
+                                  StringTable077, StringTable078, StringTable079, StringTable087, StringTable088, StringTable089, StringTable090, StringTable091, StringTable092, StringTable093,
+                                  StringTable094, StringTable095, StringTable096, StringTable097, StringTable098, StringTable099, StringTable100, StringTable101, StringTable102, StringTable103,
+                                  StringTable104, StringTable105, StringTable106, StringTable107, StringTable108, StringTable109, StringTable110, StringTable111, StringTable113, StringTable215,
+                                  MessageTable225, UnberechnetText, LicenseMsg01, LicenseMsg02, LicenseMsg03, LicenseMsg04, LicenseMsg05, LicenseMsg06, LicenseMsg07, LicenseMsg08,
+                                  LicenseMsg09, LicenseMsg10, LicenseMsg11, LicenseMsg12, LicenseMsg13, LicenseMsg14, LicenseMsg15, LicenseMsg16, LicenseMsg17, LicenseMsg18,
+                                  LicenseMsg19, LicenseMsg20, LicenseMsg21, LicenseMsg22, LicenseMsg23, LicenseMsg24, LicenseMsg25, LicenseMsg26, LicenseMsg27, LicenseMsg28,
+                                  LicenseMsg29, LicenseMsg30, LicenseMsg31, LicenseMsg32, LicenseMsg33, LicenseMsg34, LicenseMsg35, LicenseMsg36, LicenseMsg37, LicenseMsg38,
+                                  UncoveredDemandWarning, WholeYearText, CreditAmountMessages, InterestRateMessages, LoanTermMessages, ModuleCaptions, dsc, del, FileLocked, InvalidFileName,
+                                  NoAssociatedProgram, SaveImageFailed, SaveImageFilter, SaveImageTitle, AllDaysText, AllMonthsText, DateAxisTitle, HourAxisTitle, HourColumnTitle, HourUnitText,
+                                  SeriesTitle, ValueColumnTitle, WeekText, SavedMessages, BrowserStartError, ConfigErrorLine1, ConfigErrorLine2, ConfigErrorLine3, ConfigErrorLine4, RegistrationHint,
+                                  RegistrationPrompt, ToolTipTexts1, ToolTipTexts2, ToolTipTexts3, ToolTipTexts4, ToolTipTexts5, Heiligabend, Karfreitag, Maifeiertag, Ostermontag,
+                                  TagDerEntstehung, TagDerErneuerung, TagDerSlawenapostel, TagDerStaatlichkeit, TagDerVerbrennung, TagDesKampfes, TagDesSieges, Weihnachtsfeiertag1, Weihnachtsfeiertag2, EditionNames,
+                                  InputErrorTitle, InvalidInputText, NumberExpectedText, PositiveNumberExpectedText, dns, dnt, dnu, dnv, dnw, dnx,
+                                  dny, dnz, doa, doc, dod, doe, dof, doh, doi, doj,
+                                  dok, dol, dom, don, doo, dop, dgm, CalculationStateMessage, EmptyFieldMessage, InputFieldPrefix,
+                                  InvalidNumberMessage, InvalidRangeMessage, ListEnabledMessage, NoOptionMessage, NoSelectionMessage, OptionalValueMessage, ProjectSelectionMessage, RangeFieldPrefix, SelectionFieldPrefix, SynthNegativeMessage,
+                                  SynthOutputMessage, SynthSelectionMessage, SynthStatusMessage, SynthTemperatureMessage, SynthValueMessage, NoTaxText, VatRateText, AllYearText, DeletePromptEnd, DeletePromptStart,
+                                  EditProfileTitle, HourTipEnd, HourTipStart, MonthsHeading, NameHeader, NewProfileTitle, NumberHeader, SelectDayMessage, SelectMonthMessage, Advent1,
+                                  Advent2, Advent3, Advent4, Allerheiligen, Altweiberfasching, Aschermittwoch, AugsburgerFriedensfest, BussUndBettag, ChristiHimmelfahrt, Erscheinungsfest,
+                                  Fastnacht, Fronleichnam, Gruendonnerstag, Karsamstag, MariaeHimmelfahrt, Muttertag, Neujahr, Nikolaus, Ostersonntag, PfingstSamstag,
+                                  PfingstSonntag, Pfingstmontag, Reformationstag, Rosenmontag, Sylvester, TagDerEinheit, Valentinstag, Walpurgisnacht, ResetHintsQuestion, ConfirmDeleteSlotOne,
+                                  ConfirmDeleteSlotThree, ConfirmDeleteSlotTwo, FileDeleteError, FileNotSelected, FileOpenError, FileSaveError, ImageFilter, InvalidFileType, OpenMainImageTitle, OpenSlotOneTitle,
+                                  OpenSlotThreeTitle, OpenSlotTwoTitle, dnr, ehf, ehg, ehh, ColCost, ColDescription, ColDowntime, ColEndHours,
+                                  ColEndValue, ColIndex, ColInterval, ColModule, DowntimeQuestion1, DowntimeQuestion2, DowntimeQuestion3, ErrorCost, ErrorDowntime, ErrorDuration,
+                                  ErrorEndHours, ErrorEndValue, IntervalCycles, IntervalDays, IntervalDaysPrefix, IntervalDraws, IntervalEveryCycle, IntervalEveryDay, IntervalEveryDraw, IntervalEveryHour,
+                                  IntervalEveryYear, IntervalFormatPrefix, IntervalHours, IntervalYears, KindCost, KindDynamic, KindNoRuntime, KindRuntime, LabelTimespan, ModuleCaptionPrefix,
+                                  ModuleEach, ModuleGeneral, ModuleItemPrefix, NotSet, TitleEditCost, TitleEditMaintenance, TitleNewCost, TitleNewMaintenance, TotalPrefix, HeaderDescription,
+                                  HeaderFirstMeasure, HeaderFirstPercent, HeaderKey, HeaderName, HeaderNumber, HeaderRatio, HeaderSecondMeasure, HeaderSecondPercent, HeaderType, MsgAlreadyCombined,
+                                  MsgCombineTypeMismatch, MsgCombinedPrefix, MsgCombinedSuffix, MsgConfirmDelete, MsgDeleted, MsgTypeMismatch, dsd, dse, dsf, ColumnControlMode,
+                                  ColumnCoverage, ColumnManufacturer, ColumnName, ColumnNumber, ColumnOperatingHours, ColumnOperatingHoursB, ColumnPayback, ColumnSavings, ColumnStorage, ColumnSwitchOns,
+                                  FormatNoPayback, TextCalculating, TextCurrent, TextHeatPump, TextManufacturer, TextMinutes, TextModule, TextProgress, TextRemaining, TextSeconds,
+                                  BaseFee2013Caption, BaseFee2015Caption, BonusCaption, ChangedValuesIntro, ChangedValuesQuestion, ColumnHeader01, ColumnHeader02, ColumnHeader03, ColumnHeader04, ColumnHeader05,
+                                  ColumnHeader06, ColumnHeader07, ColumnHeader08, ColumnHeader09, ColumnHeader10, ColumnHeader11, ColumnHeader12, ColumnHeader13, ColumnHeader14, ColumnHeader23,
+                                  DeleteQuestionEnd, DeleteQuestionStart, ExtraBonusCaption, FieldEmptyMessage, FieldMessageStart, FieldNotNumericMessage, FieldNotPositiveMessage, Grant2013Caption, Grant2015Caption, NoProfileText,
+                                  PercentSumMessage, PlausibilityTitle, PreviousValueCaption, RatioQuestion, SelectTypeMessage, SharePercentMessage, BasePriceLabel, ConsumptionPriceLabel, EfficiencyLabel, FirstRateLabel,
+                                  InputErrorMessage, RateLabel, SecondRateLabel, SummaryTitle, InputErrorMessages, PriceCaptions, dkf, dkg, dkh, dki,
+                                  dkj, dkk, dkl, dkm, dkp, dkq, dkr, dks, AlreadySelectedText, CannotDeleteActiveText,
+                                  CannotDeleteFlaggedText, CreatedPrefixText, CreatedSuffixText, DefaultNoteText, DeleteConfirmPrefixText, DeleteConfirmSuffixText, DeleteDependentQuestionText, ExitQuestionDetailText, ExitQuestionText, FlaggedWarningText,
+                                  HeaderBranchText, HeaderCategoryText, HeaderCommentText, HeaderContactText, HeaderDateText, HeaderDefaultText, HeaderIdText, HeaderNameText, HeaderRemarksText, NoHourlyDataText,
+                                  NoRecordsText, NoText, TimeSuffixText, YesText, edr, eds, edt, edu, edv, LabelControlMode,
+                                  LabelHeatCoverage, LabelHeatingHotWaterRatio, LabelInvestment, LabelMaintenanceCost, LabelManualOverride, LabelObservationPeriod, LabelOperatingHours, LabelSavings, LabelStorageSize, LabelSupplement,
+                                  LabelSwitchOns, RemarkControlMode, RemarkFunding, RemarkFundingRate, RemarkHeatCoverage, RemarkInvestment, RemarkMaintenanceCost, RemarkManualOverride, RemarkObservationPeriod, RemarkOperatingHours,
+                                  RemarkProjectNumber, RemarkSavings, RemarkSecondTariff, RemarkStartDate, RemarkStorageSize, RemarkSupplement, RemarkSwitchOns, RemarkUncoveredDemand, TextActive, TextControlModeAllowed,
+                                  TextCorrection, TextInactive, TextNotOk, TextOk, CalcFailedText, ClockSuffix, DateColumn, DefaultPeriodName, DefaultTitle, DeleteActiveText,
+                                  DescriptionHeader, EditPeriodTitle, FromColumn, IdHeader, InvalidRangeText, ModifiedHeader, MonthTipEnd, MonthTipStart, NameColumn, NewPeriodTitle,
+                                  NoDataText, PublicColumn, ReferenceHeader, SaveAsText, SavePromptEnd, SavePromptStart, SavedTextEnd, SavedTextStart, StatusDaysMissing, StatusLocationMissing,
+                                  StatusReady, StatusRulesMissing, StatusTargetMissing, TargetHeader, TitleHeader, ToColumn, VariantHeader, VariantOneName, VariantOneText, VariantTwoName,
+                                  VariantTwoText, WeekdayColumn, dnq, edn, efq, efr, TipButton4, TipButton5, TipButton8, TipButton9,
+                                  TipCancel, TipFilter, TipHint, TipInput, TipOption, TipPreset, TipPrice, TipProfile, TipSelection, TipTextBox5,
+                                  TipTextBox6, TipUnit, dgh, dgi, dgj, ColumnDescription, DayTooltipPrefix, DayTooltipSuffix, DescriptionPrefix, EditPlanTitle,
+                                  NewPlanTitle, NoMonthSelected, ProfileOption1, ProfileOption2, ProfileOption3, ProfileOption4, ProfileOption5, ProfileOption6, ProfileOption7}
+            For slot = 1 To 5
+                texts(slot) = String.Empty
+            Next
+        Next
         FillBlockOne()
         FillBlockTwo()
         FillBlockThree()
