@@ -699,6 +699,7 @@ Partial Class Hauptform
         Me.SupportLinkLabel = New System.Windows.Forms.LinkLabel()
         Me.ImportFileTextBox = New System.Windows.Forms.TextBox()
         Me.ImportPathTextBox = New System.Windows.Forms.TextBox()
+        Me.ImportButton = New System.Windows.Forms.Button()
         Me.InfoLinkLabel = New System.Windows.Forms.LinkLabel()
         Me.SecondaryListView = New System.Windows.Forms.ListView()
         Me.TemplatesCheckBox = New System.Windows.Forms.CheckBox()
@@ -5896,8 +5897,9 @@ Partial Class Hauptform
         Me.MainGroupBox.Controls.Add(Me.OptionRadioButton3)
         Me.MainGroupBox.Controls.Add(Me.SortComboBox)
         Me.MainGroupBox.Controls.Add(Me.SupportLinkLabel)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.ImportFileTextBox)
-        Me.TabWirtschaftsdaten.Controls.Add(Me.ImportPathTextBox)
+        Me.TabLastgangimport.Controls.Add(Me.ImportFileTextBox)
+        Me.TabLastgangimport.Controls.Add(Me.ImportPathTextBox)
+        Me.TabLastgangimport.Controls.Add(Me.ImportButton)
         Me.MainGroupBox.Controls.Add(Me.InfoLinkLabel)
         Me.MainGroupBox.Controls.Add(Me.SecondaryListView)
         Me.MainGroupBox.Controls.Add(Me.TemplatesCheckBox)
@@ -6052,17 +6054,25 @@ Partial Class Hauptform
         '
         'ImportFileTextBox
         '
-        Me.ImportFileTextBox.Location = New System.Drawing.Point(6, 429)
+        Me.ImportFileTextBox.Location = New System.Drawing.Point(630, 341)
         Me.ImportFileTextBox.Name = "ImportFileTextBox"
         Me.ImportFileTextBox.Size = New System.Drawing.Size(100, 20)
         Me.ImportFileTextBox.TabIndex = 18
         '
         'ImportPathTextBox
         '
-        Me.ImportPathTextBox.Location = New System.Drawing.Point(112, 429)
+        Me.ImportPathTextBox.Location = New System.Drawing.Point(736, 341)
         Me.ImportPathTextBox.Name = "ImportPathTextBox"
         Me.ImportPathTextBox.Size = New System.Drawing.Size(100, 20)
         Me.ImportPathTextBox.TabIndex = 19
+        '
+        'ImportButton
+        '
+        Me.ImportButton.Location = New System.Drawing.Point(842, 340)
+        Me.ImportButton.Name = "ImportButton"
+        Me.ImportButton.Size = New System.Drawing.Size(90, 23)
+        Me.ImportButton.TabIndex = 20
+        Me.ImportButton.UseVisualStyleBackColor = True
         '
         'InfoLinkLabel
         '
@@ -6602,6 +6612,7 @@ Partial Class Hauptform
     Friend WithEvents SupportLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents ImportFileTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ImportPathTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents ImportButton As System.Windows.Forms.Button
     Friend WithEvents InfoLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents SecondaryListView As System.Windows.Forms.ListView
     Friend WithEvents TemplatesCheckBox As System.Windows.Forms.CheckBox

@@ -540,6 +540,12 @@ Partial Public Class Hauptform
         AnlagenView.UncheckAllItems()
     End Sub
 
+    ' Imports a measured load profile and shows the summed profiles, as the demand dialog does.
+    Private Sub ImportMeasuredProfile(sender As Object, e As System.EventArgs) Handles ImportButton.Click
+        MLastgangimport.ImportFile()
+        MSenken.OpenProfileEditor()
+    End Sub
+
 #End Region
 
 End Class
