@@ -1,48 +1,87 @@
-Imports System.Resources
-
-' The synthetic electricity profile of issue 13. Its main form cannot be created: the designer of
-' FLastgangGenerator loads its button images through AppResources, whose ResourceManager name is a
-' hidden string (StringTable2.chy(643017707)), so creating the form throws
-' MissingManifestResourceException. The generation, Scheduler.ComputeSchedule, reads its inputs from
-' that form (ReadInputs, SyncCheckedHolidays) and stops there before any hour is computed; the week-plan
-' and vacation dialogs store their entry and then stop when they refresh the generator's lists. The
-' tests set the session where the generator form would and run the module code that builds the inputs.
+' The synthetic electricity profile of issue 13, from the generator form FLastgangGenerator. The main
+' window opens it through the list of saved sets (Scheduler.RefreshSettingsView), which is read with
+' hidden SQL, so the tests set up the form as RefreshView would with a new set (LoadSchedule(0)) and
+' give the year and state lists the entries it would add from the clock and from hidden SQL. Then
+' they use the form's own controls.
 Public Class LoadProfileGeneratorTests
 
     Private Shared Sub NewSession(year As Integer, region As GermanHolidays.Region)
         Scheduler._session = New Scheduler.SessionState
         Scheduler._updatingUi = True
-        ' What the year box (ComboBox12) and the state box (ComboBox2) start; the state box would also
-        ' tick the region's public holidays in the list.
         Scheduler.ApplyYear(year, False)
         Scheduler.LoadHolidays(region, False)
     End Sub
 
+    Private Shared Function OpenGenerator() As FLastgangGenerator
+        Scheduler._updatingUi = False
+        ApplicationHost.GetForms().FLastgangGenerator = Nothing
+        Dim generator = ApplicationHost.GetForms().FLastgangGenerator
+        Scheduler.LoadSchedule(0)
+        generator.ComboBox12.Items.AddRange({"2023", "2024"})
+        generator.ComboBox2.Items.AddRange(Enumerable.Range(1, 16).Select(Function(i) CObj(CStr(i))).ToArray())
+        Scheduler._updatingUi = True
+        Return generator
+    End Function
+
+    ' Year and state as the user picks them on the generator.
+    Private Shared Function YearAndState(generator As FLastgangGenerator) As FLastgangGenerator
+        generator.ComboBox12.SelectedItem = "2024"
+        generator.ComboBox2.SelectedIndex = GermanHolidays.Region.Bayern - 1
+        Return generator
+    End Function
+
+    ' ModalAnswerer.WhileShown, also closing and counting the message boxes shown meanwhile.
+    Private Shared Function MessagesWhileShown(dialog As Form, open As Action, [step] As Action) As Integer
+        Dim messages As Integer
+        ModalAnswerer.WhileShown(dialog, Sub()
+                                             Using answerer As New ModalAnswerer()
+                                                 open()
+                                                 messages = answerer.Count
+                                             End Using
+                                         End Sub, [step])
+        Return messages
+    End Function
+
     <Fact>
-    Public Sub GenerationStopsAtTheGeneratorFormAfterYearStateAndVacationAreSet()
-        NewSession(2024, GermanHolidays.Region.Bayern)
+    Public Sub YearStateAndVacationAreSetOnTheGeneratorForm()
+        ' From the main window: the saved sets' hidden SQL fails with one message, and the first set
+        ' it would have read is not there.
+        Utilities2.TimeText = NewDatabase()
+        Scheduler._savedSettings = Nothing
+        Scheduler._savedSettingsCount = 0
+        Using answerer As New ModalAnswerer With {.AllWindows = True}
+            Assert.Throws(Of NullReferenceException)(Sub() Click(ApplicationHost.GetForms().Hauptform.button61))
+            Assert.Equal(1, answerer.Count)
+        End Using
+
+        Dim generator = YearAndState(OpenGenerator())
         ' 2024 starts on a Monday (1) and ends on a Tuesday (2).
         Assert.Equal(1, Scheduler._session.WeekdayTable(1, 1))
         Assert.Equal(2, Scheduler._session.WeekdayTable(12, 31))
-        ' Corpus Christi is public in Bavaria; Repentance Day is listed there but not public.
-        Assert.True(Scheduler._session.Holidays(5, 30).IsHoliday And Scheduler._session.Holidays(5, 30).IsPublic)
+        ' Corpus Christi is public in Bavaria and ticked in the list; Repentance Day is listed there
+        ' but not public and not ticked.
+        Assert.True(Scheduler._session.Holidays(5, 30).IsPublic And Scheduler._session.Holidays(5, 30).IsSelected)
         Assert.True(Scheduler._session.Holidays(11, 20).IsHoliday)
-        Assert.False(Scheduler._session.Holidays(11, 20).IsPublic)
+        Assert.False(Scheduler._session.Holidays(11, 20).IsPublic Or Scheduler._session.Holidays(11, 20).IsSelected)
         Assert.False(Scheduler._session.Holidays(5, 29).IsHoliday)
+        Dim listed = generator.ListView4.Items.Cast(Of ListViewItem)().Where(Function(i) i.SubItems(4).Text = "11").ToArray()
+        Assert.Equal({"1", "20"}, listed.Select(Function(i) i.SubItems(3).Text))
+        Assert.Equal({True, False}, listed.Select(Function(i) i.Checked))
 
-        ' A vacation period 5 to 16 August marks those days in the vacation grid.
-        Scheduler._session.VacationPeriodCount = 1
-        Scheduler._session.Periods = {Nothing, New Scheduler.VacationPeriod With {.StartDay = 5, .StartMonth = 8, .EndDay = 16, .EndMonth = 8, .Label = "Betriebsferien"}}
-        Scheduler.InitializeSlots()
-        Assert.False(Scheduler._session.VacationGrid(8, 4).IsVacation)
-        Assert.True(Scheduler._session.VacationGrid(8, 5).IsVacation)
-        Assert.True(Scheduler._session.VacationGrid(8, 16).IsVacation)
-        Assert.False(Scheduler._session.VacationGrid(8, 17).IsVacation)
-
-        Assert.Throws(Of MissingManifestResourceException)(Function() New FLastgangGenerator())
-        Dim stopped = Assert.Throws(Of InvalidOperationException)(Function() Scheduler.ComputeSchedule())
-        Assert.IsType(Of MissingManifestResourceException)(Inner(stopped))
-        Assert.Null(Scheduler._session.Records)
+        ' A vacation period 5 to 16 August, entered in the dialog of the "new period" button.
+        Dim dialog = ApplicationHost.GetForms().FBetriebsferien
+        ModalAnswerer.WhileShown(dialog, Sub() Click(generator.Button6), Sub()
+                                                                          dialog.DatePicker1.Value = New Date(2024, 8, 5)
+                                                                          dialog.DatePicker2.Value = New Date(2024, 8, 16)
+                                                                          dialog.TextBox1.Text = "Betriebsferien"
+                                                                          Click(dialog.Button1)
+                                                                          Assert.False(dialog.Visible)
+                                                                      End Sub)
+        Assert.Equal(1, Scheduler._session.VacationPeriodCount)
+        With Scheduler._session.Periods(1)
+            Assert.Equal({5, 8, 16, 8}, {.StartDay, .StartMonth, .EndDay, .EndMonth})
+        End With
+        Assert.Equal("Betriebsferien", generator.ListView7.Items(0).SubItems(2).Text)
     End Sub
 
     ' The week plan is entered in FLastgangGeneratorWochen. ShowPlanEditor stops at once: the option
@@ -50,11 +89,11 @@ Public Class LoadProfileGeneratorTests
     ' ComboBox.Items.Add(Nothing) throws (WeekPlanHelpers.vb:183). Choosing the holiday and vacation
     ' day then stops in UpdatePriceLabel/UpdateDepositLabel, which read the day's kWh label while it
     ' still holds its hidden initial text (StringTable2.chy(643544539)). After the amount is typed
-    ' the balance fills those labels, and OK (StorePlanFromForm) stores the plan and stops at the
-    ' generator's list.
+    ' the balance fills those labels, and OK (StorePlanFromForm) stores the plan and lists it on the
+    ' generator.
     <Fact>
     Public Sub WeekPlanIsStoredFromItsFormAndUncoveredMonthsGetDefaultPlans()
-        NewSession(2024, GermanHolidays.Region.Bayern)
+        Dim generator = YearAndState(OpenGenerator())
         ApplicationHost.GetForms().FLastgangGeneratorWochen = Nothing
         Dim plan = ApplicationHost.GetForms().FLastgangGeneratorWochen
         Assert.Throws(Of ArgumentNullException)(Sub() WeekPlanHelpers.ShowPlanEditor(New Scheduler.Profile, 0, False))
@@ -79,8 +118,8 @@ Public Class LoadProfileGeneratorTests
         Next
         plan.TrackBar8.Value = 100
         plan.TrackBar9.Value = 50
-        Dim clicked = Assert.Throws(Of InvalidOperationException)(Sub() Click(plan.Button1))
-        Assert.IsType(Of MissingManifestResourceException)(Inner(clicked))
+        plan.TextBox2.Text = "Ganzjahr"
+        Click(plan.Button1)
         Assert.Equal(1, Scheduler._session.ProfileCount)
         With Scheduler._session.Regions(1)
             Assert.True(.MonthMask.Skip(1).All(Function(m) m))
@@ -90,10 +129,11 @@ Public Class LoadProfileGeneratorTests
             Assert.Equal({7, 7}, {.Category, .Kind})
             Assert.Equal({1.0, 0.5}, {.Rate, .Percent})
         End With
-        ' All months covered: no default plan. A plan for April alone: summer, autumn and winter get
-        ' one plan each, March and May one each.
-        WeekPlanHelpers.GenerateSchedules()
-        Assert.Equal(0, Scheduler._session.ReservedIndex)
+        ' The generator lists the plan; all months are covered, so it lists no default plan.
+        Assert.Equal({"1", "Ganzjahr"}, generator.ListView1.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text))
+        Assert.Equal(0, generator.ListView6.Items.Count)
+        ' A plan for April alone: summer, autumn and winter get one default plan each, March and
+        ' May one each.
         Scheduler._session.Regions(1).MonthMask = Enumerable.Range(0, 13).Select(Function(m) m = 4).ToArray()
         WeekPlanHelpers.GenerateSchedules()
         Assert.Equal(5, Scheduler._session.ReservedIndex)
@@ -102,30 +142,77 @@ Public Class LoadProfileGeneratorTests
         Assert.Equal(1.0, Scheduler._session.Profiles(1).Factors.Sum(), 9)
     End Sub
 
+    ' The generation runs (UpdateStatus → ComputeSchedule) on every change of the form once rule
+    ' groups and week plans cover the year. Rule groups come from the settings database or the
+    ' rule-group editor, which both stop at hidden strings, so the test gives the session one.
     <Fact>
-    Public Sub VacationDialogStoresThePeriodAndRefusesAReversedOne()
-        NewSession(2024, GermanHolidays.Region.Bayern)
-        Dim dialog = ApplicationHost.GetForms().FBetriebsferien
-        dialog.Label2.Text = String.Empty
-        dialog.DatePicker1.Value = New Date(2024, 8, 5)
-        dialog.DatePicker2.Value = New Date(2024, 8, 16)
-        dialog.TextBox1.Text = "Betriebsferien"
-        ' OK stores a new period, then refreshes the list on the generator form and stops there.
-        Dim stopped = Assert.Throws(Of InvalidOperationException)(Sub() Click(dialog.Button1))
-        Assert.IsType(Of MissingManifestResourceException)(Inner(stopped))
-        Assert.Equal(1, Scheduler._session.VacationPeriodCount)
-        With Scheduler._session.Periods(1)
-            Assert.Equal({5, 8, 16, 8}, {.StartDay, .StartMonth, .EndDay, .EndMonth})
-            Assert.Equal("Betriebsferien", .Label)
+    Public Sub GenerationSpreadsTheAnnualTargetOverTheHoursByDayType()
+        Dim generator = YearAndState(OpenGenerator())
+        With Scheduler._session
+            .RuleGroupCount = 1
+            .Groups = {Nothing, New Scheduler.RuleGroup With {.Flags = Enumerable.Repeat(True, 8).ToArray(), .FlagA = True, .FlagB = True,
+                .MonthFlags = Enumerable.Repeat(True, 13).ToArray(), .Values = Enumerable.Repeat(1 / 24, 25).ToArray()}}
+            .ProfileCount = 1
+            .Regions = {Nothing, New Scheduler.Profile With {.MonthMask = Enumerable.Repeat(True, 13).ToArray(),
+                .Factors = {0, 0.18, 0.18, 0.18, 0.18, 0.18, 0.05, 0.05}, .Category = 7, .Rate = 1, .Kind = 7, .Percent = 0.5}}
+            .VacationPeriodCount = 1
+            .Periods = {Nothing, New Scheduler.VacationPeriod With {.StartDay = 13, .StartMonth = 5, .EndDay = 17, .EndMonth = 5}}
         End With
-        ' A start after the end: one message, nothing stored, and the list is not refreshed.
-        dialog.DatePicker1.Value = New Date(2024, 8, 20)
-        Using answerer As New ModalAnswerer()
-            Click(dialog.Button1)
-            Assert.Equal(1, answerer.Count)
-        End Using
-        Assert.Equal(1, Scheduler._session.VacationPeriodCount)
-        Assert.Equal(5, Scheduler._session.Periods(1).StartDay)
+        ' With the month weights from the climate (the default of a new set) it stops where
+        ' CalculateAllocations finds the month sliders by hidden names: no hours.
+        generator.CheckBox32.Checked = True
+        Assert.Null(Scheduler._session.Records)
+
+        ' With the month weights of the sliders, 2024 gets 8784 hours that add up to the target.
+        generator.CheckBox32.Checked = False
+        Dim records = Scheduler._session.Records
+        Assert.Equal(8784, UBound(records))
+        Assert.Equal(109200, records.Sum(Function(r) r.Value), 6)
+        Dim hour = Function(day As Integer) Scheduler._session.Records.First(Function(r) r.Month = 5 And r.Day = day).Value
+        ' In May: Monday the 6th weighs 0.18 against Sunday the 5th at 0.05; Corpus Christi (30th)
+        ' like a Sunday, the vacation Monday the 13th like half a Sunday.
+        Assert.Equal(3.6, hour(6) / hour(5), 9)
+        Assert.Equal(1.0, hour(30) / hour(5), 9)
+        Assert.Equal(0.5, hour(13) / hour(5), 9)
+        Assert.Equal(hour(6), records.First(Function(r) r.Month = 5 And r.Day = 6 And r.Slot = 24).Value, 9)
+        ' Unticking Corpus Christi in the holiday list makes it a working Thursday.
+        generator.ListView4.Items.Cast(Of ListViewItem)().First(Function(i) i.SubItems(3).Text = "30" And i.SubItems(4).Text = "5").Checked = False
+        Assert.Equal(3.6, hour(30) / hour(5), 9)
+    End Sub
+
+    ' Saving (the save button beside the chart) asks overwrite / save as new / cancel; saving as new
+    ' then stops at hidden SQL: GetActiveYear's statement and the settings row (two messages each),
+    ' and the set stays unsaved.
+    <Fact>
+    Public Sub SaveAsNewStopsAtTheHiddenSqlAndKeepsTheChangesPending()
+        Dim generator = YearAndState(OpenGenerator())
+        Utilities2.TimeText = NewDatabase()
+        Scheduler._pendingChanges = True
+        Dim question = ApplicationHost.GetForms().FLastgangGeneratorAbfrageSpeichern
+        Dim messages = MessagesWhileShown(question, Sub() Click(generator.Button62), Sub()
+                                                                                 question.OptionTwo.Checked = True
+                                                                                 question.ValueTextBox.Text = "Werk 2"
+                                                                                 Click(question.ConfirmButton)
+                                                                             End Sub)
+        Assert.Equal({2, 4}, {Scheduler._currentAction, messages})
+        Assert.Equal("Werk 2", Scheduler._currentActionText)
+        Assert.True(Scheduler._pendingChanges)
+    End Sub
+
+    ' OK with a start after the end: one message, nothing stored, and the dialog stays open.
+    <Fact>
+    Public Sub VacationDialogRefusesAReversedPeriod()
+        Dim generator = YearAndState(OpenGenerator())
+        Dim dialog = ApplicationHost.GetForms().FBetriebsferien
+        Dim messages = MessagesWhileShown(dialog, Sub() Click(generator.Button6), Sub()
+                                                                             dialog.DatePicker1.Value = New Date(2024, 8, 20)
+                                                                             dialog.DatePicker2.Value = New Date(2024, 8, 16)
+                                                                             Click(dialog.Button1)
+                                                                             Assert.True(dialog.Visible)
+                                                                         End Sub)
+        Assert.Equal(1, messages)
+        Assert.Equal(0, Scheduler._session.VacationPeriodCount)
+        Assert.Equal(0, generator.ListView7.Items.Count)
     End Sub
 
     ' GenerateCombinations adds rule groups for the (day type, month) cells no saved group covers, then

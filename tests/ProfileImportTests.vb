@@ -1,6 +1,5 @@
 Imports System.Globalization
 Imports System.IO
-Imports System.Resources
 Imports System.Threading
 
 ' Import of a measured profile (MLastgangimport.ImportFile): the file is chosen in the file dialog
@@ -16,7 +15,7 @@ Public Class ProfileImportTests
     End Sub
 
     <Fact>
-    Public Sub MeasuredFileIsImportedAndASecondOneStopsAtTheAddSubtractDialog()
+    Public Sub MeasuredFileIsImportedAndASecondOneIsSubtracted()
         Dim culture = Thread.CurrentThread.CurrentCulture
         Thread.CurrentThread.CurrentCulture = New CultureInfo("de-DE")
         Try
@@ -43,12 +42,16 @@ Public Class ProfileImportTests
             Assert.Equal("jobprof-lastgang.txt", ApplicationHost.GetForms().Hauptform.ImportFileTextBox.Text)
             Assert.Equal(Path.GetDirectoryName(file), ApplicationHost.GetForms().Hauptform.ImportPathTextBox.Text)
 
-            ' A second file asks FLastgang_Abfrage_Addieren whether to add or subtract it. That form's
-            ' designer loads images through AppResources, whose ResourceManager name is a hidden
-            ' string: the import stops there and adds nothing.
-            Dim stopped = Assert.Throws(Of InvalidOperationException)(Sub() Import(file))
-            Assert.IsType(Of MissingManifestResourceException)(Inner(stopped))
-            Assert.Equal(1, MLastgangimport._loadIndex)
+            ' A second file asks FLastgang_Abfrage_Addieren how to combine it with the first; option 2
+            ' (subtract) marks the new profile negativ, which the summation subtracts (next test).
+            Dim dialog = ApplicationHost.GetForms().FLastgang_Abfrage_Addieren
+            ModalAnswerer.WhileShown(dialog, Sub() Import(file), Sub()
+                                                                     dialog.RadioButton2.Checked = True
+                                                                     Click(dialog.Button1)
+                                                                 End Sub)
+            Assert.Equal(2, MLastgangimport._loadIndex)
+            Assert.True(MLastgangimport._loadProfiles(2).negativ)
+            Assert.Equal(4.25, MLastgangimport._loadProfiles(2).wertheizungsumme(7, 15, 13, 3))
         Finally
             Thread.CurrentThread.CurrentCulture = culture
         End Try
