@@ -27,15 +27,18 @@ Public Class WeekPlanHelpersTests
             form.Controls.Find("Label3" & Format(i, "00"), True)(0).Text = "0"
         Next
         Scheduler._session.ProfileCount = 1
-        Scheduler._session.Regions = {Nothing, plan}
+        ' What OK stores replaces the session's entry.
+        Scheduler._session.Regions = {Nothing, New Scheduler.Profile With {.MonthMask = New Boolean(12) {}}}
+        ' The generator's status waits, as while its form is filled.
+        Scheduler._updatingUi = False
 
-        ' Both stop at the generator window, which cannot be made: its images come from
-        ' AppResources, whose resource name is a hidden string.
-        Assert.Throws(Of InvalidOperationException)(Sub() WeekPlanHelpers.ShowPlanEditor(plan, 1, False))
-        Assert.Equal(200, form.TrackBar1.Value)
-        Assert.Equal(80, form.TrackBar8.Value)
-        Assert.Equal(50, form.TrackBar9.Value)
-        Assert.Throws(Of InvalidOperationException)(Sub() WeekPlanHelpers.StorePlanFromForm(1))
+        ' The plan opens in its form, and OK stores it.
+        ModalAnswerer.WhileShown(form, Sub() WeekPlanHelpers.ShowPlanEditor(plan, 1, True), Sub()
+                                                                                             Assert.Equal(200, form.TrackBar1.Value)
+                                                                                             Assert.Equal(80, form.TrackBar8.Value)
+                                                                                             Assert.Equal(50, form.TrackBar9.Value)
+                                                                                             Click(form.Button1)
+                                                                                         End Sub)
 
         With Scheduler._session
             Assert.Equal(1, .ProfileCount)
