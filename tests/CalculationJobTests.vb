@@ -16,18 +16,8 @@ Public Class CalculationJobTests
         CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5), CalculationWorld.Plant("WP 3", 3, 2.5), CalculationWorld.Plant("WP 1", 1, 0.3))
         Dim form = Main()
 
-        ' The calculate button stops where it shows its status image: AppResources' resource
-        ' name is a hidden string.
-        Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() PlantAnalysis.RunCalculation(False, False))
-        Assert.False(MWP_Anlagen.HeatPumps(1).bereitsberechnet)
-        PlantAnalysis._calculating = False
-        ' Its loop simulates each variant in list mode and marks it; the list is then filled from
-        ' the calculated variants.
-        For i = 1 To 3
-            PlantEnergyCalculator.SimulateAnnualBalance(i, Not form.ChkSimpleView.Checked, True, MWP_Anlagen.HeatPumps(i).fuehrungsart)
-            MWP_Anlagen.HeatPumps(i).bereitsberechnet = True
-        Next
-        PlantAnalysis.RunCalculation(False, True)
+        ' The calculate button simulates each variant in list mode, marks it and fills the list.
+        TestSupport.Click(form.CalculationControl)
 
         ' WP 7 covers the 5 kW at COP 3.5, WP 3 gives 3 kW at COP 2.5: each hour the old plant's
         ' 0.50 less the low-tariff electricity, after the additional investment of 500.
@@ -56,7 +46,7 @@ Public Class CalculationJobTests
     End Sub
 
     <Fact>
-    Public Sub DoubleClickOnAResultSimulatesItAndStopsAtTheDetailsDialog()
+    Public Sub DoubleClickOnAResultSimulatesItAndStopsAtTheBlankHoursFormat()
         CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5))
         Dim form = Main()
         PlantEnergyCalculator.SimulateAnnualBalance(1, True, True, 1)
@@ -64,12 +54,13 @@ Public Class CalculationJobTests
         PlantAnalysis.RunCalculation(False, True)
         form.SelectionListView.Items(0).Selected = True
 
-        ' DetailsForm's designer loads AppResources.GetBitmap74, whose resource name is hidden:
-        ' My.Forms cannot make the form.
-        Dim failure = Assert.Throws(Of InvalidOperationException)(
-            Sub() TestSupport.Raise(form.SelectionListView, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0)))
-        Assert.IsType(Of Resources.MissingManifestResourceException)(failure.InnerException)
-        ' Before that the plant was simulated in full and its economics worked out.
+        ' The operating-hours rows of the details' yearly table are formatted with the pattern
+        ' Chr(32), a blank, and the pass that drops rows of zero converts that blank with CDbl: the
+        ' details are filled no further and the dialog does not open.
+        Dim failure = Assert.Throws(Of InvalidCastException)(
+            Sub() ModalAnswerer.Run(Sub() TestSupport.Raise(form.SelectionListView, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))))
+        Assert.Contains("FillPlantListView", failure.StackTrace)
+        ' Before that the plant was simulated in full, its economics worked out and its costs shown.
         Dim plant = MWP_Anlagen.HeatPumps(1)
         Assert.Equal(1, PlantAnalysis._savedCount)
         Assert.Equal(5, plant.einzelmodule(1).waermeerzeugungheizung(100, 1), 9)
@@ -77,23 +68,32 @@ Public Class CalculationJobTests
         Assert.Equal(electricity, plant.kostensummestromfremd(0, 1), 1)
         Assert.Equal(electricity, plant.kostensummegesamt(1), 1)
         Assert.Equal(8760 * 0.5 - electricity, plant.roi(1), 1)
+        Dim details = ApplicationHost.GetForms().DetailsForm
+        Assert.Equal("500", details.LabelThirtyThree.Text)
+        ' The cost pie (chart stand-in): no investment, all of the electricity for heating.
+        Dim pie = details.ChartOne.Series(0).Points
+        Assert.Equal(6, pie.Count)
+        Assert.Equal(0, pie(0).YValues(0))
+        Assert.Equal(electricity / plant.kostengesamt, pie(1).YValues(0), 6)
     End Sub
 
     <Fact>
-    Public Sub ReportExportsStopAtHiddenFontNamesAndAtTheDetailsDialog()
+    Public Sub DetailButtonsStopAtTheReportModulesHiddenFontNames()
         CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5))
         PlantAnalysis._savedCount = 1
-        ' The PDF report: the module's fonts are created from hidden file names when it is first used.
-        Dim pdf = Assert.Throws(Of TypeInitializationException)(Sub() InstallationReportWriter.ExportReport(0))
+        Dim details = ApplicationHost.GetForms().DetailsForm
+        Dim sections = ApplicationHost.GetForms().FBerichtAuswahl
+        ' The report button: once its sections are confirmed, the PDF module's fonts are created
+        ' from hidden file names when it is first used.
+        Dim pdf = Assert.Throws(Of TypeInitializationException)(
+            Sub() ModalAnswerer.WhileShown(sections, Sub() TestSupport.Click(details.ThirdButton), Sub() sections.OkButton.PerformClick()))
+        Assert.Equal(DialogResult.OK, sections.DialogResult)
         Assert.Contains("InstallationReportWriter", pdf.TypeName)
         Assert.IsType(Of iTextSharp.text.DocumentException)(pdf.InnerException)
-        ' The Excel export and the chart image read the report module's last export folder, so
+        ' The Excel and the chart-image buttons read the report module's last export folder, so
         ' they stop at the same fonts before their save dialogs open.
-        Assert.Throws(Of TypeInitializationException)(Sub() ExcelExport.ExportDiagrams())
-        Assert.Throws(Of TypeInitializationException)(Sub() ChartExport.SaveChartImage(New DataVisualization.Charting.Chart()))
-        ' Their buttons sit on DetailsForm, which My.Forms cannot make (hidden resource name).
-        Dim failure = Assert.Throws(Of InvalidOperationException)(Sub() ChartExport.SaveChartImage(ApplicationHost.GetForms().DetailsForm.ChartFive))
-        Assert.IsType(Of Resources.MissingManifestResourceException)(failure.InnerException)
+        Assert.Throws(Of TypeInitializationException)(Sub() ModalAnswerer.Run(Sub() TestSupport.Click(details.SecondButton)))
+        Assert.Throws(Of TypeInitializationException)(Sub() ModalAnswerer.Run(Sub() TestSupport.Click(details.Button05)))
     End Sub
 
 End Class

@@ -42,7 +42,7 @@ Friend Module CalculationWorld
         ReDim LoadProfile.HourlyData(8760, years)
         CashflowLoader.ScheduleLength = 0
         CALDEFEN_Anlagen.PreviousPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp
-        ReDim CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, years, 8760)
+        ReDim CALDEFEN_Anlagen.PreviousPortfolio.kosten(CALDEFEN_Anlagen.CostCategoryCount, years, 8760)
     End Sub
 
     Friend Sub SetUp(ParamArray variants As MWP_Anlagen.wptyp())
@@ -93,6 +93,13 @@ Friend Module CalculationWorld
         Next
         CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 1, 0) = 4380
         CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) = 4380
+        ' The old plant's heating, cooling and hot-water flows, as portfolio action 3 keeps them.
+        ReDim CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(20)
+        For Each c In {0, EU.wh, EU.ck, EU.wa}
+            With CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(c)
+                ReDim .erzeugung(1, 8760) : ReDim .aufwandkosten(1, 8760) : ReDim .restbedarfe(1, 8760)
+            End With
+        Next
 
         MWP_Anlagen.PartTypeCount = 1
         ReDim MWP_Anlagen.PartTypes(1)

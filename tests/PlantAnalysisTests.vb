@@ -46,10 +46,8 @@ Public Class PlantAnalysisTests
         ' The stop button is pressed, so the run ends before the first simulation.
         ApplicationHost.GetForms().Hauptform().RadioButton1().Checked = True
 
-        ' The run stops after the trimming, at SetFormStatus: its status images come from
-        ' AppResources, whose resource name is a hidden string.
         Try
-            Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() PlantAnalysis.RunCalculation(True, False))
+            PlantAnalysis.RunCalculation(True, False)
         Finally
             ApplicationHost.GetForms().Hauptform().RadioButton1().Checked = False
         End Try
