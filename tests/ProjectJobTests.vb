@@ -3,6 +3,7 @@
 Public Class ProjectJobTests
 
     Private Shared Sub SetUp()
+        ApplicationHost.GetForms().Hauptform = Nothing
         StringTable.LoadTextTables()
         FormTextLoader.StepCounter = 1
         Utilities2.TimeText = NewDatabase()
@@ -10,42 +11,57 @@ Public Class ProjectJobTests
         Utilities2.IsLoaded = False
     End Sub
 
-    ' Opening a project (what a double click in the list calls): the old and the new project's
-    ' display states are written (hidden SQL: a message each), then greying the main window stops
-    ' at its AppResources status image. Behind it, LoadProject marks the project active before its row is read; that
-    ' query is hidden, so it stops with the database's message and the title stays as it was.
+    ' Opening a project (what a double click in the list calls) in the shown main window: the old
+    ' and the new project's display states, the project's row and its profile values are hidden
+    ' SQL (a message each); the project is marked active, the banner is drawn and step 1 is
+    ' selected, whose hint text comes from a table that start-up reads with hidden SQL (it stays
+    ' empty): the job stops there, and the title stays as it was.
     <Fact>
-    Public Sub OpeningAProjectStopsAtTheStatusImageAndItsHiddenQuery()
+    Public Sub OpeningAProjectSelectsStepOneAndStopsAtItsHiddenHintText()
         SetUp()
         FormDataStore.State.ActiveRunId = 3
         FormDataStore.State.IsValid = False
+        Utilities2.ModeCode = 0
+        LookupTableLoader.LookupTable = Nothing
         Dim form = ApplicationHost.GetForms().Hauptform
-        Using answerer As New ModalAnswerer
-            Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() ProfileStore.SelectProfile(7, True, False))
-            Assert.Equal(2, answerer.Count)
-        End Using
-        Assert.Equal(3, FormDataStore.State.ActiveRunId)
         form.ProjectLabel.Text = "before"
-        Assert.Equal(1, ModalAnswerer.Run(Sub() ProjectLoader.LoadProject(7)))
+        Assert.NotEqual(IntPtr.Zero, form.TabControl1.Handle)
+        Using answerer As New ModalAnswerer
+            Assert.Throws(Of NullReferenceException)(Sub() ProfileStore.SelectProfile(7, True, False))
+            Assert.Equal(4, answerer.Count)
+        End Using
         Assert.Equal(7, FormDataStore.State.ActiveRunId)
         Assert.True(FormDataStore.State.IsValid)
+        Assert.NotNull(form.BannerPictureBox.Image)
+        Assert.Equal(1, Utilities2.ModeCode)
         Assert.Equal("before", form.ProjectLabel.Text)
+        ' The opened project locks the main window's input groups: the next test gets a fresh one.
+        ApplicationHost.GetForms().Hauptform = Nothing
     End Sub
 
     ' File > Save writes the open project's inputs; without an open project (id 0) nothing is
-    ' saved. With one, the save first greys the main window, whose status image comes through
-    ' AppResources (not in the build): the job stops there, before any input is read or written.
+    ' saved. With one, the main window is greyed and every write is hidden SQL: the project's
+    ' UPDATE fails with two messages and marks the calculation invalid, the plants with two, the
+    ' counts, stores, profile and heat pump with one each, and so does the list reload; then the
+    ' main window is enabled again and the project counts as saved.
     <Fact>
-    Public Sub SavingTheProjectStopsAtTheStatusImage()
+    Public Sub SavingTheProjectReportsEachHiddenWriteAndFreesTheWindow()
         SetUp()
         Dim form = ApplicationHost.GetForms().Hauptform
         FormDataStore.State.ActiveRunId = 0
         FormDataStore.State.IsValid = True
         Assert.Equal(0, ModalAnswerer.Run(Sub() form.speichernToolStripMenuItem.PerformClick()))
         FormDataStore.State.ActiveRunId = 7
-        Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() form.speichernToolStripMenuItem.PerformClick())
-        Assert.True(FormDataStore.State.IsValid)
+        Utilities2.IsLoaded = True
+        ' A project without prices, tariffs, plants, stores, profiles or heat pumps yet.
+        PriceTable.RecordCount = 0 : CashflowLoader.RecordCount = 0 : CALDEFEN_Anlagen.CurrentPortfolio.anzahlanlagen = 0
+        FormDataStore.Parameters(0).StorageStateIndex = 0 : MLastgangimport._loadIndex = 0 : CALDEFEN_Waermepumpe.PumpCount = 0
+        Assert.Equal(9, ModalAnswerer.Run(Sub() form.speichernToolStripMenuItem.PerformClick()))
+        Assert.False(FormDataStore.State.IsValid)
         Assert.Equal(7, FormDataStore.State.ActiveRunId)
+        Assert.False(Utilities2.IsLoaded)
+        Assert.True(form.MenuStrip1.Enabled)
+        Assert.True(form.ControlBox)
     End Sub
 
     ' Project > New opens the small project dialog; its OK creates the project: the hidden
@@ -74,8 +90,8 @@ Public Class ProjectJobTests
 
     ' Project > Save as (the copy): the dialog comes filled with the current name; its OK takes
     ' name and place into the project data, the hidden INSERT fails with the database's message,
-    ' the list reload reports its own and "created" is shown; resetting the main window then
-    ' stops at its AppResources image, before the dialog closes.
+    ' the list reload reports its own and "created" is shown; the main window is reset and the
+    ' dialog closes.
     <Fact>
     Public Sub SaveAsTakesTheNewNameAndStopsAtItsHiddenInsert()
         SetUp()
@@ -85,14 +101,14 @@ Public Class ProjectJobTests
         Dim dialog = ApplicationHost.GetForms().FProjektDatenklein
         Dim offered As String = Nothing
         Using answerer As New ModalAnswerer
-            Assert.Throws(Of Resources.MissingManifestResourceException)(
-                Sub() ModalAnswerer.WhileShown(dialog, Sub() form.speichernUnterToolStripMenuItem.PerformClick(),
-                    Sub()
-                        offered = dialog.GetTextBox1().Text
-                        dialog.GetTextBox1().Text = "Schule Süd"
-                        dialog.GetTextBox2().Text = "Kiel"
-                        Click(dialog.DatumTB)
-                    End Sub))
+            ModalAnswerer.WhileShown(dialog, Sub() form.speichernUnterToolStripMenuItem.PerformClick(),
+                Sub()
+                    offered = dialog.GetTextBox1().Text
+                    dialog.GetTextBox1().Text = "Schule Süd"
+                    dialog.GetTextBox2().Text = "Kiel"
+                    Click(dialog.DatumTB)
+                    Assert.False(dialog.Visible)
+                End Sub)
             Assert.Equal(3, answerer.Count)
         End Using
         Assert.EndsWith("Schule Nord", offered)
@@ -159,10 +175,10 @@ Public Class ProjectJobTests
     End Sub
 
     ' The project data dialog: OK takes every box into the project data and renames the open
-    ' project (hidden UPDATE: the database's message, then the list's); redrawing the title
-    ' banner stops at its AppResources image, so the dialog stays open.
+    ' project (hidden UPDATE: the database's message, then the list's), redraws the title banner
+    ' and closes.
     <Fact>
-    Public Sub ProjectDataOkTakesTheBoxesAndStopsAtTheBanner()
+    Public Sub ProjectDataOkTakesTheBoxesAndRedrawsTheBanner()
         SetUp()
         FormDataStore.State.ActiveRunId = 7
         Dim dialog = ApplicationHost.GetForms().FProjektdaten
@@ -173,7 +189,7 @@ Public Class ProjectJobTests
         dialog.GetRemarksTextBox().Text = "remark"
         dialog.Show()
         Using answerer As New ModalAnswerer
-            Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() Click(dialog.GetButton1()))
+            Click(dialog.GetButton1())
             Assert.Equal(2, answerer.Count)
         End Using
         Assert.Equal("P-12", ProjectForm.Data.ProjectNumber)
@@ -181,7 +197,8 @@ Public Class ProjectJobTests
         Assert.Equal("Bremen", ProjectForm.Data.Location)
         Assert.Equal("a@b.de", ProjectForm.Data.Email)
         Assert.Equal("remark", ProjectForm.Data.Remarks)
-        Assert.True(dialog.Visible)
+        Assert.NotNull(ApplicationHost.GetForms().Hauptform.BannerPictureBox.Image)
+        Assert.False(dialog.Visible)
         dialog.Dispose()
     End Sub
 

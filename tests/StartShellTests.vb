@@ -1,5 +1,6 @@
 ' The jobs of the program's shell behind the licence check: the proxy/server dialog, the language,
-' country and currency menus, hints, about, the window layout and the exit prompt.
+' country and currency menus, the step navigation, hints, about, the window layout and the exit
+' prompt.
 Public Class StartShellTests
 
     ' Settings > Proxy opens the proxy dialog (start-up opens it the same way when no server
@@ -43,9 +44,10 @@ Public Class StartShellTests
 
     ' The settings the start applies: an empty language, country and currency mean German,
     ' Germany and the first currency of the catalogue (plain SQL, from a scratch database). The
-    ' language's texts stop at the first form whose designer loads an image through AppResources
-    ' (DetailsForm; the resources are not in the build), and UpdateMenuChecks stops the same way
-    ' at the language menu's image, right after ticking German.
+    ' language's texts stop at the load-profile generator, whose designer reads its images
+    ' through its own resources (not in the build); UpdateMenuChecks ticks German, Germany and
+    ' the first currency and shows their flags. Choosing another language from the menu writes
+    ' the settings file, whose name is hidden: nothing is written or shown.
     <Fact>
     Public Sub EmptySettingsMeanGermanGermanyAndTheFirstCurrency()
         StringTable.LoadTextTables()
@@ -65,11 +67,51 @@ Public Class StartShellTests
         Assert.Equal(1, CatalogLoader.SelectedIndex)
         Assert.Equal("€", CatalogLoader.PendingText)
         Assert.Equal(2, CatalogLoader.Entries.Length - 1)
+        ApplicationHost.GetForms().Hauptform = Nothing
         Dim form = ApplicationHost.GetForms().Hauptform
-        form.deutschToolStripMenuItem1.Checked = False
-        Assert.Throws(Of Resources.MissingManifestResourceException)(Sub() ConfigManager.UpdateMenuChecks())
+        ConfigManager.UpdateMenuChecks()
         Assert.True(form.deutschToolStripMenuItem1.Checked)
-        Assert.False(form.deutschlandToolStripMenuItem.Checked)
+        Assert.True(form.deutschlandToolStripMenuItem.Checked)
+        Assert.True(form.eurToolStripMenuItem.Checked)
+        Assert.NotNull(form.interfaceLanguageToolStripMenuItem.Image)
+        Assert.Equal(0, ModalAnswerer.Run(Sub() form.englischToolStripMenuItem1.PerformClick()))
+    End Sub
+
+    ' Options > Report language: a choice unticks the others, shows its flag and becomes the
+    ' option that closing the window saves.
+    <Fact>
+    Public Sub ReportLanguageMenuKeepsOneChoice()
+        ApplicationHost.GetForms().Hauptform = Nothing
+        Dim form = ApplicationHost.GetForms().Hauptform
+        form.DeutschToolStripMenuItem.Checked = True
+        form.polnischToolStripMenuItem.PerformClick()
+        Assert.False(form.DeutschToolStripMenuItem.Checked)
+        Assert.True(form.polnischToolStripMenuItem.Checked)
+        Assert.NotNull(form.PictureBox2.Image)
+        Assert.Equal(3, DatabaseSettings.Settings.SelectedOption)
+    End Sub
+
+    ' Back from step 1 in the shown main window: the step check passes, step 0 shows the project
+    ' list (reloaded with hidden SQL: a message) and hides the step buttons; its hint text comes
+    ' from a table that start-up reads with hidden SQL (it stays empty), so the job stops there.
+    <Fact>
+    Public Sub BackToStepZeroShowsTheProjectListAndStopsAtItsHiddenHintText()
+        StringTable.LoadTextTables()
+        FormTextLoader.StepCounter = 1
+        Utilities2.TimeText = NewDatabase()
+        ApplicationHost.GetForms().Hauptform = Nothing
+        Dim form = ApplicationHost.GetForms().Hauptform
+        form.TabControl1.SelectedIndex = 1
+        Utilities2.ModeCode = 1
+        LookupTableLoader.LookupTable = Nothing
+        Assert.NotEqual(IntPtr.Zero, form.TabControl1.Handle)
+        Using answerer As New ModalAnswerer
+            Assert.Throws(Of NullReferenceException)(Sub() Click(form.Button25))
+            Assert.Equal(1, answerer.Count)
+        End Using
+        Assert.Equal(0, Utilities2.ModeCode)
+        Assert.Equal(0, form.TabControl1.SelectedIndex)
+        Assert.False(form.Button5.Visible)
     End Sub
 
     ' Hints: the least viewed hint of the current country is shown; ticking "do not show" and
