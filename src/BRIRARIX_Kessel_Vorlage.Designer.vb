@@ -284,7 +284,6 @@ Partial Class BRIRARIX_Kessel_Vorlage
         Me.StatusColumn.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.AllCells
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle5.BackColor = System.Drawing.Color.White
-        DataGridViewCellStyle5.Format = "T"
         Me.StatusColumn.DefaultCellStyle = DataGridViewCellStyle5
         Me.StatusColumn.HeaderText = "Temperatur °C 430 >="
         Me.StatusColumn.Name = "DataGridViewTextBoxColumn3"

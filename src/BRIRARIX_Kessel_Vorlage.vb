@@ -46,22 +46,22 @@ Public Class BRIRARIX_Kessel_Vorlage
 
     Private Sub CloseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseButton.Click
         '"Übernehmen"
-        Me.Hide()
+        Me.Close()
 
     End Sub
 
     Private Sub SaveButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         '"Sende Anlagen-Request"
         BoilerDialogHelper.ApplySelectedBoiler()
-        ' Hide leaves the form undisposed, so both grids keep their rows for the next showing.
-        Me.Hide()
+        ' Close leaves a modal dialog undisposed, so both grids keep their rows for the next showing.
+        Me.Close()
     End Sub
 
     Private Sub LowerGrid_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles LowerGrid.CellMouseDoubleClick
 
         ' Handle the double-click.
         BoilerDialogHelper.ApplySelectedBoiler()
-        Me.Hide()
+        Me.Close()
     End Sub
 
 End Class
