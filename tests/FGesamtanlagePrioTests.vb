@@ -1,0 +1,51 @@
+Public Class FGesamtanlagePrioTests
+
+    ' Several entries selected in the main window's list open the priority dialog FGesamtanlagePrio
+    ' with them in list order; up and down move the selected entry, which stays selected. Its
+    ' write button reads the entries and writes the combined one with hidden SQL: each of the 14
+    ' statements fails and shows its error. The routine then selects the list's second mode in
+    ' PeriodComboBox, which nothing fills, and throws there.
+    <Fact>
+    Public Sub EntriesAreReorderedAndTheStoreStopsAtItsHiddenSql()
+        PlantDialogWorld.SetUp()
+        Utilities2.TimeText = TestSupport.NewDatabase()
+        ReDim PlantRecordStore.Records(3)
+        For i = 1 To 3
+            PlantRecordStore.Records(i).EntryId = 10 + i
+            PlantRecordStore.Records(i).Name = "Plant " & i
+            PlantRecordStore.Records(i).TypeIndex = 2
+        Next
+        PlantRecordStore.RefreshListView()
+        Dim main = ApplicationHost.GetForms().Hauptform
+        Assert.NotEqual(IntPtr.Zero, main.DetailListView.Handle)
+        For Each item As ListViewItem In main.DetailListView.Items
+            item.Selected = True
+        Next
+        Dim dialog = ApplicationHost.GetForms().FGesamtanlagePrio
+        Dim order = Function() dialog.ListView1.Items.Cast(Of ListViewItem).Select(Function(item) item.SubItems(1).Text & "/" & item.SubItems(9).Text)
+
+        Dim shown As Integer
+        Dim ex As ArgumentOutOfRangeException
+        Using answerer As New ModalAnswerer
+            ex = Assert.Throws(Of ArgumentOutOfRangeException)(Sub() ModalAnswerer.WhileShown(dialog, Sub() TestSupport.Click(main.Button20),
+                Sub()
+                    Assert.Equal({"Plant 1/11", "Plant 2/12", "Plant 3/13"}, order())
+                    Assert.False(dialog.Button4.Enabled)
+                    dialog.ListView1.Items(2).Selected = True
+                    Assert.False(dialog.Button5.Enabled)
+                    dialog.Button4.PerformClick()
+                    Assert.Equal({"Plant 1/11", "Plant 3/13", "Plant 2/12"}, order())
+                    Assert.True(dialog.ListView1.Items(1).Selected)
+                    dialog.ListView1.Items(0).Selected = True
+                    dialog.Button5.PerformClick()
+                    Assert.Equal({"Plant 3/13", "Plant 1/11", "Plant 2/12"}, order())
+                    Assert.True(dialog.ListView1.Items(1).Selected)
+                    dialog.Button1.PerformClick()
+                End Sub))
+            shown = answerer.Count
+        End Using
+        Assert.Equal(14, shown)
+        Assert.Equal("SelectedIndex", ex.ParamName)
+    End Sub
+
+End Class
