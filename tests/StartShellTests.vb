@@ -43,10 +43,9 @@ Public Class StartShellTests
     End Sub
 
     ' The settings the start applies: an empty language, country and currency mean German,
-    ' Germany and the first currency of the catalogue (plain SQL, from a scratch database). The
-    ' language's texts stop at the load-profile generator, whose designer reads its images
-    ' through its own resources (not in the build); UpdateMenuChecks ticks German, Germany and
-    ' the first currency and shows their flags. Choosing another language from the menu writes
+    ' Germany and the first currency of the catalogue (plain SQL, from a scratch database), and
+    ' the language's texts go onto every form; UpdateMenuChecks ticks German, Germany and the
+    ' first currency and shows their flags. Choosing another language from the menu writes
     ' the settings file, whose name is hidden: nothing is written or shown.
     <Fact>
     Public Sub EmptySettingsMeanGermanGermanyAndTheFirstCurrency()
@@ -58,8 +57,7 @@ Public Class StartShellTests
         FormTextLoader.StepCounter = 3
         DatabaseHelper.StageIndex = 5
         CatalogLoader.SelectedIndex = 2
-        Dim failure = Assert.Throws(Of InvalidOperationException)(Sub() ConfigManager.ApplyLanguage(""))
-        Assert.IsType(Of Resources.MissingManifestResourceException)(Inner(failure))
+        ConfigManager.ApplyLanguage("")
         Assert.Equal(1, FormTextLoader.StepCounter)
         ConfigManager.ApplyFuelType("")
         ConfigManager.ApplyHeatingType("")
