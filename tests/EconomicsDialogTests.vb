@@ -51,16 +51,12 @@ Public Class EconomicsDialogTests
     Public Sub MaintenanceItemEnteredInItsDialogIsChargedAtEachInterval()
         CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5))
         Dim before = Booked()
-        ' No loader fills the kind and module captions of the dialog; from hidden strings they
-        ' would be empty.
-        For Each captions In {StringResources.KindCost, StringResources.KindRuntime, StringResources.KindNoRuntime, StringResources.KindDynamic, StringResources.ModuleGeneral, StringResources.ModuleEach}
-            captions(FormTextLoader.StepCounter) = String.Empty
-        Next
+        StringResources.InitErrorCodes()
         ' The heat-pump editor binds the plant's empty maintenance list; a new item is entered:
         ' 150 after every 1000 running hours, no downtime.
         MaintenanceListModule.BindHourList(New ListView(), 0, New CALDEFEN_Anlagen.wartunggeneraldetailtyp(0) {}, 1)
         Dim dialog = ApplicationHost.GetForms().FWartungGeneralDetail
-        ModalAnswerer.WhileShown(dialog, Sub() MaintenanceListModule.ShowMaintenanceDialog(2, True, 0),
+        ModalAnswerer.WhileShown(dialog, Sub() Click(ApplicationHost.GetForms().Hauptform.Button8),
             Sub()
                 dialog.txtDescription.Text = "Service" : dialog.cboKind.SelectedIndex = 0
                 dialog.txtDuration.Text = "1000" : dialog.txtDowntime.Text = "0" : dialog.txtCost.Text = "150"

@@ -6,18 +6,7 @@ Public Class FuelPriceDialogActionsTests
         PriceTable.RecordCount = 2
         PriceTable.Records(1).Minimum = 1.25 : PriceTable.Records(1).Maximum = 2.5 : PriceTable.Records(1).Typical = 2
         PriceTable.Records(2).Minimum = 3 : PriceTable.Records(2).Maximum = 4 : PriceTable.Records(2).Typical = 3.5
-        ' Texts no code in the program fills; set for this test only.
-        StringResources.NoTaxText(FormTextLoader.StepCounter) = "keine"
-        StringResources.VatRateText(FormTextLoader.StepCounter) = "19 %"
-        Try
-            EditFirstRow()
-        Finally
-            StringResources.NoTaxText(FormTextLoader.StepCounter) = Nothing
-            StringResources.VatRateText(FormTextLoader.StepCounter) = Nothing
-        End Try
-    End Sub
-
-    Private Shared Sub EditFirstRow()
+        StringResources.InitErrorCodes()
         Dim list = ApplicationHost.GetForms().FuelPriceListForm.ListView1
         Dim handle = list.Handle
         list.Items.Clear()

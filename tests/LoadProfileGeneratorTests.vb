@@ -84,11 +84,10 @@ Public Class LoadProfileGeneratorTests
         Assert.Equal("Betriebsferien", generator.ListView7.Items(0).SubItems(2).Text)
     End Sub
 
-    ' The week plan is entered in FLastgangGeneratorWochen. ShowPlanEditor stops at once: the option
-    ' texts it lists (StringResources.ProfileOption1-7) are declared but filled nowhere, so
-    ' ComboBox.Items.Add(Nothing) throws (WeekPlanHelpers.vb:183). Choosing the holiday and vacation
-    ' day then stops in UpdatePriceLabel/UpdateDepositLabel, which read the day's kWh label while it
-    ' still holds its hidden initial text (StringTable2.chy(643544539)). After the amount is typed
+    ' The week plan is entered in FLastgangGeneratorWochen, from the generator's new-plan button. It
+    ' lists the day types (hidden texts, String.Empty once the texts are loaded) and stops where choosing
+    ' the holiday and vacation day parses the day's kWh label in UpdatePriceLabel/UpdateDepositLabel,
+    ' while the label still holds its hidden initial text (StringTable2.chy(643544539)). After the amount is typed
     ' the balance fills those labels, and OK (StorePlanFromForm) stores the plan and lists it on the
     ' generator.
     <Fact>
@@ -96,13 +95,13 @@ Public Class LoadProfileGeneratorTests
         Dim generator = YearAndState(OpenGenerator())
         ApplicationHost.GetForms().FLastgangGeneratorWochen = Nothing
         Dim plan = ApplicationHost.GetForms().FLastgangGeneratorWochen
-        Assert.Throws(Of ArgumentNullException)(Sub() WeekPlanHelpers.ShowPlanEditor(New Scheduler.Profile, 0, False))
+        StringResources.InitErrorCodes()
+        Assert.Throws(Of InvalidCastException)(Sub() Click(generator.Button12))
+        Assert.Equal(6, plan.ComboBox3.SelectedIndex)
         plan.Label15.Text = "0"
-        For Each list In {plan.ComboBox3, plan.ComboBox1}
-            list.Items.Clear()
-            list.Items.AddRange({"1", "2", "3", "4", "5", "6", "7"})
-            Assert.Throws(Of InvalidCastException)(Sub() list.SelectedIndex = 6)
-        Next
+        ' The vacation day's list as the editor would fill it next.
+        plan.ComboBox1.Items.AddRange(plan.ComboBox3.Items.Cast(Of Object)().ToArray())
+        Assert.Throws(Of InvalidCastException)(Sub() plan.ComboBox1.SelectedIndex = 6)
         ' Saturday and Sunday at 5 % and locked; typing the amount balances the rest over Monday to
         ' Friday. The four season buttons tick all twelve months.
         For Each day In {plan.TrackBar1, plan.TrackBar2, plan.TrackBar3, plan.TrackBar4, plan.TrackBar5}

@@ -6,21 +6,7 @@ Public Class WeekPlanHelpersTests
             .Code = "Jan", .Count = 2100, .Rate = 0.8, .Category = 2, .Kind = 3, .Percent = 0.5, .IsActive = True,
             .Factors = {0, 0.2, 0.2, 0.2, 0.2, 0.1, 0.05, 0.05}, .MonthMask = New Boolean(12) {}, .DayMask = New Boolean(7) {}}
         plan.MonthMask(1) = True
-        ' The seven profile names, which no code in the program fills; set for this test only.
-        Dim optionNames = {StringResources.ProfileOption1, StringResources.ProfileOption2, StringResources.ProfileOption3, StringResources.ProfileOption4, StringResources.ProfileOption5, StringResources.ProfileOption6, StringResources.ProfileOption7}
-        For Each names In optionNames
-            names(FormTextLoader.StepCounter) = "Profil"
-        Next
-        Try
-            EditAndStore(plan)
-        Finally
-            For Each names In optionNames
-                names(FormTextLoader.StepCounter) = Nothing
-            Next
-        End Try
-    End Sub
-
-    Private Shared Sub EditAndStore(plan As Scheduler.Profile)
+        StringResources.InitErrorCodes()
         ' The kWh labels start with a hidden-string text; the job parses them as numbers.
         Dim form = ApplicationHost.GetForms().FLastgangGeneratorWochen
         For i = 1 To 7
