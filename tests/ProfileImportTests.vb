@@ -2,14 +2,15 @@ Imports System.Globalization
 Imports System.IO
 Imports System.Threading
 
-' Import of a measured profile (MLastgangimport.ImportFile): the file is chosen in the file dialog
-' (answered here by typing its name), read, and its quarter-hour values become a new entry of the
-' profile arrays. The program is German, so the dates are read under de-DE.
+' Import of a measured profile from the main window's import button (MLastgangimport.ImportFile): the
+' file is chosen in the file dialog (answered here by typing its name), read, and its quarter-hour
+' values become a new entry of the profile arrays, which the window sums and draws. The program is
+' German, so the dates are read under de-DE.
 Public Class ProfileImportTests
 
     Private Shared Sub Import(path As String)
         Using answerer As New ModalAnswerer With {.FileName = path}
-            MLastgangimport.ImportFile()
+            Click(ApplicationHost.GetForms().Hauptform.ImportButton)
             Assert.Equal(0, answerer.Count)
         End Using
     End Sub
@@ -24,8 +25,14 @@ Public Class ProfileImportTests
             Dim file = Path.Combine(folder, "jobprof-lastgang.txt")
             MLastgangimport._lastDirectory = folder
             System.IO.File.WriteAllLines(file, {"Datum;Zeit;kW", "01.01.2023;00:00;1,5", "01.01.2023;00:15;2,5", "01.01.2023;00:30; 3", "15.07.2023;13:45;4,25", "31.12.2023;23:45;7"})
-            MLastgangimport._loadIndex = 0
+            MLastgangimport.ResetData()
             MWaerme.SelectedProfileId = 1
+            ' The sector and building-type catalogues that the start reads with hidden SQL; the
+            ' window's summary names their entry 0 for a measured profile.
+            ReDim DatabaseLoader.Profiles(0)
+            DatabaseLoader.Profiles(0)._labels = {"", "", "", "", "", ""}
+            ReDim DemandCalculator.BuildingTypes(0)
+            DemandCalculator.BuildingTypes(0).Codes = {"", "", "", "", "", ""}
             Import(file)
             Assert.Equal(1, MLastgangimport._loadIndex)
             With MLastgangimport._loadProfiles(1)
@@ -41,9 +48,13 @@ Public Class ProfileImportTests
             End With
             Assert.Equal("jobprof-lastgang.txt", ApplicationHost.GetForms().Hauptform.ImportFileTextBox.Text)
             Assert.Equal(Path.GetDirectoryName(file), ApplicationHost.GetForms().Hauptform.ImportPathTextBox.Text)
+            ' The window sums the quarter hours by hour of the year: 15 July 13:00 is hour 195 * 24 + 14.
+            Assert.Equal({7.0, 0.0}, {MWaerme.HeatingSumValues(1), MWaerme.HeatingSumValues(2)})
+            Assert.Equal(4.25, MWaerme.HeatingSumValues(195 * 24 + 14))
+            Assert.Equal(7.0, MWaerme.HeatingSumValues(8760))
 
             ' A second file asks FLastgang_Abfrage_Addieren how to combine it with the first; option 2
-            ' (subtract) marks the new profile negativ, which the summation subtracts (next test).
+            ' (subtract) marks the new profile negativ, and the window subtracts it from the sums.
             Dim dialog = ApplicationHost.GetForms().FLastgang_Abfrage_Addieren
             ModalAnswerer.WhileShown(dialog, Sub() Import(file), Sub()
                                                                      dialog.RadioButton2.Checked = True
@@ -52,6 +63,7 @@ Public Class ProfileImportTests
             Assert.Equal(2, MLastgangimport._loadIndex)
             Assert.True(MLastgangimport._loadProfiles(2).negativ)
             Assert.Equal(4.25, MLastgangimport._loadProfiles(2).wertheizungsumme(7, 15, 13, 3))
+            Assert.Equal(0.0, MWaerme.HeatingSumValues(195 * 24 + 14))
         Finally
             Thread.CurrentThread.CurrentCulture = culture
         End Try
