@@ -695,7 +695,6 @@ Partial Class Hauptform
         Me.OptionControl5 = New System.Windows.Forms.TextBox()
         Me.OptionRadioButton2 = New System.Windows.Forms.RadioButton()
         Me.OptionRadioButton3 = New System.Windows.Forms.RadioButton()
-        Me.SortComboBox = New System.Windows.Forms.ComboBox()
         Me.SupportLinkLabel = New System.Windows.Forms.LinkLabel()
         Me.ImportFileTextBox = New System.Windows.Forms.TextBox()
         Me.ImportPathTextBox = New System.Windows.Forms.TextBox()
@@ -708,7 +707,6 @@ Partial Class Hauptform
         Me.ShareTextBox = New System.Windows.Forms.TextBox()
         Me.NoProfileCheckBox = New System.Windows.Forms.CheckBox()
         Me.ThirdListView = New System.Windows.Forms.ListView()
-        Me.PeriodComboBox = New System.Windows.Forms.ComboBox()
         Me.Suchgebaeude = New System.Windows.Forms.TextBox()
         Me.Gebaeudeliste = New System.Windows.Forms.ListView()
         Me.Wgfaktor = New System.Windows.Forms.TextBox()
@@ -5834,6 +5832,8 @@ Partial Class Hauptform
         '
         'EntryComboBox
         '
+        ' The three list modes of PlantRecordStore.LoadEntries; nothing fills their texts.
+        Me.EntryComboBox.Items.AddRange(New Object() {String.Empty, String.Empty, String.Empty})
         Me.EntryComboBox.Location = New System.Drawing.Point(378, 214)
         Me.EntryComboBox.Name = "EntryComboBox"
         Me.EntryComboBox.Size = New System.Drawing.Size(121, 21)
@@ -5895,7 +5895,6 @@ Partial Class Hauptform
         Me.MainGroupBox.Controls.Add(Me.OptionControl5)
         Me.MainGroupBox.Controls.Add(Me.OptionRadioButton2)
         Me.MainGroupBox.Controls.Add(Me.OptionRadioButton3)
-        Me.MainGroupBox.Controls.Add(Me.SortComboBox)
         Me.MainGroupBox.Controls.Add(Me.SupportLinkLabel)
         Me.TabLastgangimport.Controls.Add(Me.ImportFileTextBox)
         Me.TabLastgangimport.Controls.Add(Me.ImportPathTextBox)
@@ -6038,13 +6037,6 @@ Partial Class Hauptform
         Me.OptionRadioButton3.TabIndex = 15
         Me.OptionRadioButton3.UseVisualStyleBackColor = True
         '
-        'SortComboBox
-        '
-        Me.SortComboBox.Location = New System.Drawing.Point(122, 326)
-        Me.SortComboBox.Name = "SortComboBox"
-        Me.SortComboBox.Size = New System.Drawing.Size(121, 21)
-        Me.SortComboBox.TabIndex = 16
-        '
         'SupportLinkLabel
         '
         Me.SupportLinkLabel.Location = New System.Drawing.Point(249, 326)
@@ -6107,7 +6099,6 @@ Partial Class Hauptform
         Me.TreeGroupBox.Controls.Add(Me.ShareTextBox)
         Me.TreeGroupBox.Controls.Add(Me.NoProfileCheckBox)
         Me.TreeGroupBox.Controls.Add(Me.ThirdListView)
-        Me.TreeGroupBox.Controls.Add(Me.PeriodComboBox)
         Me.TreeGroupBox.Controls.Add(Me.Suchgebaeude)
         Me.TreeGroupBox.Controls.Add(Me.Gebaeudeliste)
         Me.TreeGroupBox.Controls.Add(Me.Wgfaktor)
@@ -6166,13 +6157,6 @@ Partial Class Hauptform
         Me.ThirdListView.TabIndex = 4
         Me.ThirdListView.UseCompatibleStateImageBehavior = False
         Me.ThirdListView.View = System.Windows.Forms.View.Details
-        '
-        'PeriodComboBox
-        '
-        Me.PeriodComboBox.Location = New System.Drawing.Point(272, 45)
-        Me.PeriodComboBox.Name = "PeriodComboBox"
-        Me.PeriodComboBox.Size = New System.Drawing.Size(121, 21)
-        Me.PeriodComboBox.TabIndex = 5
         '
         'Suchgebaeude
         '
@@ -6608,7 +6592,6 @@ Partial Class Hauptform
     Friend WithEvents OptionControl5 As System.Windows.Forms.TextBox
     Friend WithEvents OptionRadioButton2 As System.Windows.Forms.RadioButton
     Friend WithEvents OptionRadioButton3 As System.Windows.Forms.RadioButton
-    Friend WithEvents SortComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents SupportLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents ImportFileTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ImportPathTextBox As System.Windows.Forms.TextBox
@@ -6621,7 +6604,6 @@ Partial Class Hauptform
     Friend WithEvents ShareTextBox As System.Windows.Forms.TextBox
     Friend WithEvents NoProfileCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ThirdListView As System.Windows.Forms.ListView
-    Friend WithEvents PeriodComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents Suchgebaeude As System.Windows.Forms.TextBox
     Friend WithEvents Gebaeudeliste As System.Windows.Forms.ListView
     Friend WithEvents Wgfaktor As System.Windows.Forms.TextBox

@@ -560,9 +560,9 @@ Partial Public Class Hauptform
         DetailsModule.ShowDetails()
     End Sub
 
-    Private Sub SortByComboSelection(sender As Object, e As EventArgs) Handles SortComboBox.SelectedIndexChanged
+    Private Sub SortByComboSelection(sender As Object, e As EventArgs) Handles EntryComboBox.SelectedIndexChanged
         ' Entries are reloaded in the chosen sort order before the list view is redrawn.
-        PlantRecordStore.LoadEntries(SortComboBox().SelectedIndex)
+        PlantRecordStore.LoadEntries(EntryComboBox().SelectedIndex)
         PlantRecordStore.RefreshListView()
     End Sub
 

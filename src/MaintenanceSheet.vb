@@ -481,11 +481,11 @@ Module MaintenanceSheet
         End Try
 
 
-        If ApplicationHost.GetForms().Hauptform.PeriodComboBox().SelectedIndex = 1 Then
+        If ApplicationHost.GetForms().Hauptform.EntryComboBox().SelectedIndex = 1 Then
             PlantRecordStore.LoadEntries(1)
             PlantRecordStore.RefreshListView()
         Else
-            ApplicationHost.GetForms().Hauptform.PeriodComboBox().SelectedIndex = 1
+            ApplicationHost.GetForms().Hauptform.EntryComboBox().SelectedIndex = 1
         End If
         MsgBox(StringResources.MsgCombinedPrefix(FormTextLoader.StepCounter) & StringTable2.GetText(643501428) & gesamt.Name & StringTable2.GetText(643501423) & StringResources.MsgCombinedSuffix(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform.Text)
 

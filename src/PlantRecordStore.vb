@@ -782,7 +782,7 @@ Module PlantRecordStore
 
         ShowListPanel()
         ' The period combo box index is used directly as the LoadEntries mode.
-        LoadEntries(Hauptform.PeriodComboBox().SelectedIndex)
+        LoadEntries(Hauptform.EntryComboBox().SelectedIndex)
         RefreshListView()
 
         ValidateAndSave = True

@@ -3,8 +3,8 @@ Public Class FGesamtanlagePrioTests
     ' Several entries selected in the main window's list open the priority dialog FGesamtanlagePrio
     ' with them in list order; up and down move the selected entry, which stays selected. Its
     ' write button reads the entries and writes the combined one with hidden SQL: each of the 14
-    ' statements fails and shows its error. The routine then selects the list's second mode in
-    ' PeriodComboBox, which nothing fills, and throws there.
+    ' statements fails and shows its error. The routine then switches the list to its second mode,
+    ' whose reload is hidden SQL too (one more error), and reports the combined entry.
     <Fact>
     Public Sub EntriesAreReorderedAndTheStoreStopsAtItsHiddenSql()
         PlantDialogWorld.SetUp()
@@ -25,9 +25,8 @@ Public Class FGesamtanlagePrioTests
         Dim order = Function() dialog.ListView1.Items.Cast(Of ListViewItem).Select(Function(item) item.SubItems(1).Text & "/" & item.SubItems(9).Text)
 
         Dim shown As Integer
-        Dim ex As ArgumentOutOfRangeException
         Using answerer As New ModalAnswerer
-            ex = Assert.Throws(Of ArgumentOutOfRangeException)(Sub() ModalAnswerer.WhileShown(dialog, Sub() TestSupport.Click(main.Button20),
+            ModalAnswerer.WhileShown(dialog, Sub() TestSupport.Click(main.Button20),
                 Sub()
                     Assert.Equal({"Plant 1/11", "Plant 2/12", "Plant 3/13"}, order())
                     Assert.False(dialog.Button4.Enabled)
@@ -41,11 +40,11 @@ Public Class FGesamtanlagePrioTests
                     Assert.Equal({"Plant 3/13", "Plant 1/11", "Plant 2/12"}, order())
                     Assert.True(dialog.ListView1.Items(1).Selected)
                     dialog.Button1.PerformClick()
-                End Sub))
+                End Sub)
             shown = answerer.Count
         End Using
-        Assert.Equal(14, shown)
-        Assert.Equal("SelectedIndex", ex.ParamName)
+        Assert.Equal(16, shown)
+        Assert.Equal(1, main.EntryComboBox.SelectedIndex)
     End Sub
 
 End Class
