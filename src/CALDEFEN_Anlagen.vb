@@ -200,6 +200,13 @@ Module CALDEFEN_Anlagen
                 End With
             Loop
             reader.Close()
+            ' The main window lists the kinds beside the plant list for its new-plant button.
+            With ApplicationHost.GetForms().Hauptform.PlantKindComboBox
+                .Items.Clear()
+                For k = 1 To PlantCount
+                    .Items.Add(PlantKinds(k).bezeichnung(FormTextLoader.StepCounter))
+                Next
+            End With
 
 
         Catch ex As Exception

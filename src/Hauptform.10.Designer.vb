@@ -495,6 +495,8 @@ Partial Class Hauptform
         Me.button84 = New System.Windows.Forms.Button()
         Me.button85 = New System.Windows.Forms.Button()
         Me.button86 = New System.Windows.Forms.Button()
+        Me.PlantKindComboBox = New System.Windows.Forms.ComboBox()
+        Me.NewPlantButton = New System.Windows.Forms.Button()
         Me.groupBox27 = New System.Windows.Forms.GroupBox()
         Me.dataGridView2 = New System.Windows.Forms.DataGridView()
         Me.button62 = New System.Windows.Forms.Button()
@@ -4255,6 +4257,8 @@ Partial Class Hauptform
         Me.groupBox32.Controls.Add(Me.button84)
         Me.groupBox32.Controls.Add(Me.button85)
         Me.groupBox32.Controls.Add(Me.button86)
+        Me.groupBox32.Controls.Add(Me.PlantKindComboBox)
+        Me.groupBox32.Controls.Add(Me.NewPlantButton)
         Me.groupBox32.Location = New System.Drawing.Point(630, 6)
         Me.groupBox32.Name = "groupBox32"
         Me.groupBox32.Size = New System.Drawing.Size(552, 214)
@@ -4331,6 +4335,22 @@ Partial Class Hauptform
         Me.button86.Size = New System.Drawing.Size(90, 23)
         Me.button86.TabIndex = 4
         Me.button86.UseVisualStyleBackColor = True
+        '
+        'PlantKindComboBox
+        '
+        Me.PlantKindComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.PlantKindComboBox.Location = New System.Drawing.Point(390, 186)
+        Me.PlantKindComboBox.Name = "PlantKindComboBox"
+        Me.PlantKindComboBox.Size = New System.Drawing.Size(90, 21)
+        Me.PlantKindComboBox.TabIndex = 5
+        '
+        'NewPlantButton
+        '
+        Me.NewPlantButton.Location = New System.Drawing.Point(486, 185)
+        Me.NewPlantButton.Name = "NewPlantButton"
+        Me.NewPlantButton.Size = New System.Drawing.Size(60, 23)
+        Me.NewPlantButton.TabIndex = 6
+        Me.NewPlantButton.UseVisualStyleBackColor = True
         '
         'groupBox27
         '
@@ -6596,6 +6616,8 @@ Partial Class Hauptform
     Friend WithEvents ImportFileTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ImportPathTextBox As System.Windows.Forms.TextBox
     Friend WithEvents ImportButton As System.Windows.Forms.Button
+    Friend WithEvents PlantKindComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents NewPlantButton As System.Windows.Forms.Button
     Friend WithEvents InfoLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents SecondaryListView As System.Windows.Forms.ListView
     Friend WithEvents TemplatesCheckBox As System.Windows.Forms.CheckBox

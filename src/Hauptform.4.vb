@@ -594,6 +594,22 @@ Partial Public Class Hauptform
         End If
     End Sub
 
+    ' Opens the editor of the kind chosen in PlantKindComboBox in its new mode, by the kind's group
+    ' as RecalculatePlant does for a stored plant. Kinds of other groups open nothing.
+    Private Sub AddNewPlant(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewPlantButton.Click
+        Dim kind As Integer = PlantKindComboBox.SelectedIndex + 1
+        If kind > 0 Then
+            Select Case CALDEFEN_Anlagen.PlantKinds(kind).gruppe
+                Case 1 'Kessel
+                    CALDEFEN_Kessel.ShowBoilerForm(True, True, kind, 0, False)
+                Case 2 'Kälte
+                    CALDEFEN_Referenz_Kaelte.ShowRefrigerationForm(True, True, kind, 0)
+                Case 3 'Fernwärmeanbindung
+                    CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, True, kind, 0)
+            End Select
+        End If
+    End Sub
+
     Private Sub NoOpHandlerL(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView3.CellContentClick
     End Sub
 

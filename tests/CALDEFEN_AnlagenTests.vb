@@ -35,4 +35,50 @@ Public Class CALDEFEN_AnlagenTests
         End With
     End Sub
 
+    ' The start reads the plant kinds (LoadPlantData) and lists them beside the plant list. The new
+    ' button opens the chosen kind's editor in its new mode by the kind's group, whose OK appends
+    ' the plant; a kind of another group opens nothing.
+    <Fact>
+    Public Sub NewPlantOfTheChosenKindIsAddedFromThePlantList()
+        PlantDialogWorld.SetUp()
+        Dim kinds = Enumerable.Range(1, 13).Select(Function(k) $"insert into anlagenartliste values({k}, 'Kind {k}', '', '', '', 0, {If(k = 11, 2, If(k = 13, 4, 1))}, '', {k})")
+        Utilities2.ServerAddress = TestSupport.NewDatabase({
+            "create table anlagenartliste(id integer, name1 text, name2 text, name3 text, name4 text, vierertyp integer, gruppe integer, name5 text, position integer)",
+            "create table anlageneinundoutputliste(id integer, anlagenart integer, richtung integer, et integer, position integer)"}.Concat(kinds).ToArray())
+        Utilities.StartAnlagen()
+        Dim main = ApplicationHost.GetForms().Hauptform
+        Assert.Equal(13, main.PlantKindComboBox.Items.Count)
+        Assert.Equal("Kind 2", main.PlantKindComboBox.Items(1))
+
+        Dim boiler = ApplicationHost.GetForms().BRIRARIX_Kessel
+        main.PlantKindComboBox.SelectedIndex = 1
+        ModalAnswerer.WhileShown(boiler, Sub() TestSupport.Click(main.NewPlantButton),
+            Sub()
+                Assert.Equal("Kind 2", boiler.TextBox1.Text)
+                boiler.TextBox1.Text = "Gaskessel"
+                boiler.TextBox2.Text = "30"
+                TestSupport.Click(boiler.Button1)
+            End Sub)
+        Dim cooling = ApplicationHost.GetForms().kxq
+        main.PlantKindComboBox.SelectedIndex = 10
+        ModalAnswerer.WhileShown(cooling, Sub() TestSupport.Click(main.NewPlantButton), Sub() cooling.OkButton.PerformClick())
+        main.PlantKindComboBox.SelectedIndex = 12
+        TestSupport.Click(main.NewPlantButton)
+
+        With CALDEFEN_Anlagen.CurrentPortfolio
+            Assert.Equal(2, .anzahlanlagen)
+            Assert.Equal("Gaskessel", .anlagen(1).name)
+            Assert.Equal(30, .anlagen(1).output(11).leistung)
+            Assert.Equal(2, .anlagen(2).gruppe)
+            Assert.Equal(11, .anlagen(2).atyp)
+        End With
+        Assert.Equal("Gaskessel", main.dataGridView3.Rows(0).Cells(2).Value)
+        main.dataGridView3.Rows(0).Selected = True
+        ModalAnswerer.WhileShown(boiler, Sub() TestSupport.Click(main.button84),
+            Sub()
+                Assert.Equal("30", boiler.TextBox2.Text)
+                TestSupport.Click(boiler.Button1)
+            End Sub)
+    End Sub
+
 End Class
