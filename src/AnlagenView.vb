@@ -36,9 +36,9 @@ Module AnlagenView
             ' added.
             .Columns(0).Width = -2
             .Columns(1).Width = -2
-            ' This needs at least one part type. With PartTypeCount 0 the list is empty and this
-            ' line throws.
-            .Items.Item(0).Selected = True
+            ' This needs at least one part type. With PartTypeCount 0 the list is empty and no
+            ' row is selected.
+            If .Items.Count > 0 Then .Items.Item(0).Selected = True
             .EndUpdate()
         End With
     End Sub
@@ -95,6 +95,7 @@ Module AnlagenView
     ''' </summary>
     Public Sub LoadAnlagen()
         Dim i As Integer
+        Dim filled As Integer = -1
         Dim myConnection As New SQLiteConnection()
         Dim cmd As New SQLiteCommand
         myConnection.ConnectionString = Utilities2.ServerAddress
@@ -115,6 +116,7 @@ Module AnlagenView
             ' With a count of zero or less, PartTypes is left as it was and the method returns.
             If MWP_Anlagen.PartTypeCount > 0 Then
                 ReDim MWP_Anlagen.PartTypes(MWP_Anlagen.PartTypeCount)
+                filled = 0
             Else
                 myConnection.Close()
                 Exit Sub
@@ -134,12 +136,15 @@ Module AnlagenView
                     .name(1) = reader_t.GetString(1)
                     .beruecksichtigt = reader_t.GetBoolean(2)
                 End With
+                filled = i
             End While
             reader_t.Close()
         Catch ex As Exception
             ' The error is only shown. The caller continues with whatever was loaded before the
             ' failure.
             MessageBox.Show(ex.Message)
+            If filled >= 0 Then MWP_Anlagen.PartTypeCount = filled
+            If reader_t IsNot Nothing AndAlso Not reader_t.IsClosed Then reader_t.Close()
             myConnection.Close()
         End Try
         myConnection.Close()
