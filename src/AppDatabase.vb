@@ -96,6 +96,7 @@ Module AppDatabase
                 count = reader.GetInt32(0)
             End While
             reader.Close()
+            connection.Close()
         Catch ex As Exception
             connection.Close()
             Return False
@@ -125,6 +126,7 @@ Module AppDatabase
                 value = reader.GetString(0)
             End While
             reader.Close()
+            connection.Close()
         Catch ex As Exception
             connection.Close()
             Return String.Empty
@@ -246,6 +248,7 @@ Module AppDatabase
                 reader = command.ExecuteReader()
                 reader.Close()
             End If
+            connection.Close()
             Return True
         Catch ex As Exception
             MsgBox(StringTable2.GetText(643606718), vbCritical, My.Forms.Hauptform.Text)
