@@ -60,6 +60,7 @@ Public Class BRIRARIX_Kessel_Vorlage
     Private Sub LowerGrid_CellMouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles LowerGrid.CellMouseDoubleClick
 
         ' Handle the double-click.
+        If e.RowIndex < 0 Then Exit Sub
         BoilerDialogHelper.ApplySelectedBoiler()
         Me.Close()
     End Sub
