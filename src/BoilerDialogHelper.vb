@@ -86,7 +86,7 @@ Module BoilerDialogHelper
 
 
         Dim GRID1 As DataGridView = OBJ.LowerGrid
-        If GRID1.Columns.Count = 0 Then
+        If GRID1.Columns.Count > 0 Then
 
 
             GRID1.Rows.Clear()
@@ -185,7 +185,11 @@ Module BoilerDialogHelper
             NewRead.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            If LeseBefehl IsNot Nothing AndAlso Not LeseBefehl.IsClosed Then LeseBefehl.Close()
+            If NewRead IsNot Nothing AndAlso Not NewRead.IsClosed Then NewRead.Close()
             Conn.Close()
+        Finally
+            Sql.Dispose()
         End Try
         Conn.Close()
     End Sub
@@ -268,7 +272,7 @@ Module BoilerDialogHelper
             GRID(1, i).Value = auswahl
         Next
         uebernahme_par_kessel = True
-        ApplyBoilerFilter(False)
+        ApplyBoilerFilter(True)
         GRID = Nothing
     End Sub
     'Übernimmt eingaben in den Kessel
