@@ -251,7 +251,7 @@ Partial Module BoilerPlantReport
                 End If
 
                 If WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_aktiv = True Then
-                    .Items.Add(String.Empty)
+                    ku = ku + 1
                     .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_map(0, jj), "General Number"))
                     ku = ku + 1
                 End If
@@ -344,6 +344,7 @@ Partial Module BoilerPlantReport
                     Index += 1
                 Next
                 If WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_aktiv Then
+                    ku = ku + 1
                     .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_brennstoffeinsatz(jj), "General Number"))
                     ku = ku + 1
                 End If
@@ -413,7 +414,7 @@ Partial Module BoilerPlantReport
             End If
 
             If WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_aktiv = True Then
-                .Items.Add(String.Empty)
+                ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_map(0, 0), "General Number"))
                 ku = ku + 1
             End If
@@ -493,6 +494,7 @@ Partial Module BoilerPlantReport
                 Index += 1
             Next
             If WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_aktiv Then
+                ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).stromerzeuger_brennstoffeinsatz(0), "General Number"))
                 ku = ku + 1
             End If
