@@ -290,7 +290,7 @@ Partial Module BoilerPlantReport
                     'Übergabe der Detailkosten
                     For l = 0 To MWP_Anlagen.HeatPumps(e).anzahleinzelmodule
                         For j = 1 To MWP_Anlagen.HeatPumps(e).einzelmodule(l).anzahlwartung
-                            If MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kosten(yearIndex) < 0 Then
+                            If MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex) < 0 Then
                                 costList.Items(rowIndex).SubItems.Add(Format(Math.Abs(MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex)), StringTable2.GetString(643507817) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
                             Else
                                 costList.Items(rowIndex).SubItems.Add(Format(MWP_Anlagen.HeatPumps(e).einzelmodule(l).wartungdetail(j).kostenjahr(yearIndex), StringTable2.GetString(643507801) + CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name))
@@ -420,7 +420,7 @@ Partial Module BoilerPlantReport
         ' offset counts rows expected below the row to be selected: two loan rows when
         ' IsSecondOptionSet is set, plus one when the total internal rate of return is non-zero.
         ' With both, the fourth row from the end is selected.
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(0) <> 0 Then
+        If MWP_Anlagen.HeatPumps(e).interner_zinsfuss(0) <> 0 Then
             offset = offset + 1
 
         End If
