@@ -401,7 +401,7 @@ Partial Module BoilerPlantReport
             ' before this loop ends.
             MWP_Anlagen.HeatPumps(e).fcashflowkumuliert(yearIndex) = MWP_Anlagen.HeatPumps(e).fcashflowkumuliert(yearIndex - 1) + MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex)
             'kapitalwert
-            MWP_Anlagen.HeatPumps(e).fkapitalwert(yearIndex) = MWP_Anlagen.HeatPumps(e).fkapitalwert(yearIndex - 1) + MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) * ((FormDataStore.Parameters(0).InterestRate) + 1)
+            MWP_Anlagen.HeatPumps(e).fkapitalwert(yearIndex) = MWP_Anlagen.HeatPumps(e).fkapitalwert(yearIndex - 1) + MWP_Anlagen.HeatPumps(e).fcashflow(yearIndex) / (((FormDataStore.Parameters(0).InterestRate) + 1) ^ yearIndex)
         Next
         ' Index 0 takes the total over all years. It can only be written after the loop, because
         ' the loop uses index 0 as its starting value.
