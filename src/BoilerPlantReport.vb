@@ -285,7 +285,6 @@ Partial Module BoilerPlantReport
                     End If
 
                     'wenn einspeisung = ivgm
-                    HeatPumps(e).waermevergeudung(0, 0) = HeatPumps(e).waermevergeudung(0, 0) + HeatPumps(e).waermevergeudung(j, i)
                 Else
                     HeatPumps(e).summewaermekessel(i) = HeatPumps(e).summewaermekessel(i) + CurrentPortfolio.EnergyFlows(11).erzeugung(i, j) + CurrentPortfolio.EnergyFlows(17).erzeugung(i, j)
                     HeatPumps(e).summeheizungungedeckt(i) = HeatPumps(e).summeheizungungedeckt(i) + HeatPumps(e).waermesaldoheizung(j, i)
@@ -588,11 +587,15 @@ Partial Module BoilerPlantReport
                     HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(j, k) = HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(j, k) + HeatPumps(e).einzelmodule(i).waermeerzeugungheizung(j, k)
                     HeatPumps(e).einzelmodule(0).waermeerzeugungww(j, k) = HeatPumps(e).einzelmodule(0).waermeerzeugungww(j, k) + HeatPumps(e).einzelmodule(i).waermeerzeugungww(j, k)
 
-                    HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, k) = HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, k) + HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(j, k)
-                    HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, k) = HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, k) + HeatPumps(e).einzelmodule(0).waermeerzeugungww(j, k)
+                    If i = HeatPumps(e).anzahleinzelmodule Then
+                        HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, k) = HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, k) + HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(j, k)
+                        HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, k) = HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, k) + HeatPumps(e).einzelmodule(0).waermeerzeugungww(j, k)
+                    End If
                 Next
-                HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, 0) = HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, 0) + HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, k)
-                HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, 0) = HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, 0) + HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, k)
+                If i = HeatPumps(e).anzahleinzelmodule Then
+                    HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, 0) = HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, 0) + HeatPumps(e).einzelmodule(0).waermeerzeugungheizung(0, k)
+                    HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, 0) = HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, 0) + HeatPumps(e).einzelmodule(0).waermeerzeugungww(0, k)
+                End If
             Next
         Next
 
