@@ -111,6 +111,7 @@ Module CALDEFEN_Hersteller
             .SecondTextBox.Text = hersteller.strasse          ' Strasse
             .FifthTextBox.Text = hersteller.PostalCode             ' PLZ
             .FourthTextBox.Text = hersteller.City             ' Ort
+            .ThirdTextBox.Text = hersteller.land             ' Land
             .SeventhTextBox.Text = hersteller.telefon         ' Telefon
             .EighthTextBox.Text = hersteller.internet        ' Internet
 
