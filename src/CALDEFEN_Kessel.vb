@@ -210,6 +210,13 @@ Module CALDEFEN_Kessel
         'Eventuell Neueingabe in Zwischenspeicher schreiben
         If _Bearbeitung_anzeigen = True Then
             ReadBoilerForm()
+            If Utilities2.IsLocked = True Then
+                If _ANl = 0 Then
+                    CurrentPortfolio.anzahlanlagen -= 1
+                    ReDim Preserve CurrentPortfolio.anlagen(CurrentPortfolio.anzahlanlagen)
+                End If
+                Exit Sub
+            End If
             ' The form is read before the slot is cleared, so no fields of the old plant survive
             ' into the new record.
             CurrentPortfolio.anlagen(_ANa) = Nothing
