@@ -25,6 +25,7 @@ Module CatalogLoader
 
             ' RowCount ends up as the last BerechnungsID read, which is the highest because of the
             ' ascending order, not the number of rows.
+            RowCount = 0
             While reader.Read
                 RowCount = reader.GetInt32(0)
             End While
@@ -74,6 +75,7 @@ Module CatalogLoader
 
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            If reader IsNot Nothing AndAlso Not reader.IsClosed Then reader.Close()
             connection.Close()
         End Try
 
