@@ -211,7 +211,7 @@ Module ChartRenderer
 		' negative: investment 10000 with subsidies 3000 and 2000 gives 0.3, 0.2 and a rest of
 		' 0.5.
 		remaining = Math.Max(0, remaining)
-		labels(0) = StringTable.TextTable412(FormTextLoader.StepCounter) : shares(0) = remaining / total
+		labels(0) = StringTable.TextTable412(StringTable.TableVersion) : shares(0) = remaining / total
 		' With no subsidy the chart is hidden and keeps its old content.
 		If count = 0 Then
 			ApplicationHost.GetForms().DetailsForm.ChartTwo.Visible = False
@@ -426,7 +426,7 @@ Module ChartRenderer
 				unitText = Right(unitText, unitText.Length - separatorPos)
 				decimalPos = InStr(unitText, StringTable2.GetString(643508132))
 
-				unitText = Left(unitText, decimalPos - 1)
+				If decimalPos > 0 Then unitText = Left(unitText, decimalPos - 1)
 			End If
 			With chart
 				.Series.Clear()
