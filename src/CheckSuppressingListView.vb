@@ -20,6 +20,8 @@ Public Class CheckSuppressingListView : Inherits ListView
     Protected Overrides Sub OnMouseDown(ByVal e As MouseEventArgs)
         If e.Button = Windows.Forms.MouseButtons.Left AndAlso e.Clicks > 1 Then
             Me.m_checkChanging = True
+        Else
+            Me.m_checkChanging = False
         End If
         MyBase.OnMouseDown(e)
     End Sub
