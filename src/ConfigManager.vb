@@ -215,7 +215,6 @@ Module ConfigManager
                 AppendLogEntry(StringTable2.GetString(643501454), StringTable2.GetString(643503701))
                 Config.OptionalText = StringTable2.GetString(643503701)
             End If
-            Config.ShowMessages = False
         Catch ex As Exception
             MsgBox(StringTable2.GetString(643610451), MsgBoxStyle.Critical, My.Forms.Hauptform.Text)
             Return False
@@ -368,6 +367,7 @@ Module ConfigManager
                 lineCount = lineCount - 1
                 reader.Close()
 
+                foundIndex = -1
                 For index = 0 To lineCount
                     parts = Split(lines(index), StringTable2.GetString(643515311))
                     If parts(0) = key Then
@@ -381,6 +381,10 @@ Module ConfigManager
 
                 ' The line is rebuilt with the same separator that LoadConfig splits on.
                 ' WriteAllLines then rewrites the whole file.
+                If foundIndex < 0 Then
+                    foundIndex = lineCount + 1
+                    ReDim Preserve lines(foundIndex)
+                End If
                 lines(foundIndex) = key & StringTable2.GetString(643515311) & value
                 IO.File.WriteAllLines(path, lines)
                 ' messageIndex selects the entry in SavedMessages. It is only used when
