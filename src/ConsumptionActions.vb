@@ -44,7 +44,7 @@ Module ConsumptionActions
         .GetResultTextBox().Text = String.Empty
       End If
 
-      If IsNumeric(.GetValueTextBox().Text) And IsNumeric(.GetSecondValueTextBox().Text) Then
+      If suchindex > 0 AndAlso IsNumeric(.GetValueTextBox().Text) And IsNumeric(.GetSecondValueTextBox().Text) Then
         ' Result = value × EnergyFactor × (percent / 100) / ConversionDivisor. For example, 1000 ×
         ' 10 × 50/100 / 2 = 2500. CLng rounds the first value to a whole number.
         .GetResultTextBox().Text = Format(CLng(.GetValueTextBox().Text) * PriceTable.Records(suchindex).Factor * (CDbl(.GetSecondValueTextBox().Text) / 100.0) / PriceTable.Records(suchindex).ConversionDivisor, StringTable2.GetText(643530951))
