@@ -219,6 +219,7 @@ Module DatabaseHelper
                 FormDataStore.Parameters(0).TextB = StringTable2.GetString(643479805)
         End Select
         connection.ConnectionString = Utilities2.TimeText
+        Try
         connection.Open()
         command.Connection = connection
         With command
@@ -227,7 +228,11 @@ Module DatabaseHelper
             reader = .ExecuteReader()
             reader.Close()
         End With
-        connection.Close()
+        Finally
+            command.Dispose()
+            connection.Close()
+            connection.Dispose()
+        End Try
     End Sub
     Public Sub SaveStageRecord(ByVal recordIndex As Integer)
         Dim connection As New SQLite.SQLiteConnection
@@ -301,6 +306,7 @@ Module DatabaseHelper
             End Select
         End With
         connection.ConnectionString = Utilities2.TimeText
+        Try
         connection.Open()
         command.Connection = connection
         With command
@@ -308,7 +314,11 @@ Module DatabaseHelper
             reader = .ExecuteReader()
             reader.Close()
         End With
-        connection.Close()
+        Finally
+            command.Dispose()
+            connection.Close()
+            connection.Dispose()
+        End Try
     End Sub
     Public Function FetchVersionInfo(ByVal host As String, ByVal query As String) As ServerResponse
         Dim result As New ServerResponse
@@ -321,9 +331,11 @@ Module DatabaseHelper
                 Return result
             End Try
             If Not response Is Nothing Then
+                Try
                 If response.StatusCode = HttpStatusCode.OK Then
                     Dim reader As New IO.StreamReader(response.GetResponseStream(), System.Text.Encoding.ASCII)
                     Dim content As String = reader.ReadToEnd
+                    reader.Close()
                     If Not String.IsNullOrEmpty(content) Then
                         Dim parts As String() = content.Split(New Char() {","c})
                         If parts.Length = 4 Then
@@ -332,6 +344,9 @@ Module DatabaseHelper
                         End If
                     End If
                 End If
+                Finally
+                    response.Close()
+                End Try
             End If
         End If
         Return result
