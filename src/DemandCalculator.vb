@@ -586,6 +586,7 @@ Module DemandCalculator
             If MLastgangimport._loadProfiles(profileIndex).heiz_detail_spitzlast_abso > 0 Then
                 For monthIndex = 1 To 12
                     For dayIndex = 1 To 31
+                        If Not Utilities2.IsDayWithinMonth(dayIndex, monthIndex) Then Continue For
                         For hourIndex = 0 To 23
 
                             ' The shift only goes to hours below the cap. Hours already at the cap
@@ -744,7 +745,7 @@ Module DemandCalculator
         Next
 
         '----------------------Skalierung auf den jeweiligen Jahresbedarf
-        If MLastgangimport._loadProfiles(profileIndex).kaeltebedarf > 0 Then
+        If MLastgangimport._loadProfiles(profileIndex).kaeltebedarf > 0 AndAlso demandSum > 0 Then
             ' This scales part 0 so it sums to kaeltebedarf, using the same division as for
             ' heating.
             scale = demandSum / MLastgangimport._loadProfiles(profileIndex).kaeltebedarf
