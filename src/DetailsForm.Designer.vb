@@ -23,6 +23,7 @@ Partial Class DetailsForm
         Dim ChartArea6 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
         Dim Legend5 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
         Dim Series6 As System.Windows.Forms.DataVisualization.Charting.Series = New System.Windows.Forms.DataVisualization.Charting.Series()
+        Dim Legend6 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
         Me.MainTabControl = New System.Windows.Forms.TabControl()
         Me.TabPageSeven = New System.Windows.Forms.TabPage()
         Me.LayoutPanel = New System.Windows.Forms.TableLayoutPanel()
@@ -562,6 +563,8 @@ Partial Class DetailsForm
         ChartArea1.AxisX.MajorGrid.Enabled = False
         ChartArea1.Name = "ChartArea1"
         Me.ChartFive.ChartAreas.Add(ChartArea1)
+        Legend6.Name = "Legend1"
+        Me.ChartFive.Legends.Add(Legend6)
         Me.ChartFive.Location = New System.Drawing.Point(3, 0)
         Me.ChartFive.Margin = New System.Windows.Forms.Padding(0)
         Me.ChartFive.Name = "Chart3"
