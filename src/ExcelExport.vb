@@ -294,6 +294,23 @@ Module ExcelExport
             ' Opens the saved file with the program associated with its type.
             Process.Start(fileName)
         Catch ex
+            ' Shuts down the hidden Excel instance so no invisible process stays running.
+            If excelApp IsNot Nothing Then
+                Try
+                    If workbook IsNot Nothing Then
+                        CallByName(workbook, StringTable2.chy(643495934), CallType.Let, True)
+                    End If
+                    If bufferWorkbook IsNot Nothing Then
+                        CallByName(bufferWorkbook, StringTable2.chy(643495934), CallType.Let, True)
+                    End If
+                    CallByName(excelApp, StringTable2.chy(643495910), CallType.Method)
+                Catch
+                End Try
+            End If
+            workbook = Nothing
+            bufferSheet = Nothing
+            bufferWorkbook = Nothing
+            excelApp = Nothing
             ' When no associated executable is found, a different message is shown than for other
             ' failures.
             If Utilities2.GetAssociatedExecutable(fileName) = String.Empty Then
