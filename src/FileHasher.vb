@@ -17,10 +17,15 @@ Module FileHasher
         hexByte = String.Empty
         ' FileShare.ReadWrite lets the file be hashed while other processes have it open for
         ' writing. A missing file throws here.
-        Dim streamFile As New FileStream(filePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
-        md5Obj.ComputeHash(streamFile)
-        streamFile.Close()
-        bytesToCheck = md5Obj.Hash
+        Try
+            Using streamFile As New FileStream(filePath, FileMode.Open, FileAccess.Read, FileShare.ReadWrite)
+                md5Obj.ComputeHash(streamFile)
+                streamFile.Close()
+            End Using
+            bytesToCheck = md5Obj.Hash
+        Finally
+            md5Obj.Clear()
+        End Try
         Dim i As Integer
         For i = 0 To bytesToCheck.Length - 1
             hexByte = Hex(bytesToCheck(i))
