@@ -211,8 +211,6 @@ Module GeneratorPanel
                         CType(ctrol(0), TrackBar).Value = 41
                     Next
 
-                    RebalanceSliders(1, .InputTextBox.Text)
-
                     For i = 1 To 24
                         ctrolRadio = ApplicationHost.GetForms().FLastgangGeneratorDetails.Controls.Find(StringTable2.GetText(643471064) & i, True)
                         ApplicationHost.GetForms().FLastgangGeneratorDetails.HintToolTip.SetToolTip(CType(ctrolRadio(0), CheckBox), _
@@ -220,6 +218,8 @@ Module GeneratorPanel
 
                         CType(ctrolRadio(0), CheckBox).Checked = False
                     Next
+
+                    RebalanceSliders(1, .InputTextBox.Text)
 
                 Case Else
                     .Text = StringResources.EditProfileTitle(FormTextLoader.StepCounter)
