@@ -8,7 +8,7 @@ Module HeatingActions
     With ApplicationHost.GetForms.FHeizwaerme_Details
       If .GetRadioButton5().Checked = True Then
         If IsNumeric(.GetTextBox5().Text) Then
-          If CDbl(.GetTextBox5().Text) > CDbl(.GetLabel15().Text) Then
+          If IsNumeric(.GetLabel15().Text) AndAlso CDbl(.GetTextBox5().Text) > CDbl(.GetLabel15().Text) Then
             MSenken.CurrentProfile.heiz_detail_spitzlast_abso = .GetTextBox5().Text
           Else
             GoTo Fehler
