@@ -14,6 +14,7 @@ Partial Module InstallationReportWriter
         ' FileMode.Create overwrites any earlier report, and FileShare.None keeps other processes
         ' out of the file until the document is closed.
         Dim outStream As New FileStream(OutputPath, FileMode.Create, FileAccess.Write, FileShare.None)
+        Try
         Dim pdfDocument As New Document(PageSize.A4.Rotate())
         Dim writer As PdfWriter = PdfWriter.GetInstance(pdfDocument, outStream)
         pdfDocument.Open()
@@ -426,6 +427,9 @@ Partial Module InstallationReportWriter
         End If
         ' Closing the document finishes the PDF and also closes the file stream.
         pdfDocument.Close()
+        Finally
+            outStream.Dispose()
+        End Try
         ' The backup runs only after Close, when the report has been written out in full.
         BackupReportFile()
 
