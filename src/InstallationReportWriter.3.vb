@@ -15,6 +15,7 @@ Partial Module InstallationReportWriter
         ' FileMode.Create replaces an existing file. FileShare.None makes this fail while another
         ' program holds the file open.
         Dim ziel As New FileStream(OutputPath, FileMode.Create, FileAccess.Write, FileShare.None)
+        Try
         Dim dokument As New Document(PageSize.A4.Rotate) 'hier A4 quer
         Dim Schreiber As PdfWriter = PdfWriter.GetInstance(dokument, ziel)
         dokument.Open()
@@ -473,6 +474,9 @@ Partial Module InstallationReportWriter
         End If
         '###############################################################################################################################################
         dokument.Close()
+        Finally
+            ziel.Dispose()
+        End Try
         ' Runs after Close, which in iTextSharp also closes the file stream, so the PDF is
         ' complete by then.
         BackupReportFile()
