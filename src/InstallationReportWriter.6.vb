@@ -20,6 +20,7 @@ Partial Module InstallationReportWriter
 
         ' Dokumenterstellung
         Dim fileStream As New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         ' A4 rotated is landscape, 842 x 595 points. The absolute coordinates below, such as the
         ' logo at (35, 510) and the lines ending at x = 805, assume this page size.
         Dim document As New iTextSharp.text.Document(iTextSharp.text.PageSize.A4.Rotate())
@@ -279,6 +280,9 @@ Partial Module InstallationReportWriter
         ' Close writes the remaining PDF data and releases the file, so BackupReportFile runs only
         ' after the file is complete.
         document.Close()
+        Finally
+            fileStream.Dispose()
+        End Try
 
         BackupReportFile()
 
@@ -299,6 +303,7 @@ Partial Module InstallationReportWriter
 
         ' Dokumenterstellung
         Dim fileStream As New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         Dim document As New iTextSharp.text.Document(iTextSharp.text.PageSize.A4.Rotate())
         Dim writer As iTextSharp.text.pdf.PdfWriter = iTextSharp.text.pdf.PdfWriter.GetInstance(document, fileStream)
         document.Open()
@@ -424,6 +429,9 @@ Partial Module InstallationReportWriter
         document.Add(chartImage)
 
         document.Close()
+        Finally
+            fileStream.Dispose()
+        End Try
 
         BackupReportFile()
 
