@@ -1290,7 +1290,8 @@ Partial Module InstallationReportWriter
             Next
 
             ' CByte throws an OverflowException when the year count minus nanf is below 0 or above
-            ' 255. That exception ends up in the Catch below, and the PDF is left unfinished.
+            ' 255. That exception ends up in the Catch below, and the PDF is closed with only the
+            ' content added so far.
             ChartRenderer.BuildPriceBarChart(CByte(ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items.Count - nanf), ApplicationHost.GetForms().ChartForm.CostChart)
 
             ' This is the live chart control on ChartForm, not a copy. The size and font changes
@@ -1394,6 +1395,12 @@ Partial Module InstallationReportWriter
             BackupReportFile()
 
         Catch de As Exception
+
+            Try
+                If doc.IsOpen() Then doc.Close()
+            Catch
+            End Try
+            fs.Close()
 
             ' The exception text comes first, then the fixed message with the main form's title.
             MsgBox(de.Message)
