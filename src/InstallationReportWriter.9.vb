@@ -12,7 +12,7 @@ Partial Module InstallationReportWriter
         If Not ConverterProcess Is Nothing Then
             If Not ConverterProcess.HasExited Then
                 ConverterProcess.Kill()
-                Threading.Thread.SpinWait(CInt(ConverterProcess.HasExited))
+                ConverterProcess.WaitForExit()
                 Threading.Thread.Sleep(100)
             End If
         End If
@@ -30,6 +30,7 @@ Partial Module InstallationReportWriter
         ' FileShare.None makes this throw if the report is still open elsewhere. FileMode.Create
         ' replaces an earlier report.
         Dim stream As New System.IO.FileStream(OutputPath, System.IO.FileMode.Create, System.IO.FileAccess.Write, System.IO.FileShare.None)
+        Try
         Dim document As New Document(PageSize.LETTER)
 
         Dim writer As PdfWriter = PdfWriter.GetInstance(document, stream)
@@ -234,6 +235,9 @@ Partial Module InstallationReportWriter
         ' Close finishes the file and closes the stream, so it must come before the backup copies
         ' it.
         document.Close()
+        Finally
+            stream.Dispose()
+        End Try
 
         BackupReportFile()
 
