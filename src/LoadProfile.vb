@@ -123,9 +123,9 @@ Module LoadProfile
                                 Else
                                     monthHours = Utilities2.GetMonthEndHour(monthNo) - Utilities2.GetMonthEndHour(monthNo - 1)
                                     ' For the start month, a 744-hour month with HourOffset 373
-                                    ' gives 374 / 744 ≈ 0.503, which the next line inverts to ≈
-                                    ' 0.497.
-                                    monthFactors(monthNo) = ((FormDataStore.HourOffset - Utilities2.GetMonthEndHour(monthNo - 1)) + 1) / monthHours
+                                    ' gives 372 / 744 = 0.5, which the next line inverts to
+                                    ' 0.5.
+                                    monthFactors(monthNo) = ((FormDataStore.HourOffset - Utilities2.GetMonthEndHour(monthNo - 1)) - 1) / monthHours
                                     monthFactors(monthNo) = 1 - monthFactors(monthNo)
                                 End If
                             Next
@@ -147,7 +147,7 @@ Module LoadProfile
                                     monthFactors(monthNo) = 1
                                 Else
                                     monthHours = Utilities2.GetMonthEndHour(monthNo) - Utilities2.GetMonthEndHour(monthNo - 1)
-                                    monthFactors(monthNo) = ((FormDataStore.HourOffset - Utilities2.GetMonthEndHour(monthNo - 1)) + 1) / monthHours
+                                    monthFactors(monthNo) = ((FormDataStore.HourOffset - Utilities2.GetMonthEndHour(monthNo - 1)) - 1) / monthHours
                                 End If
                             Next
                     End Select
