@@ -302,6 +302,7 @@ Module MWP_Anlagen
         Dim outsideTemps() As Double
         Dim flowTemps() As Double
         Dim connection As New SQLite.SQLiteConnection, command As New SQLite.SQLiteCommand
+        Dim reader As SQLite.SQLiteDataReader = Nothing
         outsideTemps = New Double() {0, -20, -15, -10, -7, -5, 2, 7, 10, 20, 30, 35}
         flowTemps = New Double() {0, 35, 45, 55, 60, 65}
         connection.ConnectionString = Utilities2.ServerAddress
@@ -310,19 +311,20 @@ Module MWP_Anlagen
             connection.Open()
             command.Connection = connection
             command.CommandText = StringTable2.chy(643497061) & DatabaseHelper.LevelNamesB(DatabaseHelper.StageIndex) & StringTable2.chy(643016781)
-            Dim reader As SQLite.SQLiteDataReader = command.ExecuteReader
+            reader = command.ExecuteReader
             Do While reader.Read
                 ' The last row read wins. The array below is sized from this count, so the second
                 ' query must not return more rows than it.
                 HeatPumpCount = reader.GetInt32(0)
             Loop
             reader.Close()
-            ' With no plants the sub returns here. User-defined pumps are not appended, and
-            ' CopySingleModuleData and ExpandPlantArray do not run.
+            ' With no plants the database rows are skipped, and only user-defined pumps are
+            ' appended below.
             If HeatPumpCount > 0 Then
                 ReDim HeatPumps(HeatPumpCount)
             Else
-                Exit Sub
+                ReDim HeatPumps(0)
+                Exit Try
             End If
             command.Connection = connection
             command.CommandText = StringTable2.chy(643497033) & DatabaseHelper.LevelNamesB(DatabaseHelper.StageIndex) & StringTable2.chy(643016781)
@@ -490,12 +492,16 @@ Module MWP_Anlagen
             Loop
             reader.Close()
         Catch ex As Exception
+            If reader IsNot Nothing Then reader.Close()
             MessageBox.Show(ex.Message)
+            HeatPumpCount = Math.Max(index - 1, 0)
+            ReDim Preserve HeatPumps(HeatPumpCount)
             connection.Close()
         End Try
 
 
         connection.Close()
+        command.Dispose()
 
         ' User pumps are appended after the database rows, so pump n lands at HeatPumps(database
         ' count + n). nummerinwpeu keeps n so the pump can be found again.
