@@ -259,6 +259,30 @@ Module MWaerme
         Next
 
         For hourOfYear = 1 To 8760
+            sortBuffer(hourOfYear) = HighTariffEntries(hourOfYear).wert
+        Next
+        Utilities2.SortDateList(sortBuffer, 1, 8760)
+        For hourOfYear = 1 To 8760
+            SortedHighTariff(hourOfYear) = sortBuffer(hourOfYear)
+        Next
+
+        For hourOfYear = 1 To 8760
+            sortBuffer(hourOfYear) = MidTariffEntries(hourOfYear).wert
+        Next
+        Utilities2.SortNameList(sortBuffer, 1, 8760)
+        For hourOfYear = 1 To 8760
+            SortedMidTariff(hourOfYear) = sortBuffer(hourOfYear)
+        Next
+
+        For hourOfYear = 1 To 8760
+            sortBuffer(hourOfYear) = LowTariffEntries(hourOfYear).wert
+        Next
+        Utilities2.SortCodeList(sortBuffer, 1, 8760)
+        For hourOfYear = 1 To 8760
+            SortedLowTariff(hourOfYear) = sortBuffer(hourOfYear)
+        Next
+
+        For hourOfYear = 1 To 8760
             sortBuffer(hourOfYear) = HotWaterEntries(hourOfYear).wert
         Next
         Utilities2.SortTypeList(sortBuffer, 1, 8760)
@@ -372,11 +396,10 @@ Module MWaerme
         FormDataStore.Parameters(0).ThermalPowerKw = 0
         For yearIndex = 1 To Utilities2.StatusCode
             If FormDataStore.Parameters(yearIndex).ElectricPowerKw > FormDataStore.Parameters(0).ElectricPowerKw Then FormDataStore.Parameters(0).ElectricPowerKw = FormDataStore.Parameters(yearIndex).ElectricPowerKw
-            FormDataStore.Parameters(0).ElectricPowerKw += FormDataStore.Parameters(yearIndex).ElectricPowerKw
             FormDataStore.Parameters(0).ThermalPowerKw += FormDataStore.Parameters(yearIndex).ThermalPowerKw
         Next
-        FormDataStore.Parameters(0).ElectricPowerKw /= Utilities2.StatusCode
-        ' Index 0 of Parameters takes the values over all years, divided by the year count.
+        ' Index 0 of Parameters takes the peak over all years for ElectricPowerKw and, for
+        ' ThermalPowerKw, the values over all years divided by the year count.
         ' StatusCode must not be 0 here.
         FormDataStore.Parameters(0).ThermalPowerKw /= Utilities2.StatusCode
 
