@@ -37,7 +37,7 @@ Module MySqlRecordLoader
             reader = command.ExecuteReader()
 
             Do While reader.Read() = True
-                ' A sixth row overflows HauptMenuTemp and ends in the catch without a message.
+                ' A sixth row overflows HauptMenuTemp and ends in the catch, which reports the error.
                 ' TextBox4 then stays empty, because it is only written after the loop.
                 counter = counter + 1
                 ' Kurze Schreibweise des Datums ableiten
@@ -54,23 +54,24 @@ Module MySqlRecordLoader
             reader.Close()
             conn.Close()
 
-            For counter = 1 To 5
-                ' Slots beyond the rows read keep data from an earlier call. If a slot was never
-                ' filled, its Values is Nothing, this line throws, and the loop ends in the catch.
+            Dim rowCount As Integer = counter
+            For counter = 1 To rowCount
+                ' Only the slots filled by this call are shown.
                 If Not HauptMenuTemp(counter).Values(FormTextLoader.StepCounter) = String.Empty Then
                     Select Case counter
                         Case 1, 2, 3, 4
                             HauptMenuTemp(counter).Summary = HauptMenuTemp(counter).Date & StringTable2.chy(643507085) & HauptMenuTemp(counter).Values(FormTextLoader.StepCounter) & StringTable2.chy(643478472)
                         Case 5
-                            ' Unlike slots 1 to 4, slot 5 gets a leading separator and is appended
-                            ' to its previous Summary.
-                            HauptMenuTemp(counter).Summary &= StringTable2.chy(643553676) & HauptMenuTemp(counter).Date & StringTable2.chy(643507085) & HauptMenuTemp(counter).Values(FormTextLoader.StepCounter)
+                            ' Unlike slots 1 to 4, slot 5 gets a leading separator and no
+                            ' trailing one.
+                            HauptMenuTemp(counter).Summary = StringTable2.chy(643553676) & HauptMenuTemp(counter).Date & StringTable2.chy(643507085) & HauptMenuTemp(counter).Values(FormTextLoader.StepCounter)
                     End Select
                     ApplicationHost.GetForms().Hauptform().TextBox4().Text &= HauptMenuTemp(counter).Summary
                 End If
             Next
 
         Catch ex As Exception
+            MsgBox(ex.Message)
 
             conn.Close()
         End Try
