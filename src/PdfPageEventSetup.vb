@@ -10,9 +10,11 @@ Module PdfPageEventSetup
         Dim stamper As PageNumberStamper
         Dim doc As New iTextSharp.text.Document()
         ' FileMode.Open throws when the file does not exist.
-        Dim writer As PdfWriter = PdfWriter.GetInstance(doc, New FileStream(StringTable2.chy(643600603), FileMode.Open))
-        stamper = New PageNumberStamper()
-        ' The stamper now receives this writer's page events.
-        writer.PageEvent = stamper
+        Using fs As New FileStream(StringTable2.chy(643600603), FileMode.Open)
+            Dim writer As PdfWriter = PdfWriter.GetInstance(doc, fs)
+            stamper = New PageNumberStamper()
+            ' The stamper now receives this writer's page events.
+            writer.PageEvent = stamper
+        End Using
     End Sub
 End Module
