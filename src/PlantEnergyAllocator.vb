@@ -24,6 +24,7 @@ Module PlantEnergyAllocator
         Dim z As Double
         Dim msx As Integer
         Dim psx As Double
+        Dim kostenvorher As Double
         Dim monat As Integer
         Dim konzept As Integer
 
@@ -66,6 +67,12 @@ Module PlantEnergyAllocator
                     waermesaldoww = MWP_Anlagen.HeatPumps(aktuellevariante).waermesaldoww(konzept, monat)
                     waermesaldoheizung = MWP_Anlagen.HeatPumps(aktuellevariante).waermesaldoheizung(konzept, monat)
                     waermesaldokaelte = MWP_Anlagen.HeatPumps(aktuellevariante).waermesaldokaelte(konzept, monat)
+                    kostenvorher = 0
+                    For startbedw = 1 To CALDEFEN_Anlagen.CurrentPortfolio.anzahlanlagen
+                        For msx = 1 To CALDEFEN_Anlagen.CostCategoryCount
+                            kostenvorher += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(startbedw).kosten(msx, monat, konzept)
+                        Next
+                    Next
                 End If
 
                 'Warmwasser-Regelstrecke:
@@ -241,8 +248,8 @@ Module PlantEnergyAllocator
                 Next
 
                 ' Single-hour mode stores what the boilers, links and chillers could not cover
-                ' back into the heat pump variant. It then adds this hour's plant costs over all
-                ' categories into the portfolio's hourly total and leaves without running
+                ' back into the heat pump variant. It then adds the plant costs this pass added to
+                ' this hour over all categories into the portfolio's hourly total and leaves without running
                 ' AggregatePlantTotals. Every flow and cost above uses += and teilbetrieb
                 ' persists, so balancing the same hour twice adds twice, and the second pass finds
                 ' less boiler capacity.
@@ -257,6 +264,7 @@ Module PlantEnergyAllocator
                             CALDEFEN_Anlagen.CurrentPortfolio.kosten(0, monat, konzept) += CALDEFEN_Anlagen.CurrentPortfolio.anlagen(startbedw).kosten(msx, monat, konzept)
                         Next
                     Next
+                    CALDEFEN_Anlagen.CurrentPortfolio.kosten(0, monat, konzept) -= kostenvorher
                     Exit Sub
                 End If
             Next
