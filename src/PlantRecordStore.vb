@@ -816,6 +816,7 @@ Module PlantRecordStore
             Return maxId
         Catch ex1 As Exception
             MessageBox.Show(ex1.Message)
+            conn.Close()
             Return 0
         End Try
     End Function
@@ -881,6 +882,7 @@ Module PlantRecordStore
             Return newId
         Catch ex1 As Exception
             MessageBox.Show(ex1.Message)
+            conn.Close()
             Return 0
         End Try
     End Function
