@@ -79,7 +79,7 @@ Module PolynomialFit
             neighbours(0).Coefficients(i) = parent.Coefficients(i)
             neighbours(0).Counts(i) = parent.Counts(i)
         Next
-        neighbours(0).Marker = parent.Marker
+        neighbours(0).Marker = -1
         neighbours(0).Error = parent.Error
         For i = 0 To UBound(parent.Coefficients)
             count += 1
