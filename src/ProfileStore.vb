@@ -359,11 +359,11 @@ NoTrefferSee:
                 'Senkengruppe speichern
                 With MLastgangimport._loadProfiles(i)
                     befehlLastgangSpeichern.CommandText = StringTable2.GetString(643610750) & auswahl & StringTable2.GetString(643497360) &
-                        .bezeichnung & StringTable2.GetString(643497360) &
+                        Replace(.bezeichnung, "'", "''") & StringTable2.GetString(643497360) &
                         CByte(.prodgewerbe) & StringTable2.GetString(643497360) &
                         CByte(.negativ) & StringTable2.GetString(643497360) &
                         .branche & StringTable2.GetString(643497360) &
-                        .standortplz & StringTable2.GetString(643497360) &
+                        Replace(.standortplz, "'", "''") & StringTable2.GetString(643497360) &
                         .gebaeudeart & StringTable2.GetString(643497360) &
                         Replace(CStr(.HotWaterOccupants), StringTable2.GetString(643498903), StringTable2.GetString(643532695)) & StringTable2.GetString(643497360) &
                         CByte(.wwbewohner_auto) & StringTable2.GetString(643497360) &
@@ -768,7 +768,7 @@ NoTrefferSee:
             verbindungGebaeudeSpeichern.Open()
 
             befehlGebaeudeSpeichern.Connection = verbindungGebaeudeSpeichern
-            befehlGebaeudeSpeichern.CommandText = StringTable2.GetString(643611679) & neuname & StringTable2.GetString(643497360) & neuname & StringTable2.GetString(643497360) & neuname & StringTable2.GetString(643497360) & neuname & StringTable2.GetString(643497360) & CStr(0) & StringTable2.GetString(643497360) & neuname & StringTable2.GetString(643612466) & bezeichnung & StringTable2.GetString(643497360) & ProjectForm.Data.Author & StringTable2.GetString(643497360) & ProjectForm.Data.Company & StringTable2.GetString(643497360) & ProjectForm.Data.Location & StringTable2.GetString(643612447) & Format(Now, StringTable2.GetString(643514202)) & StringTable2.GetString(643497360) & Format(Now, StringTable2.GetString(643612422)) & StringTable2.GetString(643497360) & FormDataStore.State.OwnerId & StringTable2.GetString(643510001)
+            befehlGebaeudeSpeichern.CommandText = StringTable2.GetString(643611679) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & CStr(0) & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643612466) & Replace(bezeichnung, "'", "''") & StringTable2.GetString(643497360) & ProjectForm.Data.Author & StringTable2.GetString(643497360) & ProjectForm.Data.Company & StringTable2.GetString(643497360) & Replace(ProjectForm.Data.Location, "'", "''") & StringTable2.GetString(643612447) & Format(Now, StringTable2.GetString(643514202)) & StringTable2.GetString(643497360) & Format(Now, StringTable2.GetString(643612422)) & StringTable2.GetString(643497360) & FormDataStore.State.OwnerId & StringTable2.GetString(643510001)
             leserGebaeudeSpeichern = befehlGebaeudeSpeichern.ExecuteReader
             leserGebaeudeSpeichern.Close()
 
@@ -840,8 +840,8 @@ NoTrefferSee:
                     kennung & StringTable2.GetString(643512968) &
                     CStr(0) & StringTable2.GetString(643513695) &
                     CStr(0) & StringTable2.GetString(643612226) &
-                    neuname & StringTable2.GetString(643612195) &
-                    bezeichnung & StringTable2.GetString(643612393) &
+                    Replace(neuname, "'", "''") & StringTable2.GetString(643612195) &
+                    Replace(bezeichnung, "'", "''") & StringTable2.GetString(643612393) &
                     Format(Now, StringTable2.GetString(643514202)) & StringTable2.GetString(643514181) &
                     prioritaetsrang & StringTable2.GetString(643514161) &
                     Format(Now, StringTable2.GetString(643514136)) & StringTable2.GetString(643514114) &
@@ -854,6 +854,7 @@ NoTrefferSee:
         Catch fehlermeldung
             MessageBox.Show(fehlermeldung.Message)
             verbindungGebaeudeSpeichern.Close()
+            Exit Sub
         End Try
 
         'Verbindung zur Datenbank schließen
@@ -888,7 +889,7 @@ NoTrefferSee:
 
             befehlgebaeude_aendern.Connection = verbindunggebaeude_aendern
 
-            befehlgebaeude_aendern.CommandText = StringTable2.GetString(643608869) & neuname & StringTable2.GetString(643608833) & neintrag & StringTable2.GetString(643509367) & CStr(gab_id) & StringTable2.GetString(643501819)
+            befehlgebaeude_aendern.CommandText = StringTable2.GetString(643608869) & Replace(neuname, "'", "''") & StringTable2.GetString(643608833) & Replace(neintrag, "'", "''") & StringTable2.GetString(643509367) & CStr(gab_id) & StringTable2.GetString(643501819)
             leservergebaeude_aendern = befehlgebaeude_aendern.ExecuteReader
             leservergebaeude_aendern.Close()
 
@@ -1031,6 +1032,7 @@ NoTrefferSee:
                 anzahl = leserlamen_hauptsuchen.GetInt32(0)
             Loop
             leserlamen_hauptsuchen.Close()
+            verbindunglamen_hauptsuchen.Close()
 
             If anzahl > 0 Then Return True Else Return False
         Catch fehlermeldunglamen_hauptsuchen

@@ -65,33 +65,31 @@ Public Class ProjectJobTests
     End Sub
 
     ' Project > New opens the small project dialog; its OK creates the project: the hidden
-    ' INSERT fails with the database's message and the list reload reports its hidden query.
-    ' With no new id (0) the program asks whether to quit (a closed box is not No) and opens the
-    ' small dialog once more, which is still shown: that ShowDialog fails.
+    ' INSERT fails with the database's message and the job stops there: no profile 0 is
+    ' selected, so no quit question and no second dialog; the dialog closes.
     <Fact>
     Public Sub NewProjectStopsAtItsHiddenInsertAndReopensItsDialog()
         SetUp()
         Dim form = ApplicationHost.GetForms().Hauptform
         Dim dialog = ApplicationHost.GetForms().FProjektDatenklein
         Using answerer As New ModalAnswerer
-            Assert.Throws(Of InvalidOperationException)(
-                Sub() ModalAnswerer.WhileShown(dialog, Sub() form.toolStripMenuItem2.PerformClick(),
-                    Sub()
-                        Assert.Equal("0", dialog.GetArtTextBox().Text)
-                        dialog.GetTextBox1().Text = "Schule Nord"
-                        dialog.GetTextBox2().Text = "Bremen"
-                        Click(dialog.DatumTB)
-                    End Sub))
-            Assert.Equal(3, answerer.Count)
+            ModalAnswerer.WhileShown(dialog, Sub() form.toolStripMenuItem2.PerformClick(),
+                Sub()
+                    Assert.Equal("0", dialog.GetArtTextBox().Text)
+                    dialog.GetTextBox1().Text = "Schule Nord"
+                    dialog.GetTextBox2().Text = "Bremen"
+                    Click(dialog.DatumTB)
+                    Assert.False(dialog.Visible)
+                End Sub)
+            Assert.Equal(1, answerer.Count)
         End Using
         Assert.False(dialog.Visible)
         dialog.Dispose()
     End Sub
 
     ' Project > Save as (the copy): the dialog comes filled with the current name; its OK takes
-    ' name and place into the project data, the hidden INSERT fails with the database's message,
-    ' the list reload reports its own and "created" is shown; the main window is reset and the
-    ' dialog closes.
+    ' name and place into the project data, the hidden INSERT fails with the database's message
+    ' and the job stops there (no list reload, no "created"); the dialog closes.
     <Fact>
     Public Sub SaveAsTakesTheNewNameAndStopsAtItsHiddenInsert()
         SetUp()
@@ -109,7 +107,7 @@ Public Class ProjectJobTests
                     Click(dialog.DatumTB)
                     Assert.False(dialog.Visible)
                 End Sub)
-            Assert.Equal(3, answerer.Count)
+            Assert.Equal(1, answerer.Count)
         End Using
         Assert.EndsWith("Schule Nord", offered)
         Assert.Equal("Schule Süd", ProjectForm.Data.Name)
