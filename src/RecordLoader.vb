@@ -37,7 +37,16 @@ Module RecordLoader
                 ReDim Records(sira).Values(5)
                 Dim q As Integer
                 For q = 1 To 5
-                    Records(sira).Values(q) = vor.GetString(q)
+                    ' GetValue would parse a date column's text as a date (and fail on other forms);
+                    ' text is taken as stored, numbers as they are and NULL as an empty string.
+                    Select Case vor.GetFieldAffinity(q)
+                        Case TypeAffinity.Text
+                            Records(sira).Values(q) = vor.GetString(q)
+                        Case TypeAffinity.Int64, TypeAffinity.Double
+                            Records(sira).Values(q) = CStr(vor.GetDouble(q))
+                        Case Else
+                            Records(sira).Values(q) = String.Empty
+                    End Select
                 Next
             Loop : vor.Close()
         Catch ex As Exception
