@@ -49,9 +49,9 @@ Partial Module BoilerPlantReport
                 interner_zinsfuss_neu = Financial.IRR(fcashf_pzi_pzi, interner_zinsfuss_neu)
                 MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(i) = interner_zinsfuss_neu
             Catch
-                ' If IRR throws (no root found, or no sign change in the flows), the array is
-                ' reallocated, dropping all rates stored so far; later years then seed from 0.
-                ReDim MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+                ' If IRR throws (no root found, or no sign change in the flows), the rates stored
+                ' so far are kept and this year's rate stays 0; the next year then seeds from 0.
+                ReDim Preserve MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
             End Try
 
         Next
@@ -69,11 +69,11 @@ Public NotInheritable Class PageNumberStamper
     Public Overrides Sub OnStartPage(ByVal writer As iTextSharp.text.pdf.PdfWriter, ByVal document As iTextSharp.text.Document)
         Dim cb As iTextSharp.text.pdf.PdfContentByte
         cb = writer.DirectContent
+        cb.SetFontAndSize(iTextSharp.text.pdf.BaseFont.CreateFont(iTextSharp.text.pdf.BaseFont.HELVETICA, iTextSharp.text.pdf.BaseFont.CP1252, iTextSharp.text.pdf.BaseFont.NOT_EMBEDDED), iTextSharp.text.Font.DEFAULTSIZE)
         cb.BeginText()
         cb.SetTextMatrix(400, 400)
         cb.ShowText(CStr(writer.PageNumber))
         cb.EndText()
-        document.Add(CType(cb, iTextSharp.text.IElement))
     End Sub
 
 End Class
