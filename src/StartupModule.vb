@@ -345,7 +345,7 @@ Friend Module StartupModule
     Public Sub CreateControlGraphics(ByVal eintrag As Control)
         ' Recurses depth-first, so controls nested at any depth are reached.
         For Each Steuerelement As Control In eintrag.Controls
-            Steuerelement.CreateGraphics()
+            Steuerelement.CreateGraphics().Dispose()
             Steuerelement.CreateControl()
 
             If Steuerelement.HasChildren = True Then
