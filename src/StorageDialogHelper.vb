@@ -153,6 +153,8 @@ Module StorageDialogHelper
             LeseBefehl.Close()
         Catch ex As Exception
             MessageBox.Show(ex.Message)
+            HeatStorageService.StorageCount = 0
+            If LeseBefehl IsNot Nothing AndAlso Not LeseBefehl.IsClosed Then LeseBefehl.Close()
             Conn.Close()
         End Try
         Conn.Close()
@@ -245,7 +247,7 @@ Module StorageDialogHelper
             GRID(1, i).Value = auswahl
         Next
         uebernahme_par_warmwasserspeicher = True
-        ApplyStorageFilter(False)
+        ApplyStorageFilter(True)
         GRID = Nothing
     End Sub
     'Übernehmen der Vorlage in den Wärmespeicher
