@@ -31,7 +31,7 @@ Module TimeFetcher
                     ' 2021-08-11.
                     DT = New Date(2000 + CInt(dateparts(0)), CInt(dateparts(1)), CInt(dateparts(2)), CInt(timeparts(0)), CInt(timeparts(1)), CInt(timeparts(2)))
                     Dim NowTime As Date = Now()
-                    Dim Offset As Integer = CInt(Val(NowTime.ToString("ffffzzz").Substring(0, 3)))
+                    Dim Offset As Integer = CInt(Val(NowTime.ToString("zzz").Substring(0, 3)))
                     If Offset <> 0 Then
                         DT = DT.AddHours(Offset)
                     End If
@@ -54,6 +54,7 @@ Module TimeFetcher
             ' below are not caught.
             System.Net.Dns.GetHostEntry(Host)
         Catch exp As Exception
+            TCP.Close()
             Return DateAndTime.DateSerial(2000, 1, 1)
         End Try
         TCP.Connect(Host, 13)
@@ -65,19 +66,21 @@ Module TimeFetcher
         Try
             StreamObj = TCP.GetStream()
         Catch ex As InvalidOperationException
+            TCP.Close()
             Return DateAndTime.DateSerial(2000, 1, 1)
         End Try
         ' Read the stream.
         iBytesRead = StreamObj.Read(NTPData, 0, NTPData.Length)
+        TCP.Close()
         ' Convert the byte array into an Ascii string.
         StrTime = System.Text.Encoding.ASCII.GetString(NTPData)
         ' The string contains some characters added in front of 
         ' time string. Replace them with blank.
         StrTime = StrTime.Replace(vbLf, "  ")
         ' Split the string in to array of elements.
-        TimeArr = StrTime.Split(" "c)
+        TimeArr = StrTime.Split(New Char() {" "c}, StringSplitOptions.RemoveEmptyEntries)
         ' Parse date/time from the string array.
-        dt = CDate(TimeArr(0))
+        dt = Date.ParseExact("20" & TimeArr(1) & " " & TimeArr(2), "yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture)
         Return (dt)
     End Function
 
