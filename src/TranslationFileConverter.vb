@@ -29,7 +29,7 @@ Module TranslationFileConverter
                 languageCode = StringTable2.chy(643498465)
         End Select
 
-        url = StringTable2.chy(643498456) & text & StringTable2.chy(643498096) & languageCode & StringTable2.chy(643498079)
+        url = StringTable2.chy(643498456) & System.Uri.EscapeDataString(text) & StringTable2.chy(643498096) & languageCode & StringTable2.chy(643498079)
         text = FetchResponse(url)
 
         position = InStr(1, text, StringTable2.chy(643498053))
@@ -128,7 +128,7 @@ Module TranslationFileConverter
         ' follow.
         For i = lineCount To 2 Step -1
             If Right(lines(i - 1), 2) = StringTable2.chy(643498134) Then
-                lines(i - 1) = Replace(lines(i - 1), StringTable2.chy(643498134), StringTable2.chy(643529776) & lines(i))
+                lines(i - 1) = Left(lines(i - 1), Len(lines(i - 1)) - 2) & StringTable2.chy(643529776) & lines(i)
                 lines(i) = ""
             End If
             If Right(lines(i - 1), 1) = StringTable2.chy(643498121) Then
@@ -172,6 +172,16 @@ Module TranslationFileConverter
                 Next
             End With
         Next
+
+        If entryCount = 0 Then
+            For i = 1 To lineCount
+                If InStr(lines(i), StringTable2.chy(643515311)) = 0 And Not lines(i) = "" And Not Left(Trim(lines(i)), 3) = StringTable2.chy(643498849) And Not Left(Trim(lines(i)), 3) = StringTable2.chy(643498968) And Not Left(Trim(lines(i)), 4) = StringTable2.chy(643498962) And Not Left(Trim(lines(i)), 1) = StringTable2.chy(643501819) Then
+                    outCount = outCount + 1
+                    ReDim Preserve otherLines(outCount)
+                    otherLines(outCount) = lines(i)
+                End If
+            Next
+        End If
 
         For entryIndex = 1 To entryCount
             With entries(entryIndex)
