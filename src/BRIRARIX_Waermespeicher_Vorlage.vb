@@ -31,6 +31,7 @@ Public Class BRIRARIX_Waermespeicher_Vorlage
     End Sub
 
     Private Sub GetBottomDataGrid_CellMouseDoubleClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs) Handles GetBottomDataGrid.CellMouseDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If GetBottomDataGrid.SelectedRows.Count > 0 Then
             StorageDialogHelper.ShowStorageDetails()
             Me.Hide()
