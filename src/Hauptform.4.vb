@@ -514,6 +514,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub SinkCellClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView4.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If dataGridView4().SelectedRows.Count > 0 Then
             ' This opens the clicked row from e.RowIndex rather than SelectedRows(0). The count
             ' check only requires that some row is selected.
@@ -614,6 +615,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ShowLoadProfileD(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dataGridView3.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If dataGridView3().SelectedRows.Count > 0 Then
             If IsNumeric(dataGridView3().SelectedRows(0).Cells(0).Value) Then
                 CALDEFEN_Anlagen.RecalculatePlant(CInt(dataGridView3().SelectedRows(0).Cells(0).Value))
@@ -636,6 +638,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub OpenRecordOnCellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dataGridView7.CellMouseDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If dataGridView7().SelectedRows.Count > 0 Then
             HeatPumpGridLoader.AddPlantAsHeatPump(CInt(dataGridView7().SelectedRows(0).Cells(0).Value), True, True)
         End If
@@ -645,6 +648,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub RunHeatPumpA(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DataGridView5.CellMouseDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If DataGridView5().SelectedRows.Count > 0 Then
             ' DataGridView5 and dataGridView6 open the same editor and differ only in the last
             ' argument: True here, False for dataGridView6.
@@ -653,6 +657,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub RunHeatPumpB(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles dataGridView6.CellMouseDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         If dataGridView6().SelectedRows.Count > 0 Then
             CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CInt(dataGridView6().SelectedRows(0).Cells(0).Value), False)
         End If
