@@ -112,4 +112,31 @@ Public Class CALDEFEN_KesselTests
         End With
     End Sub
 
+    ' A 0 % efficiency is refused: the editor's OK shows the input error, keeps the editor open and
+    ' stores nothing; with an efficiency typed, OK stores the boiler.
+    <Fact>
+    Public Sub ZeroEfficiencyIsNotStored()
+        PlantDialogWorld.SetUp()
+        Dim dialog = ApplicationHost.GetForms().BRIRARIX_Kessel
+        Dim shown As Integer
+        Using answerer As New ModalAnswerer
+            ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Kessel.ShowBoilerForm(True, True, 2, 0, False),
+                Sub()
+                    dialog.TextBox3.Text = "0"
+                    TestSupport.Click(dialog.Button1)
+                    Assert.True(dialog.Visible)
+                    Assert.Equal(0, CALDEFEN_Anlagen.CurrentPortfolio.anzahlanlagen)
+                    dialog.TextBox3.Text = "95"
+                    TestSupport.Click(dialog.Button1)
+                End Sub)
+            shown = answerer.Count
+        End Using
+        Assert.Equal(1, shown)
+        Assert.False(dialog.Visible)
+        With CALDEFEN_Anlagen.CurrentPortfolio
+            Assert.Equal(1, .anzahlanlagen)
+            Assert.Equal(0.95, .anlagen(1).basiskessel.EfficiencyHi, 9)
+        End With
+    End Sub
+
 End Class
