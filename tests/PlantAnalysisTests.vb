@@ -25,6 +25,14 @@ Public Class PlantAnalysisTests
         AnlagenView.FillAnlagenListView()
     End Sub
 
+    ' With no part types in the database the part-type list is filled empty, without failing.
+    <Fact>
+    Public Sub PartTypeListWithoutPartTypesStaysEmpty()
+        MWP_Anlagen.PartTypeCount = 0
+        AnlagenView.FillAnlagenListView()
+        Assert.Equal(0, ApplicationHost.GetForms().Hauptform().listView2().Items.Count)
+    End Sub
+
     <Fact>
     Public Sub UncheckedPartTypeIsLeftOut()
         TwoPlants(10, 10)
