@@ -96,4 +96,26 @@ Public Class CalculationJobTests
         Assert.Throws(Of TypeInitializationException)(Sub() ModalAnswerer.Run(Sub() TestSupport.Click(details.Button05)))
     End Sub
 
+    <Fact>
+    Public Sub FinancingDiscountsTheYearsCashFlowInTheNetPresentValue()
+        CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5))
+        StringTable.LoadTextTables()
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
+        PlantAnalysis._savedCount = 1
+        ' As the details of an edited plant run it: its economics, then the financing of the
+        ' entered loan: no own funds, 6 % interest over 12 months.
+        BoilerPlantReport.CalculatePlantEconomics(1)
+        Dim details = ApplicationHost.GetForms().DetailsForm
+        details.SeventhTextBox.Text = "0"
+        details.TextBox03.Text = "6"
+        details.TextBox05.Text = "12"
+        BoilerPlantReport.CalculationDone = False
+        BoilerPlantReport.CalculateFinancing(1)
+
+        ' The year's cash flow is discounted by the rate, not grown by it.
+        Dim plant = MWP_Anlagen.HeatPumps(1)
+        Assert.NotEqual(0, plant.fcashflow(1))
+        Assert.Equal(plant.fcashflow(1) / 1.06, plant.fkapitalwert(1), 6)
+    End Sub
+
 End Class
