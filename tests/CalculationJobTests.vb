@@ -118,4 +118,27 @@ Public Class CalculationJobTests
         Assert.Equal(plant.fcashflow(1) / 1.06, plant.fkapitalwert(1), 6)
     End Sub
 
+    <Fact>
+    Public Sub PlantTotalsCountEachModulesHeatOnce()
+        ' Two modules of 3 kW share the demand of 5 kW.
+        Dim plant = CalculationWorld.Plant("WP 3", 3, 2.5)
+        plant.anzahleinzelmodule = 2
+        ReDim Preserve plant.einzelmodule(2)
+        plant.einzelmodule(2) = plant.einzelmodule(1)
+        CalculationWorld.SetUp(plant)
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
+        PlantAnalysis._savedCount = 1
+        BoilerPlantReport.CalculatePlantEconomics(1)
+
+        ' The plant's year and whole-period heat are the 5 kW of every hour, counted once.
+        With MWP_Anlagen.HeatPumps(1)
+            Assert.True(.einzelmodule(2).waermeerzeugungheizung(0, 1) > 0)
+            Dim both = 5.0 * 8760
+            Assert.Equal(both, .einzelmodule(1).waermeerzeugungheizung(0, 1) + .einzelmodule(2).waermeerzeugungheizung(0, 1), 6)
+            Assert.Equal(both, .einzelmodule(0).waermeerzeugungheizung(0, 1), 6)
+            Assert.Equal(both, .einzelmodule(0).waermeerzeugungheizung(0, 0), 6)
+            Assert.Equal(both, CALDEFEN_Anlagen.CurrentPortfolio.anlagen(0).EnergyFlows(11).erzeugung(0, 0), 6)
+        End With
+    End Sub
+
 End Class
