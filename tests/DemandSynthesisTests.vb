@@ -178,6 +178,28 @@ Public Class DemandSynthesisTests
         Assert.Equal(2.0, MSenken.CurrentProfile.heiz_detail_spitzlast_abso)
     End Sub
 
+    ' Without a living area there is no annual demand, so the base-load power (Label15) stays
+    ' blank; a peak cap then gets the dialog's message like any other refused cap, and none of the
+    ' dialog's values is taken.
+    <Fact>
+    Public Sub HeatingDetailsRefuseAPeakCapWithoutAnnualDemand()
+        Dim form = OpenDialog()
+        form.DensityBox.Text = ""
+        Assert.Equal("", form.SeasonLabel.Text)
+        form.ShadeCheck.Checked = False
+        Dim heating = ApplicationHost.GetForms().FHeizwaerme_Details
+        heating.TrackBar4.Value = 40
+        Assert.Equal("", heating.Label15.Text)
+        heating.RadioButton5.Checked = True
+        heating.TextBox5.Text = "5"
+        Using answerer As New ModalAnswerer()
+            Click(heating.OkButton)
+            Assert.Equal(1, answerer.Count)
+        End Using
+        Assert.Equal(0, MSenken.CurrentProfile.heiz_detail_grundlast_proz)
+        Assert.Equal(0.0, MSenken.CurrentProfile.heiz_detail_spitzlast_abso)
+    End Sub
+
     ' Manual values replace the computed ones: the heating and hot-water boxes are mirrored into the
     ' result labels the OK button stores, and the hot-water series follows the typed amount.
     <Fact>
