@@ -200,6 +200,22 @@ Public Class StartShellTests
         Assert.Equal(700, ConfigManager.Config.FifthValues(1))
     End Sub
 
+    ' The country names the start reads (plain SQL), five per row, one per language, into
+    ' RecordLoader.Records from slot 1: a name missing (NULL) in one language stays empty and
+    ' every row is read; names are taken as stored, also in the date-typed columns.
+    <Fact>
+    Public Sub CountryNamesLoadPastAMissingName()
+        Utilities2.ServerAddress = NewDatabase(
+            "CREATE TABLE Ortodonti_Hasta (Sicil INTEGER, Ad TEXT, Soyad TEXT, CepTelefonu TEXT, DogumTarihi DATE, Kayit_Tarihi DATETIME)",
+            "INSERT INTO Ortodonti_Hasta VALUES (1, 'Deutschland', 'Germany', NULL, 'Allemagne', '01.05.1990')",
+            "INSERT INTO Ortodonti_Hasta VALUES (2, 'Polen', 'Poland', 'Polska', 'Pologne', 'Polonia')")
+        RecordLoader.Records = Nothing
+        Assert.Equal(0, ModalAnswerer.Run(Sub() RecordLoader.Load()))
+        Assert.Equal({Nothing, "Deutschland", "Germany", "", "Allemagne", "01.05.1990"}, RecordLoader.Records(1).Values)
+        Assert.Equal({Nothing, "Polen", "Poland", "Polska", "Pologne", "Polonia"}, RecordLoader.Records(2).Values)
+        Assert.Equal(2, RecordLoader.Records(2).Id)
+    End Sub
+
     ' Reading the settings file stops the same way: LoadConfig uses InstallationReportWriter,
     ' whose start-up fails at its hidden PDF font names, so no window layout is read back.
     <Fact>
