@@ -115,4 +115,27 @@ Public Class LoadProfileTests
         Assert.Equal(0.3, p(0).MinimumTemperature, 5)
     End Sub
 
+    <Fact>
+    Public Sub StartMonthDemandPriceCountsTheHoursFromTheStartHourOn()
+        SetYears(3)
+        FormDataStore.SelectedYear = Year(Now)
+        With FormDataStore.Parameters(0)
+            .DhwShare = 0
+            .ZoneSelectionA = 1 : .ZoneTemperaturesA = {120}
+            .ZoneSelectionB = 2 : .ZoneTemperaturesB = {10}
+            .HeatPumpCountA = 1 : .ZoneSetpointsA = {0}
+            .HeatPumpCountB = 1 : .ZoneSetpointsB = {0}
+        End With
+        ' A start on 1 July, hour 4345, pays July in full in the first year and not in the last.
+        FormDataStore.HourOffset = 4345
+        LoadProfile.ProjectYearlyValues()
+        Assert.Equal(10, FormDataStore.Parameters(1).ZoneTemperaturesB(7), 6)
+        Assert.Equal(0, FormDataStore.Parameters(3).ZoneTemperaturesB(7), 6)
+        ' A start on 16 January, hour 373, leaves hours 373 to 744: half of January's 744 hours.
+        FormDataStore.HourOffset = 373
+        LoadProfile.ProjectYearlyValues()
+        Assert.Equal(5, FormDataStore.Parameters(1).ZoneTemperaturesB(1), 6)
+        Assert.Equal(5, FormDataStore.Parameters(3).ZoneTemperaturesB(1), 6)
+    End Sub
+
 End Class
