@@ -12,6 +12,7 @@ Partial Module InstallationReportWriter
         ' FileMode.Create overwrites an existing report, and FileShare.None makes this fail with
         ' an IOException while the file is open elsewhere, for example in a PDF viewer.
         Dim mypdffile As New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         doc = New Document(PageSize.A4.Rotate)
         writer = PdfWriter.GetInstance(doc, mypdffile)
         doc.Open()
@@ -230,12 +231,16 @@ Partial Module InstallationReportWriter
         ' Close finishes the PDF and also closes the file stream, which is iTextSharp's default.
         ' The backup runs only after the file is complete.
         doc.Close()
+        Finally
+            mypdffile.Dispose()
+        End Try
         BackupReportFile()
     End Sub
     Public Sub BuildReportWithoutChart()
         Dim writer As PdfWriter
         Dim doc As Document
         Dim mypdffile As New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         doc = New Document(PageSize.A4.Rotate)
         writer = PdfWriter.GetInstance(doc, mypdffile)
 
@@ -384,6 +389,9 @@ Partial Module InstallationReportWriter
         End If
 
         doc.Close()
+        Finally
+            mypdffile.Dispose()
+        End Try
         BackupReportFile()
 
     End Sub
