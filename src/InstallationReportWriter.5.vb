@@ -16,6 +16,7 @@ Partial Module InstallationReportWriter
         ' FileMode.Create truncates an existing report. FileShare.None blocks other readers until
         ' doc.Close releases the stream, so the copy in BackupReportFile only works after Close.
         Dim fs As New FileStream(OutputPath, FileMode.Create, FileAccess.Write, FileShare.None)
+        Try
         Dim doc As Document = New Document(PageSize.LETTER)
         Dim writer As PdfWriter = PdfWriter.GetInstance(doc, fs)
         doc.Open()
@@ -336,6 +337,9 @@ Partial Module InstallationReportWriter
         ' Dokument schließen
         '--------------------
         doc.Close()
+        Finally
+            fs.Dispose()
+        End Try
 
         BackupReportFile()
     End Sub
@@ -351,7 +355,7 @@ Partial Module InstallationReportWriter
                 ' for the process to end, so the pause below gives it time before the files are
                 ' touched.
                 ConverterProcess.Kill()
-                Threading.Thread.SpinWait(CInt(ConverterProcess.HasExited))
+                ConverterProcess.WaitForExit()
                 Threading.Thread.Sleep(100)
             End If
         End If
