@@ -22,6 +22,7 @@ Partial Friend Module InstallationReportWriter
         ' FileMode.Create replaces an existing report. FileShare.None makes the open fail with an
         ' IOException if another program holds the file open.
         Dim stream As IO.FileStream = New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         ' Rotated A4 is 842 x 595 points. The logo at y 510, up to 62 high, ends near 572, and the
         ' rules run to x 805.
         Dim document As Document = New Document(PageSize.A4.Rotate)
@@ -192,6 +193,9 @@ Partial Friend Module InstallationReportWriter
         ' build failed.
         If pageHasContent = False Then document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Close()
+        Finally
+            stream.Dispose()
+        End Try
         ' Runs after Close, when the PDF has been fully written.
         BackupReportFile()
     End Sub
@@ -208,6 +212,7 @@ Partial Friend Module InstallationReportWriter
         Dim upperLine, lowerLine, headerText, infoText, footerText As iTextSharp.text.pdf.PdfContentByte
 
         Dim stream As IO.FileStream = New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         Dim document As Document = New Document(PageSize.A4.Rotate)
         Dim writer As PdfWriter = PdfWriter.GetInstance(document, stream)
         document.Open()
@@ -345,6 +350,9 @@ Partial Friend Module InstallationReportWriter
         Next
         If pageHasContent = False Then document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Close()
+        Finally
+            stream.Dispose()
+        End Try
         BackupReportFile()
     End Sub
     ''' <summary>
@@ -356,6 +364,7 @@ Partial Friend Module InstallationReportWriter
         Dim upperLine, lowerLine As iTextSharp.text.pdf.PdfContentByte
         Dim document As Document
         Dim stream As IO.FileStream = New IO.FileStream(OutputPath, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+        Try
         ' Letter is 612 x 792 points. The logo sits at y 710 and the rules at y 705 and y 30,
         ' between x 30 and x 575.
         document = New Document(PageSize.LETTER)
@@ -445,6 +454,9 @@ Partial Friend Module InstallationReportWriter
         Next
         document.Add(table)
         document.Close()
+        Finally
+            stream.Dispose()
+        End Try
         BackupReportFile()
     End Sub
 End Module
