@@ -13,6 +13,7 @@ Partial Module InstallationReportWriter
         ' FileMode.Create overwrites any earlier report at OutputPath. FileShare.None makes this
         ' throw if the file is still open elsewhere, for example in a PDF viewer.
         Dim fs As New FileStream(OutputPath, FileMode.Create, FileAccess.Write, FileShare.None)
+        Try
         ' PageSize.LETTER is 612 by 792 points with the origin at the bottom left. All absolute
         ' coordinates below (30, 575, 705, 710) are points in that space, so 30 to 575 leaves a 30
         ' point left margin and a 37 point right margin.
@@ -326,6 +327,9 @@ Partial Module InstallationReportWriter
         ' Closing the document finishes the PDF and, by iTextSharp's default, also closes fs.
         ' BackupReportFile therefore runs only once the file has been fully written.
         doc.Close()
+        Finally
+            fs.Dispose()
+        End Try
         BackupReportFile()
     End Sub
 
@@ -335,6 +339,7 @@ Partial Module InstallationReportWriter
     ''' </summary>
     Public Sub WriteListViewReport(ByVal view As ListView, ByVal caption As String, ByVal mode As Integer)
         Dim fs As New FileStream(OutputPath, FileMode.Create, FileAccess.Write, FileShare.None)
+        Try
         Dim doc As New iTextSharp.text.Document(PageSize.LETTER)
         Dim columnwidth() As Single
         Dim matrix(,) As String
@@ -532,6 +537,9 @@ Partial Module InstallationReportWriter
         'we add the table to the pdf
         doc.Add(table)
         doc.Close()
+        Finally
+            fs.Dispose()
+        End Try
         BackupReportFile()
     End Sub
 End Module
