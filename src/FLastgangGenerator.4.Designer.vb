@@ -1,4 +1,0 @@
-Partial Class FLastgangGenerator
-    Inherits System.Windows.Forms.Form
-
-End Class
