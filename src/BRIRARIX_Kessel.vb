@@ -1,7 +1,7 @@
 Public Class BRIRARIX_Kessel
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        ApplicationHost.GetForms().kxo.ShowDialog()
+        ApplicationHost.GetForms().BoilerExtraDataDialog.ShowDialog()
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -43,7 +43,7 @@ Module CALDEFEN_Fernwaermeanbindung
 
         End If
 
-        With ApplicationHost.GetForms.kxl
+        With ApplicationHost.GetForms.DistrictHeatingDialog
             .__n669f4e5448aa31dd72c77040.Text = typnummer
             .__nd4aedda12578dd1bead73694.Text = anlagennummer
             .__n77fc0d095db570e00a119d57.Checked = True
@@ -76,7 +76,7 @@ Module CALDEFEN_Fernwaermeanbindung
         End With
 
         If anzeigen = True Then
-            ApplicationHost.GetForms.kxl.ShowDialog()
+            ApplicationHost.GetForms.DistrictHeatingDialog.ShowDialog()
         End If
 
 
@@ -86,18 +86,18 @@ Module CALDEFEN_Fernwaermeanbindung
     Public Sub SaveConnectionForm()
 
         ' When this box is checked, all dialog input is discarded and the defaults are used.
-        If ApplicationHost.GetForms.kxl.__nac0953cc82db1ae5385488f1.Checked = True Then
+        If ApplicationHost.GetForms.DistrictHeatingDialog.__nac0953cc82db1ae5385488f1.Checked = True Then
             Call ResetConnection()
         Else
-            CurrentConnection.bezeichnung = ApplicationHost.GetForms.kxl.__n14f5819ded4a3f9e9158aa84.Text       ' Bezeichnung
+            CurrentConnection.bezeichnung = ApplicationHost.GetForms.DistrictHeatingDialog.__n14f5819ded4a3f9e9158aa84.Text       ' Bezeichnung
             ' The text is converted implicitly with the current culture. Non-numeric input throws.
-            CurrentConnection.grundpreis_jaehrlich(0) = ApplicationHost.GetForms.kxl.__n8ad6b4c823cbfc67014898c3.Text             ' Grundpreis
-            CurrentConnection.anschaffungskosten = ApplicationHost.GetForms.kxl.__n53cec77add799cc04ffcc197.Text '  Anschaffungskosten
-            CurrentConnection.arbeitspreis(0) = ApplicationHost.GetForms.kxl.__ne0a69ec244ff3b384bc27e82.Text / 100                 ' Arbeitspreis
-            CurrentConnection.steigerungsrate = ApplicationHost.GetForms.kxl.__naf9f9a30353d7914bdeea6d5.Text / 100      ' Kostensteigerung
-            CurrentConnection.inbetriebnahme_art = ApplicationHost.GetForms.kxl.__n78ceffe687589b498037db67.SelectedIndex + 1   ' Inbetriebnahmeart
-            CurrentConnection.inbetriebnahme_datum = ApplicationHost.GetForms.kxl.__nf7556547e93a93b7b6f2c005.Value       'Inbetriebnahmedatum
-            CurrentConnection.warmwasserbereitungintegriert = ApplicationHost.GetForms.kxl.__n422363a542419c8755268f9b.Checked ' Überprüfung, ob Warmwasserbereitung einbezogen ist
+            CurrentConnection.grundpreis_jaehrlich(0) = ApplicationHost.GetForms.DistrictHeatingDialog.__n8ad6b4c823cbfc67014898c3.Text             ' Grundpreis
+            CurrentConnection.anschaffungskosten = ApplicationHost.GetForms.DistrictHeatingDialog.__n53cec77add799cc04ffcc197.Text '  Anschaffungskosten
+            CurrentConnection.arbeitspreis(0) = ApplicationHost.GetForms.DistrictHeatingDialog.__ne0a69ec244ff3b384bc27e82.Text / 100                 ' Arbeitspreis
+            CurrentConnection.steigerungsrate = ApplicationHost.GetForms.DistrictHeatingDialog.__naf9f9a30353d7914bdeea6d5.Text / 100      ' Kostensteigerung
+            CurrentConnection.inbetriebnahme_art = ApplicationHost.GetForms.DistrictHeatingDialog.__n78ceffe687589b498037db67.SelectedIndex + 1   ' Inbetriebnahmeart
+            CurrentConnection.inbetriebnahme_datum = ApplicationHost.GetForms.DistrictHeatingDialog.__nf7556547e93a93b7b6f2c005.Value       'Inbetriebnahmedatum
+            CurrentConnection.warmwasserbereitungintegriert = ApplicationHost.GetForms.DistrictHeatingDialog.__n422363a542419c8755268f9b.Checked ' Überprüfung, ob Warmwasserbereitung einbezogen ist
 
         End If
     End Sub
@@ -182,7 +182,7 @@ Module CALDEFEN_Fernwaermeanbindung
         End With
 
         If ausDialog = True Then
-            ApplicationHost.GetForms.kxl.Close()            ' Form Eingabe schließen
+            ApplicationHost.GetForms.DistrictHeatingDialog.Close()            ' Form Eingabe schließen
             CALDEFEN_Anlagen.RefreshPlantGrid()
         End If
 
@@ -190,7 +190,7 @@ Module CALDEFEN_Fernwaermeanbindung
 
     ' für alle Anlagen Einstellungen vornehmen nach Klick auf Übernehmen
     Public Sub SetCostFieldEnabled(ByVal aktiv As Boolean)
-        With ApplicationHost.GetForms.kxl
+        With ApplicationHost.GetForms.DistrictHeatingDialog
             .__n53cec77add799cc04ffcc197.Enabled = aktiv    ' Anschaffungskosten
         End With
     End Sub

@@ -126,7 +126,7 @@ Module CALDEFEN_Kessel
             End If
         End With
 
-        With ApplicationHost.GetForms().kxo
+        With ApplicationHost.GetForms().BoilerExtraDataDialog
             .TextBox11.Text = Format(CurrentBoiler.einmalfoerderung, StringTable2.chy(643499731))
             .TextBox12.Text = Format(CurrentBoiler.wartungkostenjahr, StringTable2.chy(643499731))
             .TextBox21.Text = Format(CurrentBoiler.regelbarbisauf * 100, StringTable2.chy(643499731))
@@ -161,23 +161,23 @@ Module CALDEFEN_Kessel
             Utilities2.IsLocked = True
         End If
         CurrentBoiler.anschaffungskosten = NumericParsing.ParseDouble(ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox4.Text)
-        CurrentBoiler.einmalfoerderung = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox11.Text)
-        CurrentBoiler.wartungkostenjahr = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox12.Text)
-        CurrentBoiler.regelbarbisauf = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox21.Text) / 100
+        CurrentBoiler.einmalfoerderung = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox11.Text)
+        CurrentBoiler.wartungkostenjahr = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox12.Text)
+        CurrentBoiler.regelbarbisauf = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox21.Text) / 100
 
-        CurrentBoiler.leistungsaufnahmestromstandby = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox22.Text) / 1000
-        CurrentBoiler.leistungsaufnahmestrombetrieb = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox23.Text) / 1000
+        CurrentBoiler.leistungsaufnahmestromstandby = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox22.Text) / 1000
+        CurrentBoiler.leistungsaufnahmestrombetrieb = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox23.Text) / 1000
 
         'Warmwasser
-        CurrentBoiler.warmwasserbereitungintegriert = ApplicationHost.GetForms().kxo.CheckBox1.Checked
-        CurrentBoiler.warmwasser_leistung = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox24.Text)
+        CurrentBoiler.warmwasserbereitungintegriert = ApplicationHost.GetForms().BoilerExtraDataDialog.CheckBox1.Checked
+        CurrentBoiler.warmwasser_leistung = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox24.Text)
         ' When warm water is integrated and its output is left at 0, the heating output is used
         ' instead.
         If CurrentBoiler.warmwasserbereitungintegriert = True And CurrentBoiler.warmwasser_leistung = 0 Then CurrentBoiler.warmwasser_leistung = CurrentBoiler.leistung
-        CurrentBoiler.warmwasser_nutzungsgradhi = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox25.Text) / 100
+        CurrentBoiler.warmwasser_nutzungsgradhi = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox25.Text) / 100
         ' Likewise, a zero warm-water efficiency falls back to the heating efficiency.
         If CurrentBoiler.warmwasserbereitungintegriert = True And CurrentBoiler.warmwasser_nutzungsgradhi = 0 Then CurrentBoiler.warmwasser_nutzungsgradhi = CurrentBoiler.EfficiencyHi
-        CurrentBoiler.warmwasser_speicherkapazitaet = NumericParsing.ParseDouble(ApplicationHost.GetForms().kxo.TextBox26.Text)
+        CurrentBoiler.warmwasser_speicherkapazitaet = NumericParsing.ParseDouble(ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox26.Text)
 
         ' An empty selection (-1) yields 0.
         CurrentBoiler.inbetriebnahme_art = ApplicationHost.GetForms().BRIRARIX_Kessel.ComboBox1.SelectedIndex + 1
@@ -322,7 +322,7 @@ Module CALDEFEN_Kessel
     End Sub
     Public Sub SetPriceFieldsEnabled(ByVal _Enabled As Boolean)
         ApplicationHost.GetForms().BRIRARIX_Kessel.TextBox4.Enabled = _Enabled
-        ApplicationHost.GetForms().kxo.TextBox11.Enabled = _Enabled
+        ApplicationHost.GetForms().BoilerExtraDataDialog.TextBox11.Enabled = _Enabled
     End Sub
 
     ''' <summary>

@@ -39,7 +39,7 @@ Module CALDEFEN_Referenz_Kaelte
             End If
         End If
 
-        With ApplicationHost.GetForms().kxq
+        With ApplicationHost.GetForms().ReferenceCoolingDialog
             .__n078b1469c11c4d0cbe08f553.Text = _ANa
             .__n7da1456c0f56bc840c5c5ecf.Text = _ANl
             .__n2a90e4667a101fb77a42f45f.Checked = True
@@ -69,25 +69,25 @@ Module CALDEFEN_Referenz_Kaelte
 
 
         If _Bearbeitung_anzeigen = True Then
-            ApplicationHost.GetForms().kxq.ShowDialog()
+            ApplicationHost.GetForms().ReferenceCoolingDialog.ShowDialog()
         End If
     End Sub
 
     Public Sub ReadRefrigerationForm()
         ' When this box is checked, defaults replace everything and the typed values are ignored.
-        If ApplicationHost.GetForms().kxq.__n08a583fcbf19eb18a1b8ebb7.Checked = True Then
+        If ApplicationHost.GetForms().ReferenceCoolingDialog.__n08a583fcbf19eb18a1b8ebb7.Checked = True Then
             SetDefaultRefrigeration()
             Exit Sub
         End If
-        CurrentRefrigeration.bezeichnung = ApplicationHost.GetForms().kxq.__n76bbc9c68b1ace0c7f5ecbec.Text
+        CurrentRefrigeration.bezeichnung = ApplicationHost.GetForms().ReferenceCoolingDialog.__n76bbc9c68b1ace0c7f5ecbec.Text
         ' Text is converted to Double implicitly using the current culture.
-        CurrentRefrigeration.grundpreis_jaehrlich(0) = ApplicationHost.GetForms().kxq.__n2b8c56784d01ac9de07daa5c.Text
-        CurrentRefrigeration.anschaffungskosten = ApplicationHost.GetForms().kxq.__n33732c277a5fd3a2eee09188.Text
-        CurrentRefrigeration.arbeitspreis(0) = ApplicationHost.GetForms().kxq.__nf42b594d02de6dbfc4a861ff.Text / 100
-        CurrentRefrigeration.steigerungsrate = ApplicationHost.GetForms().kxq.__na34f7ef2937a82db95cbff96.Text / 100
+        CurrentRefrigeration.grundpreis_jaehrlich(0) = ApplicationHost.GetForms().ReferenceCoolingDialog.__n2b8c56784d01ac9de07daa5c.Text
+        CurrentRefrigeration.anschaffungskosten = ApplicationHost.GetForms().ReferenceCoolingDialog.__n33732c277a5fd3a2eee09188.Text
+        CurrentRefrigeration.arbeitspreis(0) = ApplicationHost.GetForms().ReferenceCoolingDialog.__nf42b594d02de6dbfc4a861ff.Text / 100
+        CurrentRefrigeration.steigerungsrate = ApplicationHost.GetForms().ReferenceCoolingDialog.__na34f7ef2937a82db95cbff96.Text / 100
 
-        CurrentRefrigeration.inbetriebnahme_art = ApplicationHost.GetForms().kxq.__nc5eae36cadb7bac4b3f266ab.SelectedIndex + 1
-        CurrentRefrigeration.inbetriebnahme_datum = ApplicationHost.GetForms().kxq.__n8917f82a49bcea46049bd24f.Value
+        CurrentRefrigeration.inbetriebnahme_art = ApplicationHost.GetForms().ReferenceCoolingDialog.__nc5eae36cadb7bac4b3f266ab.SelectedIndex + 1
+        CurrentRefrigeration.inbetriebnahme_datum = ApplicationHost.GetForms().ReferenceCoolingDialog.__n8917f82a49bcea46049bd24f.Value
     End Sub
 
     ''' <summary>
@@ -152,13 +152,13 @@ Module CALDEFEN_Referenz_Kaelte
         End With
 
         If _Bearbeitung_anzeigen = True Then
-            ApplicationHost.GetForms().kxq.Close()
+            ApplicationHost.GetForms().ReferenceCoolingDialog.Close()
             RefreshPlantGrid()
         End If
     End Sub
 
     Public Sub SetRefrigerationPriceEnabled(ByVal _Enabled As Boolean)
-        With ApplicationHost.GetForms().kxq
+        With ApplicationHost.GetForms().ReferenceCoolingDialog
             .__n33732c277a5fd3a2eee09188.Enabled = _Enabled
         End With
     End Sub

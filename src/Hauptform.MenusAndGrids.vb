@@ -242,7 +242,7 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub ShowWindowKxi(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel6.LinkClicked
-        ApplicationHost.GetForms().GetToolWindow().Show()
+        ApplicationHost.GetForms().ToolWindow().Show()
     End Sub
 
     Private Sub RunModuleCki(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button55.Click

@@ -219,7 +219,7 @@ Partial Module InstallationReportWriter
 
     ''' <summary>
     ''' reportType 0 writes the full report with the selected sections. Type 1 writes only the
-    ''' energy report with options from kyw. Type 2 writes nothing here.
+    ''' energy report with options from EnergyReportOptionsForm. Type 2 writes nothing here.
     ''' </summary>
     Public Sub ExportReport(ByVal reportType As Integer)
         Dim passCount As Integer 'Metasteuervariable, wie oft muss etwas abgearbeitet werden
@@ -228,15 +228,15 @@ Partial Module InstallationReportWriter
         If DatabaseSettings.Settings.IsAlternate = True Then
             ResultTable.FillListView(True, False)
 
-            If ApplicationHost.GetForms.kxg.ShowDialog = DialogResult.Cancel Then
+            If ApplicationHost.GetForms.InputCheckForm.ShowDialog = DialogResult.Cancel Then
                 Exit Sub
             End If
         End If
-        ' 0 asks through kzb and stops on cancel. 1 to 4 set the selection directly, and any other
+        ' 0 asks through ReportConfirmDialog and stops on cancel. 1 to 4 set the selection directly, and any other
         ' value leaves it unchanged.
         Select Case DatabaseSettings.Settings.SelectedOption
             Case 0
-                If ApplicationHost.GetForms.kzb.ShowDialog = DialogResult.Cancel Then
+                If ApplicationHost.GetForms.ReportConfirmDialog.ShowDialog = DialogResult.Cancel Then
                     Exit Sub
                 End If
             Case 1
@@ -368,12 +368,12 @@ Partial Module InstallationReportWriter
                 bar.Value += 1
                 System.Windows.Forms.Application.DoEvents()
                 System.Threading.Thread.Sleep(50)
-                ' The kxg option is cleared and the list refilled before this section is written,
+                ' The InputCheckForm option is cleared and the list refilled before this section is written,
                 ' so it is written from the refilled list.
                 If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption2.Checked Then
-                    ApplicationHost.GetForms.kxg.__nb2269fe06b9dbca18094217a.Checked = False
+                    ApplicationHost.GetForms.InputCheckForm.__nb2269fe06b9dbca18094217a.Checked = False
                     ResultTable.FillListView(True, True)
-                    WriteListViewReport(ApplicationHost.GetForms.kxg.__n87d0cd982bc93071e0aba836, StringTable.TextTable342(StringTable.TableVersion), 20)
+                    WriteListViewReport(ApplicationHost.GetForms.InputCheckForm.__n87d0cd982bc93071e0aba836, StringTable.TextTable342(StringTable.TableVersion), 20)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
@@ -498,7 +498,7 @@ Partial Module InstallationReportWriter
                 System.Threading.Thread.Sleep(50)
             Case 1
                 bar.Maximum = 1
-                BuildEnergyReport(ApplicationHost.GetForms.kyw.__ne0b231f78de5b1180dbb7469.Checked, ApplicationHost.GetForms.kyw.__ndf02865c6dc562e59c907d4d.Checked, ApplicationHost.GetForms.kyw.__n46fa04ae9d230d2b3f220d7d.Checked, ApplicationHost.GetForms.kyw.__nea05a6bebd4f30836e5fedad.Checked)
+                BuildEnergyReport(ApplicationHost.GetForms.EnergyReportOptionsForm.__ne0b231f78de5b1180dbb7469.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.__ndf02865c6dc562e59c907d4d.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.__n46fa04ae9d230d2b3f220d7d.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.__nea05a6bebd4f30836e5fedad.Checked)
                 bar.Value += 1
             Case 2
 

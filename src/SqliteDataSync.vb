@@ -118,11 +118,11 @@ Module SqliteDataSync
         Select Case Table
             Case 1
                 For index = 1 To 12
-                    ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).CounterReadingsA(index), StringTable2.chy(643530951))
+                    ApplicationHost.GetForms().CounterReadingsDialog().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).CounterReadingsA(index), StringTable2.chy(643530951))
                 Next
             Case 2
                 For index = 1 To 12
-                    ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).CounterReadingsB(index), StringTable2.chy(643530951))
+                    ApplicationHost.GetForms().CounterReadingsDialog().Controls(StringTable2.chy(643494333) & index).Text = Format(FormDataStore.Parameters(0).CounterReadingsB(index), StringTable2.chy(643530951))
                 Next
         End Select
     End Sub
@@ -135,11 +135,11 @@ Module SqliteDataSync
             Case 1
                 For index = 1 To 12
                     ' CLng rounds half to even, so "2.5" is stored as 2 and "3.5" as 4.
-                    FormDataStore.Parameters(0).CounterReadingsA(index) = CLng(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
+                    FormDataStore.Parameters(0).CounterReadingsA(index) = CLng(ApplicationHost.GetForms().CounterReadingsDialog().Controls(StringTable2.chy(643494333) & index).Text)
                 Next
             Case 2
                 For index = 1 To 12
-                    FormDataStore.Parameters(0).CounterReadingsB(index) = CLng(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
+                    FormDataStore.Parameters(0).CounterReadingsB(index) = CLng(ApplicationHost.GetForms().CounterReadingsDialog().Controls(StringTable2.chy(643494333) & index).Text)
                 Next
         End Select
     End Sub
@@ -153,7 +153,7 @@ Module SqliteDataSync
 
         Try
             For index = 1 To 12
-                zahl = CDbl(ApplicationHost.GetForms().kys().Controls(StringTable2.chy(643494333) & index).Text)
+                zahl = CDbl(ApplicationHost.GetForms().CounterReadingsDialog().Controls(StringTable2.chy(643494333) & index).Text)
             Next
 
             ValidateControlValues = True

@@ -420,8 +420,8 @@ Module ViewStateManager
         Dim index As Integer
 
         For index = 1 To 5
-            ApplicationHost.GetForms().kxv().Controls(StringTable2.chy(643494333) & index).Text = String.Empty
-            ApplicationHost.GetForms().kxv().Controls(StringTable2.chy(643494333) & index).Visible = False
+            ApplicationHost.GetForms().MissingItemsDialog().Controls(StringTable2.chy(643494333) & index).Text = String.Empty
+            ApplicationHost.GetForms().MissingItemsDialog().Controls(StringTable2.chy(643494333) & index).Visible = False
         Next
 
         Dim counter As Integer
@@ -431,23 +431,23 @@ Module ViewStateManager
 
             If Not Utilities2.Footers(index) = String.Empty Then
                 counter = counter + 1
-                ApplicationHost.GetForms().kxv().Controls(StringTable2.chy(643494333) & counter).Text = Utilities2.Footers(index)
-                ApplicationHost.GetForms().kxv().Controls(StringTable2.chy(643494333) & counter).Visible = True
+                ApplicationHost.GetForms().MissingItemsDialog().Controls(StringTable2.chy(643494333) & counter).Text = Utilities2.Footers(index)
+                ApplicationHost.GetForms().MissingItemsDialog().Controls(StringTable2.chy(643494333) & counter).Visible = True
                 If counter = 5 Then Exit For
             End If
         Next
 
         If counter > 0 Then
-            ApplicationHost.GetForms().kxv().Text = StringResources.MessageTable065(FormTextLoader.StepCounter)
+            ApplicationHost.GetForms().MissingItemsDialog().Text = StringResources.MessageTable065(FormTextLoader.StepCounter)
         Else
-            ApplicationHost.GetForms().kxv().Text = StringResources.MessageTable066(FormTextLoader.StepCounter)
+            ApplicationHost.GetForms().MissingItemsDialog().Text = StringResources.MessageTable066(FormTextLoader.StepCounter)
 
             For index = 1 To UBound(Utilities2.Headers)
 
                 If Not Utilities2.Headers(index) = String.Empty Then
                     counter = counter + 1
-                    ApplicationHost.GetForms().kxv().Controls(StringTable2.chy(643494333) & counter).Text = Utilities2.Headers(index)
-                    ApplicationHost.GetForms().kxv().Controls(StringTable2.chy(643494333) & counter).Visible = True
+                    ApplicationHost.GetForms().MissingItemsDialog().Controls(StringTable2.chy(643494333) & counter).Text = Utilities2.Headers(index)
+                    ApplicationHost.GetForms().MissingItemsDialog().Controls(StringTable2.chy(643494333) & counter).Visible = True
                     If counter = 5 Then Exit For
                 End If
             Next
@@ -455,9 +455,9 @@ Module ViewStateManager
 
         ' Each shown line adds 40 to a base of 83. For example, three lines give a height of 203,
         ' with the button placed at 138.
-        ApplicationHost.GetForms().kxv().Height = counter * 40 + 83
-        ApplicationHost.GetForms().kxv().__nebbbff3405ff555029c9fcaf().Top = ApplicationHost.GetForms().kxv().Height - 65
-        ApplicationHost.GetForms().kxv().ShowDialog()
+        ApplicationHost.GetForms().MissingItemsDialog().Height = counter * 40 + 83
+        ApplicationHost.GetForms().MissingItemsDialog().__nebbbff3405ff555029c9fcaf().Top = ApplicationHost.GetForms().MissingItemsDialog().Height - 65
+        ApplicationHost.GetForms().MissingItemsDialog().ShowDialog()
 
     End Sub
 End Module

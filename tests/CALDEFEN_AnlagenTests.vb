@@ -59,7 +59,7 @@ Public Class CALDEFEN_AnlagenTests
                 boiler.TextBox2.Text = "30"
                 TestSupport.Click(boiler.Button1)
             End Sub)
-        Dim cooling = ApplicationHost.GetForms().kxq
+        Dim cooling = ApplicationHost.GetForms().ReferenceCoolingDialog
         main.PlantKindComboBox.SelectedIndex = 10
         ModalAnswerer.WhileShown(cooling, Sub() TestSupport.Click(main.NewPlantButton), Sub() cooling.OkButton.PerformClick())
         main.PlantKindComboBox.SelectedIndex = 12

@@ -1,11 +1,11 @@
 Public Class CALDEFEN_FernwaermeanbindungTests
 
-    ' A connection is typed into the dialog kxl and stored by its OK as plant 1; opening plant 1
+    ' A connection is typed into the dialog DistrictHeatingDialog and stored by its OK as plant 1; opening plant 1
     ' again (the plant list's edit action) shows the stored values and OK overwrites it in place.
     <Fact>
     Public Sub ConnectionIsEnteredThroughTheDialogAndEditedAgain()
         PlantDialogWorld.SetUp()
-        Dim dialog = ApplicationHost.GetForms().kxl
+        Dim dialog = ApplicationHost.GetForms().DistrictHeatingDialog
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, True, 12, 0),
             Sub()
                 Assert.Equal("7", dialog.__ne0a69ec244ff3b384bc27e82.Text)
@@ -61,7 +61,7 @@ Public Class CALDEFEN_FernwaermeanbindungTests
     <Fact>
     Public Sub CommissioningKindSetsTheFieldsAndStandardDiscardsTheInput()
         PlantDialogWorld.SetUp()
-        Dim dialog = ApplicationHost.GetForms().kxl
+        Dim dialog = ApplicationHost.GetForms().DistrictHeatingDialog
         CALDEFEN_Fernwaermeanbindung.ResetConnection()
         CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, False, 12, 0)
         Dim expected = {New Boolean() {False, True}, New Boolean() {True, True}, New Boolean() {False, False}, New Boolean() {False, False}, New Boolean() {True, False}}
@@ -118,7 +118,7 @@ Public Class CALDEFEN_FernwaermeanbindungTests
 
         CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(False, False, 12, 1)
 
-        Assert.False(ApplicationHost.GetForms().kxl.__n422363a542419c8755268f9b.Checked)
+        Assert.False(ApplicationHost.GetForms().DistrictHeatingDialog.__n422363a542419c8755268f9b.Checked)
         CALDEFEN_Fernwaermeanbindung.SaveConnectionForm()
         Assert.False(CALDEFEN_Fernwaermeanbindung.CurrentConnection.warmwasserbereitungintegriert)
     End Sub

@@ -1,13 +1,13 @@
 Public Class CALDEFEN_KesselTests
 
-    ' A boiler is typed into the editor BRIRARIX_Kessel and its extra-data page kxo and stored by
+    ' A boiler is typed into the editor BRIRARIX_Kessel and its extra-data page BoilerExtraDataDialog and stored by
     ' the editor's OK as plant 1; the plant list's edit button opens plant 1 again with the stored
     ' values, and OK overwrites it in place.
     <Fact>
     Public Sub BoilerIsEnteredThroughTheEditorAndEditedFromThePlantList()
         PlantDialogWorld.SetUp()
         Dim dialog = ApplicationHost.GetForms().BRIRARIX_Kessel
-        Dim extra = ApplicationHost.GetForms().kxo
+        Dim extra = ApplicationHost.GetForms().BoilerExtraDataDialog
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Kessel.ShowBoilerForm(True, True, 2, 0, False),
             Sub()
                 Assert.Equal("Kind 2", dialog.TextBox1.Text)

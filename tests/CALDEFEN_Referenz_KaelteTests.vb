@@ -1,11 +1,11 @@
 Public Class CALDEFEN_Referenz_KaelteTests
 
-    ' A reference cooling is typed into the dialog kxq and stored by its OK as a new plant; the
+    ' A reference cooling is typed into the dialog ReferenceCoolingDialog and stored by its OK as a new plant; the
     ' plant list's edit action opens it again with those values and OK overwrites it in place.
     <Fact>
     Public Sub CoolingIsEnteredThroughTheDialogAndEditedAgain()
         PlantDialogWorld.SetUp()
-        Dim dialog = ApplicationHost.GetForms().kxq
+        Dim dialog = ApplicationHost.GetForms().ReferenceCoolingDialog
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Referenz_Kaelte.ShowRefrigerationForm(True, True, 11, 0),
             Sub()
                 Assert.Equal("18", dialog.__nf42b594d02de6dbfc4a861ff.Text)

@@ -1,4 +1,4 @@
-Public Class kxl
+Public Class DistrictHeatingDialog
 
     Private Sub __n78ceffe687589b498037db67_SelectedIndexChanged(sender As Object, e As EventArgs) Handles __n78ceffe687589b498037db67.SelectedIndexChanged
         Select Case __n78ceffe687589b498037db67.SelectedIndex

@@ -1,4 +1,4 @@
-Public Class kxo
+Public Class BoilerExtraDataDialog
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
         Me.Hide()

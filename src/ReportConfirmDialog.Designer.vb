@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kxg
+Partial Class ReportConfirmDialog
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -22,71 +22,44 @@ Partial Class kxg
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.__n87d0cd982bc93071e0aba836 = New System.Windows.Forms.ListView()
-        Me.__nb2269fe06b9dbca18094217a = New System.Windows.Forms.CheckBox()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.CancelBtn = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        '__n87d0cd982bc93071e0aba836
-        '
-        Me.__n87d0cd982bc93071e0aba836.FullRowSelect = True
-        Me.__n87d0cd982bc93071e0aba836.GridLines = True
-        Me.__n87d0cd982bc93071e0aba836.UseCompatibleStateImageBehavior = False
-        Me.__n87d0cd982bc93071e0aba836.View = System.Windows.Forms.View.Details
-        Me.__n87d0cd982bc93071e0aba836.Location = New System.Drawing.Point(12, 12)
-        Me.__n87d0cd982bc93071e0aba836.Name = "__n87d0cd982bc93071e0aba836"
-        Me.__n87d0cd982bc93071e0aba836.Size = New System.Drawing.Size(776, 400)
-        Me.__n87d0cd982bc93071e0aba836.TabIndex = 0
-        '
-        '__nb2269fe06b9dbca18094217a
-        '
-        Me.__nb2269fe06b9dbca18094217a.AutoSize = True
-        Me.__nb2269fe06b9dbca18094217a.Location = New System.Drawing.Point(12, 424)
-        Me.__nb2269fe06b9dbca18094217a.Name = "__nb2269fe06b9dbca18094217a"
-        Me.__nb2269fe06b9dbca18094217a.Size = New System.Drawing.Size(200, 17)
-        Me.__nb2269fe06b9dbca18094217a.TabIndex = 1
-        Me.__nb2269fe06b9dbca18094217a.UseVisualStyleBackColor = True
-        '
         'OkButton
         '
         Me.OkButton.DialogResult = System.Windows.Forms.DialogResult.OK
-        Me.OkButton.Location = New System.Drawing.Point(614, 445)
+        Me.OkButton.Location = New System.Drawing.Point(36, 20)
         Me.OkButton.Name = "OkButton"
         Me.OkButton.Size = New System.Drawing.Size(81, 23)
-        Me.OkButton.TabIndex = 2
+        Me.OkButton.TabIndex = 0
         Me.OkButton.Text = "OK"
         Me.OkButton.UseVisualStyleBackColor = True
         '
         'CancelBtn
         '
         Me.CancelBtn.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.CancelBtn.Location = New System.Drawing.Point(707, 445)
+        Me.CancelBtn.Location = New System.Drawing.Point(142, 20)
         Me.CancelBtn.Name = "CancelBtn"
         Me.CancelBtn.Size = New System.Drawing.Size(81, 23)
-        Me.CancelBtn.TabIndex = 3
+        Me.CancelBtn.TabIndex = 1
         Me.CancelBtn.Text = "Abbrechen"
         Me.CancelBtn.UseVisualStyleBackColor = True
         '
-        'kxg
+        'ReportConfirmDialog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(800, 480)
+        Me.ClientSize = New System.Drawing.Size(260, 60)
         Me.AcceptButton = Me.OkButton
         Me.CancelButton = Me.CancelBtn
-        Me.Controls.Add(Me.__n87d0cd982bc93071e0aba836)
-        Me.Controls.Add(Me.__nb2269fe06b9dbca18094217a)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.CancelBtn)
-        Me.Name = "kxg"
-        Me.Text = "kxg"
+        Me.Name = "ReportConfirmDialog"
+        Me.Text = "kzb"
         Me.ResumeLayout(False)
-        Me.PerformLayout()
 
     End Sub
-    Friend WithEvents __n87d0cd982bc93071e0aba836 As System.Windows.Forms.ListView
-    Friend WithEvents __nb2269fe06b9dbca18094217a As System.Windows.Forms.CheckBox
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents CancelBtn As System.Windows.Forms.Button
 End Class

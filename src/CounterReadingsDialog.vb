@@ -1,4 +1,4 @@
-Public Class kys
+Public Class CounterReadingsDialog
 
     Public Table As Integer
 

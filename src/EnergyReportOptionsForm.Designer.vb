@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kyw
+Partial Class EnergyReportOptionsForm
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -64,7 +64,7 @@ Partial Class kyw
         Me.__nea05a6bebd4f30836e5fedad.TabIndex = 3
         Me.__nea05a6bebd4f30836e5fedad.UseVisualStyleBackColor = True
         '
-        'kyw
+        'EnergyReportOptionsForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -73,7 +73,7 @@ Partial Class kyw
         Me.Controls.Add(Me.__ndf02865c6dc562e59c907d4d)
         Me.Controls.Add(Me.__n46fa04ae9d230d2b3f220d7d)
         Me.Controls.Add(Me.__nea05a6bebd4f30836e5fedad)
-        Me.Name = "kyw"
+        Me.Name = "EnergyReportOptionsForm"
         Me.Text = "kyw"
         Me.ResumeLayout(False)
         Me.PerformLayout()

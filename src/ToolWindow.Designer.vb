@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class GetToolWindow
+Partial Class ToolWindow
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -24,13 +24,13 @@ Partial Class GetToolWindow
     Private Sub InitializeComponent()
         Me.SuspendLayout()
         '
-        'GetToolWindow
+        'ToolWindow
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(384, 261)
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Name = "GetToolWindow"
+        Me.Name = "ToolWindow"
         Me.ResumeLayout(False)
 
     End Sub

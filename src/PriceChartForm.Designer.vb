@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kzg
+Partial Class PriceChartForm
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -39,13 +39,13 @@ Partial Class kzg
         Me.__n68cce751ab9db0f207970d20.Size = New System.Drawing.Size(776, 296)
         Me.__n68cce751ab9db0f207970d20.TabIndex = 0
         '
-        'kzg
+        'PriceChartForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 320)
         Me.Controls.Add(Me.__n68cce751ab9db0f207970d20)
-        Me.Name = "kzg"
+        Me.Name = "PriceChartForm"
         Me.Text = "kzg"
         CType(Me.__n68cce751ab9db0f207970d20, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)

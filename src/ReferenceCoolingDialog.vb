@@ -1,4 +1,4 @@
-Public Class kxq
+Public Class ReferenceCoolingDialog
 
     Private Sub __nc5eae36cadb7bac4b3f266ab_SelectedIndexChanged(sender As Object, e As EventArgs) Handles __nc5eae36cadb7bac4b3f266ab.SelectedIndexChanged
         Select Case __nc5eae36cadb7bac4b3f266ab.SelectedIndex

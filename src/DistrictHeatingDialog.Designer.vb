@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kxl
+Partial Class DistrictHeatingDialog
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -178,7 +178,7 @@ Partial Class kxl
         Me.CancelBtn.Text = "Abbrechen"
         Me.CancelBtn.UseVisualStyleBackColor = True
         '
-        'kxl
+        'DistrictHeatingDialog
         '
         Me.AcceptButton = Me.OkButton
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -202,7 +202,7 @@ Partial Class kxl
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "kxl"
+        Me.Name = "DistrictHeatingDialog"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Fernwärmeanbindung"

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kxv
+Partial Class MissingItemsDialog
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -74,7 +74,7 @@ Partial Class kxv
         Me.__nebbbff3405ff555029c9fcaf.UseVisualStyleBackColor = True
         Me.__nebbbff3405ff555029c9fcaf.DialogResult = System.Windows.Forms.DialogResult.OK
         '
-        'kxv
+        'MissingItemsDialog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -90,7 +90,7 @@ Partial Class kxv
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Name = "kxv"
+        Me.Name = "MissingItemsDialog"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kys
+Partial Class CounterReadingsDialog
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -151,7 +151,7 @@ Partial Class kys
         Me.CancelBtn.UseVisualStyleBackColor = True
         Me.CancelBtn.DialogResult = System.Windows.Forms.DialogResult.Cancel
         '
-        'kys
+        'CounterReadingsDialog
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
@@ -176,7 +176,7 @@ Partial Class kys
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Name = "kys"
+        Me.Name = "CounterReadingsDialog"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 

@@ -1,5 +1,5 @@
 <Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
-Partial Class kxq
+Partial Class ReferenceCoolingDialog
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
@@ -169,7 +169,7 @@ Partial Class kxq
         Me.CancelBtn.Text = "Abbrechen"
         Me.CancelBtn.UseVisualStyleBackColor = True
         '
-        'kxq
+        'ReferenceCoolingDialog
         '
         Me.AcceptButton = Me.OkButton
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -192,7 +192,7 @@ Partial Class kxq
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
-        Me.Name = "kxq"
+        Me.Name = "ReferenceCoolingDialog"
         Me.ShowInTaskbar = False
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
         Me.Text = "Referenzkälte"

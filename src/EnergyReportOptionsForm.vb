@@ -1,0 +1,2 @@
+Public Class EnergyReportOptionsForm
+End Class

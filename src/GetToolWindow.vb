@@ -1,2 +1,0 @@
-Public Class GetToolWindow
-End Class

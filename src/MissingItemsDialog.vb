@@ -1,0 +1,2 @@
+Public Class MissingItemsDialog
+End Class

@@ -1,0 +1,2 @@
+Public Class PriceChartForm
+End Class

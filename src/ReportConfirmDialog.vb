@@ -1,0 +1,2 @@
+Public Class ReportConfirmDialog
+End Class

@@ -1,0 +1,2 @@
+Public Class ToolWindow
+End Class

@@ -1,2 +1,0 @@
-Public Class kxv
-End Class

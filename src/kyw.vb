@@ -1,2 +1,0 @@
-Public Class kyw
-End Class

@@ -1,2 +1,0 @@
-Public Class kzb
-End Class

@@ -1,2 +1,0 @@
-Public Class kzg
-End Class
