@@ -776,18 +776,18 @@ Module CALDEFEN_Anlagen
         Try
 
 
-            command.CommandText = "DELETE FROM anlagenliste WHERE haushaltnummer = " & householdNumber & yd
+            command.CommandText = "DELETE FROM anlagenliste WHERE haushaltnummer = " & householdNumber & StatementEnd
             reader = command.ExecuteReader
             reader.Close()
 
-            command.CommandText = "DELETE FROM kessel WHERE haushaltnummer = " & householdNumber & yd
+            command.CommandText = "DELETE FROM kessel WHERE haushaltnummer = " & householdNumber & StatementEnd
             reader = command.ExecuteReader
             reader.Close()
 
-            command.CommandText = "DELETE FROM referenzkaelte WHERE haushaltnummer = " & householdNumber & yd
+            command.CommandText = "DELETE FROM referenzkaelte WHERE haushaltnummer = " & householdNumber & StatementEnd
             reader = command.ExecuteReader
             reader.Close()
-            command.CommandText = "DELETE FROM fernwaermeanbindung WHERE haushaltnummer = " & householdNumber & yd
+            command.CommandText = "DELETE FROM fernwaermeanbindung WHERE haushaltnummer = " & householdNumber & StatementEnd
             reader = command.ExecuteReader
             reader.Close()
 
@@ -796,7 +796,7 @@ Module CALDEFEN_Anlagen
                     command.Connection = connection
                     ' CByte(True) is 255 in VB, so aktiviert is stored as 255 or 0. VALUES is
                     ' positional and must follow the column order of the table.
-                    command.CommandText = "INSERT INTO anlagenliste VALUES(" & householdNumber & yc & i & yc & .atyp & yc & .gruppe & yc & .vierertyp & yc & .ist_child_von & yc & CByte(.aktiviert) & ")"
+                    command.CommandText = "INSERT INTO anlagenliste VALUES(" & householdNumber & ValueSeparator & i & ValueSeparator & .atyp & ValueSeparator & .gruppe & ValueSeparator & .vierertyp & ValueSeparator & .ist_child_von & ValueSeparator & CByte(.aktiviert) & ")"
                     reader = command.ExecuteReader
                     reader.Close()
                     Select Case .gruppe
@@ -806,15 +806,15 @@ Module CALDEFEN_Anlagen
                                 ' comma; Replace turns it into the dot the SQL literal needs.
                                 ' Values are rounded to two places: 24.567 becomes "24,57" and
                                 ' then 24.57.
-                                command.CommandText = "INSERT INTO kessel VALUES(" & householdNumber & yc & i & yc & .inbetriebnahme_art & yc & Format(.inbetriebnahme_datum, "yyyy-MM-dd") & yc & Utilities2.NormalizeText(.bezeichnung) & yc & Replace(Format(.leistung, "#0.00"), ",", ".") & yc & Replace(Format(.EfficiencyHi, "#0.00"), ",", ".") & yc & Replace(Format(.anschaffungskosten, "#0.00"), ",", ".") & yc & Replace(Format(.einmalfoerderung, "#0.00"), ",", ".") & yc & Replace(Format(.wartungkostenjahr, "#0.00"), ",", ".") & yc & Replace(Format(.regelbarbisauf, "#0.00"), ",", ".") & yc & Replace(Format(.leistungsaufnahmestromstandby, "#0.00"), ",", ".") & yc & Replace(Format(.leistungsaufnahmestrombetrieb, "#0.00"), ",", ".") & yc & CByte(.warmwasserbereitungintegriert) & yc & Replace(Format(.warmwasser_leistung, "#0.00"), ",", ".") & yc & Replace(Format(.warmwasser_nutzungsgradhi, "#0.00"), ",", ".") & yc & Replace(Format(.warmwasser_speicherkapazitaet, "#0.00"), ",", ".") & yc & .brennstoff & ")"
+                                command.CommandText = "INSERT INTO kessel VALUES(" & householdNumber & ValueSeparator & i & ValueSeparator & .inbetriebnahme_art & ValueSeparator & Format(.inbetriebnahme_datum, "yyyy-MM-dd") & ValueSeparator & Utilities2.NormalizeText(.bezeichnung) & ValueSeparator & Replace(Format(.leistung, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.EfficiencyHi, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.anschaffungskosten, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.einmalfoerderung, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.wartungkostenjahr, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.regelbarbisauf, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.leistungsaufnahmestromstandby, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.leistungsaufnahmestrombetrieb, "#0.00"), ",", ".") & ValueSeparator & CByte(.warmwasserbereitungintegriert) & ValueSeparator & Replace(Format(.warmwasser_leistung, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.warmwasser_nutzungsgradhi, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.warmwasser_speicherkapazitaet, "#0.00"), ",", ".") & ValueSeparator & .brennstoff & ")"
                             End With
                         Case 2 'Kälte
                             With .basisreferenzkaelte
-                                command.CommandText = "INSERT INTO referenzkaelte VALUES(" & householdNumber & yc & i & yc & .inbetriebnahme_art & yc & Format(.inbetriebnahme_datum, "yyyy-MM-dd") & yc & Utilities2.NormalizeText(.bezeichnung) & yc & Replace(Format(.anschaffungskosten, "#0.00"), ",", ".") & yc & Replace(Format(.grundpreis_jaehrlich(0), "#0.00"), ",", ".") & yc & Replace(Format(.arbeitspreis(0), "#0.00"), ",", ".") & yc & Replace(Format(.steigerungsrate, "#0.00"), ",", ".") & yc & Replace(Format(.co2prokwherzeugung, "#0.00"), ",", ".") & ")"
+                                command.CommandText = "INSERT INTO referenzkaelte VALUES(" & householdNumber & ValueSeparator & i & ValueSeparator & .inbetriebnahme_art & ValueSeparator & Format(.inbetriebnahme_datum, "yyyy-MM-dd") & ValueSeparator & Utilities2.NormalizeText(.bezeichnung) & ValueSeparator & Replace(Format(.anschaffungskosten, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.grundpreis_jaehrlich(0), "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.arbeitspreis(0), "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.steigerungsrate, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.co2prokwherzeugung, "#0.00"), ",", ".") & ")"
                             End With
                         Case 3 'Fernwärmeanbindung
                             With .basisfernwaermeanbindung
-                                command.CommandText = "INSERT INTO fernwaermeanbindung VALUES(" & householdNumber & yc & i & yc & .inbetriebnahme_art & yc & Format(.inbetriebnahme_datum, "yyyy-MM-dd") & yc & Utilities2.NormalizeText(.bezeichnung) & yc & Replace(Format(.anschaffungskosten, "#0.00"), ",", ".") & yc & Replace(Format(.grundpreis_jaehrlich(0), "#0.00"), ",", ".") & yc & Replace(Format(.arbeitspreis(0), "#0.00"), ",", ".") & yc & Replace(Format(.steigerungsrate, "#0.00"), ",", ".") & yc & Replace(Format(.co2prokwherzeugung, "#0.00"), ",", ".") & yc & CByte(.warmwasserbereitungintegriert) & ")"
+                                command.CommandText = "INSERT INTO fernwaermeanbindung VALUES(" & householdNumber & ValueSeparator & i & ValueSeparator & .inbetriebnahme_art & ValueSeparator & Format(.inbetriebnahme_datum, "yyyy-MM-dd") & ValueSeparator & Utilities2.NormalizeText(.bezeichnung) & ValueSeparator & Replace(Format(.anschaffungskosten, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.grundpreis_jaehrlich(0), "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.arbeitspreis(0), "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.steigerungsrate, "#0.00"), ",", ".") & ValueSeparator & Replace(Format(.co2prokwherzeugung, "#0.00"), ",", ".") & ValueSeparator & CByte(.warmwasserbereitungintegriert) & ")"
                             End With
                     End Select
                     reader = command.ExecuteReader
@@ -855,7 +855,7 @@ Module CALDEFEN_Anlagen
         CurrentPortfolio = New gesamtanlagentyp
         Dim reader As SQLite.SQLiteDataReader
         Try
-            command.CommandText = "Select count(*) FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & yd
+            command.CommandText = "Select count(*) FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & StatementEnd
             reader = command.ExecuteReader()
             Do While reader.Read
                 CurrentPortfolio.anzahlanlagen = reader.GetInt32(0)
@@ -864,7 +864,7 @@ Module CALDEFEN_Anlagen
 
             ReDim CurrentPortfolio.anlagen(CurrentPortfolio.anzahlanlagen)
 
-            command.CommandText = "Select * FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & yd
+            command.CommandText = "Select * FROM anlagenliste WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & StatementEnd
             reader = command.ExecuteReader()
             Do While reader.Read
                 j = reader.GetInt32(1)
@@ -880,7 +880,7 @@ Module CALDEFEN_Anlagen
             For i = 1 To CurrentPortfolio.anzahlanlagen
                 Select Case CurrentPortfolio.anlagen(i).gruppe
                     Case 1 'Kessel
-                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, leistung, nutzungsgradhi, anschaffungskosten, einmalfoerderung, wartungkostenjahr, regelbarbisauf, leistungsaufnahmestromstandby, leistungsaufnahmestrombetrieb, warmwasserbereitungintegriert, warmwasser_leistung, warmwasser_nutzungsgradhi, warmwasser_speicherkapazitaet, brennstoff FROM kessel WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & yd
+                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, leistung, nutzungsgradhi, anschaffungskosten, einmalfoerderung, wartungkostenjahr, regelbarbisauf, leistungsaufnahmestromstandby, leistungsaufnahmestrombetrieb, warmwasserbereitungintegriert, warmwasser_leistung, warmwasser_nutzungsgradhi, warmwasser_speicherkapazitaet, brennstoff FROM kessel WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & StatementEnd
                         reader = command.ExecuteReader()
                         Do While reader.Read
                             ' Each group's details go into that module's current record first and
@@ -907,7 +907,7 @@ Module CALDEFEN_Anlagen
                         CALDEFEN_Kessel.SaveBoilerToPlant(i, False)
 
                     Case 2 'Kälte
-                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung FROM referenzkaelte WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & yd
+                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung FROM referenzkaelte WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & StatementEnd
                         reader = command.ExecuteReader()
                         Do While reader.Read
                             CALDEFEN_Referenz_Kaelte.CurrentRefrigeration = New CALDEFEN_Referenz_Kaelte.referenzkaeltetyp
@@ -928,7 +928,7 @@ Module CALDEFEN_Anlagen
                         CALDEFEN_Referenz_Kaelte.SaveRefrigerationToPlant(i, False)
 
                     Case 3 'Fernwärmeanbindung
-                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung, warmwasserbereitungintegriert FROM fernwaermeanbindung WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & yd
+                        command.CommandText = "SELECT inbetriebnahme_art, inbetriebnahme_datum, bezeichnung, anschaffungskosten, grundpreis_jaehrlich, arbeitspreis, steigerungsrate, co2prokwherzeugung, warmwasserbereitungintegriert FROM fernwaermeanbindung WHERE haushaltnummer = " & FormDataStore.State.ActiveRunId & " AND anlagenummer = " & i & StatementEnd
                         reader = command.ExecuteReader()
                         Do While reader.Read
                             CALDEFEN_Fernwaermeanbindung.CurrentConnection = New CALDEFEN_Fernwaermeanbindung.fernwaermeanbindungtyp

@@ -932,7 +932,7 @@ Partial Class FWaermeSynth
             Or System.Windows.Forms.AnchorStyles.Left) _
             Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.GetCancelButton.AutoSize = True
-        Me.GetCancelButton.Image = ImageResources.bhv()
+        Me.GetCancelButton.Image = ImageResources.CancelButtonImage()
         Me.GetCancelButton.ImageAlign = System.Drawing.ContentAlignment.MiddleLeft
         Me.GetCancelButton.Location = New System.Drawing.Point(244, 3)
         Me.GetCancelButton.Name = "GetCancelButton"

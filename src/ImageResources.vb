@@ -4,7 +4,7 @@
 ''' </summary>
 Module ImageResources
 
-    Friend Function bhv() As System.Drawing.Bitmap
+    Friend Function CancelButtonImage() As System.Drawing.Bitmap
         Return Nothing
     End Function
 

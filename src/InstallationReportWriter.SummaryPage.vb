@@ -376,7 +376,7 @@ Partial Module InstallationReportWriter
                 Dim quelle(1) As String
                 quelle(0) = _archivePath
                 quelle(1) = OutputPath
-                Placeholder.ia(TempFilePath, quelle)
+                PdfMerger.MergeFiles(TempFilePath, quelle)
             End If
         End If
     End Sub

@@ -2,8 +2,8 @@ Module MainModule
     ''' <summary>
     ''' Separator between the values of an INSERT and end of a statement.
     ''' </summary>
-    Public Const yc As String = ","
-    Public Const yd As String = ";"
+    Public Const ValueSeparator As String = ","
+    Public Const StatementEnd As String = ";"
 
     ''' <summary>
     ''' Value written to the versionsnr column.

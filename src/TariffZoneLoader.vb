@@ -60,11 +60,11 @@ Module TariffZoneLoader
                 ' ApplySelectedZoneRate rely on that offset.
                 Select Case CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive
                     Case False
-                        .Items.Add(TariffZones(z).Number & bg.mcsH & TariffZones(z).Description & bg.mcsH & Format(TariffZones(z).Rate, fg.crc) & bg.fcGr & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & "")
+                        .Items.Add(TariffZones(z).Number & TariffZoneSeparators.FieldSeparator & TariffZones(z).Description & TariffZoneSeparators.FieldSeparator & Format(TariffZones(z).Rate, TariffZoneFormats.RateFormat) & TariffZoneSeparators.UnitSeparator & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & "")
                     ' FirstRead is never changed, so this Case matches mbTarifzone = True and
                     ' shows the rate times 100; for example, 0.05 is shown as 5.
                     Case FirstRead
-                        .Items.Add(TariffZones(z).Number & bg.mcsH & TariffZones(z).Description & bg.mcsH & Format(TariffZones(z).Rate * 100, fg.crc) & bg.fcGr & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & "")
+                        .Items.Add(TariffZones(z).Number & TariffZoneSeparators.FieldSeparator & TariffZones(z).Description & TariffZoneSeparators.FieldSeparator & Format(TariffZones(z).Rate * 100, TariffZoneFormats.RateFormat) & TariffZoneSeparators.UnitSeparator & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & "")
                 End Select
             Next
         End With
@@ -89,7 +89,7 @@ Module TariffZoneLoader
         With My.Forms.FFR_Tarifzone
             ' With nothing selected, p is 0 and the unwritten slot 0 gives a rate of 0.
             p = .GetZoneComboBox.SelectedIndex + 1
-            My.Forms.FIndex.CPTarifzone.Text = Format(TariffZones(p).Rate * 100, fg.crcPr)
+            My.Forms.FIndex.CPTarifzone.Text = Format(TariffZones(p).Rate * 100, TariffZoneFormats.PercentRateFormat)
             .Hide()
         End With
     End Sub

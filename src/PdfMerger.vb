@@ -1,8 +1,8 @@
-Module Placeholder
+Module PdfMerger
     ''' <summary>
     ''' Writes the pages of the source PDF files, in order, into target.
     ''' </summary>
-    Public Sub ia(ByVal target As String, ByVal sources() As String)
+    Public Sub MergeFiles(ByVal target As String, ByVal sources() As String)
         Dim document As New iTextSharp.text.Document()
         Using stream As New IO.FileStream(target, IO.FileMode.Create)
             Dim copy As New iTextSharp.text.pdf.PdfCopy(document, stream)
