@@ -1,7 +1,7 @@
 Partial Public Class Hauptform
     Inherits Form
 
-    Private Sub DeleteSelectedPlant(sender As Object, e As EventArgs) Handles Button23.Click
+    Private Sub CopySelectedPlantToHeatPumps(sender As Object, e As EventArgs) Handles Button23.Click
         Dim temp As Integer
         ' Copies the plant in the first selected row into the heat pump list, then offers to
         ' open the pump editor. Does nothing while PlantAnalysis is calculating or when no row

@@ -114,15 +114,15 @@ Partial Public Class Hauptform
         PriceHelper.ShowPriceDialog()
     End Sub
 
-    Private Sub ToggleReportOff(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles proxyEinstellungenToolStripMenuItem.Click
+    Private Sub ShowProxyDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles proxyEinstellungenToolStripMenuItem.Click
         ProxySettings.ShowProxyDialog(False)
     End Sub
 
-    Private Sub RunExportA(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alleExportierenToolStripMenuItem.Click
+    Private Sub ExportAllDatabases(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles alleExportierenToolStripMenuItem.Click
         DatabaseExport.CreateNewDatabaseFile()
     End Sub
 
-    Private Sub RunExportB(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datenbankImportierenToolStripMenuItem.Click
+    Private Sub RestoreDatabaseDump(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles datenbankImportierenToolStripMenuItem.Click
         DatabaseExport.RestoreFromDumpFile()
     End Sub
 
@@ -170,11 +170,11 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub RunToolActionB(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button51.Click
+    Private Sub ShowPriceConfigDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button51.Click
         PriceConfigurator.ShowConfigDialog()
     End Sub
 
-    Private Sub RunCleanup(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button54.Click
+    Private Sub ShowTariffZoneDialog(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button54.Click
         TariffZoneLoader.ShowTariffZoneDialog()
     End Sub
 
@@ -208,7 +208,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub ShowMessageFromGd(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button50.Click
+    Private Sub ShowInfoMessage3(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button50.Click
         Dim message As String = StringResources.StringTable110(FormTextLoader.StepCounter)
         MsgBox(message, MsgBoxStyle.Information, StringResources.StringTable111(FormTextLoader.StepCounter))
     End Sub
@@ -241,11 +241,11 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub ShowWindowKxi(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel6.LinkClicked
+    Private Sub OpenToolWindow(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel6.LinkClicked
         ApplicationHost.GetForms().ToolWindow().Show()
     End Sub
 
-    Private Sub RunModuleCki(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button55.Click
+    Private Sub EditDefaultTexts(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button55.Click
         DefaultTexts.ShowEditDialog()
     End Sub
 
@@ -284,7 +284,7 @@ Partial Public Class Hauptform
         End If
     End Sub
 
-    Private Sub RunConfigCjt(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button56.Click
+    Private Sub LoadExtraOptions(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles button56.Click
         ExtraOptions.LoadOptions()
     End Sub
 
@@ -297,7 +297,7 @@ Partial Public Class Hauptform
     Private Sub NoOpHandlerH(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles linkLabel4.LinkClicked
     End Sub
 
-    Private Sub SetAokFlagFromCheck(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aktiviertToolStripMenuItem.CheckedChanged
+    Private Sub SetShowMessagesFromMenu(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles aktiviertToolStripMenuItem.CheckedChanged
         ' The flag mirrors the menu check every time this runs, so both True and False are
         ' written.
         ConfigManager.Config.ShowMessages = aktiviertToolStripMenuItem().Checked
