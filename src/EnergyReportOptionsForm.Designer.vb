@@ -22,65 +22,65 @@ Partial Class EnergyReportOptionsForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.__ne0b231f78de5b1180dbb7469 = New System.Windows.Forms.CheckBox()
-        Me.__ndf02865c6dc562e59c907d4d = New System.Windows.Forms.CheckBox()
-        Me.__n46fa04ae9d230d2b3f220d7d = New System.Windows.Forms.CheckBox()
-        Me.__nea05a6bebd4f30836e5fedad = New System.Windows.Forms.CheckBox()
+        Me.PreviousPlantColumnCheckBox = New System.Windows.Forms.CheckBox()
+        Me.BlankColumnACheckBox = New System.Windows.Forms.CheckBox()
+        Me.NewPlantColumnCheckBox = New System.Windows.Forms.CheckBox()
+        Me.BlankColumnBCheckBox = New System.Windows.Forms.CheckBox()
         Me.SuspendLayout()
         '
-        '__ne0b231f78de5b1180dbb7469
+        'PreviousPlantColumnCheckBox
         '
-        Me.__ne0b231f78de5b1180dbb7469.AutoSize = True
-        Me.__ne0b231f78de5b1180dbb7469.Location = New System.Drawing.Point(12, 12)
-        Me.__ne0b231f78de5b1180dbb7469.Name = "__ne0b231f78de5b1180dbb7469"
-        Me.__ne0b231f78de5b1180dbb7469.Size = New System.Drawing.Size(230, 17)
-        Me.__ne0b231f78de5b1180dbb7469.TabIndex = 0
-        Me.__ne0b231f78de5b1180dbb7469.UseVisualStyleBackColor = True
+        Me.PreviousPlantColumnCheckBox.AutoSize = True
+        Me.PreviousPlantColumnCheckBox.Location = New System.Drawing.Point(12, 12)
+        Me.PreviousPlantColumnCheckBox.Name = "PreviousPlantColumnCheckBox"
+        Me.PreviousPlantColumnCheckBox.Size = New System.Drawing.Size(230, 17)
+        Me.PreviousPlantColumnCheckBox.TabIndex = 0
+        Me.PreviousPlantColumnCheckBox.UseVisualStyleBackColor = True
         '
-        '__ndf02865c6dc562e59c907d4d
+        'BlankColumnACheckBox
         '
-        Me.__ndf02865c6dc562e59c907d4d.AutoSize = True
-        Me.__ndf02865c6dc562e59c907d4d.Location = New System.Drawing.Point(12, 38)
-        Me.__ndf02865c6dc562e59c907d4d.Name = "__ndf02865c6dc562e59c907d4d"
-        Me.__ndf02865c6dc562e59c907d4d.Size = New System.Drawing.Size(230, 17)
-        Me.__ndf02865c6dc562e59c907d4d.TabIndex = 1
-        Me.__ndf02865c6dc562e59c907d4d.UseVisualStyleBackColor = True
+        Me.BlankColumnACheckBox.AutoSize = True
+        Me.BlankColumnACheckBox.Location = New System.Drawing.Point(12, 38)
+        Me.BlankColumnACheckBox.Name = "BlankColumnACheckBox"
+        Me.BlankColumnACheckBox.Size = New System.Drawing.Size(230, 17)
+        Me.BlankColumnACheckBox.TabIndex = 1
+        Me.BlankColumnACheckBox.UseVisualStyleBackColor = True
         '
-        '__n46fa04ae9d230d2b3f220d7d
+        'NewPlantColumnCheckBox
         '
-        Me.__n46fa04ae9d230d2b3f220d7d.AutoSize = True
-        Me.__n46fa04ae9d230d2b3f220d7d.Location = New System.Drawing.Point(12, 64)
-        Me.__n46fa04ae9d230d2b3f220d7d.Name = "__n46fa04ae9d230d2b3f220d7d"
-        Me.__n46fa04ae9d230d2b3f220d7d.Size = New System.Drawing.Size(230, 17)
-        Me.__n46fa04ae9d230d2b3f220d7d.TabIndex = 2
-        Me.__n46fa04ae9d230d2b3f220d7d.UseVisualStyleBackColor = True
+        Me.NewPlantColumnCheckBox.AutoSize = True
+        Me.NewPlantColumnCheckBox.Location = New System.Drawing.Point(12, 64)
+        Me.NewPlantColumnCheckBox.Name = "NewPlantColumnCheckBox"
+        Me.NewPlantColumnCheckBox.Size = New System.Drawing.Size(230, 17)
+        Me.NewPlantColumnCheckBox.TabIndex = 2
+        Me.NewPlantColumnCheckBox.UseVisualStyleBackColor = True
         '
-        '__nea05a6bebd4f30836e5fedad
+        'BlankColumnBCheckBox
         '
-        Me.__nea05a6bebd4f30836e5fedad.AutoSize = True
-        Me.__nea05a6bebd4f30836e5fedad.Location = New System.Drawing.Point(12, 90)
-        Me.__nea05a6bebd4f30836e5fedad.Name = "__nea05a6bebd4f30836e5fedad"
-        Me.__nea05a6bebd4f30836e5fedad.Size = New System.Drawing.Size(230, 17)
-        Me.__nea05a6bebd4f30836e5fedad.TabIndex = 3
-        Me.__nea05a6bebd4f30836e5fedad.UseVisualStyleBackColor = True
+        Me.BlankColumnBCheckBox.AutoSize = True
+        Me.BlankColumnBCheckBox.Location = New System.Drawing.Point(12, 90)
+        Me.BlankColumnBCheckBox.Name = "BlankColumnBCheckBox"
+        Me.BlankColumnBCheckBox.Size = New System.Drawing.Size(230, 17)
+        Me.BlankColumnBCheckBox.TabIndex = 3
+        Me.BlankColumnBCheckBox.UseVisualStyleBackColor = True
         '
         'EnergyReportOptionsForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(260, 130)
-        Me.Controls.Add(Me.__ne0b231f78de5b1180dbb7469)
-        Me.Controls.Add(Me.__ndf02865c6dc562e59c907d4d)
-        Me.Controls.Add(Me.__n46fa04ae9d230d2b3f220d7d)
-        Me.Controls.Add(Me.__nea05a6bebd4f30836e5fedad)
+        Me.Controls.Add(Me.PreviousPlantColumnCheckBox)
+        Me.Controls.Add(Me.BlankColumnACheckBox)
+        Me.Controls.Add(Me.NewPlantColumnCheckBox)
+        Me.Controls.Add(Me.BlankColumnBCheckBox)
         Me.Name = "EnergyReportOptionsForm"
         Me.Text = "kyw"
         Me.ResumeLayout(False)
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents __ne0b231f78de5b1180dbb7469 As System.Windows.Forms.CheckBox
-    Friend WithEvents __ndf02865c6dc562e59c907d4d As System.Windows.Forms.CheckBox
-    Friend WithEvents __n46fa04ae9d230d2b3f220d7d As System.Windows.Forms.CheckBox
-    Friend WithEvents __nea05a6bebd4f30836e5fedad As System.Windows.Forms.CheckBox
+    Friend WithEvents PreviousPlantColumnCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BlankColumnACheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NewPlantColumnCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BlankColumnBCheckBox As System.Windows.Forms.CheckBox
 End Class

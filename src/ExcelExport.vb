@@ -263,9 +263,9 @@ Module ExcelExport
 
             ' The checkbox is cleared before the list is refilled, so the exported table reflects
             ' the unchecked state.
-            ApplicationHost.GetForms().InputCheckForm().__nb2269fe06b9dbca18094217a().Checked = False
+            ApplicationHost.GetForms().InputCheckForm().ErrorsOnlyCheckBox().Checked = False
             ResultTable.FillListView(True, True)
-            WriteListView(ApplicationHost.GetForms().InputCheckForm().__n87d0cd982bc93071e0aba836())
+            WriteListView(ApplicationHost.GetForms().InputCheckForm().InputCheckListView())
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.doi(FormTextLoader.StepCounter), 31))
             bufferSheet.GetType().InvokeMember(StringTable2.chy(643495729), BindingFlags.InvokeMethod, Nothing, bufferSheet, New Object() {CType(CallByName(workbook, StringTable2.chy(643495765), CallType.Get, CallByName(CallByName(workbook, StringTable2.chy(643495765), CallType.Get), StringTable2.chy(643495752), CallType.Get)), Excel.Worksheet)}, Nothing, Nothing, New String() {StringTable2.chy(643495722)})
             progress.Value += 1

@@ -22,31 +22,31 @@ Partial Class InputCheckForm
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.__n87d0cd982bc93071e0aba836 = New System.Windows.Forms.ListView()
-        Me.__nb2269fe06b9dbca18094217a = New System.Windows.Forms.CheckBox()
+        Me.InputCheckListView = New System.Windows.Forms.ListView()
+        Me.ErrorsOnlyCheckBox = New System.Windows.Forms.CheckBox()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.CancelBtn = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
-        '__n87d0cd982bc93071e0aba836
+        'InputCheckListView
         '
-        Me.__n87d0cd982bc93071e0aba836.FullRowSelect = True
-        Me.__n87d0cd982bc93071e0aba836.GridLines = True
-        Me.__n87d0cd982bc93071e0aba836.UseCompatibleStateImageBehavior = False
-        Me.__n87d0cd982bc93071e0aba836.View = System.Windows.Forms.View.Details
-        Me.__n87d0cd982bc93071e0aba836.Location = New System.Drawing.Point(12, 12)
-        Me.__n87d0cd982bc93071e0aba836.Name = "__n87d0cd982bc93071e0aba836"
-        Me.__n87d0cd982bc93071e0aba836.Size = New System.Drawing.Size(776, 400)
-        Me.__n87d0cd982bc93071e0aba836.TabIndex = 0
+        Me.InputCheckListView.FullRowSelect = True
+        Me.InputCheckListView.GridLines = True
+        Me.InputCheckListView.UseCompatibleStateImageBehavior = False
+        Me.InputCheckListView.View = System.Windows.Forms.View.Details
+        Me.InputCheckListView.Location = New System.Drawing.Point(12, 12)
+        Me.InputCheckListView.Name = "InputCheckListView"
+        Me.InputCheckListView.Size = New System.Drawing.Size(776, 400)
+        Me.InputCheckListView.TabIndex = 0
         '
-        '__nb2269fe06b9dbca18094217a
+        'ErrorsOnlyCheckBox
         '
-        Me.__nb2269fe06b9dbca18094217a.AutoSize = True
-        Me.__nb2269fe06b9dbca18094217a.Location = New System.Drawing.Point(12, 424)
-        Me.__nb2269fe06b9dbca18094217a.Name = "__nb2269fe06b9dbca18094217a"
-        Me.__nb2269fe06b9dbca18094217a.Size = New System.Drawing.Size(200, 17)
-        Me.__nb2269fe06b9dbca18094217a.TabIndex = 1
-        Me.__nb2269fe06b9dbca18094217a.UseVisualStyleBackColor = True
+        Me.ErrorsOnlyCheckBox.AutoSize = True
+        Me.ErrorsOnlyCheckBox.Location = New System.Drawing.Point(12, 424)
+        Me.ErrorsOnlyCheckBox.Name = "ErrorsOnlyCheckBox"
+        Me.ErrorsOnlyCheckBox.Size = New System.Drawing.Size(200, 17)
+        Me.ErrorsOnlyCheckBox.TabIndex = 1
+        Me.ErrorsOnlyCheckBox.UseVisualStyleBackColor = True
         '
         'OkButton
         '
@@ -75,8 +75,8 @@ Partial Class InputCheckForm
         Me.ClientSize = New System.Drawing.Size(800, 480)
         Me.AcceptButton = Me.OkButton
         Me.CancelButton = Me.CancelBtn
-        Me.Controls.Add(Me.__n87d0cd982bc93071e0aba836)
-        Me.Controls.Add(Me.__nb2269fe06b9dbca18094217a)
+        Me.Controls.Add(Me.InputCheckListView)
+        Me.Controls.Add(Me.ErrorsOnlyCheckBox)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.CancelBtn)
         Me.Name = "InputCheckForm"
@@ -85,8 +85,8 @@ Partial Class InputCheckForm
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents __n87d0cd982bc93071e0aba836 As System.Windows.Forms.ListView
-    Friend WithEvents __nb2269fe06b9dbca18094217a As System.Windows.Forms.CheckBox
+    Friend WithEvents InputCheckListView As System.Windows.Forms.ListView
+    Friend WithEvents ErrorsOnlyCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents CancelBtn As System.Windows.Forms.Button
 End Class

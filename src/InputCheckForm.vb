@@ -1,6 +1,6 @@
 Public Class InputCheckForm
 
-    Private Sub OnErrorsOnlyChanged(sender As Object, e As EventArgs) Handles __nb2269fe06b9dbca18094217a.CheckedChanged
+    Private Sub OnErrorsOnlyChanged(sender As Object, e As EventArgs) Handles ErrorsOnlyCheckBox.CheckedChanged
         ResultTable.FillListView(False, False)
     End Sub
 

@@ -5,7 +5,7 @@ Imports System.Windows.Forms.DataVisualization.Charting
 
 Partial Module InstallationReportWriter
 
-    Public Sub BuildEnergyReport(ByVal e As Boolean, ByVal [as] As Boolean, ByVal by As Boolean, ByVal [do] As Boolean)
+    Public Sub BuildEnergyReport(ByVal withPreviousPlant As Boolean, ByVal withBlankColumnA As Boolean, ByVal withNewPlant As Boolean, ByVal withBlankColumnB As Boolean)
 
         ' FileShare.None makes the creation fail if the file is already open elsewhere. The stream
         ' is opened before the Try, so that failure goes to the caller rather than to the message
@@ -966,20 +966,20 @@ Partial Module InstallationReportWriter
             ' There is one label column, plus one column for each flag that is True.
             anze = 1
 
-            If e = True Then
+            If withPreviousPlant = True Then
                 anze = anze + 1
 
             End If
-            If [as] = True Then
+            If withBlankColumnA = True Then
                 anze = anze + 1
 
             End If
 
-            If by = True Then
+            If withNewPlant = True Then
                 anze = anze + 1
 
             End If
-            If [do] = True Then
+            If withBlankColumnB = True Then
                 anze = anze + 1
 
             End If
@@ -1035,9 +1035,9 @@ Partial Module InstallationReportWriter
             headerdata(anzm1, 1) = ColumnLabels.ThirdUnits(StringTable.TableVersion)
             anzm1 = anzm1 + 1
             headerdata(anzm1, 1) = StringTable.TextTable100(StringTable.TableVersion)
-            ' The e column is filled before the by column. If e is False, the by column moves into
-            ' column 2.
-            If e = True Then
+            ' The withPreviousPlant column is filled before the withNewPlant column. If
+            ' withPreviousPlant is False, the withNewPlant column moves into column 2.
+            If withPreviousPlant = True Then
 
 
 
@@ -1080,7 +1080,7 @@ Partial Module InstallationReportWriter
                 headerdata(anzm1, anz1) = String.Empty
 
             End If
-            If by = True Then
+            If withNewPlant = True Then
 
 
                 anz1 = anz1 + 1
@@ -1095,7 +1095,7 @@ Partial Module InstallationReportWriter
                 headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 ' This row repeats the previous system's kosten(11) + kosten(17), the same value
-                ' as in the e column.
+                ' as in the withPreviousPlant column.
                 headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)

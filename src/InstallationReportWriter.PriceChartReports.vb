@@ -89,8 +89,8 @@ Partial Friend Module InstallationReportWriter
         For chartIndex = 1 To ApplicationHost.GetForms().DetailsForm().ListViewTwo().Items.Count
             ' When the build returns False nothing is added, and chartCount and pageHasContent
             ' keep their values.
-            If ChartRenderer.BuildPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().PriceChartForm().__n68cce751ab9db0f207970d20()) Then
-                With ApplicationHost.GetForms().PriceChartForm().__n68cce751ab9db0f207970d20()
+            If ChartRenderer.BuildPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().PriceChartForm().PriceChart()) Then
+                With ApplicationHost.GetForms().PriceChartForm().PriceChart()
                     ' 2400 x 800 has the same 3:1 ratio as the 600 x 200 box in the PDF. The image
                     ' is scaled down by 4, so a 32-point label shows at about a quarter of that
                     ' size.
@@ -267,8 +267,8 @@ Partial Friend Module InstallationReportWriter
         ' The loop bound and the chart source both come from this second list, and it is passed to
         ' the builder as well.
         For chartIndex = 1 To ApplicationHost.GetForms().DetailsForm().ListViewThree().Items.Count
-            If ChartRenderer.BuildListPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().PriceChartForm().__n68cce751ab9db0f207970d20(), ApplicationHost.GetForms().DetailsForm().ListViewThree()) Then
-                With ApplicationHost.GetForms().PriceChartForm().__n68cce751ab9db0f207970d20()
+            If ChartRenderer.BuildListPriceBarChart(CByte(chartIndex), ApplicationHost.GetForms().PriceChartForm().PriceChart(), ApplicationHost.GetForms().DetailsForm().ListViewThree()) Then
+                With ApplicationHost.GetForms().PriceChartForm().PriceChart()
                     .Width = 2400
                     .Height = 800
                     .AntiAliasing = AntiAliasingStyles.Graphics

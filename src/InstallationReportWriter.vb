@@ -371,9 +371,9 @@ Partial Module InstallationReportWriter
                 ' The InputCheckForm option is cleared and the list refilled before this section is written,
                 ' so it is written from the refilled list.
                 If ApplicationHost.GetForms.FBerichtAuswahl.ReportOption2.Checked Then
-                    ApplicationHost.GetForms.InputCheckForm.__nb2269fe06b9dbca18094217a.Checked = False
+                    ApplicationHost.GetForms.InputCheckForm.ErrorsOnlyCheckBox.Checked = False
                     ResultTable.FillListView(True, True)
-                    WriteListViewReport(ApplicationHost.GetForms.InputCheckForm.__n87d0cd982bc93071e0aba836, StringTable.TextTable342(StringTable.TableVersion), 20)
+                    WriteListViewReport(ApplicationHost.GetForms.InputCheckForm.InputCheckListView, StringTable.TextTable342(StringTable.TableVersion), 20)
                     CurrentPage = CurrentPage + 1
                 End If
                 bar.Value += 1
@@ -498,7 +498,7 @@ Partial Module InstallationReportWriter
                 System.Threading.Thread.Sleep(50)
             Case 1
                 bar.Maximum = 1
-                BuildEnergyReport(ApplicationHost.GetForms.EnergyReportOptionsForm.__ne0b231f78de5b1180dbb7469.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.__ndf02865c6dc562e59c907d4d.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.__n46fa04ae9d230d2b3f220d7d.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.__nea05a6bebd4f30836e5fedad.Checked)
+                BuildEnergyReport(ApplicationHost.GetForms.EnergyReportOptionsForm.PreviousPlantColumnCheckBox.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.BlankColumnACheckBox.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.NewPlantColumnCheckBox.Checked, ApplicationHost.GetForms.EnergyReportOptionsForm.BlankColumnBCheckBox.Checked)
                 bar.Value += 1
             Case 2
 

@@ -27,7 +27,7 @@ Partial Class MissingItemsDialog
         Me.Label3 = New System.Windows.Forms.Label()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.Label5 = New System.Windows.Forms.Label()
-        Me.__nebbbff3405ff555029c9fcaf = New System.Windows.Forms.Button()
+        Me.OkButton = New System.Windows.Forms.Button()
         Me.SuspendLayout()
         '
         'Label1
@@ -65,14 +65,14 @@ Partial Class MissingItemsDialog
         Me.Label5.Size = New System.Drawing.Size(360, 34)
         Me.Label5.TabIndex = 4
         '
-        '__nebbbff3405ff555029c9fcaf
+        'OkButton
         '
-        Me.__nebbbff3405ff555029c9fcaf.Location = New System.Drawing.Point(282, 218)
-        Me.__nebbbff3405ff555029c9fcaf.Name = "__nebbbff3405ff555029c9fcaf"
-        Me.__nebbbff3405ff555029c9fcaf.Size = New System.Drawing.Size(90, 23)
-        Me.__nebbbff3405ff555029c9fcaf.TabIndex = 5
-        Me.__nebbbff3405ff555029c9fcaf.UseVisualStyleBackColor = True
-        Me.__nebbbff3405ff555029c9fcaf.DialogResult = System.Windows.Forms.DialogResult.OK
+        Me.OkButton.Location = New System.Drawing.Point(282, 218)
+        Me.OkButton.Name = "OkButton"
+        Me.OkButton.Size = New System.Drawing.Size(90, 23)
+        Me.OkButton.TabIndex = 5
+        Me.OkButton.UseVisualStyleBackColor = True
+        Me.OkButton.DialogResult = System.Windows.Forms.DialogResult.OK
         '
         'MissingItemsDialog
         '
@@ -84,8 +84,8 @@ Partial Class MissingItemsDialog
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label4)
         Me.Controls.Add(Me.Label5)
-        Me.Controls.Add(Me.__nebbbff3405ff555029c9fcaf)
-        Me.AcceptButton = Me.__nebbbff3405ff555029c9fcaf
+        Me.Controls.Add(Me.OkButton)
+        Me.AcceptButton = Me.OkButton
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -100,5 +100,5 @@ Partial Class MissingItemsDialog
     Friend WithEvents Label3 As System.Windows.Forms.Label
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents Label5 As System.Windows.Forms.Label
-    Friend WithEvents __nebbbff3405ff555029c9fcaf As System.Windows.Forms.Button
+    Friend WithEvents OkButton As System.Windows.Forms.Button
 End Class

@@ -24,32 +24,32 @@ Partial Class PriceChartForm
     Private Sub InitializeComponent()
         Dim ChartArea1 As System.Windows.Forms.DataVisualization.Charting.ChartArea = New System.Windows.Forms.DataVisualization.Charting.ChartArea()
         Dim Legend1 As System.Windows.Forms.DataVisualization.Charting.Legend = New System.Windows.Forms.DataVisualization.Charting.Legend()
-        Me.__n68cce751ab9db0f207970d20 = New System.Windows.Forms.DataVisualization.Charting.Chart()
-        CType(Me.__n68cce751ab9db0f207970d20, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.PriceChart = New System.Windows.Forms.DataVisualization.Charting.Chart()
+        CType(Me.PriceChart, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        '__n68cce751ab9db0f207970d20
+        'PriceChart
         '
         ChartArea1.Name = "ChartArea1"
-        Me.__n68cce751ab9db0f207970d20.ChartAreas.Add(ChartArea1)
+        Me.PriceChart.ChartAreas.Add(ChartArea1)
         Legend1.Name = "Legend1"
-        Me.__n68cce751ab9db0f207970d20.Legends.Add(Legend1)
-        Me.__n68cce751ab9db0f207970d20.Location = New System.Drawing.Point(12, 12)
-        Me.__n68cce751ab9db0f207970d20.Name = "__n68cce751ab9db0f207970d20"
-        Me.__n68cce751ab9db0f207970d20.Size = New System.Drawing.Size(776, 296)
-        Me.__n68cce751ab9db0f207970d20.TabIndex = 0
+        Me.PriceChart.Legends.Add(Legend1)
+        Me.PriceChart.Location = New System.Drawing.Point(12, 12)
+        Me.PriceChart.Name = "PriceChart"
+        Me.PriceChart.Size = New System.Drawing.Size(776, 296)
+        Me.PriceChart.TabIndex = 0
         '
         'PriceChartForm
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(800, 320)
-        Me.Controls.Add(Me.__n68cce751ab9db0f207970d20)
+        Me.Controls.Add(Me.PriceChart)
         Me.Name = "PriceChartForm"
         Me.Text = "kzg"
-        CType(Me.__n68cce751ab9db0f207970d20, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PriceChart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents __n68cce751ab9db0f207970d20 As System.Windows.Forms.DataVisualization.Charting.Chart
+    Friend WithEvents PriceChart As System.Windows.Forms.DataVisualization.Charting.Chart
 End Class

@@ -34,13 +34,13 @@ Module ResultTable
 
         ' The errors-only filter is read on each call, so toggling the checkbox only needs a
         ' refill without rebuild.
-        Dim showErrorsOnly As Boolean = ApplicationHost.GetForms().InputCheckForm().__nb2269fe06b9dbca18094217a().Checked
+        Dim showErrorsOnly As Boolean = ApplicationHost.GetForms().InputCheckForm().ErrorsOnlyCheckBox().Checked
 
         If rebuild = True Then
             BuildResultRows()
         End If
 
-        Dim resultList As ListView = ApplicationHost.GetForms().InputCheckForm().__n87d0cd982bc93071e0aba836()
+        Dim resultList As ListView = ApplicationHost.GetForms().InputCheckForm().InputCheckListView()
 
         resultList.BeginUpdate()
 

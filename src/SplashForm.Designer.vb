@@ -23,7 +23,7 @@ Partial Class SplashForm
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.SplashLabel = New System.Windows.Forms.Label()
-        Me.__n167ef3c78b767b6db8ac1d6d = New System.Windows.Forms.ProgressBar()
+        Me.StartupProgressBar = New System.Windows.Forms.ProgressBar()
         Me.SuspendLayout()
         '
         'SplashLabel
@@ -35,12 +35,12 @@ Partial Class SplashForm
         Me.SplashLabel.TabIndex = 0
         Me.SplashLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        '__n167ef3c78b767b6db8ac1d6d
+        'StartupProgressBar
         '
-        Me.__n167ef3c78b767b6db8ac1d6d.Location = New System.Drawing.Point(12, 125)
-        Me.__n167ef3c78b767b6db8ac1d6d.Name = "__n167ef3c78b767b6db8ac1d6d"
-        Me.__n167ef3c78b767b6db8ac1d6d.Size = New System.Drawing.Size(376, 20)
-        Me.__n167ef3c78b767b6db8ac1d6d.TabIndex = 1
+        Me.StartupProgressBar.Location = New System.Drawing.Point(12, 125)
+        Me.StartupProgressBar.Name = "StartupProgressBar"
+        Me.StartupProgressBar.Size = New System.Drawing.Size(376, 20)
+        Me.StartupProgressBar.TabIndex = 1
         '
         'SplashForm
         '
@@ -48,7 +48,7 @@ Partial Class SplashForm
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(400, 160)
         Me.ControlBox = False
-        Me.Controls.Add(Me.__n167ef3c78b767b6db8ac1d6d)
+        Me.Controls.Add(Me.StartupProgressBar)
         Me.Controls.Add(Me.SplashLabel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
         Me.Name = "SplashForm"
@@ -58,5 +58,5 @@ Partial Class SplashForm
 
     End Sub
     Friend WithEvents SplashLabel As System.Windows.Forms.Label
-    Friend WithEvents __n167ef3c78b767b6db8ac1d6d As System.Windows.Forms.ProgressBar
+    Friend WithEvents StartupProgressBar As System.Windows.Forms.ProgressBar
 End Class

@@ -6,11 +6,11 @@ Friend Module StartupModule
     Public Sub RunStartupSequence()
 
         ' Fortschritt
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Minimum = 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Minimum = 1
         ' The bar runs from 1 to 25. There are at most 23 increments below, counting the two that
         ' only happen in some cases. Setting Value past Maximum throws
         ' ArgumentOutOfRangeException, so adding another step here needs a larger Maximum.
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Maximum = 25
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Maximum = 25
 
         ' laden der Pfade
         Utilities2.ServerAddress = StringTable2.chy(643610420) & Application.StartupPath & StringTable2.chy(643022467)
@@ -20,7 +20,7 @@ Friend Module StartupModule
 
         ConfigManager.LoadConfig()
 
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         ' DoEvents lets the progress form repaint between the blocking steps. The short sleep only
         ' gives it time to show.
         Application.DoEvents()
@@ -33,40 +33,40 @@ Friend Module StartupModule
         StringTable.LoadTextTables()
         TextTables.LoadAll()
 
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         ConfigManager.ApplyLanguage(ConfigManager.Config.SourceName)
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ConfigManager.ApplyFuelType(ConfigManager.Config.TargetName)
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ConfigManager.ApplyHeatingType(ConfigManager.Config.OptionalText)
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ConfigManager.UpdateMenuChecks()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         DatabaseHelper.RefreshStageView()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ' Fenstergröße wiederherstellen
         Utilities.DoNothing()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -100,25 +100,25 @@ Friend Module StartupModule
         ' Errors while deleting are swallowed, so a locked temp file never stops startup.
         DeleteTempFiles()
 
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ' Laden der Anlagen
         Utilities.StartAnlagen()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         AppDatabase.RunStartupChecks()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         ConfigManager.TryOpenSourceFile()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -135,7 +135,7 @@ Friend Module StartupModule
         End If
         ' Walks the whole form tree before the data is loaded into the controls.
         CreateControlGraphics(ApplicationHost.GetForms().Hauptform())
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -143,28 +143,28 @@ Friend Module StartupModule
 
         If Utilities2.IsBusy = True Then
             ConfigReader.PromptUpdateAndExit()
-            ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+            ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         End If
 
         TooltipSetup.ApplyTooltips()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         RecordLoader.Load()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         LookupTableLoader.LoadLookupTable()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         DatabaseSettings.LoadSettings()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -199,18 +199,18 @@ Friend Module StartupModule
         Utilities2.FillQuarterKeys()
 
         ViewStateManager.ChangeStep(0)
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
         ViewStateManager.ApplySelectionState()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
 
         FormValidation.ApplyDisplayState(False)
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 
@@ -227,7 +227,7 @@ Friend Module StartupModule
 
         If UBound(befehleallesarray) = 0 Then
             ProfileStore.SelectProfile(ProfileStore.FindLatestRecordId(), False, False)
-            ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+            ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
             Application.DoEvents()
             Threading.Thread.Sleep(10)
         Else
@@ -238,7 +238,7 @@ Friend Module StartupModule
 
         ' alle pools löschen
         Devart.Data.MySql.MySqlConnection.ClearAllPools()
-        ApplicationHost.GetForms().SplashForm().__n167ef3c78b767b6db8ac1d6d().Value += 1
+        ApplicationHost.GetForms().SplashForm().StartupProgressBar().Value += 1
         Application.DoEvents()
         Threading.Thread.Sleep(10)
 

@@ -456,7 +456,7 @@ Module ViewStateManager
         ' Each shown line adds 40 to a base of 83. For example, three lines give a height of 203,
         ' with the button placed at 138.
         ApplicationHost.GetForms().MissingItemsDialog().Height = counter * 40 + 83
-        ApplicationHost.GetForms().MissingItemsDialog().__nebbbff3405ff555029c9fcaf().Top = ApplicationHost.GetForms().MissingItemsDialog().Height - 65
+        ApplicationHost.GetForms().MissingItemsDialog().OkButton().Top = ApplicationHost.GetForms().MissingItemsDialog().Height - 65
         ApplicationHost.GetForms().MissingItemsDialog().ShowDialog()
 
     End Sub
