@@ -22,9 +22,9 @@ Partial Public Class Hauptform
                 End If
 
                 If MsgBox(StringResources.StringTable215(FormTextLoader.StepCounter), MsgBoxStyle.YesNo, Text) = MsgBoxResult.Yes Then
-                    ' Tab indexes are zero-based, so ModeCode is used as a one-based tab
+                    ' Tab indexes are zero-based, so CurrentStep is used as a one-based tab
                     ' number.
-                    TabControl1().SelectedIndex = Utilities2.ModeCode - 1
+                    TabControl1().SelectedIndex = Utilities2.CurrentStep - 1
                     ' PumpCount is read after the add or copy above, so it already includes
                     ' the new entry.
                     CALDEFEN_Waermepumpe.ShowPumpEditor(False, True, CALDEFEN_Waermepumpe.PumpCount, False)

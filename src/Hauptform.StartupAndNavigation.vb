@@ -179,13 +179,13 @@ Partial Public Class Hauptform
     End Sub
 
     Private Sub SelectPreviousPage(sender As Object, e As System.EventArgs) Handles Button25.Click
-        ' Navigation is relative to ModeCode, not to the tab control's current index. Setting
+        ' Navigation is relative to CurrentStep, not to the tab control's current index. Setting
         ' SelectedIndex raises Selecting, so ValidateTabSelection can still refuse the change.
-        TabControl1.SelectedIndex = Utilities2.ModeCode - 1
+        TabControl1.SelectedIndex = Utilities2.CurrentStep - 1
     End Sub
 
     Private Sub SelectNextPage(sender As Object, e As System.EventArgs) Handles Button24.Click
-        TabControl1.SelectedIndex = Utilities2.ModeCode + 1
+        TabControl1.SelectedIndex = Utilities2.CurrentStep + 1
     End Sub
 
     Private Sub FilterNumericInput(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles TextBox17.KeyPress

@@ -7,7 +7,7 @@ Friend Module Utilities2
 
     Public Headers(5) As String
     Public Footers(5) As String
-    Public ModeCode As Byte
+    Public CurrentStep As Byte
     Public StatusCode As Byte
     Public MonthLengths() As Integer
     ''' <summary>

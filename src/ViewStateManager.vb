@@ -259,7 +259,7 @@ Module ViewStateManager
             Exit Function
         End If
 
-        If Utilities2.ModeCode = NewTab Then
+        If Utilities2.CurrentStep = NewTab Then
             Exit Function
         End If
 
@@ -309,7 +309,7 @@ Module ViewStateManager
         If Not errorstring Then
 
             ' After a failure, the current step's check runs again with True.
-            Select Case Utilities2.ModeCode
+            Select Case Utilities2.CurrentStep
                 Case 0
                     FormValidation.ApplyDisplayState(True)
                 Case 1
@@ -344,7 +344,7 @@ Module ViewStateManager
 
             ' Leaving a step stores its form values only if its check passes. Leaving step 5
             ' reloads the heat pumps after portfolio action 1.
-            Select Case Utilities2.ModeCode
+            Select Case Utilities2.CurrentStep
                 Case 1
                     If CBool(FormValidation.ValidateInputs(False)) Then
                         FormDataStore.ReadFormValues()
@@ -369,8 +369,8 @@ Module ViewStateManager
 
             End Select
 
-            ' ModeCode must be set before ShowCurrentStep, which builds the view from it.
-            Utilities2.ModeCode = CByte(NewTab)
+            ' CurrentStep must be set before ShowCurrentStep, which builds the view from it.
+            Utilities2.CurrentStep = CByte(NewTab)
 
             ChangeStep = True
 
@@ -383,7 +383,7 @@ Module ViewStateManager
     ''' Step 4 runs no check here.
     ''' </summary>
     Public Sub ShowCurrentStep()
-        Select Case Utilities2.ModeCode
+        Select Case Utilities2.CurrentStep
             Case 0
                 ApplySelectionState()
                 FormValidation.ApplyDisplayState(False)

@@ -21,7 +21,7 @@ Public Class ProjectJobTests
         SetUp()
         FormDataStore.State.ActiveRunId = 3
         FormDataStore.State.IsValid = False
-        Utilities2.ModeCode = 0
+        Utilities2.CurrentStep = 0
         LookupTableLoader.LookupTable = Nothing
         Dim form = ApplicationHost.GetForms().Hauptform
         form.ProjectLabel.Text = "before"
@@ -33,7 +33,7 @@ Public Class ProjectJobTests
         Assert.Equal(7, FormDataStore.State.ActiveRunId)
         Assert.True(FormDataStore.State.IsValid)
         Assert.NotNull(form.BannerPictureBox.Image)
-        Assert.Equal(1, Utilities2.ModeCode)
+        Assert.Equal(1, Utilities2.CurrentStep)
         Assert.Equal("before", form.ProjectLabel.Text)
         ' The opened project locks the main window's input groups: the next test gets a fresh one.
         ApplicationHost.GetForms().Hauptform = Nothing

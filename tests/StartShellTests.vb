@@ -100,14 +100,14 @@ Public Class StartShellTests
         ApplicationHost.GetForms().Hauptform = Nothing
         Dim form = ApplicationHost.GetForms().Hauptform
         form.TabControl1.SelectedIndex = 1
-        Utilities2.ModeCode = 1
+        Utilities2.CurrentStep = 1
         LookupTableLoader.LookupTable = Nothing
         Assert.NotEqual(IntPtr.Zero, form.TabControl1.Handle)
         Using answerer As New ModalAnswerer
             Assert.Throws(Of NullReferenceException)(Sub() Click(form.Button25))
             Assert.Equal(1, answerer.Count)
         End Using
-        Assert.Equal(0, Utilities2.ModeCode)
+        Assert.Equal(0, Utilities2.CurrentStep)
         Assert.Equal(0, form.TabControl1.SelectedIndex)
         Assert.False(form.Button5.Visible)
     End Sub
