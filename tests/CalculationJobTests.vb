@@ -1,4 +1,4 @@
-' The calculation and its results (issue 9), as Hauptform's calculate button and a double click on
+' The calculation and its results, as Hauptform's calculate button and a double click on
 ' a result run them, with the project of CalculationWorld.
 Public Class CalculationJobTests
 

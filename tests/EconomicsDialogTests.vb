@@ -1,4 +1,4 @@
-' Prices entered through their dialogs (issue 14) change what SimulateAnnualBalance books for a
+' Prices entered through their dialogs change what SimulateAnnualBalance books for a
 ' plant, with the project of CalculationWorld, simulated in control mode 3, where the project's
 ' backup boiler takes the heat the pump leaves.
 Public Class EconomicsDialogTests

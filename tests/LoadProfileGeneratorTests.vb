@@ -1,4 +1,4 @@
-' The synthetic electricity profile of issue 13, from the generator form FLastgangGenerator. The main
+' The synthetic electricity profile from the generator form FLastgangGenerator. The main
 ' window opens it through the list of saved sets (Scheduler.RefreshSettingsView), which is read with
 ' hidden SQL, so the tests set up the form as RefreshView would with a new set (LoadSchedule(0)) and
 ' give the year and state lists the entries it would add from the clock and from hidden SQL. Then

@@ -68,7 +68,7 @@ Public Class ProjectJobTests
     ' INSERT fails with the database's message and the job stops there: no profile 0 is
     ' selected, so no quit question and no second dialog; the dialog closes.
     <Fact>
-    Public Sub NewProjectStopsAtItsHiddenInsertAndReopensItsDialog()
+    Public Sub NewProjectStopsAtItsHiddenInsert()
         SetUp()
         Dim form = ApplicationHost.GetForms().Hauptform
         Dim dialog = ApplicationHost.GetForms().FProjektDatenklein
