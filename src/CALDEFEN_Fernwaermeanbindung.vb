@@ -44,34 +44,34 @@ Module CALDEFEN_Fernwaermeanbindung
         End If
 
         With ApplicationHost.GetForms.DistrictHeatingDialog
-            .__n669f4e5448aa31dd72c77040.Text = typnummer
-            .__nd4aedda12578dd1bead73694.Text = anlagennummer
-            .__n77fc0d095db570e00a119d57.Checked = True
+            .TypeNumberLabel.Text = typnummer
+            .PlantNumberLabel.Text = anlagennummer
+            .OwnValuesRadioButton.Checked = True
 
-            .__n14f5819ded4a3f9e9158aa84.Text = CurrentConnection.bezeichnung   'Bezeichnung
+            .NameTextBox.Text = CurrentConnection.bezeichnung   'Bezeichnung
             ' Index 0 of both price arrays must already exist, which ResetConnection or a stored
             ' connection guarantees.
-            .__n8ad6b4c823cbfc67014898c3.Text = Format(CurrentConnection.grundpreis_jaehrlich(0), StringTable2.chy(643499731))   ' Grundpreis
+            .BasePriceTextBox.Text = Format(CurrentConnection.grundpreis_jaehrlich(0), StringTable2.chy(643499731))   ' Grundpreis
             ' Shown scaled by 100, so 0.085 is displayed as 8.5. SaveConnectionForm divides by 100
             ' again.
-            .__ne0a69ec244ff3b384bc27e82.Text = Format(CurrentConnection.arbeitspreis(0) * 100, StringTable2.chy(643499731))   ' Arbeitspreis
-            .__naf9f9a30353d7914bdeea6d5.Text = Format(CurrentConnection.steigerungsrate * 100, StringTable2.chy(643499731))   ' Kostensteigerung
-            .__n53cec77add799cc04ffcc197.Text = Format(CurrentConnection.anschaffungskosten, StringTable2.chy(643499731))       ' Anschaffungskosten
+            .EnergyPriceTextBox.Text = Format(CurrentConnection.arbeitspreis(0) * 100, StringTable2.chy(643499731))   ' Arbeitspreis
+            .PriceIncreaseTextBox.Text = Format(CurrentConnection.steigerungsrate * 100, StringTable2.chy(643499731))   ' Kostensteigerung
+            .PurchaseCostTextBox.Text = Format(CurrentConnection.anschaffungskosten, StringTable2.chy(643499731))       ' Anschaffungskosten
             ' Items are added only once because the same form instance is reused.
-            If .__n78ceffe687589b498037db67.Items.Count = 0 Then          ' Inbetriebnahmeart
-                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496523)) ' jetzt
-                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496470)) ' zukünftig
-                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496662)) ' vergangen
-                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643496609)) ' manuell
-                .__n78ceffe687589b498037db67.Items.Add(StringTable2.chy(643497302))
+            If .CommissioningComboBox.Items.Count = 0 Then          ' Inbetriebnahmeart
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496523)) ' jetzt
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496470)) ' zukünftig
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496662)) ' vergangen
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496609)) ' manuell
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643497302))
             End If
 
             ' Clearing first makes the next assignment a change even when the index is the same.
             ' An inbetriebnahme_art of 0 leaves no selection.
-            .__n78ceffe687589b498037db67.SelectedIndex = -1
-            .__n78ceffe687589b498037db67.SelectedIndex = CurrentConnection.inbetriebnahme_art - 1
-            .__nf7556547e93a93b7b6f2c005.Value = CurrentConnection.inbetriebnahme_datum       'Inbetriebnahmedatum
-            .__n422363a542419c8755268f9b.Checked = CurrentConnection.warmwasserbereitungintegriert
+            .CommissioningComboBox.SelectedIndex = -1
+            .CommissioningComboBox.SelectedIndex = CurrentConnection.inbetriebnahme_art - 1
+            .CommissioningDatePicker.Value = CurrentConnection.inbetriebnahme_datum       'Inbetriebnahmedatum
+            .HotWaterCheckBox.Checked = CurrentConnection.warmwasserbereitungintegriert
 
         End With
 
@@ -86,18 +86,18 @@ Module CALDEFEN_Fernwaermeanbindung
     Public Sub SaveConnectionForm()
 
         ' When this box is checked, all dialog input is discarded and the defaults are used.
-        If ApplicationHost.GetForms.DistrictHeatingDialog.__nac0953cc82db1ae5385488f1.Checked = True Then
+        If ApplicationHost.GetForms.DistrictHeatingDialog.UseDefaultsRadioButton.Checked = True Then
             Call ResetConnection()
         Else
-            CurrentConnection.bezeichnung = ApplicationHost.GetForms.DistrictHeatingDialog.__n14f5819ded4a3f9e9158aa84.Text       ' Bezeichnung
+            CurrentConnection.bezeichnung = ApplicationHost.GetForms.DistrictHeatingDialog.NameTextBox.Text       ' Bezeichnung
             ' The text is converted implicitly with the current culture. Non-numeric input throws.
-            CurrentConnection.grundpreis_jaehrlich(0) = ApplicationHost.GetForms.DistrictHeatingDialog.__n8ad6b4c823cbfc67014898c3.Text             ' Grundpreis
-            CurrentConnection.anschaffungskosten = ApplicationHost.GetForms.DistrictHeatingDialog.__n53cec77add799cc04ffcc197.Text '  Anschaffungskosten
-            CurrentConnection.arbeitspreis(0) = ApplicationHost.GetForms.DistrictHeatingDialog.__ne0a69ec244ff3b384bc27e82.Text / 100                 ' Arbeitspreis
-            CurrentConnection.steigerungsrate = ApplicationHost.GetForms.DistrictHeatingDialog.__naf9f9a30353d7914bdeea6d5.Text / 100      ' Kostensteigerung
-            CurrentConnection.inbetriebnahme_art = ApplicationHost.GetForms.DistrictHeatingDialog.__n78ceffe687589b498037db67.SelectedIndex + 1   ' Inbetriebnahmeart
-            CurrentConnection.inbetriebnahme_datum = ApplicationHost.GetForms.DistrictHeatingDialog.__nf7556547e93a93b7b6f2c005.Value       'Inbetriebnahmedatum
-            CurrentConnection.warmwasserbereitungintegriert = ApplicationHost.GetForms.DistrictHeatingDialog.__n422363a542419c8755268f9b.Checked ' Überprüfung, ob Warmwasserbereitung einbezogen ist
+            CurrentConnection.grundpreis_jaehrlich(0) = ApplicationHost.GetForms.DistrictHeatingDialog.BasePriceTextBox.Text             ' Grundpreis
+            CurrentConnection.anschaffungskosten = ApplicationHost.GetForms.DistrictHeatingDialog.PurchaseCostTextBox.Text '  Anschaffungskosten
+            CurrentConnection.arbeitspreis(0) = ApplicationHost.GetForms.DistrictHeatingDialog.EnergyPriceTextBox.Text / 100                 ' Arbeitspreis
+            CurrentConnection.steigerungsrate = ApplicationHost.GetForms.DistrictHeatingDialog.PriceIncreaseTextBox.Text / 100      ' Kostensteigerung
+            CurrentConnection.inbetriebnahme_art = ApplicationHost.GetForms.DistrictHeatingDialog.CommissioningComboBox.SelectedIndex + 1   ' Inbetriebnahmeart
+            CurrentConnection.inbetriebnahme_datum = ApplicationHost.GetForms.DistrictHeatingDialog.CommissioningDatePicker.Value       'Inbetriebnahmedatum
+            CurrentConnection.warmwasserbereitungintegriert = ApplicationHost.GetForms.DistrictHeatingDialog.HotWaterCheckBox.Checked ' Überprüfung, ob Warmwasserbereitung einbezogen ist
 
         End If
     End Sub
@@ -191,7 +191,7 @@ Module CALDEFEN_Fernwaermeanbindung
     ' für alle Anlagen Einstellungen vornehmen nach Klick auf Übernehmen
     Public Sub SetCostFieldEnabled(ByVal aktiv As Boolean)
         With ApplicationHost.GetForms.DistrictHeatingDialog
-            .__n53cec77add799cc04ffcc197.Enabled = aktiv    ' Anschaffungskosten
+            .PurchaseCostTextBox.Enabled = aktiv    ' Anschaffungskosten
         End With
     End Sub
 

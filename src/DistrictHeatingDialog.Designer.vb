@@ -22,128 +22,128 @@ Partial Class DistrictHeatingDialog
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.__n669f4e5448aa31dd72c77040 = New System.Windows.Forms.Label()
-        Me.__nd4aedda12578dd1bead73694 = New System.Windows.Forms.Label()
-        Me.__nac0953cc82db1ae5385488f1 = New System.Windows.Forms.RadioButton()
-        Me.__n77fc0d095db570e00a119d57 = New System.Windows.Forms.RadioButton()
-        Me.__n14f5819ded4a3f9e9158aa84 = New System.Windows.Forms.TextBox()
-        Me.__n8ad6b4c823cbfc67014898c3 = New System.Windows.Forms.TextBox()
-        Me.__ne0a69ec244ff3b384bc27e82 = New System.Windows.Forms.TextBox()
-        Me.__naf9f9a30353d7914bdeea6d5 = New System.Windows.Forms.TextBox()
-        Me.__n53cec77add799cc04ffcc197 = New System.Windows.Forms.TextBox()
-        Me.__n422363a542419c8755268f9b = New System.Windows.Forms.CheckBox()
-        Me.__n78ceffe687589b498037db67 = New System.Windows.Forms.ComboBox()
-        Me.__nf7556547e93a93b7b6f2c005 = New System.Windows.Forms.DateTimePicker()
+        Me.TypeNumberLabel = New System.Windows.Forms.Label()
+        Me.PlantNumberLabel = New System.Windows.Forms.Label()
+        Me.UseDefaultsRadioButton = New System.Windows.Forms.RadioButton()
+        Me.OwnValuesRadioButton = New System.Windows.Forms.RadioButton()
+        Me.NameTextBox = New System.Windows.Forms.TextBox()
+        Me.BasePriceTextBox = New System.Windows.Forms.TextBox()
+        Me.EnergyPriceTextBox = New System.Windows.Forms.TextBox()
+        Me.PriceIncreaseTextBox = New System.Windows.Forms.TextBox()
+        Me.PurchaseCostTextBox = New System.Windows.Forms.TextBox()
+        Me.HotWaterCheckBox = New System.Windows.Forms.CheckBox()
+        Me.CommissioningComboBox = New System.Windows.Forms.ComboBox()
+        Me.CommissioningDatePicker = New System.Windows.Forms.DateTimePicker()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.CancelBtn = New System.Windows.Forms.Button()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
-        '__n669f4e5448aa31dd72c77040
+        'TypeNumberLabel
         '
-        Me.__n669f4e5448aa31dd72c77040.Location = New System.Drawing.Point(377, 12)
-        Me.__n669f4e5448aa31dd72c77040.Name = "__n669f4e5448aa31dd72c77040"
-        Me.__n669f4e5448aa31dd72c77040.Size = New System.Drawing.Size(13, 13)
-        Me.__n669f4e5448aa31dd72c77040.TabIndex = 0
-        Me.__n669f4e5448aa31dd72c77040.AutoSize = True
-        Me.__n669f4e5448aa31dd72c77040.Visible = False
+        Me.TypeNumberLabel.Location = New System.Drawing.Point(377, 12)
+        Me.TypeNumberLabel.Name = "TypeNumberLabel"
+        Me.TypeNumberLabel.Size = New System.Drawing.Size(13, 13)
+        Me.TypeNumberLabel.TabIndex = 0
+        Me.TypeNumberLabel.AutoSize = True
+        Me.TypeNumberLabel.Visible = False
         '
-        '__nd4aedda12578dd1bead73694
+        'PlantNumberLabel
         '
-        Me.__nd4aedda12578dd1bead73694.Location = New System.Drawing.Point(396, 12)
-        Me.__nd4aedda12578dd1bead73694.Name = "__nd4aedda12578dd1bead73694"
-        Me.__nd4aedda12578dd1bead73694.Size = New System.Drawing.Size(13, 13)
-        Me.__nd4aedda12578dd1bead73694.TabIndex = 1
-        Me.__nd4aedda12578dd1bead73694.AutoSize = True
-        Me.__nd4aedda12578dd1bead73694.Visible = False
+        Me.PlantNumberLabel.Location = New System.Drawing.Point(396, 12)
+        Me.PlantNumberLabel.Name = "PlantNumberLabel"
+        Me.PlantNumberLabel.Size = New System.Drawing.Size(13, 13)
+        Me.PlantNumberLabel.TabIndex = 1
+        Me.PlantNumberLabel.AutoSize = True
+        Me.PlantNumberLabel.Visible = False
         '
-        '__nac0953cc82db1ae5385488f1
+        'UseDefaultsRadioButton
         '
-        Me.__nac0953cc82db1ae5385488f1.Location = New System.Drawing.Point(12, 12)
-        Me.__nac0953cc82db1ae5385488f1.Name = "__nac0953cc82db1ae5385488f1"
-        Me.__nac0953cc82db1ae5385488f1.Size = New System.Drawing.Size(200, 17)
-        Me.__nac0953cc82db1ae5385488f1.TabIndex = 2
-        Me.__nac0953cc82db1ae5385488f1.TabStop = True
-        Me.__nac0953cc82db1ae5385488f1.UseVisualStyleBackColor = True
+        Me.UseDefaultsRadioButton.Location = New System.Drawing.Point(12, 12)
+        Me.UseDefaultsRadioButton.Name = "UseDefaultsRadioButton"
+        Me.UseDefaultsRadioButton.Size = New System.Drawing.Size(200, 17)
+        Me.UseDefaultsRadioButton.TabIndex = 2
+        Me.UseDefaultsRadioButton.TabStop = True
+        Me.UseDefaultsRadioButton.UseVisualStyleBackColor = True
         '
-        '__n77fc0d095db570e00a119d57
+        'OwnValuesRadioButton
         '
-        Me.__n77fc0d095db570e00a119d57.Location = New System.Drawing.Point(12, 38)
-        Me.__n77fc0d095db570e00a119d57.Name = "__n77fc0d095db570e00a119d57"
-        Me.__n77fc0d095db570e00a119d57.Size = New System.Drawing.Size(200, 17)
-        Me.__n77fc0d095db570e00a119d57.TabIndex = 3
-        Me.__n77fc0d095db570e00a119d57.TabStop = True
-        Me.__n77fc0d095db570e00a119d57.UseVisualStyleBackColor = True
+        Me.OwnValuesRadioButton.Location = New System.Drawing.Point(12, 38)
+        Me.OwnValuesRadioButton.Name = "OwnValuesRadioButton"
+        Me.OwnValuesRadioButton.Size = New System.Drawing.Size(200, 17)
+        Me.OwnValuesRadioButton.TabIndex = 3
+        Me.OwnValuesRadioButton.TabStop = True
+        Me.OwnValuesRadioButton.UseVisualStyleBackColor = True
         '
-        '__n14f5819ded4a3f9e9158aa84
+        'NameTextBox
         '
-        Me.__n14f5819ded4a3f9e9158aa84.Location = New System.Drawing.Point(164, 66)
-        Me.__n14f5819ded4a3f9e9158aa84.Name = "__n14f5819ded4a3f9e9158aa84"
-        Me.__n14f5819ded4a3f9e9158aa84.Size = New System.Drawing.Size(207, 20)
-        Me.__n14f5819ded4a3f9e9158aa84.TabIndex = 4
-        Me.__n14f5819ded4a3f9e9158aa84.BackColor = System.Drawing.Color.White
-        Me.__n14f5819ded4a3f9e9158aa84.MaxLength = 50
+        Me.NameTextBox.Location = New System.Drawing.Point(164, 66)
+        Me.NameTextBox.Name = "NameTextBox"
+        Me.NameTextBox.Size = New System.Drawing.Size(207, 20)
+        Me.NameTextBox.TabIndex = 4
+        Me.NameTextBox.BackColor = System.Drawing.Color.White
+        Me.NameTextBox.MaxLength = 50
         '
-        '__n8ad6b4c823cbfc67014898c3
+        'BasePriceTextBox
         '
-        Me.__n8ad6b4c823cbfc67014898c3.Location = New System.Drawing.Point(164, 92)
-        Me.__n8ad6b4c823cbfc67014898c3.Name = "__n8ad6b4c823cbfc67014898c3"
-        Me.__n8ad6b4c823cbfc67014898c3.Size = New System.Drawing.Size(90, 20)
-        Me.__n8ad6b4c823cbfc67014898c3.TabIndex = 5
-        Me.__n8ad6b4c823cbfc67014898c3.BackColor = System.Drawing.Color.White
-        Me.__n8ad6b4c823cbfc67014898c3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.BasePriceTextBox.Location = New System.Drawing.Point(164, 92)
+        Me.BasePriceTextBox.Name = "BasePriceTextBox"
+        Me.BasePriceTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.BasePriceTextBox.TabIndex = 5
+        Me.BasePriceTextBox.BackColor = System.Drawing.Color.White
+        Me.BasePriceTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__ne0a69ec244ff3b384bc27e82
+        'EnergyPriceTextBox
         '
-        Me.__ne0a69ec244ff3b384bc27e82.Location = New System.Drawing.Point(164, 118)
-        Me.__ne0a69ec244ff3b384bc27e82.Name = "__ne0a69ec244ff3b384bc27e82"
-        Me.__ne0a69ec244ff3b384bc27e82.Size = New System.Drawing.Size(90, 20)
-        Me.__ne0a69ec244ff3b384bc27e82.TabIndex = 6
-        Me.__ne0a69ec244ff3b384bc27e82.BackColor = System.Drawing.Color.White
-        Me.__ne0a69ec244ff3b384bc27e82.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.EnergyPriceTextBox.Location = New System.Drawing.Point(164, 118)
+        Me.EnergyPriceTextBox.Name = "EnergyPriceTextBox"
+        Me.EnergyPriceTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.EnergyPriceTextBox.TabIndex = 6
+        Me.EnergyPriceTextBox.BackColor = System.Drawing.Color.White
+        Me.EnergyPriceTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__naf9f9a30353d7914bdeea6d5
+        'PriceIncreaseTextBox
         '
-        Me.__naf9f9a30353d7914bdeea6d5.Location = New System.Drawing.Point(164, 144)
-        Me.__naf9f9a30353d7914bdeea6d5.Name = "__naf9f9a30353d7914bdeea6d5"
-        Me.__naf9f9a30353d7914bdeea6d5.Size = New System.Drawing.Size(90, 20)
-        Me.__naf9f9a30353d7914bdeea6d5.TabIndex = 7
-        Me.__naf9f9a30353d7914bdeea6d5.BackColor = System.Drawing.Color.White
-        Me.__naf9f9a30353d7914bdeea6d5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PriceIncreaseTextBox.Location = New System.Drawing.Point(164, 144)
+        Me.PriceIncreaseTextBox.Name = "PriceIncreaseTextBox"
+        Me.PriceIncreaseTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.PriceIncreaseTextBox.TabIndex = 7
+        Me.PriceIncreaseTextBox.BackColor = System.Drawing.Color.White
+        Me.PriceIncreaseTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__n53cec77add799cc04ffcc197
+        'PurchaseCostTextBox
         '
-        Me.__n53cec77add799cc04ffcc197.Location = New System.Drawing.Point(164, 170)
-        Me.__n53cec77add799cc04ffcc197.Name = "__n53cec77add799cc04ffcc197"
-        Me.__n53cec77add799cc04ffcc197.Size = New System.Drawing.Size(90, 20)
-        Me.__n53cec77add799cc04ffcc197.TabIndex = 8
-        Me.__n53cec77add799cc04ffcc197.BackColor = System.Drawing.Color.White
-        Me.__n53cec77add799cc04ffcc197.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PurchaseCostTextBox.Location = New System.Drawing.Point(164, 170)
+        Me.PurchaseCostTextBox.Name = "PurchaseCostTextBox"
+        Me.PurchaseCostTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.PurchaseCostTextBox.TabIndex = 8
+        Me.PurchaseCostTextBox.BackColor = System.Drawing.Color.White
+        Me.PurchaseCostTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__n422363a542419c8755268f9b
+        'HotWaterCheckBox
         '
-        Me.__n422363a542419c8755268f9b.Location = New System.Drawing.Point(12, 200)
-        Me.__n422363a542419c8755268f9b.Name = "__n422363a542419c8755268f9b"
-        Me.__n422363a542419c8755268f9b.Size = New System.Drawing.Size(240, 17)
-        Me.__n422363a542419c8755268f9b.TabIndex = 9
-        Me.__n422363a542419c8755268f9b.UseVisualStyleBackColor = True
+        Me.HotWaterCheckBox.Location = New System.Drawing.Point(12, 200)
+        Me.HotWaterCheckBox.Name = "HotWaterCheckBox"
+        Me.HotWaterCheckBox.Size = New System.Drawing.Size(240, 17)
+        Me.HotWaterCheckBox.TabIndex = 9
+        Me.HotWaterCheckBox.UseVisualStyleBackColor = True
         '
-        '__n78ceffe687589b498037db67
+        'CommissioningComboBox
         '
-        Me.__n78ceffe687589b498037db67.Location = New System.Drawing.Point(12, 230)
-        Me.__n78ceffe687589b498037db67.Name = "__n78ceffe687589b498037db67"
-        Me.__n78ceffe687589b498037db67.Size = New System.Drawing.Size(405, 21)
-        Me.__n78ceffe687589b498037db67.TabIndex = 10
-        Me.__n78ceffe687589b498037db67.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.__n78ceffe687589b498037db67.FormattingEnabled = True
+        Me.CommissioningComboBox.Location = New System.Drawing.Point(12, 230)
+        Me.CommissioningComboBox.Name = "CommissioningComboBox"
+        Me.CommissioningComboBox.Size = New System.Drawing.Size(405, 21)
+        Me.CommissioningComboBox.TabIndex = 10
+        Me.CommissioningComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CommissioningComboBox.FormattingEnabled = True
         '
-        '__nf7556547e93a93b7b6f2c005
+        'CommissioningDatePicker
         '
-        Me.__nf7556547e93a93b7b6f2c005.Location = New System.Drawing.Point(164, 260)
-        Me.__nf7556547e93a93b7b6f2c005.Name = "__nf7556547e93a93b7b6f2c005"
-        Me.__nf7556547e93a93b7b6f2c005.Size = New System.Drawing.Size(207, 20)
-        Me.__nf7556547e93a93b7b6f2c005.TabIndex = 11
+        Me.CommissioningDatePicker.Location = New System.Drawing.Point(164, 260)
+        Me.CommissioningDatePicker.Name = "CommissioningDatePicker"
+        Me.CommissioningDatePicker.Size = New System.Drawing.Size(207, 20)
+        Me.CommissioningDatePicker.TabIndex = 11
         '
         'TableLayoutPanel1
         '
@@ -187,18 +187,18 @@ Partial Class DistrictHeatingDialog
         Me.CancelButton = Me.CancelBtn
         Me.ClientSize = New System.Drawing.Size(443, 336)
         Me.Controls.Add(Me.TableLayoutPanel1)
-        Me.Controls.Add(Me.__nf7556547e93a93b7b6f2c005)
-        Me.Controls.Add(Me.__n78ceffe687589b498037db67)
-        Me.Controls.Add(Me.__n422363a542419c8755268f9b)
-        Me.Controls.Add(Me.__n53cec77add799cc04ffcc197)
-        Me.Controls.Add(Me.__naf9f9a30353d7914bdeea6d5)
-        Me.Controls.Add(Me.__ne0a69ec244ff3b384bc27e82)
-        Me.Controls.Add(Me.__n8ad6b4c823cbfc67014898c3)
-        Me.Controls.Add(Me.__n14f5819ded4a3f9e9158aa84)
-        Me.Controls.Add(Me.__n77fc0d095db570e00a119d57)
-        Me.Controls.Add(Me.__nac0953cc82db1ae5385488f1)
-        Me.Controls.Add(Me.__nd4aedda12578dd1bead73694)
-        Me.Controls.Add(Me.__n669f4e5448aa31dd72c77040)
+        Me.Controls.Add(Me.CommissioningDatePicker)
+        Me.Controls.Add(Me.CommissioningComboBox)
+        Me.Controls.Add(Me.HotWaterCheckBox)
+        Me.Controls.Add(Me.PurchaseCostTextBox)
+        Me.Controls.Add(Me.PriceIncreaseTextBox)
+        Me.Controls.Add(Me.EnergyPriceTextBox)
+        Me.Controls.Add(Me.BasePriceTextBox)
+        Me.Controls.Add(Me.NameTextBox)
+        Me.Controls.Add(Me.OwnValuesRadioButton)
+        Me.Controls.Add(Me.UseDefaultsRadioButton)
+        Me.Controls.Add(Me.PlantNumberLabel)
+        Me.Controls.Add(Me.TypeNumberLabel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -211,18 +211,18 @@ Partial Class DistrictHeatingDialog
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents __n669f4e5448aa31dd72c77040 As System.Windows.Forms.Label
-    Friend WithEvents __nd4aedda12578dd1bead73694 As System.Windows.Forms.Label
-    Friend WithEvents __nac0953cc82db1ae5385488f1 As System.Windows.Forms.RadioButton
-    Friend WithEvents __n77fc0d095db570e00a119d57 As System.Windows.Forms.RadioButton
-    Friend WithEvents __n14f5819ded4a3f9e9158aa84 As System.Windows.Forms.TextBox
-    Friend WithEvents __n8ad6b4c823cbfc67014898c3 As System.Windows.Forms.TextBox
-    Friend WithEvents __ne0a69ec244ff3b384bc27e82 As System.Windows.Forms.TextBox
-    Friend WithEvents __naf9f9a30353d7914bdeea6d5 As System.Windows.Forms.TextBox
-    Friend WithEvents __n53cec77add799cc04ffcc197 As System.Windows.Forms.TextBox
-    Friend WithEvents __n422363a542419c8755268f9b As System.Windows.Forms.CheckBox
-    Friend WithEvents __n78ceffe687589b498037db67 As System.Windows.Forms.ComboBox
-    Friend WithEvents __nf7556547e93a93b7b6f2c005 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TypeNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents PlantNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents UseDefaultsRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents OwnValuesRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BasePriceTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EnergyPriceTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PriceIncreaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PurchaseCostTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents HotWaterCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents CommissioningComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CommissioningDatePicker As System.Windows.Forms.DateTimePicker
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents CancelBtn As System.Windows.Forms.Button

@@ -1,24 +1,24 @@
 Public Class DistrictHeatingDialog
 
-    Private Sub __n78ceffe687589b498037db67_SelectedIndexChanged(sender As Object, e As EventArgs) Handles __n78ceffe687589b498037db67.SelectedIndexChanged
-        Select Case __n78ceffe687589b498037db67.SelectedIndex
+    Private Sub CommissioningComboBox_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CommissioningComboBox.SelectedIndexChanged
+        Select Case CommissioningComboBox.SelectedIndex
             Case 0
-                __nf7556547e93a93b7b6f2c005.Enabled = False
+                CommissioningDatePicker.Enabled = False
                 Call CALDEFEN_Fernwaermeanbindung.SetCostFieldEnabled(True)
             Case 1
-                __nf7556547e93a93b7b6f2c005.Enabled = True
+                CommissioningDatePicker.Enabled = True
                 Call CALDEFEN_Fernwaermeanbindung.SetCostFieldEnabled(True)
             Case 2, 3
-                __nf7556547e93a93b7b6f2c005.Enabled = False
+                CommissioningDatePicker.Enabled = False
                 Call CALDEFEN_Fernwaermeanbindung.SetCostFieldEnabled(False)
             Case 4
-                __nf7556547e93a93b7b6f2c005.Enabled = True
+                CommissioningDatePicker.Enabled = True
                 Call CALDEFEN_Fernwaermeanbindung.SetCostFieldEnabled(False)
         End Select
     End Sub
 
     Private Sub OkButton_Click(sender As Object, e As EventArgs) Handles OkButton.Click
-        CALDEFEN_Fernwaermeanbindung.AddConnection(CInt(__nd4aedda12578dd1bead73694.Text), True)
+        CALDEFEN_Fernwaermeanbindung.AddConnection(CInt(PlantNumberLabel.Text), True)
     End Sub
 
     Private Sub CancelBtn_Click(sender As Object, e As EventArgs) Handles CancelBtn.Click

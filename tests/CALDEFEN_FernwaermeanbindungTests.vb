@@ -8,16 +8,16 @@ Public Class CALDEFEN_FernwaermeanbindungTests
         Dim dialog = ApplicationHost.GetForms().DistrictHeatingDialog
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, True, 12, 0),
             Sub()
-                Assert.Equal("7", dialog.__ne0a69ec244ff3b384bc27e82.Text)
-                Assert.Equal(2, dialog.__n78ceffe687589b498037db67.SelectedIndex)
-                dialog.__n14f5819ded4a3f9e9158aa84.Text = "Stadtwerke"
-                dialog.__n8ad6b4c823cbfc67014898c3.Text = "120"
-                dialog.__ne0a69ec244ff3b384bc27e82.Text = "8.5"
-                dialog.__naf9f9a30353d7914bdeea6d5.Text = "3"
-                dialog.__n53cec77add799cc04ffcc197.Text = "4000"
-                dialog.__n78ceffe687589b498037db67.SelectedIndex = 1
-                dialog.__nf7556547e93a93b7b6f2c005.Value = New Date(2030, 5, 1)
-                dialog.__n422363a542419c8755268f9b.Checked = False
+                Assert.Equal("7", dialog.EnergyPriceTextBox.Text)
+                Assert.Equal(2, dialog.CommissioningComboBox.SelectedIndex)
+                dialog.NameTextBox.Text = "Stadtwerke"
+                dialog.BasePriceTextBox.Text = "120"
+                dialog.EnergyPriceTextBox.Text = "8.5"
+                dialog.PriceIncreaseTextBox.Text = "3"
+                dialog.PurchaseCostTextBox.Text = "4000"
+                dialog.CommissioningComboBox.SelectedIndex = 1
+                dialog.CommissioningDatePicker.Value = New Date(2030, 5, 1)
+                dialog.HotWaterCheckBox.Checked = False
                 dialog.OkButton.PerformClick()
             End Sub)
         Assert.False(dialog.Visible)
@@ -40,12 +40,12 @@ Public Class CALDEFEN_FernwaermeanbindungTests
 
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
             Sub()
-                Assert.Equal("Stadtwerke", dialog.__n14f5819ded4a3f9e9158aa84.Text)
-                Assert.Equal("8.5", dialog.__ne0a69ec244ff3b384bc27e82.Text)
-                Assert.Equal(1, dialog.__n78ceffe687589b498037db67.SelectedIndex)
-                Assert.False(dialog.__n422363a542419c8755268f9b.Checked)
-                dialog.__n14f5819ded4a3f9e9158aa84.Text = "Fernwärme Nord"
-                dialog.__n422363a542419c8755268f9b.Checked = True
+                Assert.Equal("Stadtwerke", dialog.NameTextBox.Text)
+                Assert.Equal("8.5", dialog.EnergyPriceTextBox.Text)
+                Assert.Equal(1, dialog.CommissioningComboBox.SelectedIndex)
+                Assert.False(dialog.HotWaterCheckBox.Checked)
+                dialog.NameTextBox.Text = "Fernwärme Nord"
+                dialog.HotWaterCheckBox.Checked = True
                 dialog.OkButton.PerformClick()
             End Sub)
         With CALDEFEN_Anlagen.CurrentPortfolio
@@ -66,18 +66,18 @@ Public Class CALDEFEN_FernwaermeanbindungTests
         CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(True, False, 12, 0)
         Dim expected = {New Boolean() {False, True}, New Boolean() {True, True}, New Boolean() {False, False}, New Boolean() {False, False}, New Boolean() {True, False}}
         For kind = 0 To 4
-            dialog.__n78ceffe687589b498037db67.SelectedIndex = kind
-            Assert.Equal(expected(kind)(0), dialog.__nf7556547e93a93b7b6f2c005.Enabled)
-            Assert.Equal(expected(kind)(1), dialog.__n53cec77add799cc04ffcc197.Enabled)
+            dialog.CommissioningComboBox.SelectedIndex = kind
+            Assert.Equal(expected(kind)(0), dialog.CommissioningDatePicker.Enabled)
+            Assert.Equal(expected(kind)(1), dialog.PurchaseCostTextBox.Enabled)
         Next
-        dialog.__n14f5819ded4a3f9e9158aa84.Text = "Typed"
-        dialog.__ne0a69ec244ff3b384bc27e82.Text = "9"
-        dialog.__nac0953cc82db1ae5385488f1.Checked = True
+        dialog.NameTextBox.Text = "Typed"
+        dialog.EnergyPriceTextBox.Text = "9"
+        dialog.UseDefaultsRadioButton.Checked = True
         CALDEFEN_Fernwaermeanbindung.SaveConnectionForm()
         Assert.Equal("", CALDEFEN_Fernwaermeanbindung.CurrentConnection.bezeichnung)
         Assert.Equal(0.07, CALDEFEN_Fernwaermeanbindung.CurrentConnection.arbeitspreis(0))
         Assert.Equal(3, CALDEFEN_Fernwaermeanbindung.CurrentConnection.inbetriebnahme_art)
-        dialog.__n77fc0d095db570e00a119d57.Checked = True
+        dialog.OwnValuesRadioButton.Checked = True
         CALDEFEN_Fernwaermeanbindung.SaveConnectionForm()
         Assert.Equal("Typed", CALDEFEN_Fernwaermeanbindung.CurrentConnection.bezeichnung)
         Assert.Equal(0.09, CALDEFEN_Fernwaermeanbindung.CurrentConnection.arbeitspreis(0), 9)
@@ -118,7 +118,7 @@ Public Class CALDEFEN_FernwaermeanbindungTests
 
         CALDEFEN_Fernwaermeanbindung.ShowConnectionForm(False, False, 12, 1)
 
-        Assert.False(ApplicationHost.GetForms().DistrictHeatingDialog.__n422363a542419c8755268f9b.Checked)
+        Assert.False(ApplicationHost.GetForms().DistrictHeatingDialog.HotWaterCheckBox.Checked)
         CALDEFEN_Fernwaermeanbindung.SaveConnectionForm()
         Assert.False(CALDEFEN_Fernwaermeanbindung.CurrentConnection.warmwasserbereitungintegriert)
     End Sub
