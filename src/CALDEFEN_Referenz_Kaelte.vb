@@ -40,31 +40,31 @@ Module CALDEFEN_Referenz_Kaelte
         End If
 
         With ApplicationHost.GetForms().ReferenceCoolingDialog
-            .__n078b1469c11c4d0cbe08f553.Text = _ANa
-            .__n7da1456c0f56bc840c5c5ecf.Text = _ANl
-            .__n2a90e4667a101fb77a42f45f.Checked = True
+            .TypeNumberLabel.Text = _ANa
+            .PlantNumberLabel.Text = _ANl
+            .OwnValuesRadioButton.Checked = True
 
-            .__n76bbc9c68b1ace0c7f5ecbec.Text = CurrentRefrigeration.bezeichnung
+            .NameTextBox.Text = CurrentRefrigeration.bezeichnung
             ' Both price arrays must already exist. SetDefaultRefrigeration creates them for new
             ' entries.
-            .__n2b8c56784d01ac9de07daa5c.Text = Format(CurrentRefrigeration.grundpreis_jaehrlich(0), StringTable2.chy(643499731))
+            .BasePriceTextBox.Text = Format(CurrentRefrigeration.grundpreis_jaehrlich(0), StringTable2.chy(643499731))
             ' The stored work price is shown multiplied by 100, so 0.18 appears as 18.
-            .__nf42b594d02de6dbfc4a861ff.Text = Format(CurrentRefrigeration.arbeitspreis(0) * 100, StringTable2.chy(643499731))
-            .__na34f7ef2937a82db95cbff96.Text = Format(CurrentRefrigeration.steigerungsrate * 100, StringTable2.chy(643499731))
-            .__n33732c277a5fd3a2eee09188.Text = Format(CurrentRefrigeration.anschaffungskosten, StringTable2.chy(643499731))
+            .EnergyPriceTextBox.Text = Format(CurrentRefrigeration.arbeitspreis(0) * 100, StringTable2.chy(643499731))
+            .PriceIncreaseTextBox.Text = Format(CurrentRefrigeration.steigerungsrate * 100, StringTable2.chy(643499731))
+            .PurchaseCostTextBox.Text = Format(CurrentRefrigeration.anschaffungskosten, StringTable2.chy(643499731))
             'inbetriebnahme
-            If .__nc5eae36cadb7bac4b3f266ab.Items.Count = 0 Then
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496523))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496470))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496662))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643496609))
-                .__nc5eae36cadb7bac4b3f266ab.Items.Add(StringTable2.chy(643497302))
+            If .CommissioningComboBox.Items.Count = 0 Then
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496523))
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496470))
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496662))
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643496609))
+                .CommissioningComboBox.Items.Add(StringTable2.chy(643497302))
             End If
             ' Unlike the boiler dialog, the selection and date are always reset from
             ' CurrentRefrigeration.
-            .__nc5eae36cadb7bac4b3f266ab.SelectedIndex = -1 'Sonderlocke um Wechsel des aktuellen Textfeldes zu sehen.
-            .__nc5eae36cadb7bac4b3f266ab.SelectedIndex = CurrentRefrigeration.inbetriebnahme_art - 1
-            .__n8917f82a49bcea46049bd24f.Value = CurrentRefrigeration.inbetriebnahme_datum
+            .CommissioningComboBox.SelectedIndex = -1 'Sonderlocke um Wechsel des aktuellen Textfeldes zu sehen.
+            .CommissioningComboBox.SelectedIndex = CurrentRefrigeration.inbetriebnahme_art - 1
+            .CommissioningDatePicker.Value = CurrentRefrigeration.inbetriebnahme_datum
         End With
 
 
@@ -75,19 +75,19 @@ Module CALDEFEN_Referenz_Kaelte
 
     Public Sub ReadRefrigerationForm()
         ' When this box is checked, defaults replace everything and the typed values are ignored.
-        If ApplicationHost.GetForms().ReferenceCoolingDialog.__n08a583fcbf19eb18a1b8ebb7.Checked = True Then
+        If ApplicationHost.GetForms().ReferenceCoolingDialog.UseDefaultsRadioButton.Checked = True Then
             SetDefaultRefrigeration()
             Exit Sub
         End If
-        CurrentRefrigeration.bezeichnung = ApplicationHost.GetForms().ReferenceCoolingDialog.__n76bbc9c68b1ace0c7f5ecbec.Text
+        CurrentRefrigeration.bezeichnung = ApplicationHost.GetForms().ReferenceCoolingDialog.NameTextBox.Text
         ' Text is converted to Double implicitly using the current culture.
-        CurrentRefrigeration.grundpreis_jaehrlich(0) = ApplicationHost.GetForms().ReferenceCoolingDialog.__n2b8c56784d01ac9de07daa5c.Text
-        CurrentRefrigeration.anschaffungskosten = ApplicationHost.GetForms().ReferenceCoolingDialog.__n33732c277a5fd3a2eee09188.Text
-        CurrentRefrigeration.arbeitspreis(0) = ApplicationHost.GetForms().ReferenceCoolingDialog.__nf42b594d02de6dbfc4a861ff.Text / 100
-        CurrentRefrigeration.steigerungsrate = ApplicationHost.GetForms().ReferenceCoolingDialog.__na34f7ef2937a82db95cbff96.Text / 100
+        CurrentRefrigeration.grundpreis_jaehrlich(0) = ApplicationHost.GetForms().ReferenceCoolingDialog.BasePriceTextBox.Text
+        CurrentRefrigeration.anschaffungskosten = ApplicationHost.GetForms().ReferenceCoolingDialog.PurchaseCostTextBox.Text
+        CurrentRefrigeration.arbeitspreis(0) = ApplicationHost.GetForms().ReferenceCoolingDialog.EnergyPriceTextBox.Text / 100
+        CurrentRefrigeration.steigerungsrate = ApplicationHost.GetForms().ReferenceCoolingDialog.PriceIncreaseTextBox.Text / 100
 
-        CurrentRefrigeration.inbetriebnahme_art = ApplicationHost.GetForms().ReferenceCoolingDialog.__nc5eae36cadb7bac4b3f266ab.SelectedIndex + 1
-        CurrentRefrigeration.inbetriebnahme_datum = ApplicationHost.GetForms().ReferenceCoolingDialog.__n8917f82a49bcea46049bd24f.Value
+        CurrentRefrigeration.inbetriebnahme_art = ApplicationHost.GetForms().ReferenceCoolingDialog.CommissioningComboBox.SelectedIndex + 1
+        CurrentRefrigeration.inbetriebnahme_datum = ApplicationHost.GetForms().ReferenceCoolingDialog.CommissioningDatePicker.Value
     End Sub
 
     ''' <summary>
@@ -159,7 +159,7 @@ Module CALDEFEN_Referenz_Kaelte
 
     Public Sub SetRefrigerationPriceEnabled(ByVal _Enabled As Boolean)
         With ApplicationHost.GetForms().ReferenceCoolingDialog
-            .__n33732c277a5fd3a2eee09188.Enabled = _Enabled
+            .PurchaseCostTextBox.Enabled = _Enabled
         End With
     End Sub
 

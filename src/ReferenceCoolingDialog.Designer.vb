@@ -22,119 +22,119 @@ Partial Class ReferenceCoolingDialog
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.__n078b1469c11c4d0cbe08f553 = New System.Windows.Forms.Label()
-        Me.__n7da1456c0f56bc840c5c5ecf = New System.Windows.Forms.Label()
-        Me.__n08a583fcbf19eb18a1b8ebb7 = New System.Windows.Forms.RadioButton()
-        Me.__n2a90e4667a101fb77a42f45f = New System.Windows.Forms.RadioButton()
-        Me.__n76bbc9c68b1ace0c7f5ecbec = New System.Windows.Forms.TextBox()
-        Me.__n2b8c56784d01ac9de07daa5c = New System.Windows.Forms.TextBox()
-        Me.__nf42b594d02de6dbfc4a861ff = New System.Windows.Forms.TextBox()
-        Me.__na34f7ef2937a82db95cbff96 = New System.Windows.Forms.TextBox()
-        Me.__n33732c277a5fd3a2eee09188 = New System.Windows.Forms.TextBox()
-        Me.__nc5eae36cadb7bac4b3f266ab = New System.Windows.Forms.ComboBox()
-        Me.__n8917f82a49bcea46049bd24f = New System.Windows.Forms.DateTimePicker()
+        Me.TypeNumberLabel = New System.Windows.Forms.Label()
+        Me.PlantNumberLabel = New System.Windows.Forms.Label()
+        Me.UseDefaultsRadioButton = New System.Windows.Forms.RadioButton()
+        Me.OwnValuesRadioButton = New System.Windows.Forms.RadioButton()
+        Me.NameTextBox = New System.Windows.Forms.TextBox()
+        Me.BasePriceTextBox = New System.Windows.Forms.TextBox()
+        Me.EnergyPriceTextBox = New System.Windows.Forms.TextBox()
+        Me.PriceIncreaseTextBox = New System.Windows.Forms.TextBox()
+        Me.PurchaseCostTextBox = New System.Windows.Forms.TextBox()
+        Me.CommissioningComboBox = New System.Windows.Forms.ComboBox()
+        Me.CommissioningDatePicker = New System.Windows.Forms.DateTimePicker()
         Me.TableLayoutPanel1 = New System.Windows.Forms.TableLayoutPanel()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.CancelBtn = New System.Windows.Forms.Button()
         Me.TableLayoutPanel1.SuspendLayout()
         Me.SuspendLayout()
         '
-        '__n078b1469c11c4d0cbe08f553
+        'TypeNumberLabel
         '
-        Me.__n078b1469c11c4d0cbe08f553.Location = New System.Drawing.Point(377, 12)
-        Me.__n078b1469c11c4d0cbe08f553.Name = "__n078b1469c11c4d0cbe08f553"
-        Me.__n078b1469c11c4d0cbe08f553.Size = New System.Drawing.Size(13, 13)
-        Me.__n078b1469c11c4d0cbe08f553.TabIndex = 0
-        Me.__n078b1469c11c4d0cbe08f553.AutoSize = True
-        Me.__n078b1469c11c4d0cbe08f553.Visible = False
+        Me.TypeNumberLabel.Location = New System.Drawing.Point(377, 12)
+        Me.TypeNumberLabel.Name = "TypeNumberLabel"
+        Me.TypeNumberLabel.Size = New System.Drawing.Size(13, 13)
+        Me.TypeNumberLabel.TabIndex = 0
+        Me.TypeNumberLabel.AutoSize = True
+        Me.TypeNumberLabel.Visible = False
         '
-        '__n7da1456c0f56bc840c5c5ecf
+        'PlantNumberLabel
         '
-        Me.__n7da1456c0f56bc840c5c5ecf.Location = New System.Drawing.Point(396, 12)
-        Me.__n7da1456c0f56bc840c5c5ecf.Name = "__n7da1456c0f56bc840c5c5ecf"
-        Me.__n7da1456c0f56bc840c5c5ecf.Size = New System.Drawing.Size(13, 13)
-        Me.__n7da1456c0f56bc840c5c5ecf.TabIndex = 1
-        Me.__n7da1456c0f56bc840c5c5ecf.AutoSize = True
-        Me.__n7da1456c0f56bc840c5c5ecf.Visible = False
+        Me.PlantNumberLabel.Location = New System.Drawing.Point(396, 12)
+        Me.PlantNumberLabel.Name = "PlantNumberLabel"
+        Me.PlantNumberLabel.Size = New System.Drawing.Size(13, 13)
+        Me.PlantNumberLabel.TabIndex = 1
+        Me.PlantNumberLabel.AutoSize = True
+        Me.PlantNumberLabel.Visible = False
         '
-        '__n08a583fcbf19eb18a1b8ebb7
+        'UseDefaultsRadioButton
         '
-        Me.__n08a583fcbf19eb18a1b8ebb7.Location = New System.Drawing.Point(12, 12)
-        Me.__n08a583fcbf19eb18a1b8ebb7.Name = "__n08a583fcbf19eb18a1b8ebb7"
-        Me.__n08a583fcbf19eb18a1b8ebb7.Size = New System.Drawing.Size(200, 17)
-        Me.__n08a583fcbf19eb18a1b8ebb7.TabIndex = 2
-        Me.__n08a583fcbf19eb18a1b8ebb7.TabStop = True
-        Me.__n08a583fcbf19eb18a1b8ebb7.UseVisualStyleBackColor = True
+        Me.UseDefaultsRadioButton.Location = New System.Drawing.Point(12, 12)
+        Me.UseDefaultsRadioButton.Name = "UseDefaultsRadioButton"
+        Me.UseDefaultsRadioButton.Size = New System.Drawing.Size(200, 17)
+        Me.UseDefaultsRadioButton.TabIndex = 2
+        Me.UseDefaultsRadioButton.TabStop = True
+        Me.UseDefaultsRadioButton.UseVisualStyleBackColor = True
         '
-        '__n2a90e4667a101fb77a42f45f
+        'OwnValuesRadioButton
         '
-        Me.__n2a90e4667a101fb77a42f45f.Location = New System.Drawing.Point(12, 38)
-        Me.__n2a90e4667a101fb77a42f45f.Name = "__n2a90e4667a101fb77a42f45f"
-        Me.__n2a90e4667a101fb77a42f45f.Size = New System.Drawing.Size(200, 17)
-        Me.__n2a90e4667a101fb77a42f45f.TabIndex = 3
-        Me.__n2a90e4667a101fb77a42f45f.TabStop = True
-        Me.__n2a90e4667a101fb77a42f45f.UseVisualStyleBackColor = True
+        Me.OwnValuesRadioButton.Location = New System.Drawing.Point(12, 38)
+        Me.OwnValuesRadioButton.Name = "OwnValuesRadioButton"
+        Me.OwnValuesRadioButton.Size = New System.Drawing.Size(200, 17)
+        Me.OwnValuesRadioButton.TabIndex = 3
+        Me.OwnValuesRadioButton.TabStop = True
+        Me.OwnValuesRadioButton.UseVisualStyleBackColor = True
         '
-        '__n76bbc9c68b1ace0c7f5ecbec
+        'NameTextBox
         '
-        Me.__n76bbc9c68b1ace0c7f5ecbec.Location = New System.Drawing.Point(164, 66)
-        Me.__n76bbc9c68b1ace0c7f5ecbec.Name = "__n76bbc9c68b1ace0c7f5ecbec"
-        Me.__n76bbc9c68b1ace0c7f5ecbec.Size = New System.Drawing.Size(207, 20)
-        Me.__n76bbc9c68b1ace0c7f5ecbec.TabIndex = 4
-        Me.__n76bbc9c68b1ace0c7f5ecbec.BackColor = System.Drawing.Color.White
-        Me.__n76bbc9c68b1ace0c7f5ecbec.MaxLength = 50
+        Me.NameTextBox.Location = New System.Drawing.Point(164, 66)
+        Me.NameTextBox.Name = "NameTextBox"
+        Me.NameTextBox.Size = New System.Drawing.Size(207, 20)
+        Me.NameTextBox.TabIndex = 4
+        Me.NameTextBox.BackColor = System.Drawing.Color.White
+        Me.NameTextBox.MaxLength = 50
         '
-        '__n2b8c56784d01ac9de07daa5c
+        'BasePriceTextBox
         '
-        Me.__n2b8c56784d01ac9de07daa5c.Location = New System.Drawing.Point(164, 92)
-        Me.__n2b8c56784d01ac9de07daa5c.Name = "__n2b8c56784d01ac9de07daa5c"
-        Me.__n2b8c56784d01ac9de07daa5c.Size = New System.Drawing.Size(90, 20)
-        Me.__n2b8c56784d01ac9de07daa5c.TabIndex = 5
-        Me.__n2b8c56784d01ac9de07daa5c.BackColor = System.Drawing.Color.White
-        Me.__n2b8c56784d01ac9de07daa5c.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.BasePriceTextBox.Location = New System.Drawing.Point(164, 92)
+        Me.BasePriceTextBox.Name = "BasePriceTextBox"
+        Me.BasePriceTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.BasePriceTextBox.TabIndex = 5
+        Me.BasePriceTextBox.BackColor = System.Drawing.Color.White
+        Me.BasePriceTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__nf42b594d02de6dbfc4a861ff
+        'EnergyPriceTextBox
         '
-        Me.__nf42b594d02de6dbfc4a861ff.Location = New System.Drawing.Point(164, 118)
-        Me.__nf42b594d02de6dbfc4a861ff.Name = "__nf42b594d02de6dbfc4a861ff"
-        Me.__nf42b594d02de6dbfc4a861ff.Size = New System.Drawing.Size(90, 20)
-        Me.__nf42b594d02de6dbfc4a861ff.TabIndex = 6
-        Me.__nf42b594d02de6dbfc4a861ff.BackColor = System.Drawing.Color.White
-        Me.__nf42b594d02de6dbfc4a861ff.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.EnergyPriceTextBox.Location = New System.Drawing.Point(164, 118)
+        Me.EnergyPriceTextBox.Name = "EnergyPriceTextBox"
+        Me.EnergyPriceTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.EnergyPriceTextBox.TabIndex = 6
+        Me.EnergyPriceTextBox.BackColor = System.Drawing.Color.White
+        Me.EnergyPriceTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__na34f7ef2937a82db95cbff96
+        'PriceIncreaseTextBox
         '
-        Me.__na34f7ef2937a82db95cbff96.Location = New System.Drawing.Point(164, 144)
-        Me.__na34f7ef2937a82db95cbff96.Name = "__na34f7ef2937a82db95cbff96"
-        Me.__na34f7ef2937a82db95cbff96.Size = New System.Drawing.Size(90, 20)
-        Me.__na34f7ef2937a82db95cbff96.TabIndex = 7
-        Me.__na34f7ef2937a82db95cbff96.BackColor = System.Drawing.Color.White
-        Me.__na34f7ef2937a82db95cbff96.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PriceIncreaseTextBox.Location = New System.Drawing.Point(164, 144)
+        Me.PriceIncreaseTextBox.Name = "PriceIncreaseTextBox"
+        Me.PriceIncreaseTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.PriceIncreaseTextBox.TabIndex = 7
+        Me.PriceIncreaseTextBox.BackColor = System.Drawing.Color.White
+        Me.PriceIncreaseTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__n33732c277a5fd3a2eee09188
+        'PurchaseCostTextBox
         '
-        Me.__n33732c277a5fd3a2eee09188.Location = New System.Drawing.Point(164, 170)
-        Me.__n33732c277a5fd3a2eee09188.Name = "__n33732c277a5fd3a2eee09188"
-        Me.__n33732c277a5fd3a2eee09188.Size = New System.Drawing.Size(90, 20)
-        Me.__n33732c277a5fd3a2eee09188.TabIndex = 8
-        Me.__n33732c277a5fd3a2eee09188.BackColor = System.Drawing.Color.White
-        Me.__n33732c277a5fd3a2eee09188.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.PurchaseCostTextBox.Location = New System.Drawing.Point(164, 170)
+        Me.PurchaseCostTextBox.Name = "PurchaseCostTextBox"
+        Me.PurchaseCostTextBox.Size = New System.Drawing.Size(90, 20)
+        Me.PurchaseCostTextBox.TabIndex = 8
+        Me.PurchaseCostTextBox.BackColor = System.Drawing.Color.White
+        Me.PurchaseCostTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        '__nc5eae36cadb7bac4b3f266ab
+        'CommissioningComboBox
         '
-        Me.__nc5eae36cadb7bac4b3f266ab.Location = New System.Drawing.Point(12, 200)
-        Me.__nc5eae36cadb7bac4b3f266ab.Name = "__nc5eae36cadb7bac4b3f266ab"
-        Me.__nc5eae36cadb7bac4b3f266ab.Size = New System.Drawing.Size(405, 21)
-        Me.__nc5eae36cadb7bac4b3f266ab.TabIndex = 9
-        Me.__nc5eae36cadb7bac4b3f266ab.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.__nc5eae36cadb7bac4b3f266ab.FormattingEnabled = True
+        Me.CommissioningComboBox.Location = New System.Drawing.Point(12, 200)
+        Me.CommissioningComboBox.Name = "CommissioningComboBox"
+        Me.CommissioningComboBox.Size = New System.Drawing.Size(405, 21)
+        Me.CommissioningComboBox.TabIndex = 9
+        Me.CommissioningComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.CommissioningComboBox.FormattingEnabled = True
         '
-        '__n8917f82a49bcea46049bd24f
+        'CommissioningDatePicker
         '
-        Me.__n8917f82a49bcea46049bd24f.Location = New System.Drawing.Point(164, 230)
-        Me.__n8917f82a49bcea46049bd24f.Name = "__n8917f82a49bcea46049bd24f"
-        Me.__n8917f82a49bcea46049bd24f.Size = New System.Drawing.Size(207, 20)
-        Me.__n8917f82a49bcea46049bd24f.TabIndex = 10
+        Me.CommissioningDatePicker.Location = New System.Drawing.Point(164, 230)
+        Me.CommissioningDatePicker.Name = "CommissioningDatePicker"
+        Me.CommissioningDatePicker.Size = New System.Drawing.Size(207, 20)
+        Me.CommissioningDatePicker.TabIndex = 10
         '
         'TableLayoutPanel1
         '
@@ -178,17 +178,17 @@ Partial Class ReferenceCoolingDialog
         Me.CancelButton = Me.CancelBtn
         Me.ClientSize = New System.Drawing.Size(443, 306)
         Me.Controls.Add(Me.TableLayoutPanel1)
-        Me.Controls.Add(Me.__n8917f82a49bcea46049bd24f)
-        Me.Controls.Add(Me.__nc5eae36cadb7bac4b3f266ab)
-        Me.Controls.Add(Me.__n33732c277a5fd3a2eee09188)
-        Me.Controls.Add(Me.__na34f7ef2937a82db95cbff96)
-        Me.Controls.Add(Me.__nf42b594d02de6dbfc4a861ff)
-        Me.Controls.Add(Me.__n2b8c56784d01ac9de07daa5c)
-        Me.Controls.Add(Me.__n76bbc9c68b1ace0c7f5ecbec)
-        Me.Controls.Add(Me.__n2a90e4667a101fb77a42f45f)
-        Me.Controls.Add(Me.__n08a583fcbf19eb18a1b8ebb7)
-        Me.Controls.Add(Me.__n7da1456c0f56bc840c5c5ecf)
-        Me.Controls.Add(Me.__n078b1469c11c4d0cbe08f553)
+        Me.Controls.Add(Me.CommissioningDatePicker)
+        Me.Controls.Add(Me.CommissioningComboBox)
+        Me.Controls.Add(Me.PurchaseCostTextBox)
+        Me.Controls.Add(Me.PriceIncreaseTextBox)
+        Me.Controls.Add(Me.EnergyPriceTextBox)
+        Me.Controls.Add(Me.BasePriceTextBox)
+        Me.Controls.Add(Me.NameTextBox)
+        Me.Controls.Add(Me.OwnValuesRadioButton)
+        Me.Controls.Add(Me.UseDefaultsRadioButton)
+        Me.Controls.Add(Me.PlantNumberLabel)
+        Me.Controls.Add(Me.TypeNumberLabel)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -201,17 +201,17 @@ Partial Class ReferenceCoolingDialog
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents __n078b1469c11c4d0cbe08f553 As System.Windows.Forms.Label
-    Friend WithEvents __n7da1456c0f56bc840c5c5ecf As System.Windows.Forms.Label
-    Friend WithEvents __n08a583fcbf19eb18a1b8ebb7 As System.Windows.Forms.RadioButton
-    Friend WithEvents __n2a90e4667a101fb77a42f45f As System.Windows.Forms.RadioButton
-    Friend WithEvents __n76bbc9c68b1ace0c7f5ecbec As System.Windows.Forms.TextBox
-    Friend WithEvents __n2b8c56784d01ac9de07daa5c As System.Windows.Forms.TextBox
-    Friend WithEvents __nf42b594d02de6dbfc4a861ff As System.Windows.Forms.TextBox
-    Friend WithEvents __na34f7ef2937a82db95cbff96 As System.Windows.Forms.TextBox
-    Friend WithEvents __n33732c277a5fd3a2eee09188 As System.Windows.Forms.TextBox
-    Friend WithEvents __nc5eae36cadb7bac4b3f266ab As System.Windows.Forms.ComboBox
-    Friend WithEvents __n8917f82a49bcea46049bd24f As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TypeNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents PlantNumberLabel As System.Windows.Forms.Label
+    Friend WithEvents UseDefaultsRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents OwnValuesRadioButton As System.Windows.Forms.RadioButton
+    Friend WithEvents NameTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents BasePriceTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents EnergyPriceTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PriceIncreaseTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PurchaseCostTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents CommissioningComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents CommissioningDatePicker As System.Windows.Forms.DateTimePicker
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend WithEvents CancelBtn As System.Windows.Forms.Button

@@ -8,13 +8,13 @@ Public Class CALDEFEN_Referenz_KaelteTests
         Dim dialog = ApplicationHost.GetForms().ReferenceCoolingDialog
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Referenz_Kaelte.ShowRefrigerationForm(True, True, 11, 0),
             Sub()
-                Assert.Equal("18", dialog.__nf42b594d02de6dbfc4a861ff.Text)
-                dialog.__n76bbc9c68b1ace0c7f5ecbec.Text = "Kaltwassersatz"
-                dialog.__n2b8c56784d01ac9de07daa5c.Text = "50"
-                dialog.__nf42b594d02de6dbfc4a861ff.Text = "21"
-                dialog.__na34f7ef2937a82db95cbff96.Text = "4"
-                dialog.__n33732c277a5fd3a2eee09188.Text = "9000"
-                dialog.__nc5eae36cadb7bac4b3f266ab.SelectedIndex = 0
+                Assert.Equal("18", dialog.EnergyPriceTextBox.Text)
+                dialog.NameTextBox.Text = "Kaltwassersatz"
+                dialog.BasePriceTextBox.Text = "50"
+                dialog.EnergyPriceTextBox.Text = "21"
+                dialog.PriceIncreaseTextBox.Text = "4"
+                dialog.PurchaseCostTextBox.Text = "9000"
+                dialog.CommissioningComboBox.SelectedIndex = 0
                 dialog.OkButton.PerformClick()
             End Sub)
         Assert.False(dialog.Visible)
@@ -33,10 +33,10 @@ Public Class CALDEFEN_Referenz_KaelteTests
 
         ModalAnswerer.WhileShown(dialog, Sub() CALDEFEN_Anlagen.RecalculatePlant(1),
             Sub()
-                Assert.Equal("Kaltwassersatz", dialog.__n76bbc9c68b1ace0c7f5ecbec.Text)
-                Assert.Equal("21", dialog.__nf42b594d02de6dbfc4a861ff.Text)
-                Assert.Equal("9000", dialog.__n33732c277a5fd3a2eee09188.Text)
-                dialog.__n33732c277a5fd3a2eee09188.Text = "9500"
+                Assert.Equal("Kaltwassersatz", dialog.NameTextBox.Text)
+                Assert.Equal("21", dialog.EnergyPriceTextBox.Text)
+                Assert.Equal("9000", dialog.PurchaseCostTextBox.Text)
+                dialog.PurchaseCostTextBox.Text = "9500"
                 dialog.OkButton.PerformClick()
             End Sub)
         With CALDEFEN_Anlagen.CurrentPortfolio
