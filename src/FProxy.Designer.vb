@@ -35,17 +35,17 @@ Partial Class FProxy
         Me.WeiterToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.CloseToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripTextBox1 = New System.Windows.Forms.ToolStripTextBox()
-        Me.__ne87e630413e8d9bc1d566a5e = New System.Windows.Forms.Label()
+        Me.ModeLabel = New System.Windows.Forms.Label()
         Me.DatumTB = New System.Windows.Forms.Label()
-        Me.__n643eae0a42678a1e856d016e = New System.Windows.Forms.TextBox()
-        Me.__n30c0bd1d4bdcc9748976ab17 = New System.Windows.Forms.TextBox()
-        Me.__n681f3ba6995e81650a65f1df = New System.Windows.Forms.TextBox()
-        Me.__n7d8dc45e3c0ae472143a45d6 = New System.Windows.Forms.TextBox()
-        Me.__n6251caf7a40d844e6e843166 = New System.Windows.Forms.CheckBox()
-        Me.__n7cdcd27bd96f0f6057133860 = New System.Windows.Forms.Label()
-        Me.__n6d41e500f24c1540a0edef7f = New System.Windows.Forms.Button()
-        Me.__n8cc4c359f65683e45838a8af = New System.Windows.Forms.Button()
-        Me.__nb365894119e3c2a7a532acea = New System.Windows.Forms.Button()
+        Me.HostTextBox = New System.Windows.Forms.TextBox()
+        Me.PortTextBox = New System.Windows.Forms.TextBox()
+        Me.UserTextBox = New System.Windows.Forms.TextBox()
+        Me.PasswordTextBox = New System.Windows.Forms.TextBox()
+        Me.SavePasswordCheckBox = New System.Windows.Forms.CheckBox()
+        Me.SavePasswordHintLabel = New System.Windows.Forms.Label()
+        Me.ConnectButton = New System.Windows.Forms.Button()
+        Me.CancelBtn = New System.Windows.Forms.Button()
+        Me.TestButton = New System.Windows.Forms.Button()
         Me.MenuStrip1.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -118,12 +118,12 @@ Partial Class FProxy
         Me.ToolStripTextBox1.Name = "ToolStripTextBox1"
         Me.ToolStripTextBox1.Size = New System.Drawing.Size(100, 20)
         '
-        '__ne87e630413e8d9bc1d566a5e
+        'ModeLabel
         '
-        Me.__ne87e630413e8d9bc1d566a5e.Location = New System.Drawing.Point(12, 34)
-        Me.__ne87e630413e8d9bc1d566a5e.Name = "__ne87e630413e8d9bc1d566a5e"
-        Me.__ne87e630413e8d9bc1d566a5e.Size = New System.Drawing.Size(360, 40)
-        Me.__ne87e630413e8d9bc1d566a5e.TabIndex = 0
+        Me.ModeLabel.Location = New System.Drawing.Point(12, 34)
+        Me.ModeLabel.Name = "ModeLabel"
+        Me.ModeLabel.Size = New System.Drawing.Size(360, 40)
+        Me.ModeLabel.TabIndex = 0
         '
         'DatumTB
         '
@@ -132,77 +132,77 @@ Partial Class FProxy
         Me.DatumTB.Size = New System.Drawing.Size(360, 18)
         Me.DatumTB.TabIndex = 1
         '
-        '__n643eae0a42678a1e856d016e
+        'HostTextBox
         '
-        Me.__n643eae0a42678a1e856d016e.Location = New System.Drawing.Point(150, 105)
-        Me.__n643eae0a42678a1e856d016e.Name = "__n643eae0a42678a1e856d016e"
-        Me.__n643eae0a42678a1e856d016e.Size = New System.Drawing.Size(222, 20)
-        Me.__n643eae0a42678a1e856d016e.TabIndex = 2
+        Me.HostTextBox.Location = New System.Drawing.Point(150, 105)
+        Me.HostTextBox.Name = "HostTextBox"
+        Me.HostTextBox.Size = New System.Drawing.Size(222, 20)
+        Me.HostTextBox.TabIndex = 2
         '
-        '__n30c0bd1d4bdcc9748976ab17
+        'PortTextBox
         '
-        Me.__n30c0bd1d4bdcc9748976ab17.Location = New System.Drawing.Point(150, 131)
-        Me.__n30c0bd1d4bdcc9748976ab17.Name = "__n30c0bd1d4bdcc9748976ab17"
-        Me.__n30c0bd1d4bdcc9748976ab17.Size = New System.Drawing.Size(222, 20)
-        Me.__n30c0bd1d4bdcc9748976ab17.TabIndex = 3
+        Me.PortTextBox.Location = New System.Drawing.Point(150, 131)
+        Me.PortTextBox.Name = "PortTextBox"
+        Me.PortTextBox.Size = New System.Drawing.Size(222, 20)
+        Me.PortTextBox.TabIndex = 3
         '
-        '__n681f3ba6995e81650a65f1df
+        'UserTextBox
         '
-        Me.__n681f3ba6995e81650a65f1df.Location = New System.Drawing.Point(150, 157)
-        Me.__n681f3ba6995e81650a65f1df.Name = "__n681f3ba6995e81650a65f1df"
-        Me.__n681f3ba6995e81650a65f1df.Size = New System.Drawing.Size(222, 20)
-        Me.__n681f3ba6995e81650a65f1df.TabIndex = 4
+        Me.UserTextBox.Location = New System.Drawing.Point(150, 157)
+        Me.UserTextBox.Name = "UserTextBox"
+        Me.UserTextBox.Size = New System.Drawing.Size(222, 20)
+        Me.UserTextBox.TabIndex = 4
         '
-        '__n7d8dc45e3c0ae472143a45d6
+        'PasswordTextBox
         '
-        Me.__n7d8dc45e3c0ae472143a45d6.Location = New System.Drawing.Point(150, 183)
-        Me.__n7d8dc45e3c0ae472143a45d6.Name = "__n7d8dc45e3c0ae472143a45d6"
-        Me.__n7d8dc45e3c0ae472143a45d6.Size = New System.Drawing.Size(222, 20)
-        Me.__n7d8dc45e3c0ae472143a45d6.TabIndex = 5
-        Me.__n7d8dc45e3c0ae472143a45d6.UseSystemPasswordChar = True
+        Me.PasswordTextBox.Location = New System.Drawing.Point(150, 183)
+        Me.PasswordTextBox.Name = "PasswordTextBox"
+        Me.PasswordTextBox.Size = New System.Drawing.Size(222, 20)
+        Me.PasswordTextBox.TabIndex = 5
+        Me.PasswordTextBox.UseSystemPasswordChar = True
         '
-        '__n6251caf7a40d844e6e843166
+        'SavePasswordCheckBox
         '
-        Me.__n6251caf7a40d844e6e843166.Location = New System.Drawing.Point(150, 209)
-        Me.__n6251caf7a40d844e6e843166.Name = "__n6251caf7a40d844e6e843166"
-        Me.__n6251caf7a40d844e6e843166.Size = New System.Drawing.Size(222, 17)
-        Me.__n6251caf7a40d844e6e843166.TabIndex = 6
-        Me.__n6251caf7a40d844e6e843166.Text = "Passwort speichern"
-        Me.__n6251caf7a40d844e6e843166.UseVisualStyleBackColor = True
+        Me.SavePasswordCheckBox.Location = New System.Drawing.Point(150, 209)
+        Me.SavePasswordCheckBox.Name = "SavePasswordCheckBox"
+        Me.SavePasswordCheckBox.Size = New System.Drawing.Size(222, 17)
+        Me.SavePasswordCheckBox.TabIndex = 6
+        Me.SavePasswordCheckBox.Text = "Passwort speichern"
+        Me.SavePasswordCheckBox.UseVisualStyleBackColor = True
         '
-        '__n7cdcd27bd96f0f6057133860
+        'SavePasswordHintLabel
         '
-        Me.__n7cdcd27bd96f0f6057133860.Location = New System.Drawing.Point(12, 232)
-        Me.__n7cdcd27bd96f0f6057133860.Name = "__n7cdcd27bd96f0f6057133860"
-        Me.__n7cdcd27bd96f0f6057133860.Size = New System.Drawing.Size(360, 30)
-        Me.__n7cdcd27bd96f0f6057133860.TabIndex = 7
+        Me.SavePasswordHintLabel.Location = New System.Drawing.Point(12, 232)
+        Me.SavePasswordHintLabel.Name = "SavePasswordHintLabel"
+        Me.SavePasswordHintLabel.Size = New System.Drawing.Size(360, 30)
+        Me.SavePasswordHintLabel.TabIndex = 7
         '
-        '__n6d41e500f24c1540a0edef7f
+        'ConnectButton
         '
-        Me.__n6d41e500f24c1540a0edef7f.Location = New System.Drawing.Point(216, 272)
-        Me.__n6d41e500f24c1540a0edef7f.Name = "__n6d41e500f24c1540a0edef7f"
-        Me.__n6d41e500f24c1540a0edef7f.Size = New System.Drawing.Size(75, 23)
-        Me.__n6d41e500f24c1540a0edef7f.TabIndex = 8
-        Me.__n6d41e500f24c1540a0edef7f.Text = "OK"
-        Me.__n6d41e500f24c1540a0edef7f.UseVisualStyleBackColor = True
+        Me.ConnectButton.Location = New System.Drawing.Point(216, 272)
+        Me.ConnectButton.Name = "ConnectButton"
+        Me.ConnectButton.Size = New System.Drawing.Size(75, 23)
+        Me.ConnectButton.TabIndex = 8
+        Me.ConnectButton.Text = "OK"
+        Me.ConnectButton.UseVisualStyleBackColor = True
         '
-        '__n8cc4c359f65683e45838a8af
+        'CancelBtn
         '
-        Me.__n8cc4c359f65683e45838a8af.Location = New System.Drawing.Point(297, 272)
-        Me.__n8cc4c359f65683e45838a8af.Name = "__n8cc4c359f65683e45838a8af"
-        Me.__n8cc4c359f65683e45838a8af.Size = New System.Drawing.Size(75, 23)
-        Me.__n8cc4c359f65683e45838a8af.TabIndex = 9
-        Me.__n8cc4c359f65683e45838a8af.Text = "Abbrechen"
-        Me.__n8cc4c359f65683e45838a8af.UseVisualStyleBackColor = True
+        Me.CancelBtn.Location = New System.Drawing.Point(297, 272)
+        Me.CancelBtn.Name = "CancelBtn"
+        Me.CancelBtn.Size = New System.Drawing.Size(75, 23)
+        Me.CancelBtn.TabIndex = 9
+        Me.CancelBtn.Text = "Abbrechen"
+        Me.CancelBtn.UseVisualStyleBackColor = True
         '
-        '__nb365894119e3c2a7a532acea
+        'TestButton
         '
-        Me.__nb365894119e3c2a7a532acea.Location = New System.Drawing.Point(297, 272)
-        Me.__nb365894119e3c2a7a532acea.Name = "__nb365894119e3c2a7a532acea"
-        Me.__nb365894119e3c2a7a532acea.Size = New System.Drawing.Size(75, 23)
-        Me.__nb365894119e3c2a7a532acea.TabIndex = 10
-        Me.__nb365894119e3c2a7a532acea.Text = "Testen"
-        Me.__nb365894119e3c2a7a532acea.UseVisualStyleBackColor = True
+        Me.TestButton.Location = New System.Drawing.Point(297, 272)
+        Me.TestButton.Name = "TestButton"
+        Me.TestButton.Size = New System.Drawing.Size(75, 23)
+        Me.TestButton.TabIndex = 10
+        Me.TestButton.Text = "Testen"
+        Me.TestButton.UseVisualStyleBackColor = True
         '
         'FProxy
         '
@@ -210,17 +210,17 @@ Partial Class FProxy
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(384, 307)
         Me.Controls.Add(Me.MenuStrip1)
-        Me.Controls.Add(Me.__ne87e630413e8d9bc1d566a5e)
+        Me.Controls.Add(Me.ModeLabel)
         Me.Controls.Add(Me.DatumTB)
-        Me.Controls.Add(Me.__n643eae0a42678a1e856d016e)
-        Me.Controls.Add(Me.__n30c0bd1d4bdcc9748976ab17)
-        Me.Controls.Add(Me.__n681f3ba6995e81650a65f1df)
-        Me.Controls.Add(Me.__n7d8dc45e3c0ae472143a45d6)
-        Me.Controls.Add(Me.__n6251caf7a40d844e6e843166)
-        Me.Controls.Add(Me.__n7cdcd27bd96f0f6057133860)
-        Me.Controls.Add(Me.__n6d41e500f24c1540a0edef7f)
-        Me.Controls.Add(Me.__n8cc4c359f65683e45838a8af)
-        Me.Controls.Add(Me.__nb365894119e3c2a7a532acea)
+        Me.Controls.Add(Me.HostTextBox)
+        Me.Controls.Add(Me.PortTextBox)
+        Me.Controls.Add(Me.UserTextBox)
+        Me.Controls.Add(Me.PasswordTextBox)
+        Me.Controls.Add(Me.SavePasswordCheckBox)
+        Me.Controls.Add(Me.SavePasswordHintLabel)
+        Me.Controls.Add(Me.ConnectButton)
+        Me.Controls.Add(Me.CancelBtn)
+        Me.Controls.Add(Me.TestButton)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MainMenuStrip = Me.MenuStrip1
         Me.MaximizeBox = False
@@ -246,15 +246,15 @@ Partial Class FProxy
     Friend WithEvents WeiterToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents CloseToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripTextBox1 As System.Windows.Forms.ToolStripTextBox
-    Friend WithEvents __ne87e630413e8d9bc1d566a5e As System.Windows.Forms.Label
+    Friend WithEvents ModeLabel As System.Windows.Forms.Label
     Friend WithEvents DatumTB As System.Windows.Forms.Label
-    Friend WithEvents __n643eae0a42678a1e856d016e As System.Windows.Forms.TextBox
-    Friend WithEvents __n30c0bd1d4bdcc9748976ab17 As System.Windows.Forms.TextBox
-    Friend WithEvents __n681f3ba6995e81650a65f1df As System.Windows.Forms.TextBox
-    Friend WithEvents __n7d8dc45e3c0ae472143a45d6 As System.Windows.Forms.TextBox
-    Friend WithEvents __n6251caf7a40d844e6e843166 As System.Windows.Forms.CheckBox
-    Friend WithEvents __n7cdcd27bd96f0f6057133860 As System.Windows.Forms.Label
-    Friend WithEvents __n6d41e500f24c1540a0edef7f As System.Windows.Forms.Button
-    Friend WithEvents __n8cc4c359f65683e45838a8af As System.Windows.Forms.Button
-    Friend WithEvents __nb365894119e3c2a7a532acea As System.Windows.Forms.Button
+    Friend WithEvents HostTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PortTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents UserTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PasswordTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents SavePasswordCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents SavePasswordHintLabel As System.Windows.Forms.Label
+    Friend WithEvents ConnectButton As System.Windows.Forms.Button
+    Friend WithEvents CancelBtn As System.Windows.Forms.Button
+    Friend WithEvents TestButton As System.Windows.Forms.Button
 End Class

@@ -1,19 +1,19 @@
 Public Class FProxy
 
-    Private Sub OnConnectClick(sender As Object, e As EventArgs) Handles __n6d41e500f24c1540a0edef7f.Click
+    Private Sub OnConnectClick(sender As Object, e As EventArgs) Handles ConnectButton.Click
         ProxySettings.TestAndSaveProxy(True)
     End Sub
 
-    Private Sub OnCancelClick(sender As Object, e As EventArgs) Handles __n8cc4c359f65683e45838a8af.Click
+    Private Sub OnCancelClick(sender As Object, e As EventArgs) Handles CancelBtn.Click
         ProxySettings.CancelProxyDialog()
     End Sub
 
-    Private Sub OnTestClick(sender As Object, e As EventArgs) Handles __nb365894119e3c2a7a532acea.Click
+    Private Sub OnTestClick(sender As Object, e As EventArgs) Handles TestButton.Click
         ProxySettings.TestAndSaveProxy(False)
     End Sub
 
-    Private Sub OnSavePasswordChanged(sender As Object, e As EventArgs) Handles __n6251caf7a40d844e6e843166.CheckedChanged
-        __n7cdcd27bd96f0f6057133860.Visible = __n6251caf7a40d844e6e843166.Checked
+    Private Sub OnSavePasswordChanged(sender As Object, e As EventArgs) Handles SavePasswordCheckBox.CheckedChanged
+        SavePasswordHintLabel.Visible = SavePasswordCheckBox.Checked
     End Sub
 
 End Class

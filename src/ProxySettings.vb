@@ -23,18 +23,18 @@ Module ProxySettings
             builder.HttpUrl = StringTable2.chy(643501199)
             builder.HttpUser = StringTable2.chy(643501904)
             builder.HttpPassword = StringTable2.chy(643501890)
-            builder.ProxyHost = ApplicationHost.GetForms().FProxy().__n643eae0a42678a1e856d016e().Text
+            builder.ProxyHost = ApplicationHost.GetForms().FProxy().HostTextBox().Text
             ' CInt throws on an empty or non-numeric port. That ends in the Catch and is reported
             ' like a failed connection.
-            builder.ProxyPort = CInt(ApplicationHost.GetForms().FProxy().__n30c0bd1d4bdcc9748976ab17().Text)
-            builder.ProxyUser = ApplicationHost.GetForms().FProxy().__n681f3ba6995e81650a65f1df().Text
-            builder.ProxyPassword = ApplicationHost.GetForms().FProxy().__n7d8dc45e3c0ae472143a45d6().Text
+            builder.ProxyPort = CInt(ApplicationHost.GetForms().FProxy().PortTextBox().Text)
+            builder.ProxyUser = ApplicationHost.GetForms().FProxy().UserTextBox().Text
+            builder.ProxyPassword = ApplicationHost.GetForms().FProxy().PasswordTextBox().Text
             ' Keeps the typed password even when it is not persisted.
             LastProxyPassword = builder.ProxyPassword
             ' The test string is built before the password may be cleared, so the connection test
             ' always uses the typed password.
             connectionString = builder.ToString()
-            If Not ApplicationHost.GetForms().FProxy().__n6251caf7a40d844e6e843166().Checked Then
+            If Not ApplicationHost.GetForms().FProxy().SavePasswordCheckBox().Checked Then
                 builder.ProxyPassword = String.Empty
                 storedString = builder.ToString()
             Else
@@ -49,7 +49,7 @@ Module ProxySettings
                     ' writes an empty password record.
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485322), builder.ProxyPassword, False)
                     ' Stored as the text of a Boolean; ShowProxyDialog reads it back with CBool.
-                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().FProxy().__n6251caf7a40d844e6e843166().Checked), False)
+                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().FProxy().SavePasswordCheckBox().Checked), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608578), storedString, False)
                     MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
                     ApplicationHost.GetForms().FProxy().Hide()
@@ -65,7 +65,7 @@ Module ProxySettings
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485354), CStr(builder.ProxyPort), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485338), builder.ProxyUser, False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643485322), builder.ProxyPassword, False)
-                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().FProxy().__n6251caf7a40d844e6e843166().Checked), False)
+                    AppDatabase.WriteSqliteRecord(StringTable2.chy(643608600), CStr(ApplicationHost.GetForms().FProxy().SavePasswordCheckBox().Checked), False)
                     AppDatabase.WriteSqliteRecord(StringTable2.chy(643608578), storedString, False)
                     MsgBox(StringResources.edr(FormTextLoader.StepCounter), MsgBoxStyle.Information, ApplicationHost.GetForms().Hauptform().Text)
                 Else
@@ -95,20 +95,20 @@ Module ProxySettings
     Public Sub ShowProxyDialog(ByVal permanent As Boolean)
         Dim dialog As WindowsApplication1.FProxy = ApplicationHost.GetForms().FProxy()
         If Not permanent Then
-            dialog.__ne87e630413e8d9bc1d566a5e().Text = StringResources.edv(FormTextLoader.StepCounter)
+            dialog.ModeLabel().Text = StringResources.edv(FormTextLoader.StepCounter)
         Else
-            dialog.__ne87e630413e8d9bc1d566a5e().Text = StringResources.edu(FormTextLoader.StepCounter)
+            dialog.ModeLabel().Text = StringResources.edu(FormTextLoader.StepCounter)
         End If
-        dialog.__n6d41e500f24c1540a0edef7f().Visible = permanent
-        dialog.__n8cc4c359f65683e45838a8af().Visible = permanent
-        dialog.__nb365894119e3c2a7a532acea().Visible = Not permanent
-        dialog.__n643eae0a42678a1e856d016e().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485370), False)
-        dialog.__n30c0bd1d4bdcc9748976ab17().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485354), False)
-        dialog.__n681f3ba6995e81650a65f1df().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485338), False)
-        dialog.__n7d8dc45e3c0ae472143a45d6().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485322), False)
+        dialog.ConnectButton().Visible = permanent
+        dialog.CancelBtn().Visible = permanent
+        dialog.TestButton().Visible = Not permanent
+        dialog.HostTextBox().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485370), False)
+        dialog.PortTextBox().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485354), False)
+        dialog.UserTextBox().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485338), False)
+        dialog.PasswordTextBox().Text = AppDatabase.ReadSqliteStringValue(StringTable2.chy(643485322), False)
         ' CBool expects the record to hold the Boolean text written by TestAndSaveProxy.
-        dialog.__n6251caf7a40d844e6e843166().Checked = CBool(AppDatabase.ReadSqliteStringValue(StringTable2.chy(643608600), False))
-        dialog.__n7cdcd27bd96f0f6057133860().Visible = dialog.__n6251caf7a40d844e6e843166().Checked
+        dialog.SavePasswordCheckBox().Checked = CBool(AppDatabase.ReadSqliteStringValue(StringTable2.chy(643608600), False))
+        dialog.SavePasswordHintLabel().Visible = dialog.SavePasswordCheckBox().Checked
         dialog.ShowDialog()
         dialog = Nothing
     End Sub

@@ -12,10 +12,10 @@ Public Class StartShellTests
         FormTextLoader.StepCounter = 1
         Utilities2.TimeText = NewDatabase()
         Dim dialog = ApplicationHost.GetForms().FProxy
-        dialog.__n643eae0a42678a1e856d016e.Text = "old host"
+        dialog.HostTextBox.Text = "old host"
         Assert.Throws(Of InvalidCastException)(Sub() ApplicationHost.GetForms().Hauptform.proxyEinstellungenToolStripMenuItem.PerformClick())
-        Assert.Equal("", dialog.__n643eae0a42678a1e856d016e.Text)
-        Assert.Equal("", dialog.__n7d8dc45e3c0ae472143a45d6.Text)
+        Assert.Equal("", dialog.HostTextBox.Text)
+        Assert.Equal("", dialog.PasswordTextBox.Text)
         Assert.False(dialog.Visible)
     End Sub
 
@@ -27,16 +27,16 @@ Public Class StartShellTests
         StringTable.LoadTextTables()
         FormTextLoader.StepCounter = 1
         Dim dialog = ApplicationHost.GetForms().FProxy
-        dialog.__n643eae0a42678a1e856d016e.Text = "proxy.local"
-        dialog.__n30c0bd1d4bdcc9748976ab17.Text = "8080"
+        dialog.HostTextBox.Text = "proxy.local"
+        dialog.PortTextBox.Text = "8080"
         Utilities2.ProfileName = "previous"
         dialog.Show()
-        Assert.Equal(1, ModalAnswerer.Run(Sub() Click(dialog.__n6d41e500f24c1540a0edef7f)))
+        Assert.Equal(1, ModalAnswerer.Run(Sub() Click(dialog.ConnectButton)))
         Assert.Equal("", Utilities2.ProfileName)
         Assert.False(dialog.Visible)
         Utilities2.ProfileName = "previous"
         dialog.Show()
-        Assert.Equal(1, ModalAnswerer.Run(Sub() Click(dialog.__nb365894119e3c2a7a532acea)))
+        Assert.Equal(1, ModalAnswerer.Run(Sub() Click(dialog.TestButton)))
         Assert.Equal("previous", Utilities2.ProfileName)
         Assert.True(dialog.Visible)
         dialog.Dispose()
