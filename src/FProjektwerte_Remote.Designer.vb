@@ -23,20 +23,20 @@ Partial Class FProjektwerte_Remote
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Me.__ne4ab3a57a31e8dc98528508f = New System.Windows.Forms.Label()
-        Me.__n4f19aca9c3f1ab4f58bfb919 = New System.Windows.Forms.Label()
+        Me.RemoteNameLabel = New System.Windows.Forms.Label()
+        Me.RemoteCodeLabel = New System.Windows.Forms.Label()
         Me.GB_1 = New System.Windows.Forms.GroupBox()
-        Me.__nc2e812ac7d6492f8ae0ceadd = New System.Windows.Forms.TextBox()
-        Me.__n05b1ec368be786dbf5383ef3 = New System.Windows.Forms.Label()
-        Me.__n13d86d8f7fdb29974f13d66c = New System.Windows.Forms.TextBox()
-        Me.__n939a50fc54abf70233627006 = New System.Windows.Forms.Label()
-        Me.__nb712d8d0eef270f374a4c6c8 = New System.Windows.Forms.Button()
+        Me.StoredTotalTextBox = New System.Windows.Forms.TextBox()
+        Me.StoredTotalUnitLabel = New System.Windows.Forms.Label()
+        Me.RemoteTotalTextBox = New System.Windows.Forms.TextBox()
+        Me.RemoteTotalUnitLabel = New System.Windows.Forms.Label()
+        Me.TakeTotalButton = New System.Windows.Forms.Button()
         Me.GB_2 = New System.Windows.Forms.GroupBox()
-        Me.__n659e277d4aff614a8b3cb85b = New System.Windows.Forms.TextBox()
-        Me.__n82c72b8b4defeb3f1f9aa3ec = New System.Windows.Forms.Label()
-        Me.__n435cbce7189940693e288a72 = New System.Windows.Forms.TextBox()
-        Me.__n9f4d719caa6bdf028fb02ba0 = New System.Windows.Forms.Label()
-        Me.__nc0e6ec16658453403b4a0021 = New System.Windows.Forms.Button()
+        Me.StoredDiscountTextBox = New System.Windows.Forms.TextBox()
+        Me.StoredDiscountUnitLabel = New System.Windows.Forms.Label()
+        Me.RemoteDiscountTextBox = New System.Windows.Forms.TextBox()
+        Me.RemoteDiscountUnitLabel = New System.Windows.Forms.Label()
+        Me.TakeDiscountButton = New System.Windows.Forms.Button()
         Me.GB_3 = New System.Windows.Forms.GroupBox()
         Me.GB_4 = New System.Windows.Forms.GroupBox()
         Me.GB_5 = New System.Windows.Forms.GroupBox()
@@ -46,7 +46,7 @@ Partial Class FProjektwerte_Remote
         Me.GB_9 = New System.Windows.Forms.GroupBox()
         Me.GB_10 = New System.Windows.Forms.GroupBox()
         Me.GB_11 = New System.Windows.Forms.GroupBox()
-        Me.__n4159c77b67080f344485ff03 = New System.Windows.Forms.CheckBox()
+        Me.UseBackupLoadCheckBox = New System.Windows.Forms.CheckBox()
         Me.OkButton = New System.Windows.Forms.Button()
         Me.CancelButton = New System.Windows.Forms.Button()
         Me.GB_1.SuspendLayout()
@@ -62,127 +62,127 @@ Partial Class FProjektwerte_Remote
         Me.GB_11.SuspendLayout()
         Me.SuspendLayout()
         '
-        '__ne4ab3a57a31e8dc98528508f
+        'RemoteNameLabel
         '
-        Me.__ne4ab3a57a31e8dc98528508f.Location = New System.Drawing.Point(12, 12)
-        Me.__ne4ab3a57a31e8dc98528508f.Name = "__ne4ab3a57a31e8dc98528508f"
-        Me.__ne4ab3a57a31e8dc98528508f.Size = New System.Drawing.Size(480, 20)
-        Me.__ne4ab3a57a31e8dc98528508f.TabIndex = 0
-        Me.__ne4ab3a57a31e8dc98528508f.Text = "__ne4ab3a57a31e8dc98528508f"
+        Me.RemoteNameLabel.Location = New System.Drawing.Point(12, 12)
+        Me.RemoteNameLabel.Name = "RemoteNameLabel"
+        Me.RemoteNameLabel.Size = New System.Drawing.Size(480, 20)
+        Me.RemoteNameLabel.TabIndex = 0
+        Me.RemoteNameLabel.Text = "__ne4ab3a57a31e8dc98528508f"
         '
-        '__n4f19aca9c3f1ab4f58bfb919
+        'RemoteCodeLabel
         '
-        Me.__n4f19aca9c3f1ab4f58bfb919.Location = New System.Drawing.Point(12, 38)
-        Me.__n4f19aca9c3f1ab4f58bfb919.Name = "__n4f19aca9c3f1ab4f58bfb919"
-        Me.__n4f19aca9c3f1ab4f58bfb919.Size = New System.Drawing.Size(480, 20)
-        Me.__n4f19aca9c3f1ab4f58bfb919.TabIndex = 1
-        Me.__n4f19aca9c3f1ab4f58bfb919.Text = "__n4f19aca9c3f1ab4f58bfb919"
+        Me.RemoteCodeLabel.Location = New System.Drawing.Point(12, 38)
+        Me.RemoteCodeLabel.Name = "RemoteCodeLabel"
+        Me.RemoteCodeLabel.Size = New System.Drawing.Size(480, 20)
+        Me.RemoteCodeLabel.TabIndex = 1
+        Me.RemoteCodeLabel.Text = "__n4f19aca9c3f1ab4f58bfb919"
         '
         'GB_1
         '
-        Me.GB_1.Controls.Add(Me.__nc2e812ac7d6492f8ae0ceadd)
-        Me.GB_1.Controls.Add(Me.__n05b1ec368be786dbf5383ef3)
-        Me.GB_1.Controls.Add(Me.__n13d86d8f7fdb29974f13d66c)
-        Me.GB_1.Controls.Add(Me.__n939a50fc54abf70233627006)
-        Me.GB_1.Controls.Add(Me.__nb712d8d0eef270f374a4c6c8)
+        Me.GB_1.Controls.Add(Me.StoredTotalTextBox)
+        Me.GB_1.Controls.Add(Me.StoredTotalUnitLabel)
+        Me.GB_1.Controls.Add(Me.RemoteTotalTextBox)
+        Me.GB_1.Controls.Add(Me.RemoteTotalUnitLabel)
+        Me.GB_1.Controls.Add(Me.TakeTotalButton)
         Me.GB_1.Location = New System.Drawing.Point(12, 64)
         Me.GB_1.Name = "GB_1"
         Me.GB_1.Size = New System.Drawing.Size(444, 81)
         Me.GB_1.TabIndex = 2
         Me.GB_1.Text = "GB_1"
         '
-        '__nc2e812ac7d6492f8ae0ceadd
+        'StoredTotalTextBox
         '
-        Me.__nc2e812ac7d6492f8ae0ceadd.Location = New System.Drawing.Point(8, 20)
-        Me.__nc2e812ac7d6492f8ae0ceadd.Name = "__nc2e812ac7d6492f8ae0ceadd"
-        Me.__nc2e812ac7d6492f8ae0ceadd.Size = New System.Drawing.Size(120, 20)
-        Me.__nc2e812ac7d6492f8ae0ceadd.TabIndex = 3
+        Me.StoredTotalTextBox.Location = New System.Drawing.Point(8, 20)
+        Me.StoredTotalTextBox.Name = "StoredTotalTextBox"
+        Me.StoredTotalTextBox.Size = New System.Drawing.Size(120, 20)
+        Me.StoredTotalTextBox.TabIndex = 3
         '
-        '__n05b1ec368be786dbf5383ef3
+        'StoredTotalUnitLabel
         '
-        Me.__n05b1ec368be786dbf5383ef3.Location = New System.Drawing.Point(136, 20)
-        Me.__n05b1ec368be786dbf5383ef3.Name = "__n05b1ec368be786dbf5383ef3"
-        Me.__n05b1ec368be786dbf5383ef3.Size = New System.Drawing.Size(80, 20)
-        Me.__n05b1ec368be786dbf5383ef3.TabIndex = 4
-        Me.__n05b1ec368be786dbf5383ef3.Text = "__n05b1ec368be786dbf5383ef3"
+        Me.StoredTotalUnitLabel.Location = New System.Drawing.Point(136, 20)
+        Me.StoredTotalUnitLabel.Name = "StoredTotalUnitLabel"
+        Me.StoredTotalUnitLabel.Size = New System.Drawing.Size(80, 20)
+        Me.StoredTotalUnitLabel.TabIndex = 4
+        Me.StoredTotalUnitLabel.Text = "__n05b1ec368be786dbf5383ef3"
         '
-        '__n13d86d8f7fdb29974f13d66c
+        'RemoteTotalTextBox
         '
-        Me.__n13d86d8f7fdb29974f13d66c.Location = New System.Drawing.Point(224, 20)
-        Me.__n13d86d8f7fdb29974f13d66c.Name = "__n13d86d8f7fdb29974f13d66c"
-        Me.__n13d86d8f7fdb29974f13d66c.Size = New System.Drawing.Size(120, 20)
-        Me.__n13d86d8f7fdb29974f13d66c.TabIndex = 5
-        Me.__n13d86d8f7fdb29974f13d66c.ReadOnly = True
+        Me.RemoteTotalTextBox.Location = New System.Drawing.Point(224, 20)
+        Me.RemoteTotalTextBox.Name = "RemoteTotalTextBox"
+        Me.RemoteTotalTextBox.Size = New System.Drawing.Size(120, 20)
+        Me.RemoteTotalTextBox.TabIndex = 5
+        Me.RemoteTotalTextBox.ReadOnly = True
         '
-        '__n939a50fc54abf70233627006
+        'RemoteTotalUnitLabel
         '
-        Me.__n939a50fc54abf70233627006.Location = New System.Drawing.Point(352, 20)
-        Me.__n939a50fc54abf70233627006.Name = "__n939a50fc54abf70233627006"
-        Me.__n939a50fc54abf70233627006.Size = New System.Drawing.Size(80, 20)
-        Me.__n939a50fc54abf70233627006.TabIndex = 6
-        Me.__n939a50fc54abf70233627006.Text = "__n939a50fc54abf70233627006"
+        Me.RemoteTotalUnitLabel.Location = New System.Drawing.Point(352, 20)
+        Me.RemoteTotalUnitLabel.Name = "RemoteTotalUnitLabel"
+        Me.RemoteTotalUnitLabel.Size = New System.Drawing.Size(80, 20)
+        Me.RemoteTotalUnitLabel.TabIndex = 6
+        Me.RemoteTotalUnitLabel.Text = "__n939a50fc54abf70233627006"
         '
-        '__nb712d8d0eef270f374a4c6c8
+        'TakeTotalButton
         '
-        Me.__nb712d8d0eef270f374a4c6c8.Location = New System.Drawing.Point(8, 46)
-        Me.__nb712d8d0eef270f374a4c6c8.Name = "__nb712d8d0eef270f374a4c6c8"
-        Me.__nb712d8d0eef270f374a4c6c8.Size = New System.Drawing.Size(90, 25)
-        Me.__nb712d8d0eef270f374a4c6c8.TabIndex = 7
-        Me.__nb712d8d0eef270f374a4c6c8.Text = "Übernehmen"
-        Me.__nb712d8d0eef270f374a4c6c8.UseVisualStyleBackColor = True
+        Me.TakeTotalButton.Location = New System.Drawing.Point(8, 46)
+        Me.TakeTotalButton.Name = "TakeTotalButton"
+        Me.TakeTotalButton.Size = New System.Drawing.Size(90, 25)
+        Me.TakeTotalButton.TabIndex = 7
+        Me.TakeTotalButton.Text = "Übernehmen"
+        Me.TakeTotalButton.UseVisualStyleBackColor = True
         '
         'GB_2
         '
-        Me.GB_2.Controls.Add(Me.__n659e277d4aff614a8b3cb85b)
-        Me.GB_2.Controls.Add(Me.__n82c72b8b4defeb3f1f9aa3ec)
-        Me.GB_2.Controls.Add(Me.__n435cbce7189940693e288a72)
-        Me.GB_2.Controls.Add(Me.__n9f4d719caa6bdf028fb02ba0)
-        Me.GB_2.Controls.Add(Me.__nc0e6ec16658453403b4a0021)
+        Me.GB_2.Controls.Add(Me.StoredDiscountTextBox)
+        Me.GB_2.Controls.Add(Me.StoredDiscountUnitLabel)
+        Me.GB_2.Controls.Add(Me.RemoteDiscountTextBox)
+        Me.GB_2.Controls.Add(Me.RemoteDiscountUnitLabel)
+        Me.GB_2.Controls.Add(Me.TakeDiscountButton)
         Me.GB_2.Location = New System.Drawing.Point(12, 151)
         Me.GB_2.Name = "GB_2"
         Me.GB_2.Size = New System.Drawing.Size(444, 81)
         Me.GB_2.TabIndex = 8
         Me.GB_2.Text = "GB_2"
         '
-        '__n659e277d4aff614a8b3cb85b
+        'StoredDiscountTextBox
         '
-        Me.__n659e277d4aff614a8b3cb85b.Location = New System.Drawing.Point(8, 20)
-        Me.__n659e277d4aff614a8b3cb85b.Name = "__n659e277d4aff614a8b3cb85b"
-        Me.__n659e277d4aff614a8b3cb85b.Size = New System.Drawing.Size(120, 20)
-        Me.__n659e277d4aff614a8b3cb85b.TabIndex = 9
+        Me.StoredDiscountTextBox.Location = New System.Drawing.Point(8, 20)
+        Me.StoredDiscountTextBox.Name = "StoredDiscountTextBox"
+        Me.StoredDiscountTextBox.Size = New System.Drawing.Size(120, 20)
+        Me.StoredDiscountTextBox.TabIndex = 9
         '
-        '__n82c72b8b4defeb3f1f9aa3ec
+        'StoredDiscountUnitLabel
         '
-        Me.__n82c72b8b4defeb3f1f9aa3ec.Location = New System.Drawing.Point(136, 20)
-        Me.__n82c72b8b4defeb3f1f9aa3ec.Name = "__n82c72b8b4defeb3f1f9aa3ec"
-        Me.__n82c72b8b4defeb3f1f9aa3ec.Size = New System.Drawing.Size(80, 20)
-        Me.__n82c72b8b4defeb3f1f9aa3ec.TabIndex = 10
-        Me.__n82c72b8b4defeb3f1f9aa3ec.Text = "__n82c72b8b4defeb3f1f9aa3ec"
+        Me.StoredDiscountUnitLabel.Location = New System.Drawing.Point(136, 20)
+        Me.StoredDiscountUnitLabel.Name = "StoredDiscountUnitLabel"
+        Me.StoredDiscountUnitLabel.Size = New System.Drawing.Size(80, 20)
+        Me.StoredDiscountUnitLabel.TabIndex = 10
+        Me.StoredDiscountUnitLabel.Text = "__n82c72b8b4defeb3f1f9aa3ec"
         '
-        '__n435cbce7189940693e288a72
+        'RemoteDiscountTextBox
         '
-        Me.__n435cbce7189940693e288a72.Location = New System.Drawing.Point(224, 20)
-        Me.__n435cbce7189940693e288a72.Name = "__n435cbce7189940693e288a72"
-        Me.__n435cbce7189940693e288a72.Size = New System.Drawing.Size(120, 20)
-        Me.__n435cbce7189940693e288a72.TabIndex = 11
-        Me.__n435cbce7189940693e288a72.ReadOnly = True
+        Me.RemoteDiscountTextBox.Location = New System.Drawing.Point(224, 20)
+        Me.RemoteDiscountTextBox.Name = "RemoteDiscountTextBox"
+        Me.RemoteDiscountTextBox.Size = New System.Drawing.Size(120, 20)
+        Me.RemoteDiscountTextBox.TabIndex = 11
+        Me.RemoteDiscountTextBox.ReadOnly = True
         '
-        '__n9f4d719caa6bdf028fb02ba0
+        'RemoteDiscountUnitLabel
         '
-        Me.__n9f4d719caa6bdf028fb02ba0.Location = New System.Drawing.Point(352, 20)
-        Me.__n9f4d719caa6bdf028fb02ba0.Name = "__n9f4d719caa6bdf028fb02ba0"
-        Me.__n9f4d719caa6bdf028fb02ba0.Size = New System.Drawing.Size(80, 20)
-        Me.__n9f4d719caa6bdf028fb02ba0.TabIndex = 12
-        Me.__n9f4d719caa6bdf028fb02ba0.Text = "__n9f4d719caa6bdf028fb02ba0"
+        Me.RemoteDiscountUnitLabel.Location = New System.Drawing.Point(352, 20)
+        Me.RemoteDiscountUnitLabel.Name = "RemoteDiscountUnitLabel"
+        Me.RemoteDiscountUnitLabel.Size = New System.Drawing.Size(80, 20)
+        Me.RemoteDiscountUnitLabel.TabIndex = 12
+        Me.RemoteDiscountUnitLabel.Text = "__n9f4d719caa6bdf028fb02ba0"
         '
-        '__nc0e6ec16658453403b4a0021
+        'TakeDiscountButton
         '
-        Me.__nc0e6ec16658453403b4a0021.Location = New System.Drawing.Point(8, 46)
-        Me.__nc0e6ec16658453403b4a0021.Name = "__nc0e6ec16658453403b4a0021"
-        Me.__nc0e6ec16658453403b4a0021.Size = New System.Drawing.Size(90, 25)
-        Me.__nc0e6ec16658453403b4a0021.TabIndex = 13
-        Me.__nc0e6ec16658453403b4a0021.Text = "Übernehmen"
-        Me.__nc0e6ec16658453403b4a0021.UseVisualStyleBackColor = True
+        Me.TakeDiscountButton.Location = New System.Drawing.Point(8, 46)
+        Me.TakeDiscountButton.Name = "TakeDiscountButton"
+        Me.TakeDiscountButton.Size = New System.Drawing.Size(90, 25)
+        Me.TakeDiscountButton.TabIndex = 13
+        Me.TakeDiscountButton.Text = "Übernehmen"
+        Me.TakeDiscountButton.UseVisualStyleBackColor = True
         '
         'GB_3
         '
@@ -256,14 +256,14 @@ Partial Class FProjektwerte_Remote
         Me.GB_11.TabIndex = 22
         Me.GB_11.Text = "GB_11"
         '
-        '__n4159c77b67080f344485ff03
+        'UseBackupLoadCheckBox
         '
-        Me.__n4159c77b67080f344485ff03.Location = New System.Drawing.Point(12, 436)
-        Me.__n4159c77b67080f344485ff03.Name = "__n4159c77b67080f344485ff03"
-        Me.__n4159c77b67080f344485ff03.Size = New System.Drawing.Size(200, 20)
-        Me.__n4159c77b67080f344485ff03.TabIndex = 23
-        Me.__n4159c77b67080f344485ff03.Text = "__n4159c77b67080f344485ff03"
-        Me.__n4159c77b67080f344485ff03.UseVisualStyleBackColor = True
+        Me.UseBackupLoadCheckBox.Location = New System.Drawing.Point(12, 436)
+        Me.UseBackupLoadCheckBox.Name = "UseBackupLoadCheckBox"
+        Me.UseBackupLoadCheckBox.Size = New System.Drawing.Size(200, 20)
+        Me.UseBackupLoadCheckBox.TabIndex = 23
+        Me.UseBackupLoadCheckBox.Text = "__n4159c77b67080f344485ff03"
+        Me.UseBackupLoadCheckBox.UseVisualStyleBackColor = True
         '
         'OkButton
         '
@@ -291,8 +291,8 @@ Partial Class FProjektwerte_Remote
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         MyBase.CancelButton = Me.CancelButton
         Me.ClientSize = New System.Drawing.Size(520, 471)
-        Me.Controls.Add(Me.__ne4ab3a57a31e8dc98528508f)
-        Me.Controls.Add(Me.__n4f19aca9c3f1ab4f58bfb919)
+        Me.Controls.Add(Me.RemoteNameLabel)
+        Me.Controls.Add(Me.RemoteCodeLabel)
         Me.Controls.Add(Me.GB_1)
         Me.Controls.Add(Me.GB_2)
         Me.Controls.Add(Me.GB_3)
@@ -304,7 +304,7 @@ Partial Class FProjektwerte_Remote
         Me.Controls.Add(Me.GB_9)
         Me.Controls.Add(Me.GB_10)
         Me.Controls.Add(Me.GB_11)
-        Me.Controls.Add(Me.__n4159c77b67080f344485ff03)
+        Me.Controls.Add(Me.UseBackupLoadCheckBox)
         Me.Controls.Add(Me.OkButton)
         Me.Controls.Add(Me.CancelButton)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
@@ -340,20 +340,20 @@ Partial Class FProjektwerte_Remote
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents __ne4ab3a57a31e8dc98528508f As System.Windows.Forms.Label
-    Friend WithEvents __n4f19aca9c3f1ab4f58bfb919 As System.Windows.Forms.Label
+    Friend WithEvents RemoteNameLabel As System.Windows.Forms.Label
+    Friend WithEvents RemoteCodeLabel As System.Windows.Forms.Label
     Friend WithEvents GB_1 As System.Windows.Forms.GroupBox
-    Friend WithEvents __nc2e812ac7d6492f8ae0ceadd As System.Windows.Forms.TextBox
-    Friend WithEvents __n05b1ec368be786dbf5383ef3 As System.Windows.Forms.Label
-    Friend WithEvents __n13d86d8f7fdb29974f13d66c As System.Windows.Forms.TextBox
-    Friend WithEvents __n939a50fc54abf70233627006 As System.Windows.Forms.Label
-    Friend WithEvents __nb712d8d0eef270f374a4c6c8 As System.Windows.Forms.Button
+    Friend WithEvents StoredTotalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StoredTotalUnitLabel As System.Windows.Forms.Label
+    Friend WithEvents RemoteTotalTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RemoteTotalUnitLabel As System.Windows.Forms.Label
+    Friend WithEvents TakeTotalButton As System.Windows.Forms.Button
     Friend WithEvents GB_2 As System.Windows.Forms.GroupBox
-    Friend WithEvents __n659e277d4aff614a8b3cb85b As System.Windows.Forms.TextBox
-    Friend WithEvents __n82c72b8b4defeb3f1f9aa3ec As System.Windows.Forms.Label
-    Friend WithEvents __n435cbce7189940693e288a72 As System.Windows.Forms.TextBox
-    Friend WithEvents __n9f4d719caa6bdf028fb02ba0 As System.Windows.Forms.Label
-    Friend WithEvents __nc0e6ec16658453403b4a0021 As System.Windows.Forms.Button
+    Friend WithEvents StoredDiscountTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents StoredDiscountUnitLabel As System.Windows.Forms.Label
+    Friend WithEvents RemoteDiscountTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents RemoteDiscountUnitLabel As System.Windows.Forms.Label
+    Friend WithEvents TakeDiscountButton As System.Windows.Forms.Button
     Friend WithEvents GB_3 As System.Windows.Forms.GroupBox
     Friend WithEvents GB_4 As System.Windows.Forms.GroupBox
     Friend WithEvents GB_5 As System.Windows.Forms.GroupBox
@@ -363,7 +363,7 @@ Partial Class FProjektwerte_Remote
     Friend WithEvents GB_9 As System.Windows.Forms.GroupBox
     Friend WithEvents GB_10 As System.Windows.Forms.GroupBox
     Friend WithEvents GB_11 As System.Windows.Forms.GroupBox
-    Friend WithEvents __n4159c77b67080f344485ff03 As System.Windows.Forms.CheckBox
+    Friend WithEvents UseBackupLoadCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents OkButton As System.Windows.Forms.Button
     Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
 

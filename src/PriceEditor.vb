@@ -16,49 +16,49 @@ Module PriceEditor
 
     Public Sub ShowPriceDialog()
         Dim dialog As WindowsApplication1.FProjektwerte_Remote = ApplicationHost.GetForms().FProjektwerte_Remote
-        dialog.__ne4ab3a57a31e8dc98528508f().Text = StringTable2.chy(643499403) & Utilities2.SelectedName & StringTable2.chy(643498663)
-        dialog.__n4f19aca9c3f1ab4f58bfb919().Text = StringTable2.chy(643499403) & Utilities2.SelectedCode & StringTable2.chy(643498663)
+        dialog.RemoteNameLabel().Text = StringTable2.chy(643499403) & Utilities2.SelectedName & StringTable2.chy(643498663)
+        dialog.RemoteCodeLabel().Text = StringTable2.chy(643499403) & Utilities2.SelectedCode & StringTable2.chy(643498663)
         ' When the selected entry's IsActive is set, all four figures are shown times 100 with the Unit
         ' suffix instead of Name. ApplyPriceDialog divides by 100 again, so 0.035 shows as 3.5.
         If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
-            dialog.__nc2e812ac7d6492f8ae0ceadd().Text = Format(CashflowLoader.Records(1).Tranches(1).Factor, StringTable2.chy(643507242))
-            dialog.__n13d86d8f7fdb29974f13d66c().Text = Format(Utilities2.TotalAmount, StringTable2.chy(643507242))
+            dialog.StoredTotalTextBox().Text = Format(CashflowLoader.Records(1).Tranches(1).Factor, StringTable2.chy(643507242))
+            dialog.RemoteTotalTextBox().Text = Format(Utilities2.TotalAmount, StringTable2.chy(643507242))
             ' Record 23 and DiscountAmount are shown negated: a stored -120 appears as 120.
             ' ApplyPriceDialog negates back.
-            dialog.__n659e277d4aff614a8b3cb85b().Text = Format(-CashflowLoader.Records(23).Tranches(1).Factor, StringTable2.chy(643507242))
-            dialog.__n435cbce7189940693e288a72().Text = Format(-Utilities2.DiscountAmount, StringTable2.chy(643507242))
-            dialog.__n05b1ec368be786dbf5383ef3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
-            dialog.__n939a50fc54abf70233627006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
-            dialog.__n82c72b8b4defeb3f1f9aa3ec().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
-            dialog.__n9f4d719caa6bdf028fb02ba0().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.StoredDiscountTextBox().Text = Format(-CashflowLoader.Records(23).Tranches(1).Factor, StringTable2.chy(643507242))
+            dialog.RemoteDiscountTextBox().Text = Format(-Utilities2.DiscountAmount, StringTable2.chy(643507242))
+            dialog.StoredTotalUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.RemoteTotalUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.StoredDiscountUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
+            dialog.RemoteDiscountUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)
         Else
-            dialog.__nc2e812ac7d6492f8ae0ceadd().Text = Format(CashflowLoader.Records(1).Tranches(1).Factor * 100, StringTable2.chy(643507242))
-            dialog.__n13d86d8f7fdb29974f13d66c().Text = Format(Utilities2.TotalAmount * 100D, StringTable2.chy(643507242))
-            dialog.__n659e277d4aff614a8b3cb85b().Text = Format(-CashflowLoader.Records(23).Tranches(1).Factor * 100, StringTable2.chy(643507242))
-            dialog.__n435cbce7189940693e288a72().Text = Format(-Utilities2.DiscountAmount * 100D, StringTable2.chy(643507242))
-            dialog.__n05b1ec368be786dbf5383ef3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
-            dialog.__n939a50fc54abf70233627006().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
-            dialog.__n82c72b8b4defeb3f1f9aa3ec().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
-            dialog.__n9f4d719caa6bdf028fb02ba0().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.StoredTotalTextBox().Text = Format(CashflowLoader.Records(1).Tranches(1).Factor * 100, StringTable2.chy(643507242))
+            dialog.RemoteTotalTextBox().Text = Format(Utilities2.TotalAmount * 100D, StringTable2.chy(643507242))
+            dialog.StoredDiscountTextBox().Text = Format(-CashflowLoader.Records(23).Tranches(1).Factor * 100, StringTable2.chy(643507242))
+            dialog.RemoteDiscountTextBox().Text = Format(-Utilities2.DiscountAmount * 100D, StringTable2.chy(643507242))
+            dialog.StoredTotalUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.RemoteTotalUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.StoredDiscountUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
+            dialog.RemoteDiscountUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)
         End If
         ' The comparison is on formatted text, so values that differ only beyond the format's
         ' precision count as equal.
-        If dialog.__nc2e812ac7d6492f8ae0ceadd().Text = dialog.__n13d86d8f7fdb29974f13d66c().Text Then
-            dialog.__nb712d8d0eef270f374a4c6c8().Enabled = False
-            dialog.__nc2e812ac7d6492f8ae0ceadd().BackColor = Color.Chartreuse
+        If dialog.StoredTotalTextBox().Text = dialog.RemoteTotalTextBox().Text Then
+            dialog.TakeTotalButton().Enabled = False
+            dialog.StoredTotalTextBox().BackColor = Color.Chartreuse
         Else
-            dialog.__nb712d8d0eef270f374a4c6c8().Enabled = True
-            dialog.__nc2e812ac7d6492f8ae0ceadd().BackColor = Color.LightCoral
+            dialog.TakeTotalButton().Enabled = True
+            dialog.StoredTotalTextBox().BackColor = Color.LightCoral
         End If
-        If dialog.__n659e277d4aff614a8b3cb85b().Text = dialog.__n435cbce7189940693e288a72().Text Then
-            dialog.__nc0e6ec16658453403b4a0021().Enabled = False
-            dialog.__n659e277d4aff614a8b3cb85b().BackColor = Color.Chartreuse
+        If dialog.StoredDiscountTextBox().Text = dialog.RemoteDiscountTextBox().Text Then
+            dialog.TakeDiscountButton().Enabled = False
+            dialog.StoredDiscountTextBox().BackColor = Color.Chartreuse
         Else
-            dialog.__nc0e6ec16658453403b4a0021().Enabled = True
-            dialog.__n659e277d4aff614a8b3cb85b().BackColor = Color.LightCoral
+            dialog.TakeDiscountButton().Enabled = True
+            dialog.StoredDiscountTextBox().BackColor = Color.LightCoral
         End If
         ' The UseBackupLoad flag round-trips through this checkbox and is written back in ApplyPriceDialog.
-        dialog.__n4159c77b67080f344485ff03().Checked = FormDataStore.Parameters(0).UseBackupLoad
+        dialog.UseBackupLoadCheckBox().Checked = FormDataStore.Parameters(0).UseBackupLoad
         dialog.ShowDialog()
         dialog = Nothing
     End Sub
@@ -67,11 +67,11 @@ Module PriceEditor
         Dim dialog As WindowsApplication1.FProjektwerte_Remote = ApplicationHost.GetForms().FProjektwerte_Remote
         If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
             ' CDbl parses with the current culture and throws on text that is not a number.
-            CashflowLoader.Records(1).Tranches(1).Factor = CDbl(dialog.__nc2e812ac7d6492f8ae0ceadd().Text)
-            CashflowLoader.Records(23).Tranches(1).Factor = -CDbl(dialog.__n659e277d4aff614a8b3cb85b().Text)
+            CashflowLoader.Records(1).Tranches(1).Factor = CDbl(dialog.StoredTotalTextBox().Text)
+            CashflowLoader.Records(23).Tranches(1).Factor = -CDbl(dialog.StoredDiscountTextBox().Text)
         Else
-            CashflowLoader.Records(1).Tranches(1).Factor = CDbl(dialog.__nc2e812ac7d6492f8ae0ceadd().Text) / 100
-            CashflowLoader.Records(23).Tranches(1).Factor = -CDbl(dialog.__n659e277d4aff614a8b3cb85b().Text) / 100
+            CashflowLoader.Records(1).Tranches(1).Factor = CDbl(dialog.StoredTotalTextBox().Text) / 100
+            CashflowLoader.Records(23).Tranches(1).Factor = -CDbl(dialog.StoredDiscountTextBox().Text) / 100
         End If
         ' Copies the new record 23 value and its Indexation to every later record with Category = 3. Records
         ' in 2021 and 2022 keep their own values. Records must exist up to RecordCount.
@@ -81,7 +81,7 @@ Module PriceEditor
                 CashflowLoader.Records(i).Indexation = CashflowLoader.Records(23).Indexation
             End If
         Next
-        FormDataStore.Parameters(0).UseBackupLoad = dialog.__n4159c77b67080f344485ff03().Checked
+        FormDataStore.Parameters(0).UseBackupLoad = dialog.UseBackupLoadCheckBox().Checked
         dialog = Nothing
         ' Refreshes only after all records and the flag are updated, so the list shows the final
         ' state.
