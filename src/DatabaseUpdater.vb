@@ -152,7 +152,7 @@ Friend Module DatabaseUpdater
 
         Dim boolEntity As Boolean = True
 
-        With ApplicationHost.GetForms().Hauptform().__nae70409968245416aee59c29
+        With ApplicationHost.GetForms().Hauptform().CashflowRecordsListView
             .Clear()
             .Columns.Clear()
             .CheckBoxes = False

@@ -273,7 +273,7 @@ Module FormDataStore
                 Case 0
                     .RadioButton11().Checked = True
                 Case 1
-                    .__naff76b8d3673b36713f49258().Checked = True
+                    .ScheduleMode1CheckBox().Checked = True
                     .FirstRadioButton().Checked = True
                 Case 2
                     .FirstRadioButton().Checked = True
@@ -301,16 +301,16 @@ Module FormDataStore
             DatabaseUpdater.RefreshListView()
             Select Case Parameters(0).HeatingMode  'Winterzeitjahr
                 Case 0
-                    .__n04344a8e9772afe99369c833().Checked = True
+                    .ScheduleFromRecordsCheckBox().Checked = True
                 Case 1
-                    .__nc842c8e78870653ec8b80be8().Checked = True
+                    .DefaultScheduleCheckBox().Checked = True
                 Case 2
-                    .__n1188d33a307818de2c2a1d4c().Checked = True
+                    .NoScheduleCheckBox().Checked = True
             End Select
-            .__n670179cb4fd8db0b28b2badd().Checked = Parameters(0).EnableBuffer
-            .__nfc39e2963a820503b7eedce0().Checked = Parameters(0).EnableStorage
+            .BufferCheckBox().Checked = Parameters(0).EnableBuffer
+            .StorageCheckBox().Checked = Parameters(0).EnableStorage
             .TextBox1().Text = Parameters(0).StorageCapacity
-            .__nffbdaed47bd07a328bde146e().Text = Parameters(0).StorageLossRate * 100
+            .StorageLossRateTextBox().Text = Parameters(0).StorageLossRate * 100
             If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
                 .Label3().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
             Else
@@ -320,26 +320,26 @@ Module FormDataStore
             .DateTimePicker2().Value = Now
             .TextBox33().Text = Parameters(0).RunTimeSeconds
             .Label65().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
-            .__n84affbf422a0ecd9d0103daf().Checked = Parameters(0).UseGridCharge
-            .__ndd2515eafd223e60d0da4d4b().Checked = Parameters(0).UseTariffA
+            .GridChargeCheckBox().Checked = Parameters(0).UseGridCharge
+            .TariffACheckBox().Checked = Parameters(0).UseTariffA
             .CheckBox1().Checked = Parameters(0).UseTariffC
-            .__n545965fed59125cd97853884().Checked = Parameters(0).UseStorageCharge
-            .__n49082e1f233f277cbaf5593c().Checked = Not Parameters(0).InvertMonitoring
+            .StorageChargeCheckBox().Checked = Parameters(0).UseStorageCharge
+            .MonitoringCheckBox().Checked = Not Parameters(0).InvertMonitoring
             .ShowHiddenCheckBox().Checked = Parameters(0).UseSummerMode
             If Not CatalogLoader.Entries(CatalogLoader.SelectedIndex).IsActive Then
                 .TextBox4().Text = Format(Parameters(0).MinFlowTemperature, StringTable2.chy(643499700))  'VF_Zp
                 .TextBox3().Text = Format(Parameters(0).MaxFlowTemperature, StringTable2.chy(643499700))  'RL_Zp
                 .label6().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)   'VF_Zp_Einheit
-                .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)    'RL_Zp_Einheit
+                .MaxFlowTemperatureUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name & StringTable2.chy(643499755)    'RL_Zp_Einheit
             Else
                 .TextBox4().Text = Format(Parameters(0).MinFlowTemperature * 100, StringTable2.chy(643499700))  'VF_Zp
                 .TextBox3().Text = Format(Parameters(0).MaxFlowTemperature * 100, StringTable2.chy(643499700))  'RL_Zp
                 .label6().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)   'VF_Zp_Einheit
-                .__n6e55e239fdc58d7eeee16812().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)    'RL_Zp_Einheit
+                .MaxFlowTemperatureUnitLabel().Text = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit & StringTable2.chy(643499755)    'RL_Zp_Einheit
             End If
             .trackBar1().Value = (Parameters(0).ElectricityFactor - 1) * 1000
             .label32().Text = Format(.trackBar1().Value / 10, StringTable2.chy(643515915))
-            .__n251a1af253622e4b51b40ad9().Checked = Parameters(0).UseTariffB
+            .TariffBCheckBox().Checked = Parameters(0).UseTariffB
             DefaultTexts.ApplyText()
             UpdateControlsForYear(ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value)
             HeatPumpGridLoader.LoadOverview()
@@ -390,17 +390,17 @@ Module FormDataStore
             Parameters(0).EnablePumpD = ApplicationHost.GetForms().Hauptform.CheckBox2().Checked
             Parameters(0).EnablePumpE = ApplicationHost.GetForms().Hauptform.checkBox12().Checked
             With ApplicationHost.GetForms().Hauptform
-                If .__n04344a8e9772afe99369c833().Checked Then
+                If .ScheduleFromRecordsCheckBox().Checked Then
                     Parameters(0).HeatingMode = 0
-                ElseIf .__nc842c8e78870653ec8b80be8().Checked Then
+                ElseIf .DefaultScheduleCheckBox().Checked Then
                     Parameters(0).HeatingMode = 1
                 Else
                     Parameters(0).HeatingMode = 2
                 End If
-                Parameters(0).EnableBuffer = .__n670179cb4fd8db0b28b2badd().Checked
-                Parameters(0).EnableStorage = .__nfc39e2963a820503b7eedce0().Checked
+                Parameters(0).EnableBuffer = .BufferCheckBox().Checked
+                Parameters(0).EnableStorage = .StorageCheckBox().Checked
                 Parameters(0).StorageCapacity = .TextBox1().Text
-                Parameters(0).StorageLossRate = .__nffbdaed47bd07a328bde146e().Text / 100
+                Parameters(0).StorageLossRate = .StorageLossRateTextBox().Text / 100
             End With
             Parameters(0).StartDate = ApplicationHost.GetForms().Hauptform.dateTimePicker1().Value
             Parameters(0).StartMonthIndex = ApplicationHost.GetForms().Hauptform.ComboBox1().SelectedIndex + 1    'Zeitschrittweite
@@ -410,7 +410,7 @@ Module FormDataStore
             If ApplicationHost.GetForms().Hauptform.RadioButton11().Checked Then
                 Parameters(0).ScheduleMode = 0
             End If
-            If ApplicationHost.GetForms().Hauptform.__naff76b8d3673b36713f49258().Checked Then
+            If ApplicationHost.GetForms().Hauptform.ScheduleMode1CheckBox().Checked Then
                 Parameters(0).ScheduleMode = 1
             End If
             If ApplicationHost.GetForms().Hauptform.FirstRadioButton().Checked Then
@@ -864,13 +864,13 @@ Module FormDataStore
     End Sub
     Public Sub UpdateControlsForYear(ByVal startDate As Date)
         If Year(startDate) > 2020 Then
-            ApplicationHost.GetForms().Hauptform.__n545965fed59125cd97853884().Enabled = False 'Stromkostenzuschlag. Faktor wird abgefragt
-            ApplicationHost.GetForms().Hauptform.__n49082e1f233f277cbaf5593c().Enabled = False 'Stromkostenentlastung. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.StorageChargeCheckBox().Enabled = False 'Stromkostenzuschlag. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.MonitoringCheckBox().Enabled = False 'Stromkostenentlastung. Faktor wird abgefragt
             ApplicationHost.GetForms().Hauptform.CheckBox6().Checked = False 'Solaranlagen über 7kWp
             ApplicationHost.GetForms().Hauptform.CheckBox6().Visible = False 'Solaranlagen über 7kWp
         Else
-            ApplicationHost.GetForms().Hauptform.__n545965fed59125cd97853884().Enabled = True 'Stromkostenzuschlag. Faktor wird abgefragt
-            ApplicationHost.GetForms().Hauptform.__n49082e1f233f277cbaf5593c().Enabled = True 'Stromkostenentlastung. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.StorageChargeCheckBox().Enabled = True 'Stromkostenzuschlag. Faktor wird abgefragt
+            ApplicationHost.GetForms().Hauptform.MonitoringCheckBox().Enabled = True 'Stromkostenentlastung. Faktor wird abgefragt
             ApplicationHost.GetForms().Hauptform.CheckBox6().Visible = True 'Solaranlagen über 7kWp
         End If
     End Sub

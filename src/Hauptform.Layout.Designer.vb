@@ -568,7 +568,7 @@ Partial Class Hauptform
         Me.MenuItem03 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItem02 = New System.Windows.Forms.ToolStripMenuItem()
         Me.MenuItem01 = New System.Windows.Forms.ToolStripMenuItem()
-        Me.__nae70409968245416aee59c29 = New System.Windows.Forms.ListView()
+        Me.CashflowRecordsListView = New System.Windows.Forms.ListView()
         Me.ModeComboBox = New System.Windows.Forms.ComboBox()
         Me.PrefixLabel = New System.Windows.Forms.Label()
         Me.UserTextBox = New System.Windows.Forms.TextBox()
@@ -581,22 +581,22 @@ Partial Class Hauptform
         Me.CheckBox32 = New System.Windows.Forms.CheckBox()
         Me.DescriptionTextBox = New System.Windows.Forms.TextBox()
         Me.PasswordTextBox = New System.Windows.Forms.TextBox()
-        Me.__naff76b8d3673b36713f49258 = New System.Windows.Forms.CheckBox()
+        Me.ScheduleMode1CheckBox = New System.Windows.Forms.CheckBox()
         Me.FirstRadioButton = New System.Windows.Forms.RadioButton()
         Me.SecondCheckBox = New System.Windows.Forms.CheckBox()
-        Me.__n04344a8e9772afe99369c833 = New System.Windows.Forms.CheckBox()
-        Me.__nc842c8e78870653ec8b80be8 = New System.Windows.Forms.CheckBox()
-        Me.__n1188d33a307818de2c2a1d4c = New System.Windows.Forms.CheckBox()
-        Me.__n670179cb4fd8db0b28b2badd = New System.Windows.Forms.CheckBox()
-        Me.__nfc39e2963a820503b7eedce0 = New System.Windows.Forms.CheckBox()
-        Me.__nffbdaed47bd07a328bde146e = New System.Windows.Forms.TextBox()
-        Me.__n84affbf422a0ecd9d0103daf = New System.Windows.Forms.CheckBox()
-        Me.__ndd2515eafd223e60d0da4d4b = New System.Windows.Forms.CheckBox()
-        Me.__n545965fed59125cd97853884 = New System.Windows.Forms.CheckBox()
-        Me.__n49082e1f233f277cbaf5593c = New System.Windows.Forms.CheckBox()
+        Me.ScheduleFromRecordsCheckBox = New System.Windows.Forms.CheckBox()
+        Me.DefaultScheduleCheckBox = New System.Windows.Forms.CheckBox()
+        Me.NoScheduleCheckBox = New System.Windows.Forms.CheckBox()
+        Me.BufferCheckBox = New System.Windows.Forms.CheckBox()
+        Me.StorageCheckBox = New System.Windows.Forms.CheckBox()
+        Me.StorageLossRateTextBox = New System.Windows.Forms.TextBox()
+        Me.GridChargeCheckBox = New System.Windows.Forms.CheckBox()
+        Me.TariffACheckBox = New System.Windows.Forms.CheckBox()
+        Me.StorageChargeCheckBox = New System.Windows.Forms.CheckBox()
+        Me.MonitoringCheckBox = New System.Windows.Forms.CheckBox()
         Me.ShowHiddenCheckBox = New System.Windows.Forms.CheckBox()
-        Me.__n6e55e239fdc58d7eeee16812 = New System.Windows.Forms.Label()
-        Me.__n251a1af253622e4b51b40ad9 = New System.Windows.Forms.CheckBox()
+        Me.MaxFlowTemperatureUnitLabel = New System.Windows.Forms.Label()
+        Me.TariffBCheckBox = New System.Windows.Forms.CheckBox()
         Me.CaptionControl01 = New System.Windows.Forms.Label()
         Me.Button112 = New System.Windows.Forms.Button()
         Me.CaptionControl02 = New System.Windows.Forms.Label()
@@ -4902,7 +4902,7 @@ Partial Class Hauptform
         Me.pnlOptionsA.Controls.Add(Me.ChkSimpleView)
         Me.pnlOptionsA.Controls.Add(Me.cboParentCategories)
         Me.pnlOptionsA.Controls.Add(Me.lblStageValue)
-        Me.pnlOptionsA.Controls.Add(Me.__nae70409968245416aee59c29)
+        Me.pnlOptionsA.Controls.Add(Me.CashflowRecordsListView)
         Me.pnlOptionsA.Controls.Add(Me.ModeComboBox)
         Me.pnlOptionsA.Controls.Add(Me.PrefixLabel)
         Me.pnlOptionsA.Controls.Add(Me.UserTextBox)
@@ -4915,7 +4915,7 @@ Partial Class Hauptform
         Me.pnlOptionsA.Controls.Add(Me.CheckBox32)
         Me.pnlOptionsA.Controls.Add(Me.DescriptionTextBox)
         Me.pnlOptionsA.Controls.Add(Me.PasswordTextBox)
-        Me.pnlOptionsA.Controls.Add(Me.__naff76b8d3673b36713f49258)
+        Me.pnlOptionsA.Controls.Add(Me.ScheduleMode1CheckBox)
         Me.pnlOptionsA.Controls.Add(Me.FirstRadioButton)
         Me.pnlOptionsA.Location = New System.Drawing.Point(6, 335)
         Me.pnlOptionsA.Name = "pnlOptionsA"
@@ -4974,16 +4974,16 @@ Partial Class Hauptform
         Me.lblStageValue.Size = New System.Drawing.Size(110, 17)
         Me.lblStageValue.TabIndex = 7
         '
-        '__nae70409968245416aee59c29
+        'CashflowRecordsListView
         '
-        Me.__nae70409968245416aee59c29.FullRowSelect = True
-        Me.__nae70409968245416aee59c29.HideSelection = False
-        Me.__nae70409968245416aee59c29.Location = New System.Drawing.Point(3, 167)
-        Me.__nae70409968245416aee59c29.Name = "__nae70409968245416aee59c29"
-        Me.__nae70409968245416aee59c29.Size = New System.Drawing.Size(260, 120)
-        Me.__nae70409968245416aee59c29.TabIndex = 8
-        Me.__nae70409968245416aee59c29.UseCompatibleStateImageBehavior = False
-        Me.__nae70409968245416aee59c29.View = System.Windows.Forms.View.Details
+        Me.CashflowRecordsListView.FullRowSelect = True
+        Me.CashflowRecordsListView.HideSelection = False
+        Me.CashflowRecordsListView.Location = New System.Drawing.Point(3, 167)
+        Me.CashflowRecordsListView.Name = "CashflowRecordsListView"
+        Me.CashflowRecordsListView.Size = New System.Drawing.Size(260, 120)
+        Me.CashflowRecordsListView.TabIndex = 8
+        Me.CashflowRecordsListView.UseCompatibleStateImageBehavior = False
+        Me.CashflowRecordsListView.View = System.Windows.Forms.View.Details
         '
         'ModeComboBox
         '
@@ -5070,13 +5070,13 @@ Partial Class Hauptform
         Me.PasswordTextBox.Size = New System.Drawing.Size(100, 20)
         Me.PasswordTextBox.TabIndex = 20
         '
-        '__naff76b8d3673b36713f49258
+        'ScheduleMode1CheckBox
         '
-        Me.__naff76b8d3673b36713f49258.Location = New System.Drawing.Point(215, 347)
-        Me.__naff76b8d3673b36713f49258.Name = "__naff76b8d3673b36713f49258"
-        Me.__naff76b8d3673b36713f49258.Size = New System.Drawing.Size(110, 17)
-        Me.__naff76b8d3673b36713f49258.TabIndex = 21
-        Me.__naff76b8d3673b36713f49258.UseVisualStyleBackColor = True
+        Me.ScheduleMode1CheckBox.Location = New System.Drawing.Point(215, 347)
+        Me.ScheduleMode1CheckBox.Name = "ScheduleMode1CheckBox"
+        Me.ScheduleMode1CheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.ScheduleMode1CheckBox.TabIndex = 21
+        Me.ScheduleMode1CheckBox.UseVisualStyleBackColor = True
         '
         'FirstRadioButton
         '
@@ -5089,19 +5089,19 @@ Partial Class Hauptform
         'pnlOptionsB
         '
         Me.pnlOptionsB.Controls.Add(Me.SecondCheckBox)
-        Me.pnlOptionsB.Controls.Add(Me.__n04344a8e9772afe99369c833)
-        Me.pnlOptionsB.Controls.Add(Me.__nc842c8e78870653ec8b80be8)
-        Me.pnlOptionsB.Controls.Add(Me.__n1188d33a307818de2c2a1d4c)
-        Me.pnlOptionsB.Controls.Add(Me.__n670179cb4fd8db0b28b2badd)
-        Me.pnlOptionsB.Controls.Add(Me.__nfc39e2963a820503b7eedce0)
-        Me.pnlOptionsB.Controls.Add(Me.__nffbdaed47bd07a328bde146e)
-        Me.pnlOptionsB.Controls.Add(Me.__n84affbf422a0ecd9d0103daf)
-        Me.pnlOptionsB.Controls.Add(Me.__ndd2515eafd223e60d0da4d4b)
-        Me.pnlOptionsB.Controls.Add(Me.__n545965fed59125cd97853884)
-        Me.pnlOptionsB.Controls.Add(Me.__n49082e1f233f277cbaf5593c)
+        Me.pnlOptionsB.Controls.Add(Me.ScheduleFromRecordsCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.DefaultScheduleCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.NoScheduleCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.BufferCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.StorageCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.StorageLossRateTextBox)
+        Me.pnlOptionsB.Controls.Add(Me.GridChargeCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.TariffACheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.StorageChargeCheckBox)
+        Me.pnlOptionsB.Controls.Add(Me.MonitoringCheckBox)
         Me.pnlOptionsB.Controls.Add(Me.ShowHiddenCheckBox)
-        Me.pnlOptionsB.Controls.Add(Me.__n6e55e239fdc58d7eeee16812)
-        Me.pnlOptionsB.Controls.Add(Me.__n251a1af253622e4b51b40ad9)
+        Me.pnlOptionsB.Controls.Add(Me.MaxFlowTemperatureUnitLabel)
+        Me.pnlOptionsB.Controls.Add(Me.TariffBCheckBox)
         Me.pnlOptionsB.Controls.Add(Me.CaptionControl01)
         Me.pnlOptionsB.Controls.Add(Me.Button112)
         Me.pnlOptionsB.Controls.Add(Me.CaptionControl02)
@@ -5124,84 +5124,84 @@ Partial Class Hauptform
         Me.SecondCheckBox.TabIndex = 0
         Me.SecondCheckBox.UseVisualStyleBackColor = True
         '
-        '__n04344a8e9772afe99369c833
+        'ScheduleFromRecordsCheckBox
         '
-        Me.__n04344a8e9772afe99369c833.Location = New System.Drawing.Point(119, 3)
-        Me.__n04344a8e9772afe99369c833.Name = "__n04344a8e9772afe99369c833"
-        Me.__n04344a8e9772afe99369c833.Size = New System.Drawing.Size(110, 17)
-        Me.__n04344a8e9772afe99369c833.TabIndex = 1
-        Me.__n04344a8e9772afe99369c833.UseVisualStyleBackColor = True
+        Me.ScheduleFromRecordsCheckBox.Location = New System.Drawing.Point(119, 3)
+        Me.ScheduleFromRecordsCheckBox.Name = "ScheduleFromRecordsCheckBox"
+        Me.ScheduleFromRecordsCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.ScheduleFromRecordsCheckBox.TabIndex = 1
+        Me.ScheduleFromRecordsCheckBox.UseVisualStyleBackColor = True
         '
-        '__nc842c8e78870653ec8b80be8
+        'DefaultScheduleCheckBox
         '
-        Me.__nc842c8e78870653ec8b80be8.Location = New System.Drawing.Point(235, 3)
-        Me.__nc842c8e78870653ec8b80be8.Name = "__nc842c8e78870653ec8b80be8"
-        Me.__nc842c8e78870653ec8b80be8.Size = New System.Drawing.Size(110, 17)
-        Me.__nc842c8e78870653ec8b80be8.TabIndex = 2
-        Me.__nc842c8e78870653ec8b80be8.UseVisualStyleBackColor = True
+        Me.DefaultScheduleCheckBox.Location = New System.Drawing.Point(235, 3)
+        Me.DefaultScheduleCheckBox.Name = "DefaultScheduleCheckBox"
+        Me.DefaultScheduleCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.DefaultScheduleCheckBox.TabIndex = 2
+        Me.DefaultScheduleCheckBox.UseVisualStyleBackColor = True
         '
-        '__n1188d33a307818de2c2a1d4c
+        'NoScheduleCheckBox
         '
-        Me.__n1188d33a307818de2c2a1d4c.Location = New System.Drawing.Point(351, 3)
-        Me.__n1188d33a307818de2c2a1d4c.Name = "__n1188d33a307818de2c2a1d4c"
-        Me.__n1188d33a307818de2c2a1d4c.Size = New System.Drawing.Size(110, 17)
-        Me.__n1188d33a307818de2c2a1d4c.TabIndex = 3
-        Me.__n1188d33a307818de2c2a1d4c.UseVisualStyleBackColor = True
+        Me.NoScheduleCheckBox.Location = New System.Drawing.Point(351, 3)
+        Me.NoScheduleCheckBox.Name = "NoScheduleCheckBox"
+        Me.NoScheduleCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.NoScheduleCheckBox.TabIndex = 3
+        Me.NoScheduleCheckBox.UseVisualStyleBackColor = True
         '
-        '__n670179cb4fd8db0b28b2badd
+        'BufferCheckBox
         '
-        Me.__n670179cb4fd8db0b28b2badd.Location = New System.Drawing.Point(3, 26)
-        Me.__n670179cb4fd8db0b28b2badd.Name = "__n670179cb4fd8db0b28b2badd"
-        Me.__n670179cb4fd8db0b28b2badd.Size = New System.Drawing.Size(110, 17)
-        Me.__n670179cb4fd8db0b28b2badd.TabIndex = 4
-        Me.__n670179cb4fd8db0b28b2badd.UseVisualStyleBackColor = True
+        Me.BufferCheckBox.Location = New System.Drawing.Point(3, 26)
+        Me.BufferCheckBox.Name = "BufferCheckBox"
+        Me.BufferCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.BufferCheckBox.TabIndex = 4
+        Me.BufferCheckBox.UseVisualStyleBackColor = True
         '
-        '__nfc39e2963a820503b7eedce0
+        'StorageCheckBox
         '
-        Me.__nfc39e2963a820503b7eedce0.Location = New System.Drawing.Point(119, 26)
-        Me.__nfc39e2963a820503b7eedce0.Name = "__nfc39e2963a820503b7eedce0"
-        Me.__nfc39e2963a820503b7eedce0.Size = New System.Drawing.Size(110, 17)
-        Me.__nfc39e2963a820503b7eedce0.TabIndex = 5
-        Me.__nfc39e2963a820503b7eedce0.UseVisualStyleBackColor = True
+        Me.StorageCheckBox.Location = New System.Drawing.Point(119, 26)
+        Me.StorageCheckBox.Name = "StorageCheckBox"
+        Me.StorageCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.StorageCheckBox.TabIndex = 5
+        Me.StorageCheckBox.UseVisualStyleBackColor = True
         '
-        '__nffbdaed47bd07a328bde146e
+        'StorageLossRateTextBox
         '
-        Me.__nffbdaed47bd07a328bde146e.Location = New System.Drawing.Point(235, 26)
-        Me.__nffbdaed47bd07a328bde146e.Name = "__nffbdaed47bd07a328bde146e"
-        Me.__nffbdaed47bd07a328bde146e.Size = New System.Drawing.Size(100, 20)
-        Me.__nffbdaed47bd07a328bde146e.TabIndex = 6
+        Me.StorageLossRateTextBox.Location = New System.Drawing.Point(235, 26)
+        Me.StorageLossRateTextBox.Name = "StorageLossRateTextBox"
+        Me.StorageLossRateTextBox.Size = New System.Drawing.Size(100, 20)
+        Me.StorageLossRateTextBox.TabIndex = 6
         '
-        '__n84affbf422a0ecd9d0103daf
+        'GridChargeCheckBox
         '
-        Me.__n84affbf422a0ecd9d0103daf.Location = New System.Drawing.Point(341, 26)
-        Me.__n84affbf422a0ecd9d0103daf.Name = "__n84affbf422a0ecd9d0103daf"
-        Me.__n84affbf422a0ecd9d0103daf.Size = New System.Drawing.Size(110, 17)
-        Me.__n84affbf422a0ecd9d0103daf.TabIndex = 7
-        Me.__n84affbf422a0ecd9d0103daf.UseVisualStyleBackColor = True
+        Me.GridChargeCheckBox.Location = New System.Drawing.Point(341, 26)
+        Me.GridChargeCheckBox.Name = "GridChargeCheckBox"
+        Me.GridChargeCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.GridChargeCheckBox.TabIndex = 7
+        Me.GridChargeCheckBox.UseVisualStyleBackColor = True
         '
-        '__ndd2515eafd223e60d0da4d4b
+        'TariffACheckBox
         '
-        Me.__ndd2515eafd223e60d0da4d4b.Location = New System.Drawing.Point(3, 52)
-        Me.__ndd2515eafd223e60d0da4d4b.Name = "__ndd2515eafd223e60d0da4d4b"
-        Me.__ndd2515eafd223e60d0da4d4b.Size = New System.Drawing.Size(110, 17)
-        Me.__ndd2515eafd223e60d0da4d4b.TabIndex = 8
-        Me.__ndd2515eafd223e60d0da4d4b.UseVisualStyleBackColor = True
+        Me.TariffACheckBox.Location = New System.Drawing.Point(3, 52)
+        Me.TariffACheckBox.Name = "TariffACheckBox"
+        Me.TariffACheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.TariffACheckBox.TabIndex = 8
+        Me.TariffACheckBox.UseVisualStyleBackColor = True
         '
-        '__n545965fed59125cd97853884
+        'StorageChargeCheckBox
         '
-        Me.__n545965fed59125cd97853884.Location = New System.Drawing.Point(119, 52)
-        Me.__n545965fed59125cd97853884.Name = "__n545965fed59125cd97853884"
-        Me.__n545965fed59125cd97853884.Size = New System.Drawing.Size(110, 17)
-        Me.__n545965fed59125cd97853884.TabIndex = 9
-        Me.__n545965fed59125cd97853884.UseVisualStyleBackColor = True
+        Me.StorageChargeCheckBox.Location = New System.Drawing.Point(119, 52)
+        Me.StorageChargeCheckBox.Name = "StorageChargeCheckBox"
+        Me.StorageChargeCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.StorageChargeCheckBox.TabIndex = 9
+        Me.StorageChargeCheckBox.UseVisualStyleBackColor = True
         '
-        '__n49082e1f233f277cbaf5593c
+        'MonitoringCheckBox
         '
-        Me.__n49082e1f233f277cbaf5593c.Location = New System.Drawing.Point(235, 52)
-        Me.__n49082e1f233f277cbaf5593c.Name = "__n49082e1f233f277cbaf5593c"
-        Me.__n49082e1f233f277cbaf5593c.Size = New System.Drawing.Size(110, 17)
-        Me.__n49082e1f233f277cbaf5593c.TabIndex = 10
-        Me.__n49082e1f233f277cbaf5593c.UseVisualStyleBackColor = True
+        Me.MonitoringCheckBox.Location = New System.Drawing.Point(235, 52)
+        Me.MonitoringCheckBox.Name = "MonitoringCheckBox"
+        Me.MonitoringCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.MonitoringCheckBox.TabIndex = 10
+        Me.MonitoringCheckBox.UseVisualStyleBackColor = True
         '
         'ShowHiddenCheckBox
         '
@@ -5211,20 +5211,20 @@ Partial Class Hauptform
         Me.ShowHiddenCheckBox.TabIndex = 11
         Me.ShowHiddenCheckBox.UseVisualStyleBackColor = True
         '
-        '__n6e55e239fdc58d7eeee16812
+        'MaxFlowTemperatureUnitLabel
         '
-        Me.__n6e55e239fdc58d7eeee16812.Location = New System.Drawing.Point(3, 75)
-        Me.__n6e55e239fdc58d7eeee16812.Name = "__n6e55e239fdc58d7eeee16812"
-        Me.__n6e55e239fdc58d7eeee16812.Size = New System.Drawing.Size(110, 17)
-        Me.__n6e55e239fdc58d7eeee16812.TabIndex = 12
+        Me.MaxFlowTemperatureUnitLabel.Location = New System.Drawing.Point(3, 75)
+        Me.MaxFlowTemperatureUnitLabel.Name = "MaxFlowTemperatureUnitLabel"
+        Me.MaxFlowTemperatureUnitLabel.Size = New System.Drawing.Size(110, 17)
+        Me.MaxFlowTemperatureUnitLabel.TabIndex = 12
         '
-        '__n251a1af253622e4b51b40ad9
+        'TariffBCheckBox
         '
-        Me.__n251a1af253622e4b51b40ad9.Location = New System.Drawing.Point(119, 75)
-        Me.__n251a1af253622e4b51b40ad9.Name = "__n251a1af253622e4b51b40ad9"
-        Me.__n251a1af253622e4b51b40ad9.Size = New System.Drawing.Size(110, 17)
-        Me.__n251a1af253622e4b51b40ad9.TabIndex = 13
-        Me.__n251a1af253622e4b51b40ad9.UseVisualStyleBackColor = True
+        Me.TariffBCheckBox.Location = New System.Drawing.Point(119, 75)
+        Me.TariffBCheckBox.Name = "TariffBCheckBox"
+        Me.TariffBCheckBox.Size = New System.Drawing.Size(110, 17)
+        Me.TariffBCheckBox.TabIndex = 13
+        Me.TariffBCheckBox.UseVisualStyleBackColor = True
         '
         'CaptionControl01
         '
@@ -6483,7 +6483,7 @@ Partial Class Hauptform
     Friend WithEvents MenuItem03 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem02 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents MenuItem01 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents __nae70409968245416aee59c29 As System.Windows.Forms.ListView
+    Friend WithEvents CashflowRecordsListView As System.Windows.Forms.ListView
     Friend WithEvents ModeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents PrefixLabel As System.Windows.Forms.Label
     Friend WithEvents UserTextBox As System.Windows.Forms.TextBox
@@ -6496,22 +6496,22 @@ Partial Class Hauptform
     Friend WithEvents CheckBox32 As System.Windows.Forms.CheckBox
     Friend WithEvents DescriptionTextBox As System.Windows.Forms.TextBox
     Friend WithEvents PasswordTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents __naff76b8d3673b36713f49258 As System.Windows.Forms.CheckBox
+    Friend WithEvents ScheduleMode1CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents FirstRadioButton As System.Windows.Forms.RadioButton
     Friend WithEvents SecondCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents __n04344a8e9772afe99369c833 As System.Windows.Forms.CheckBox
-    Friend WithEvents __nc842c8e78870653ec8b80be8 As System.Windows.Forms.CheckBox
-    Friend WithEvents __n1188d33a307818de2c2a1d4c As System.Windows.Forms.CheckBox
-    Friend WithEvents __n670179cb4fd8db0b28b2badd As System.Windows.Forms.CheckBox
-    Friend WithEvents __nfc39e2963a820503b7eedce0 As System.Windows.Forms.CheckBox
-    Friend WithEvents __nffbdaed47bd07a328bde146e As System.Windows.Forms.TextBox
-    Friend WithEvents __n84affbf422a0ecd9d0103daf As System.Windows.Forms.CheckBox
-    Friend WithEvents __ndd2515eafd223e60d0da4d4b As System.Windows.Forms.CheckBox
-    Friend WithEvents __n545965fed59125cd97853884 As System.Windows.Forms.CheckBox
-    Friend WithEvents __n49082e1f233f277cbaf5593c As System.Windows.Forms.CheckBox
+    Friend WithEvents ScheduleFromRecordsCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents DefaultScheduleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents NoScheduleCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents BufferCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents StorageCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents StorageLossRateTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents GridChargeCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TariffACheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents StorageChargeCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents MonitoringCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents ShowHiddenCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents __n6e55e239fdc58d7eeee16812 As System.Windows.Forms.Label
-    Friend WithEvents __n251a1af253622e4b51b40ad9 As System.Windows.Forms.CheckBox
+    Friend WithEvents MaxFlowTemperatureUnitLabel As System.Windows.Forms.Label
+    Friend WithEvents TariffBCheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents CaptionControl01 As System.Windows.Forms.Label
     Friend WithEvents Button112 As System.Windows.Forms.Button
     Friend WithEvents CaptionControl02 As System.Windows.Forms.Label

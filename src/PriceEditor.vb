@@ -2,7 +2,7 @@ Module PriceEditor
     Public Sub EditPriceIfChanged(ByVal skipIfUnchanged As Boolean)
         If Utilities2.IsBusy Then
             If DatabaseHelper.StageIndex = 1 Then
-                If ApplicationHost.GetForms().Hauptform().__n04344a8e9772afe99369c833().Checked Then
+                If ApplicationHost.GetForms().Hauptform().ScheduleFromRecordsCheckBox().Checked Then
                     ' And binds tighter than Or, so this reads ((stored equals current for both
                     ' values) Or UseBackupLoad) And skipIfUnchanged. With skipIfUnchanged False the dialog
                     ' always opens, and every operand is evaluated either way.
