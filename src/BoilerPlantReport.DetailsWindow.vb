@@ -210,7 +210,7 @@ Partial Module BoilerPlantReport
 
             ' The year is passed as a 1-based position through CByte, so index + 1 must stay at
             ' 255 or below. The month index is passed raw, with 0 meaning the whole year.
-            ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked = False, True, CByte(.FirstCombo().SelectedIndex + 1), CByte(.SecondCombo().SelectedIndex), .ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, .FirstCheck().Checked, .SecondCheck().Checked, .ThirdCheck().Checked, .CheckBox01.Checked, .ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked = False, True, CByte(.FirstCombo().SelectedIndex + 1), CByte(.SecondCombo().SelectedIndex), .ThirdCombo().SelectedIndex, PlantAnalysis.SelectedPlantIndex, .FirstCheck().Checked, .SecondCheck().Checked, .ThirdCheck().Checked, .CheckBox01.Checked, .ChartFive, False)
 
             .FirstTextBox().Enabled = False
             .SixthTextBox().Enabled = False

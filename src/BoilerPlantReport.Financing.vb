@@ -179,16 +179,16 @@ Partial Module BoilerPlantReport
         row = detailList.Items.Add(StringTable2.GetText(643529776))
         row.SubItems.Add(StringTable2.GetText(643529776))
         row = Nothing
-        ' The savings row indexes HeatPumps by PlantAnalysis._savedCount, not by e. A positive
+        ' The savings row indexes HeatPumps by PlantAnalysis.SelectedPlantIndex, not by e. A positive
         ' saving gets one label and zero or a loss the other; both format the value with the unit
         ' of the selected catalog entry.
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis > 0 Then
+        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).ersparnis > 0 Then
             row = detailList.Items.Add(StringTable.TextTable100(StringTable.TableVersion))
-            row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit) & StringTable2.GetText(643529776) & StringTable.TextTable135(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable194(StringTable.TableVersion))
+            row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).ersparnis, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit) & StringTable2.GetText(643529776) & StringTable.TextTable135(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable194(StringTable.TableVersion))
             row = Nothing
         Else
             row = detailList.Items.Add(StringTable.TextTable101(StringTable.TableVersion))
-            row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit) & StringTable2.GetText(643529776) & StringTable.TextTable135(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable194(StringTable.TableVersion))
+            row.SubItems.Add(Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).ersparnis, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Unit) & StringTable2.GetText(643529776) & StringTable.TextTable135(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable194(StringTable.TableVersion))
             row = Nothing
         End If
         ' Width -2 sizes each column to fit both header and contents, so it must follow the last

@@ -517,19 +517,19 @@ Partial Module BoilerPlantReport
             End If
         Next
 
-        ' These whole-period tariff totals are built for the entry PlantAnalysis._savedCount,
+        ' These whole-period tariff totals are built for the entry PlantAnalysis.SelectedPlantIndex,
         ' which need not be e.
-        HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_grundpreis(0) = 0.0#
-        HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_leistungspreis(0) = 0.0#    'jahr
-        HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_arbeitspreis(0) = 0.0#
-        HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_hochtarif(0) = 0.0#
-        HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_niedertarif(0) = 0.0#
+        HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_grundpreis(0) = 0.0#
+        HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_leistungspreis(0) = 0.0#    'jahr
+        HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_arbeitspreis(0) = 0.0#
+        HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_hochtarif(0) = 0.0#
+        HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_niedertarif(0) = 0.0#
         For i = 1 To Utilities2.StatusCode
-            HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_grundpreis(0) = HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_grundpreis(0) + HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_grundpreis(i)
-            HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_leistungspreis(0) = HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_leistungspreis(0) + HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_leistungspreis(i)
-            HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_arbeitspreis(0) = HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_arbeitspreis(0) + HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_arbeitspreis(i)
-            HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_hochtarif(0) = HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_hochtarif(0) + HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_hochtarif(i)
-            HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_niedertarif(0) = HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_niedertarif(0) + HeatPumps(PlantAnalysis._savedCount).kostensummestromfremd_niedertarif(i)
+            HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_grundpreis(0) = HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_grundpreis(0) + HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_grundpreis(i)
+            HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_leistungspreis(0) = HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_leistungspreis(0) + HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_leistungspreis(i)
+            HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_arbeitspreis(0) = HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_arbeitspreis(0) + HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_arbeitspreis(i)
+            HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_hochtarif(0) = HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_hochtarif(0) + HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_hochtarif(i)
+            HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_niedertarif(0) = HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_niedertarif(0) + HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremd_niedertarif(i)
         Next
 
         For j = 0 To HeatPumps(e).anzahleinzelmodule

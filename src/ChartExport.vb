@@ -27,7 +27,7 @@ Module ChartExport
                 Else
                     saveDialog.InitialDirectory = InstallationReportWriter.LastExportDirectory
                 End If
-                saveDialog.FileName = Replace(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.GetString(643507116), StringTable2.GetString(643501715)) + StringTable2.GetString(643498142) + ProjectForm.Data.Name + StringTable2.GetString(643609500)
+                saveDialog.FileName = Replace(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.GetString(643507116), StringTable2.GetString(643501715)) + StringTable2.GetString(643498142) + ProjectForm.Data.Name + StringTable2.GetString(643609500)
 
                 If saveDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                     Exit Sub
@@ -66,19 +66,19 @@ Module ChartExport
             ' Each checked radio redraws the chart; the second argument is True for the second and
             ' third radio, the last only for the third.
             If details.SecondRadio().Checked = True Then
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis.SelectedPlantIndex, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
 
             End If
 
             If details.FirstRadio().Checked = True Then
 
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, False, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, False, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis.SelectedPlantIndex, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), False)
 
             End If
 
             If details.ThirdRadio().Checked = True Then
 
-                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis._savedCount, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), True)
+                ChartRenderer.BuildHeatingStackChart(ApplicationHost.GetForms().Hauptform().ChkSimpleView().Checked = False, True, CByte(details.FirstCombo().SelectedIndex + 1), details.SecondCombo().SelectedIndex, details.ThirdCombo().SelectedIndex, PlantAnalysis.SelectedPlantIndex, details.FirstCheck().Checked, details.SecondCheck().Checked, details.ThirdCheck().Checked, details.CheckBox01().Checked, ApplicationHost.GetForms().ChartForm().GetChart(), True)
 
             End If
 

@@ -350,7 +350,7 @@ Module ChartRenderer
 						Else
 							rowOffset = 0
 						End If
-						If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(0) <> 0 Then rowOffset += 1
+						If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(0) <> 0 Then rowOffset += 1
 						If e = ApplicationHost.GetForms().DetailsForm.ListViewTwo.Items.Count - rowOffset Then
 							' In that row a green bar right after a red bar gets a gold star,
 							' marking each year where the value turns from negative to positive.

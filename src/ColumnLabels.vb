@@ -12,7 +12,7 @@ Module ColumnLabels
     ''' Loads the header, footer and export texts for the current StringTable.TableVersion.
     ''' </summary>
     Public Sub ApplySelection()
-        BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, False)
+        BoilerPlantReport.ShowPlantDetails(PlantAnalysis.SelectedPlantIndex, False)
         InstallationReportWriter._headerText = StringTable.TextTable123(StringTable.TableVersion)
         InstallationReportWriter.FooterText = StringTable.TextTable124(StringTable.TableVersion)
         ' This copies the footer text just set, so it must stay after that assignment. The

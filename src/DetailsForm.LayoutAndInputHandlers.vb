@@ -55,7 +55,7 @@ Partial Public Class DetailsForm
             If EighthTextBox.Text = Nothing Then
                 EighthTextBox.Text = StringTable2.GetText(643547201)
             End If
-            BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
+            BoilerPlantReport.CalculateFinancing(PlantAnalysis.SelectedPlantIndex)
         End If
     End Sub
 
@@ -72,7 +72,7 @@ Partial Public Class DetailsForm
             If SeventhTextBox.Text = Nothing Then
                 SeventhTextBox.Text = StringTable2.GetText(643547201)
             End If
-            BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
+            BoilerPlantReport.CalculateFinancing(PlantAnalysis.SelectedPlantIndex)
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Partial Public Class DetailsForm
             If TextBox03.Text = Nothing Then
                 TextBox03.Text = StringTable2.GetText(643547201)
             End If
-            BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
+            BoilerPlantReport.CalculateFinancing(PlantAnalysis.SelectedPlantIndex)
         End If
         If SecondTextBox.Text <> TextBox03.Text Then
             SecondTextBox.Text = TextBox03.Text
@@ -106,7 +106,7 @@ Partial Public Class DetailsForm
     ''' </summary>
     Private Sub OnEnabledCopyText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox05.TextChanged
         If TextBox05.Enabled Then
-            BoilerPlantReport.CalculateFinancing(PlantAnalysis._savedCount)
+            BoilerPlantReport.CalculateFinancing(PlantAnalysis.SelectedPlantIndex)
         End If
         If FourthTextBox.Text <> TextBox05.Text Then
             FourthTextBox.Text = TextBox05.Text
@@ -138,11 +138,11 @@ Partial Public Class DetailsForm
     ''' </summary>
     Private Sub OnApplyOptionsChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox01.CheckedChanged
         If SecondRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex,
                         FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
         If ThirdRadio.Checked Then
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount,
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex,
                         FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class DetailsForm
     ''' </summary>
     Private Sub OnAutoSaveCheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SortCheckBox.CheckedChanged
         FormDataStore.Parameters(0).SortEnabled = SortCheckBox.Checked
-        If Not BoilerPlantReport.CalculationDone Then BoilerPlantReport.PopulateCostList(PlantAnalysis._savedCount)
+        If Not BoilerPlantReport.CalculationDone Then BoilerPlantReport.PopulateCostList(PlantAnalysis.SelectedPlantIndex)
     End Sub
 
     ''' <summary>
@@ -349,7 +349,7 @@ Partial Public Class DetailsForm
             ' chart.
             ThirdCheck.Visible = False
             CheckBox01.Visible = True
-            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            Call ChartRenderer.BuildHeatingStackChart(Not My.Forms.Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
 
         End If
     End Sub

@@ -77,7 +77,7 @@ Partial Class DetailsForm
             CheckBox01.Visible = True
             ' The option boxes' Checked values are passed even while a box is hidden, so a hidden
             ' box still affects the chart with the state it last had.
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
     End Sub
 
@@ -94,7 +94,7 @@ Partial Class DetailsForm
             SecondCheck.Visible = False
             ThirdCheck.Visible = False
             CheckBox01.Visible = False
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
     End Sub
 
@@ -104,13 +104,13 @@ Partial Class DetailsForm
             ' The second argument is True for the second and third radio and False for the first.
             ' The last argument is True only for the third radio.
             If SecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If FirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If ThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
     End Sub
@@ -127,13 +127,13 @@ Partial Class DetailsForm
         Dim combo As System.Windows.Forms.ComboBox
         If FirstCombo.Items.Count > 0 And SecondCombo.Items.Count > 0 Then
             If SecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If FirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If ThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
         ' The month combo's index is the month number, because index 0 is the entry for no single
@@ -183,13 +183,13 @@ Partial Class DetailsForm
     Private Sub OnRunAllClick(sender As Object, e As System.EventArgs) Handles FirstCombo.SelectedIndexChanged
         If FirstCombo.Items.Count > 0 And SecondCombo.Items.Count > 0 Then
             If SecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If FirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If ThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
     End Sub
@@ -202,28 +202,28 @@ Partial Class DetailsForm
         If SecondRadio.Checked Then
             ' Inside this If, GetSecondRadio.Checked is always True, so this passes the same value
             ' as the other handlers.
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
         If ThirdRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
 
     Private Sub OnOptionTwoChecked(sender As Object, e As System.EventArgs) Handles SecondCheck.CheckedChanged
         If SecondRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
         If ThirdRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
 
     Private Sub OnOptionThreeChecked(sender As Object, e As System.EventArgs) Handles ThirdCheck.CheckedChanged
         If SecondRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, SecondRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
         End If
         If ThirdRadio.Checked Then
-            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis._savedCount, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+            ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, ThirdRadio.Checked, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
         End If
     End Sub
 

@@ -51,7 +51,7 @@ Module ExcelExport
                     saveDialog.InitialDirectory = InstallationReportWriter.LastExportDirectory
                 End If
 
-                saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643495083)
+                saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643495083)
                 If saveDialog.ShowDialog() = Windows.Forms.DialogResult.Cancel Then
                     ApplicationHost.GetForms().DetailsForm().ButtonOne().Enabled = True
                     ApplicationHost.GetForms().DetailsForm().SecondButton().Enabled = True
@@ -96,10 +96,10 @@ Module ExcelExport
             ' profiles, storage and two modules give a Maximum of 17 against at most 15
             ' increments.
             progress.Maximum = 5 + MLastgangimport._loadIndex + 2 + 1 + 1 + 2
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).UpperLimit > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).UpperLimit > 0 Then
                 progress.Maximum += 2
             End If
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule > 1 Then
                 progress.Maximum += 1
             End If
 
@@ -137,7 +137,7 @@ Module ExcelExport
             Application.DoEvents()
             System.Threading.Thread.Sleep(50)
 
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule > 1 Then
                 WriteListView(ApplicationHost.GetForms().DetailsForm().ItemsListView(), False)
                 CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dnx(FormTextLoader.StepCounter), 31))
                 bufferSheet.GetType().InvokeMember(StringTable2.chy(643495729), BindingFlags.InvokeMethod, Nothing, bufferSheet, New Object() {CType(CallByName(workbook, StringTable2.chy(643495765), CallType.Get, CallByName(CallByName(workbook, StringTable2.chy(643495765), CallType.Get), StringTable2.chy(643495752), CallType.Get)), Excel.Worksheet)}, Nothing, Nothing, New String() {StringTable2.chy(643495722)})
@@ -187,7 +187,7 @@ Module ExcelExport
 
             ReDim heatingValues.wertexcel(8760)
             For valueIndex = 1 To 8760
-                heatingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).waermeerzeugunggesamt(valueIndex, period)
+                heatingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).waermeerzeugunggesamt(valueIndex, period)
             Next
             WriteLoadProfile(heatingValues)
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.doc(FormTextLoader.StepCounter), 31))
@@ -198,7 +198,7 @@ Module ExcelExport
 
             ReDim coolingValues.wertexcel(8760)
             For valueIndex = 1 To 8760
-                coolingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaelteerzeugung(valueIndex, period)
+                coolingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).kaelteerzeugung(valueIndex, period)
             Next
             WriteLoadProfile(coolingValues)
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dod(FormTextLoader.StepCounter), 31))
@@ -210,7 +210,7 @@ Module ExcelExport
             ReDim heatingValues.wertexcel(8760)
             For valueIndex = 1 To 8760
                 ' Only surplus hours are exported; negative balances are written as zero.
-                heatingValues.wertexcel(valueIndex) = Math.Max(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermesaldogesamt(valueIndex, period), 0)
+                heatingValues.wertexcel(valueIndex) = Math.Max(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermesaldogesamt(valueIndex, period), 0)
             Next
             WriteLoadProfile(heatingValues)
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.doe(FormTextLoader.StepCounter), 31))
@@ -221,7 +221,7 @@ Module ExcelExport
 
             ReDim coolingValues.wertexcel(8760)
             For valueIndex = 1 To 8760
-                coolingValues.wertexcel(valueIndex) = Math.Max(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kaeltesaldo(valueIndex, period), 0)
+                coolingValues.wertexcel(valueIndex) = Math.Max(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kaeltesaldo(valueIndex, period), 0)
             Next
             WriteLoadProfile(coolingValues)
             CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dof(FormTextLoader.StepCounter), 31))
@@ -230,10 +230,10 @@ Module ExcelExport
             Application.DoEvents()
             System.Threading.Thread.Sleep(50)
 
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).UpperLimit > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).UpperLimit > 0 Then
                 ReDim heatingValues.wertexcel(8760)
                 For valueIndex = 1 To 8760
-                    heatingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).pufferaktivitaetheizung(0, valueIndex, period)
+                    heatingValues.wertexcel(valueIndex) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).pufferaktivitaetheizung(0, valueIndex, period)
                 Next
                 WriteLoadProfile(heatingValues)
                 CallByName(bufferSheet, StringTable2.chy(643495740), CallType.Let, Left(StringResources.dop(FormTextLoader.StepCounter), 31))
@@ -259,7 +259,7 @@ Module ExcelExport
                 End If
             Next
 
-            saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643495083)
+            saveDialog.FileName = Replace(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715)) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643495083)
 
             ' The checkbox is cleared before the list is refilled, so the exported table reflects
             ' the unchecked state.

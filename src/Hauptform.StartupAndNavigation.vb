@@ -166,11 +166,11 @@ Partial Public Class Hauptform
     Private Sub OpenSelectedItemDialog(sender As Object, e As System.Windows.Forms.MouseEventArgs) Handles SelectionListView.MouseDoubleClick
         ' The first column's text is the index into HeatPumps, and CInt fails if it is not an
         ' integer. Unlike OpenSelectedItemDialogIfAny, this handler has no selection check.
-        PlantAnalysis._savedCount = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
+        PlantAnalysis.SelectedPlantIndex = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
         ' The annual balance is simulated before the details are filled. The dialog then opens
         ' modally.
-        PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
-        BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
+        PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis.SelectedPlantIndex, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fuehrungsart)
+        BoilerPlantReport.ShowPlantDetails(PlantAnalysis.SelectedPlantIndex, True)
         ApplicationHost.GetForms().DetailsForm.ShowDialog()
     End Sub
 
@@ -335,9 +335,9 @@ Partial Public Class Hauptform
 
     Private Sub OpenSelectedItemDialogIfAny(sender As Object, e As System.EventArgs) Handles ConfirmButton.Click
         If SelectionListView.SelectedItems.Count > 0 Then
-            PlantAnalysis._savedCount = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
-            PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis._savedCount, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart)
-            BoilerPlantReport.ShowPlantDetails(PlantAnalysis._savedCount, True)
+            PlantAnalysis.SelectedPlantIndex = CInt(SelectionListView.SelectedItems(0).SubItems(0).Text)
+            PlantEnergyCalculator.SimulateAnnualBalance(PlantAnalysis.SelectedPlantIndex, Not ChkSimpleView.Checked, False, MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fuehrungsart)
+            BoilerPlantReport.ShowPlantDetails(PlantAnalysis.SelectedPlantIndex, True)
             ApplicationHost.GetForms().DetailsForm.ShowDialog()
         End If
     End Sub

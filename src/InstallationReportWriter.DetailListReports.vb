@@ -78,7 +78,7 @@ Partial Module InstallationReportWriter
         text_fusszeile.EndText()
 
         'Logotitel zur überschrift
-        doc.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, Font.BOLD, TitleColor)))
+        doc.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, Font.BOLD, TitleColor)))
         doc.Add(New Paragraph(StringTable2.chy(643529776)))
         doc.Add(New Paragraph(StringTable2.chy(643529776)))
 
@@ -300,7 +300,7 @@ Partial Module InstallationReportWriter
 
 
         'Logotitel zur überschrift
-        doc.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, Font.BOLD, TitleColor)))
+        doc.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, Font.BOLD, TitleColor)))
         doc.Add(New Paragraph(StringTable2.chy(643529776)))
         doc.Add(New Paragraph(StringTable2.chy(643529776)))
         doc.Add(New Paragraph(StringTable.TextTable217(StringTable.TableVersion).ToUpper, New Font(RegularFont, HeaderFontSize, Font.NORMAL, BaseColor.BLACK)))

@@ -72,13 +72,13 @@ Partial Module InstallationReportWriter
             cbf.Stroke()
             ' A module name shorter than 46 characters fits on one title line. Longer names are
             ' split and spread over two lines.
-            If Len(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name) < 46 Then
-                doc.Add(New Paragraph(StringTable2.GetText(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, Font.BOLD, TitleColor)))
+            If Len(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name) < 46 Then
+                doc.Add(New Paragraph(StringTable2.GetText(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, Font.BOLD, TitleColor)))
             Else
                 Dim sinhalt As String = String.Empty
                 Dim sinhalt2 As String = String.Empty
 
-                Dim lsb() As String = Split(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.GetText(643529776))
+                Dim lsb() As String = Split(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.GetText(643529776))
                 Dim exbr0 As Integer = UBound(lsb)
                 Dim exa As Integer
                 For exa = 0 To exbr0
@@ -657,8 +657,8 @@ Partial Module InstallationReportWriter
             headerdata(3, 1) = StringTable.TextTable017(StringTable.TableVersion)
             headerdata(4, 1) = StringTable.TextTable399(StringTable.TableVersion)
 
-            headerdata(3, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).betriebsstundenschnitt, StringTable2.GetText(643600784))
-            headerdata(4, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).gesamtjahresnutzungsgradgesamt, StringTable2.GetText(643499700))
+            headerdata(3, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).betriebsstundenschnitt, StringTable2.GetText(643600784))
+            headerdata(4, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).gesamtjahresnutzungsgradgesamt, StringTable2.GetText(643499700))
 
             ' rechte daten
             headerdata(2, 3) = StringTable.TextTable287(StringTable.TableVersion)
@@ -671,8 +671,8 @@ Partial Module InstallationReportWriter
 
                 headerdata(2, 2) = Format(Utilities2.StatusCode, StringTable2.GetText(643507402) & StringTable.TextTable038(StringTable.TableVersion))
 
-                headerdata(2, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).waermeerzeugunggesamt(0, 0) / Utilities2.StatusCode, StringTable2.GetText(643600771))
-                headerdata(3, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaelteerzeugung(0, 0) / Utilities2.StatusCode, StringTable2.GetText(643600771))
+                headerdata(2, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).waermeerzeugunggesamt(0, 0) / Utilities2.StatusCode, StringTable2.GetText(643600771))
+                headerdata(3, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).kaelteerzeugung(0, 0) / Utilities2.StatusCode, StringTable2.GetText(643600771))
                 headerdata(4, 4) = Format(((CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(20).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(20).erzeugung(0, 0)) / Utilities2.StatusCode) / 1000, StringTable2.GetText(643600495))
             Else
 
@@ -682,8 +682,8 @@ Partial Module InstallationReportWriter
 
                 ' These are per-year averages over the counted years. For example, a
                 ' waermeerzeugunggesamt of 500000 over 9 years shows about 55556.
-                headerdata(2, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).waermeerzeugunggesamt(0, 0) / (Utilities2.StatusCode - 1), StringTable2.GetText(643600771))
-                headerdata(3, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaelteerzeugung(0, 0) / (Utilities2.StatusCode - 1), StringTable2.GetText(643600771))
+                headerdata(2, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).waermeerzeugunggesamt(0, 0) / (Utilities2.StatusCode - 1), StringTable2.GetText(643600771))
+                headerdata(3, 4) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).kaelteerzeugung(0, 0) / (Utilities2.StatusCode - 1), StringTable2.GetText(643600771))
                 ' The difference between the previous and current et(20) values is averaged per
                 ' year and then divided by 1000. For example, (120000 - 20000) / 10 / 1000 = 10.
                 headerdata(4, 4) = Format(((CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(20).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(20).erzeugung(0, 0)) / (Utilities2.StatusCode - 1) / 1000), StringTable2.GetText(643600495))
@@ -794,8 +794,8 @@ Partial Module InstallationReportWriter
             ' Counting starts at index 1. zuschlag needs at least ScheduleLength + 1 entries in
             ' its first dimension. Only active surcharges with a non-zero first amount count.
             For i19 = 1 To CashflowLoader.ScheduleLength
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Enabled = True Then
-                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Amounts(0) <> 0 Then
+                If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlag(i19, 0).Enabled = True Then
+                    If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlag(i19, 0).Items(0).Amounts(0) <> 0 Then
                         q = q + 1
                     End If
                 End If
@@ -824,8 +824,8 @@ Partial Module InstallationReportWriter
                 q = 0
 
                 For i19 = 1 To CashflowLoader.ScheduleLength
-                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Enabled = True Then
-                        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Amounts(0) <> 0 Then
+                    If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlag(i19, 0).Enabled = True Then
+                        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlag(i19, 0).Items(0).Amounts(0) <> 0 Then
 
                             If q >= i20 - 1 Then
                                 i22 = 3
@@ -838,8 +838,8 @@ Partial Module InstallationReportWriter
                             ' entries 0, 1, 2 land in rows 2, 3, 4 on the left, and entries 3, 4
                             ' land in rows 2, 3 on the right. Whenever this branch runs, i20 - 1
                             ' is at least 1, so the Mod never divides by zero.
-                            headerdata((q Mod (i20 - 1)) + 2, i22) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Texts(StringTable.TableVersion)
-                            headerdata((q Mod (i20 - 1)) + 2, i22 + 1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlag(i19, 0).Items(0).Amounts(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                            headerdata((q Mod (i20 - 1)) + 2, i22) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlag(i19, 0).Items(0).Texts(StringTable.TableVersion)
+                            headerdata((q Mod (i20 - 1)) + 2, i22 + 1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlag(i19, 0).Items(0).Amounts(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                             q = q + 1
                         End If
@@ -952,12 +952,12 @@ Partial Module InstallationReportWriter
             anz1 = 1
 
             anzpdf = 12
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkreditsumme > 0 Then
                 anzpdf = 12
             Else
                 anzpdf = 11
             End If
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0) > 0 Then
 
                 anzpdf = anzpdf + 1
 
@@ -1011,9 +1011,9 @@ Partial Module InstallationReportWriter
             anzm1 = anzm1 + 1
             headerdata(anzm1, 1) = StringTable.TextTable053(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable405(StringTable.TableVersion)
 
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkreditsumme > 0 Then
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, 1) = StringTable.TextTable173(StringTable.TableVersion) & StringTable2.GetText(643511713) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetText(643600477) & FormDataStore.Parameters(0).LoanTermMonths & StringTable2.GetText(643529776) & StringTable.TextTable174(StringTable.TableVersion) & StringTable2.GetText(643600477) & Format(FormDataStore.Parameters(0).InterestRate, StringTable2.GetText(643506936)) & StringTable2.GetText(643498663)
+                headerdata(anzm1, 1) = StringTable.TextTable173(StringTable.TableVersion) & StringTable2.GetText(643511713) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkreditsumme, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) & StringTable2.GetText(643600477) & FormDataStore.Parameters(0).LoanTermMonths & StringTable2.GetText(643529776) & StringTable.TextTable174(StringTable.TableVersion) & StringTable2.GetText(643600477) & Format(FormDataStore.Parameters(0).InterestRate, StringTable2.GetText(643506936)) & StringTable2.GetText(643498663)
 
             End If
 
@@ -1021,7 +1021,7 @@ Partial Module InstallationReportWriter
             headerdata(anzm1, 1) = StringResources.MessageTable086(FormTextLoader.StepCounter) & StringTable.TextTable414(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable413(StringTable.TableVersion)
             anzm1 = anzm1 + 1
             headerdata(anzm1, 1) = StringResources.MessageTable086(FormTextLoader.StepCounter) & StringTable.TextTable189(StringTable.TableVersion)
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0) > 0 Then
                 anzm1 = anzm1 + 1
                 ' FeedInShare is shown multiplied by 100, so 0.08 appears as 8. FeedInYears is
                 ' shown less one.
@@ -1057,7 +1057,7 @@ Partial Module InstallationReportWriter
                 headerdata(anzm1, anz1) = String.Empty
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = String.Empty
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme > 0 Then
+                If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkreditsumme > 0 Then
                     anzm1 = anzm1 + 1
                     headerdata(anzm1, anz1) = String.Empty
                 End If
@@ -1065,7 +1065,7 @@ Partial Module InstallationReportWriter
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = String.Empty
 
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
+                If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0) > 0 Then
                     anzm1 = anzm1 + 1
                     headerdata(anzm1, anz1) = String.Empty
                 End If
@@ -1090,47 +1090,47 @@ Partial Module InstallationReportWriter
                 anzm1 = anzm1 + 1
                 headerdata(anzm1, anz1) = StringTable.TextTable134(StringTable.TableVersion) & StringTable2.GetText(643529776) & StringTable.TextTable008(StringTable.TableVersion)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).stromerzeuger_brennstoffkosten(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
                 ' This row repeats the previous system's kosten(11) + kosten(17), the same value
                 ' as in the withPreviousPlant column.
                 headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummeinstandgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummegeneralgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkreditsumme > 0 Then
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummegeneralgesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkreditsumme > 0 Then
                     anzm1 = anzm1 + 1
-                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 End If
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).kaeltegutschrift, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).kaeltegutschrift, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlaggesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlaggesamt, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
+                If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0) > 0 Then
                     anzm1 = anzm1 + 1
-                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                    headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 End If
 
                 anzm1 = anzm1 + 1
                 ' The total adds fkosten(0) and subtracts feinnahmen(0). The per-month row and the
                 ' difference row below repeat the same expression, so all three must be changed
                 ' together.
-                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format((MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0)) / erstes_geschaeftsjahr, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format((MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostengesamt + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkosten(0) - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).feinnahmen(0)) / erstes_geschaeftsjahr, StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 anzm1 = anzm1 + 1
-                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+                headerdata(anzm1, anz1) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostengesamt - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkosten(0) + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).feinnahmen(0), StringTable2.GetText(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
                 ' A difference of exactly zero counts as not positive, so that column's bottom
                 ' rows are shown in red.
-                If (CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt - MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fkosten(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).feinnahmen(0)) > 0 Then
+                If (CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0) - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostengesamt - MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fkosten(0) + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).feinnahmen(0)) > 0 Then
                     optx(anz1) = True
                 Else
 
@@ -1283,7 +1283,7 @@ Partial Module InstallationReportWriter
             ' Exit For limits this to one extra entry however many years have a non-zero value.
             ' nanf therefore ends as 0, 1, 2 or 3.
             For i13 = 1 To Utilities2.StatusCode
-                If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(i13) <> 0 Then
+                If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(i13) <> 0 Then
                     nanf = nanf + 1
                     Exit For
                 End If

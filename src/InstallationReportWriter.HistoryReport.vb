@@ -82,8 +82,8 @@ Partial Module InstallationReportWriter
         cbf.NewlineShowText(FooterRightText)
         cbf.EndText()
         ' The title uses the name of element 0 of einzelmodule for the entry at
-        ' PlantAnalysis._savedCount. The same title is repeated on each continuation page.
-        dokument.Add(New Paragraph("Übersicht " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor))) '(Text,schrift,schriftgrösse fett=1,farbe
+        ' PlantAnalysis.SelectedPlantIndex. The same title is repeated on each continuation page.
+        dokument.Add(New Paragraph("Übersicht " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor))) '(Text,schrift,schriftgrösse fett=1,farbe
         dokument.Add(New Paragraph(" "))
         dokument.Add(New Paragraph(" "))
         Dim k1 As Integer
@@ -244,7 +244,7 @@ Partial Module InstallationReportWriter
             cbf.EndText()
 
             '#################################################################################################
-            dokument.Add(New Paragraph("Übersicht " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor))) '(Text,schrift,schriftgrösse fett=1,farbe
+            dokument.Add(New Paragraph("Übersicht " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor))) '(Text,schrift,schriftgrösse fett=1,farbe
             dokument.Add(New Paragraph(" "))
             dokument.Add(New Paragraph(" "))
 
@@ -390,7 +390,7 @@ Partial Module InstallationReportWriter
             cbf.NewlineShowText(FooterRightText)
             cbf.EndText()
             '#################################################################################################
-            dokument.Add(New Paragraph("Übersicht " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor))) '(Text,schrift,schriftgrösse fett=1,farbe
+            dokument.Add(New Paragraph("Übersicht " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor))) '(Text,schrift,schriftgrösse fett=1,farbe
             dokument.Add(New Paragraph(" "))
             dokument.Add(New Paragraph(" "))
             dokument.Add(New Paragraph((StringTable.TextTable219(StringTable.TableVersion) & " " & StringTable.TextTable121(StringTable.TableVersion) & " " & SectionNumber & " " & N & " FORTSETZUNG2").ToUpper, New iTextSharp.text.Font(RegularFont, HeaderFontSize, 0, iTextSharp.text.BaseColor.BLACK)))

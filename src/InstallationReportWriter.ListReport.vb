@@ -101,14 +101,14 @@ Partial Module InstallationReportWriter
 
         ' Names under 46 characters go on one title line. Longer names are split at spaces into
         ' two lines.
-        If Len(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name) < 46 Then
-            document.Add(New iTextSharp.text.Paragraph("W  €  " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, iTextSharp.text.Font.BOLD, TitleColor)))
+        If Len(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name) < 46 Then
+            document.Add(New iTextSharp.text.Paragraph("W  €  " & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, iTextSharp.text.Font.BOLD, TitleColor)))
         Else
 
             'obere Deklaration (Stammdaten) zweizeilig
             Dim firstLine As String = String.Empty
             Dim secondLine As String = String.Empty
-            Dim words() As String = Split(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, " ")
+            Dim words() As String = Split(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, " ")
             Dim lastIndex As Integer = UBound(words)
 
             For index = 0 To lastIndex

@@ -68,7 +68,7 @@ Partial Module InstallationReportWriter
         cb5.SetTextMatrix(FooterRightX, FooterRightY)
         cb5.NewlineShowText(FooterRightText)
         cb5.EndText()
-        pdfDocument.Add(New Paragraph(vbCrLf + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        pdfDocument.Add(New Paragraph(vbCrLf + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         pdfDocument.Add(New Paragraph(vbCrLf))
         pdfDocument.Add(New Paragraph(vbCrLf))
         Dim uberschrift_c As String
@@ -218,7 +218,7 @@ Partial Module InstallationReportWriter
             cb5.NewlineShowText(FooterRightText)
             cb5.EndText()
 
-            pdfDocument.Add(New Paragraph(vbCrLf + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+            pdfDocument.Add(New Paragraph(vbCrLf + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
             pdfDocument.Add(New Paragraph(vbCrLf))
             pdfDocument.Add(New Paragraph(vbCrLf))
 
@@ -346,7 +346,7 @@ Partial Module InstallationReportWriter
             cb5.NewlineShowText(FooterRightText)
             cb5.EndText()
 
-            pdfDocument.Add(New Paragraph(vbCrLf + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+            pdfDocument.Add(New Paragraph(vbCrLf + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
             pdfDocument.Add(New Paragraph(vbCrLf))
             pdfDocument.Add(New Paragraph(vbCrLf))
             pdfDocument.Add(New Paragraph((StringTable.TextTable216(StringTable.TableVersion) + vbCrLf + StringTable.TextTable121(StringTable.TableVersion) + vbCrLf + CStr(SectionNumber) + vbCrLf + uberschrift_c + StringTable2.chy(643600651)).ToUpper, New Font(RegularFont, HeaderFontSize, 0, BaseColor.BLACK)))

@@ -95,7 +95,7 @@ Partial Module InstallationReportWriter
         End With
 
         ' Überschriften
-        document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor)))
 
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776), New iTextSharp.text.Font(iTextSharp.text.Font.TIMES_ROMAN, 26.0F, iTextSharp.text.Font.NORMAL, iTextSharp.text.BaseColor.BLACK)))
 
@@ -366,14 +366,14 @@ Partial Module InstallationReportWriter
         End With
 
         ' Überschriften
-        document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New iTextSharp.text.Font(BoldFont, TitleFontSize, 1, TitleColor)))
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776)))
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776)))
         document.Add(New iTextSharp.text.Paragraph(StringTable.TextTable218(StringTable.TableVersion).ToUpper, New iTextSharp.text.Font(RegularFont, HeaderFontSize, 0, iTextSharp.text.BaseColor.BLACK)))
         document.Add(New iTextSharp.text.Paragraph(StringTable2.GetString(643529776)))
 
         ' Diagramm erstellen
-        ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms.Hauptform.ChkSimpleView.Checked, primaryView, selection, 0, 0, PlantAnalysis._savedCount, ApplicationHost.GetForms.DetailsForm.FirstCheck.Checked, ApplicationHost.GetForms.DetailsForm.SecondCheck.Checked, ApplicationHost.GetForms.DetailsForm.ThirdCheck.Checked, ApplicationHost.GetForms.DetailsForm.CheckBox01.Checked, ApplicationHost.GetForms.ChartForm.GetChart, False)
+        ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms.Hauptform.ChkSimpleView.Checked, primaryView, selection, 0, 0, PlantAnalysis.SelectedPlantIndex, ApplicationHost.GetForms.DetailsForm.FirstCheck.Checked, ApplicationHost.GetForms.DetailsForm.SecondCheck.Checked, ApplicationHost.GetForms.DetailsForm.ThirdCheck.Checked, ApplicationHost.GetForms.DetailsForm.CheckBox01.Checked, ApplicationHost.GetForms.ChartForm.GetChart, False)
 
         ' The note paragraph is added before the chart image, so it appears above the chart.
         Select Case primaryView

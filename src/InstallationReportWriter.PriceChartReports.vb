@@ -81,7 +81,7 @@ Partial Friend Module InstallationReportWriter
         End With
         ' Font style 1 is bold. The name comes only from einzelmodule(0), so the selected
         ' installation needs at least one entry or this index throws.
-        document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
         ' Indexes are 1-based. CByte(chartIndex) throws an OverflowException once the list holds
@@ -184,7 +184,7 @@ Partial Friend Module InstallationReportWriter
                     .NewlineShowText(FooterRightText)
                     .EndText()
                 End With
-                document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+                document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
                 document.Add(New Paragraph(StringTable2.chy(643529776)))
                 document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
             End If
@@ -261,7 +261,7 @@ Partial Friend Module InstallationReportWriter
             .NewlineShowText(FooterRightText)
             .EndText()
         End With
-        document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+        document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
         ' The loop bound and the chart source both come from this second list, and it is passed to
@@ -343,7 +343,7 @@ Partial Friend Module InstallationReportWriter
                     .NewlineShowText(FooterRightText)
                     .EndText()
                 End With
-                document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+                document.Add(New Paragraph(StringTable2.chy(643600748) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
                 document.Add(New Paragraph(StringTable2.chy(643529776)))
                 document.Add(New Paragraph(StringTable2.chy(643529776), New Font(Font.TIMES_ROMAN, 26, 0, BaseColor.BLACK)))
             End If
@@ -394,7 +394,7 @@ Partial Friend Module InstallationReportWriter
         lowerLine.Stroke()
         ' Only einzelmodule(0) is read, here and in the rows below. The installation must have at
         ' least one entry.
-        document.Add(New Paragraph(StringTable2.chy(643600859) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(RegularFont, 30, 1, BaseColor.LightGray)))
+        document.Add(New Paragraph(StringTable2.chy(643600859) & WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(RegularFont, 30, 1, BaseColor.LightGray)))
         document.Add(New Paragraph(StringTable2.chy(643529776)))
         document.Add(New Paragraph(StringResources.MessageTable078(FormTextLoader.StepCounter), New Font(RegularFont, 16, 0, BaseColor.BLACK)))
         ' The array bounds are 0 to 17 and 0 to 1. Row 0 and column 0 are never read, because the
@@ -403,7 +403,7 @@ Partial Friend Module InstallationReportWriter
         cells(1, 1) = StringResources.MessageTable079(FormTextLoader.StepCounter)
         cells(2, 1) = (StringTable2.chy(643529776))
         cells(3, 1) = (StringTable2.chy(643529776))
-        With WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount)
+        With WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex)
             cells(4, 1) = (String.Empty)
             cells(5, 1) = (StringTable.TextTable092(StringTable.TableVersion) & StringTable2.chy(643507085) & .einzelmodule(0).hersteller.name)
             cells(6, 1) = (StringTable2.chy(643529776))

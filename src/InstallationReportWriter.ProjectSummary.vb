@@ -166,12 +166,12 @@ Partial Module InstallationReportWriter
                                 Dim m As Integer
 
                                 ReDim matrix(innerRows, innerColumns)
-                                ' The heat pump shown is the entry at PlantAnalysis._savedCount,
+                                ' The heat pump shown is the entry at PlantAnalysis.SelectedPlantIndex,
                                 ' and only its first module einzelmodule(0) is read. That index
                                 ' must be within HeatPumps, and the entry must have at least one
                                 ' module.
                                 Dim array2() As WindowsApplication1.MWP_Anlagen.wptyp = WindowsApplication1.MWP_Anlagen.HeatPumps
-                                Dim mdk As Integer = PlantAnalysis._savedCount
+                                Dim mdk As Integer = PlantAnalysis.SelectedPlantIndex
                                 matrix(1, 1) = StringTable.TextTable008(StringTable.TableVersion).ToUpper
                                 matrix(2, 1) = StringTable2.chy(643529776)
                                 matrix(3, 1) = StringTable.TextTable177(StringTable.TableVersion) + StringTable2.chy(643507085) + array2(mdk).einzelmodule(0).name
@@ -272,7 +272,7 @@ Partial Module InstallationReportWriter
 
                                 ReDim matrix(innerRows, innerColumns)
                                 Dim array2() As WindowsApplication1.MWP_Anlagen.wptyp = WindowsApplication1.MWP_Anlagen.HeatPumps
-                                Dim mdk As Integer = PlantAnalysis._savedCount
+                                Dim mdk As Integer = PlantAnalysis.SelectedPlantIndex
                                 matrix(1, 1) = StringTable.TextTable204(StringTable.TableVersion).ToUpper
                                 matrix(2, 1) = StringTable2.chy(643529776)
                                 matrix(3, 1) = ProjectForm.Data.Owner
@@ -401,15 +401,15 @@ Partial Module InstallationReportWriter
         cb3.SetTextMatrix(BottomRightX, BottomRightY)
         cb3.NewlineShowText(FooterRightText)
         cb3.EndText()
-        Dim Len_beg As Integer = Len(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name)
+        Dim Len_beg As Integer = Len(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name)
         ' Names shorter than 46 characters fit on one title line. Longer ones are split into words
         ' on the chy(643529776) separator and spread over two lines.
         If Len_beg < 46 Then
-            doc.Add(New iTextSharp.text.Paragraph(StringTable2.chy(643600748) + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+            doc.Add(New iTextSharp.text.Paragraph(StringTable2.chy(643600748) + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         Else
             Dim name_1 As String = ""
             Dim name_2 As String = ""
-            Dim arrquantit() As String = Split(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643529776), , CompareMethod.Binary)
+            Dim arrquantit() As String = Split(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643529776), , CompareMethod.Binary)
             Dim delta As Integer = UBound(arrquantit, 1)
             For tt As Integer = 0 To delta Step 1
                 ' Each word is tested on its own: it joins the first line if the first line so far

@@ -91,13 +91,13 @@ Partial Module InstallationReportWriter
 
         ' Names under 46 characters fit on one title line. Longer names are split into parts and
         ' spread over two lines.
-        Dim mystringlen1 As Integer = Len(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name)
+        Dim mystringlen1 As Integer = Len(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name)
         If mystringlen1 < 46 Then
-            doc.Add(New Paragraph(StringTable2.chy(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
+            doc.Add(New Paragraph(StringTable2.chy(643600748) & MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name.ToUpper, New Font(BoldFont, TitleFontSize, 1, TitleColor)))
         Else
             Dim string1 As String = String.Empty
             Dim string2 As String = String.Empty
-            Dim mystring11() As String = Split(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643529776))
+            Dim mystring11() As String = Split(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643529776))
             Dim w As Integer = UBound(mystring11)
             For i As Integer = 0 To w
                 ' Each part is tested on its own, so a short part after an overflowing one still
@@ -139,19 +139,19 @@ Partial Module InstallationReportWriter
         ' column 0 stay unused because the loops start at 1.
         Dim fg1(n1, n2) As String
         fg1(1, 1) = StringTable.TextTable130(StringTable.TableVersion) : fg1(1, 2) = StringTable2.chy(643529776) : fg1(1, 3) = StringTable2.chy(643529776)
-        fg1(2, 1) = StringTable.TextTable092(StringTable.TableVersion) : fg1(2, 2) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).hersteller.name : fg1(2, 3) = StringTable2.chy(643529776)
-        fg1(3, 1) = StringTable.TextTable064(StringTable.TableVersion) : fg1(3, 2) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name : fg1(3, 3) = StringTable2.chy(643529776)
-        fg1(4, 1) = StringTable.TextTable065(StringTable.TableVersion) : fg1(4, 2) = PriceTable.Records(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).art).Names(StringTable.TableVersion) : fg1(4, 3) = StringTable2.chy(643529776)
-        fg1(5, 1) = StringResources.MessageTable076(FormTextLoader.StepCounter) & StringTable.TextTable131(StringTable.TableVersion) : fg1(5, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).coleistung, StringTable2.chy(643535509)) & StringTable2.chy(643507841) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).eer, StringTable2.chy(643512411)) : fg1(5, 3) = StringTable2.chy(643529776)
-        fg1(6, 1) = StringResources.MessageTable077(FormTextLoader.StepCounter) & StringTable.TextTable131(StringTable.TableVersion) : fg1(6, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung, StringTable2.chy(643535509)) & StringTable2.chy(643507841) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).cop, StringTable2.chy(643512411)) : fg1(6, 3) = StringTable2.chy(643529776)
+        fg1(2, 1) = StringTable.TextTable092(StringTable.TableVersion) : fg1(2, 2) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).hersteller.name : fg1(2, 3) = StringTable2.chy(643529776)
+        fg1(3, 1) = StringTable.TextTable064(StringTable.TableVersion) : fg1(3, 2) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name : fg1(3, 3) = StringTable2.chy(643529776)
+        fg1(4, 1) = StringTable.TextTable065(StringTable.TableVersion) : fg1(4, 2) = PriceTable.Records(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).art).Names(StringTable.TableVersion) : fg1(4, 3) = StringTable2.chy(643529776)
+        fg1(5, 1) = StringResources.MessageTable076(FormTextLoader.StepCounter) & StringTable.TextTable131(StringTable.TableVersion) : fg1(5, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).coleistung, StringTable2.chy(643535509)) & StringTable2.chy(643507841) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).eer, StringTable2.chy(643512411)) : fg1(5, 3) = StringTable2.chy(643529776)
+        fg1(6, 1) = StringResources.MessageTable077(FormTextLoader.StepCounter) & StringTable.TextTable131(StringTable.TableVersion) : fg1(6, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung, StringTable2.chy(643535509)) & StringTable2.chy(643507841) & Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).cop, StringTable2.chy(643512411)) : fg1(6, 3) = StringTable2.chy(643529776)
         ' A negative saving selects a different label. The value itself is printed with its sign
         ' under the same format.
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis < 0 Then
+        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).ersparnis < 0 Then
             fg1(7, 1) = StringTable.TextTable132(StringTable.TableVersion)
         Else
             fg1(7, 1) = StringTable.TextTable133(StringTable.TableVersion)
         End If
-        fg1(7, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) : fg1(7, 3) = StringTable2.chy(643529776)
+        fg1(7, 2) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).ersparnis, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name) : fg1(7, 3) = StringTable2.chy(643529776)
         '--------------
         ' Tabelle erzeugen
         '--------------
@@ -203,7 +203,7 @@ Partial Module InstallationReportWriter
         ' This condition both sizes the table and, further down, fills the extra row, so both
         ' checks must stay identical. Otherwise the last row stays empty or the index runs past
         ' n1.
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
+        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0) > 0 Then
             n1 += 1
         End If
         n2 = 3
@@ -217,44 +217,44 @@ Partial Module InstallationReportWriter
         table2(2, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
         ' The investment shown is the unit's investment, plus the storage tank's esp value, plus
         ' the RunTimeSeconds parameter of the first form data set.
-        table2(2, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(2, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest(0) + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(3, 1) = StringTable.TextTable049(StringTable.TableVersion)
         table2(3, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_aktiv = True Then
+        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).stromerzeuger_aktiv = True Then
             table2(3, 1) = StringTable.TextTable136(StringTable.TableVersion) & StringTable2.chy(643507841) & StringTable.TextTable371(StringTable.TableVersion)
         Else
             table2(3, 1) = StringTable.TextTable136(StringTable.TableVersion)
         End If
 
-        table2(3, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).stromerzeuger_brennstoffkosten(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(3, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummestromfremdgesamt + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).stromerzeuger_brennstoffkosten(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(4, 1) = StringTable.TextTable001(StringTable.TableVersion)
         table2(4, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(11, 0, 0) + CALDEFEN_Anlagen.PreviousPortfolio.kosten(17, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
         table2(4, 3) = String.Empty
 
         table2(5, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(13, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
-        table2(5, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummekaeltegesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(5, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummekaeltegesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(6, 1) = ApplicationHost.GetForms().DetailsForm.LabelSeven.Text
         table2(6, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
-        table2(6, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(6, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummeinstandgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(7, 1) = ApplicationHost.GetForms().DetailsForm.LabelSix.Text
         table2(7, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
-        table2(7, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummegeneralgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(7, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummegeneralgesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         table2(8, 1) = StringTable2.chy(643507409) & StringTable.TextTable137(StringTable.TableVersion)
         table2(8, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
-        table2(8, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zuschlaggesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(8, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zuschlaggesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
 
         ' gfds is the next free row. Without feed-in income the total lands in row 9. With it, row
         ' 9 holds the income and the total moves to row 10, which matches n1.
         Dim gfds As Integer = 9
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0) > 0 Then
+        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0) > 0 Then
             table2(gfds, 1) = StringTable2.chy(643507409) & StringTable.TextTable193(StringTable.TableVersion) & StringTable2.chy(643529776) & StringTable.TextTable345(StringTable.TableVersion)
             table2(gfds, 2) = StringTable2.chy(643507402) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
-            table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einnahmenwaermeeinspeisung(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+            table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einnahmenwaermeeinspeisung(0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
             gfds = gfds + 1
         End If
 
@@ -262,7 +262,7 @@ Partial Module InstallationReportWriter
         ' and the heat pump's in column 3.
         table2(gfds, 1) = StringTable.TextTable138(StringTable.TableVersion)
         table2(gfds, 2) = Format(CALDEFEN_Anlagen.PreviousPortfolio.kosten(0, 0, 0), StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
-        table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostengesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
+        table2(gfds, 3) = Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostengesamt, StringTable2.chy(643506724) & CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name)
         Dim table3 As PdfPTable = New PdfPTable(n2)
         table3.WidthPercentage = 100
         For r1 As Integer = 1 To n1

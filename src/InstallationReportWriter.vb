@@ -147,7 +147,7 @@ Partial Module InstallationReportWriter
             Dim modulePages As Integer = 1
             ' A second page is added when there is more than one module, matching the extra page
             ' written in ExportReport.
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule > 1 Then
                 modulePages += 1
             End If
             count += modulePages
@@ -179,7 +179,7 @@ Partial Module InstallationReportWriter
             Else
                 pages = 3
             End If
-            If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
+            If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule > 1 Then
                 pages = pages * 2
             End If
             count += pages
@@ -293,12 +293,12 @@ Partial Module InstallationReportWriter
             Case 0
                 ' Count -1 replaces every occurrence, and Binary compares case-sensitively. The
                 ' name always comes from the first single module.
-                dialog.FileName = StringResources.MessageTable069(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643604131)
+                dialog.FileName = StringResources.MessageTable069(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643604131)
             Case 1
-                dialog.FileName = StringResources.MessageTable070(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643604131)
+                dialog.FileName = StringResources.MessageTable070(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643498142) & ProjectForm.Data.Name & StringTable2.chy(643604131)
             Case 2
                 ' This file name leaves out the project part used by types 0 and 1.
-                dialog.FileName = StringResources.MessageTable071(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643604131)
+                dialog.FileName = StringResources.MessageTable071(StringTable.TableVersion) & Replace(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).name, StringTable2.chy(643507116), StringTable2.chy(643501715), 1, -1, CompareMethod.Binary) & StringTable2.chy(643604131)
         End Select
         If dialog.ShowDialog = DialogResult.Cancel Then
             ApplicationHost.GetForms.DetailsForm.ButtonOne.Enabled = True
@@ -324,12 +324,12 @@ Partial Module InstallationReportWriter
             GoTo 10
         End If
         ' The field is Boolean, so exactly one branch sets passCount.
-        If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zeitversatz_vorhanden = False Then
+        If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zeitversatz_vorhanden = False Then
             passCount = 2
-        ElseIf MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zeitversatz_vorhanden = True Then
+        ElseIf MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zeitversatz_vorhanden = True Then
             ' One extra pass per module beyond the first. For example 3 modules give 2 + 3 - 1 = 4
             ' passes, and a single module gives 2, the same as without offset.
-            passCount = 2 + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule - 1
+            passCount = 2 + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule - 1
         End If
         Dim bar As ProgressBar = ApplicationHost.GetForms.DetailsForm.ProgressBar
         bar.Visible = True
@@ -384,7 +384,7 @@ Partial Module InstallationReportWriter
                     WritePdfReport(ApplicationHost.GetForms.DetailsForm.ListViewFive, StringTable.TextTable215(StringTable.TableVersion), 20)
                     CurrentPage = CurrentPage + 1
                     'Die Anzahl der Einzelmodule wird mir ins PDF geschrieben, wenn mehr als eins vorhanden ist
-                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
+                    If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule > 1 Then
                         WritePdfReport(ApplicationHost.GetForms.DetailsForm.DetailsListView, StringTable.TextTable215(StringTable.TableVersion) & StringTable2.chy(643501715) & StringTable.TextTable128(StringTable.TableVersion), 25)
                         CurrentPage = CurrentPage + 1
                     End If
@@ -411,7 +411,7 @@ Partial Module InstallationReportWriter
                     ExportListViewToPdf(ApplicationHost.GetForms.DetailsForm.ListViewThree, ApplicationHost.GetForms.DetailsForm.TabPageFour.Text, 25)
                     CurrentPage = CurrentPage + 1
                     'Die Anzahl der Einzelmodule wird mir ins PDF geschrieben, wenn mehr als eins vorhanden ist
-                    If MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule > 1 Then
+                    If MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule > 1 Then
                         ExportListViewToPdf(ApplicationHost.GetForms.DetailsForm.ItemsListView, ApplicationHost.GetForms.DetailsForm.TabPageFour.Text & StringTable2.chy(643529776) & StringTable.TextTable128(StringTable.TableVersion), 25)
                         CurrentPage = CurrentPage + 1
                     End If

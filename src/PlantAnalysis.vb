@@ -2,7 +2,7 @@ Imports System.Data.SQLite
 
 Module PlantAnalysis
     Public _sorter As ListViewItemSorter
-    Public _savedCount As Integer
+    Public SelectedPlantIndex As Integer
     ''' <summary>
     ''' True while RunCalculation runs its simulation loop.
     ''' </summary>

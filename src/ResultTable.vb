@@ -678,14 +678,14 @@ Module ResultTable
 
 
             ' This and all following plant rows read the single heat pump at
-            ' PlantAnalysis._savedCount.
-            If WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).zeitversatz_vorhanden = True Then
+            ' PlantAnalysis.SelectedPlantIndex.
+            If WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).zeitversatz_vorhanden = True Then
 
 
-                If WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule = 1 Then
+                If WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule = 1 Then
                     .UpperLimit = 10
                 Else
-                    .UpperLimit = 10 + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).anzahleinzelmodule - 1
+                    .UpperLimit = 10 + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).anzahleinzelmodule - 1
                 End If
             Else
                 .UpperLimit = 10
@@ -807,7 +807,7 @@ Module ResultTable
 
             ' A project number of -1 means none. Any other value, including 0, counts as present
             ' and passes.
-            projectNumber = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).projektnummer
+            projectNumber = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).projektnummer
 
             If projectNumber <> -1 Then
                 .Value = 1
@@ -839,13 +839,13 @@ Module ResultTable
             .Label = StringResources.LabelControlMode(FormTextLoader.StepCounter)
             .Detail = String.Empty
 
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fuehrungsart
             .LowerLimit = 1
             .UpperLimit = 2
 
             ' ValueText indexes ControlInfos by the raw fuehrungsart value. That value must be a
             ' valid index there, even when it lies outside the accepted 1 to 2.
-            .ValueText = ControlDefaults.ControlInfos(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fuehrungsart).Labels(FormTextLoader.StepCounter)
+            .ValueText = ControlDefaults.ControlInfos(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fuehrungsart).Labels(FormTextLoader.StepCounter)
             .LowerText = StringResources.TextControlModeAllowed(FormTextLoader.StepCounter)
             .UpperText = StringResources.TextControlModeAllowed(FormTextLoader.StepCounter)
 
@@ -869,16 +869,16 @@ Module ResultTable
             ' the first module. The value and limit texts show Volume and ScaleFlowValue results
             ' instead, so the displayed numbers are not the ones compared. Example: thleistung 100
             ' requires a Capacity of 100 to 500.
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Diameter
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).Diameter
 
-            .UpperLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung * 5
+            .UpperLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung * 5
 
-            .ValueText = Format((WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume), StringTable2.GetString(643530951))
+            .ValueText = Format((WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).Volume), StringTable2.GetString(643530951))
 
-            .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung
+            .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung
 
-            .LowerText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).ReserveCapacity)), StringTable2.GetString(643530951))
-            .UpperText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung * 5, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).ReserveCapacity)), StringTable2.GetString(643530951))
+            .LowerText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).ReserveCapacity)), StringTable2.GetString(643530951))
+            .UpperText = Format((HeatStorageService.ScaleFlowValue(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung * 5, True, WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).ReserveCapacity)), StringTable2.GetString(643530951))
 
             If .Value >= .LowerLimit And .Value <= .UpperLimit Then
                 .IsInRange = True
@@ -896,7 +896,7 @@ Module ResultTable
 
             .Detail = StringTable2.GetString(643485599)
 
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).betriebsstundenschnitt2
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).betriebsstundenschnitt2
 
             .LowerLimit = 1000
             .UpperLimit = 8000
@@ -922,7 +922,7 @@ Module ResultTable
 
             ' Total switch-ons are spread over the observation years. Example: 5000 switch-ons
             ' over 10 years give 500 per year, within 0 to 1095.
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).einschaltvorgaenge(0) / FormDataStore.Parameters(0).ObservationYears
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).einschaltvorgaenge(0) / FormDataStore.Parameters(0).ObservationYears
             .LowerLimit = 0
             .UpperLimit = 1095
             .ValueText = Format((.Value), StringTable2.GetString(643530951))
@@ -946,7 +946,7 @@ Module ResultTable
 
             ' Heat coverage is stored as a fraction. Example: 0.8 becomes 80 and passes the 50 to
             ' 100 check.
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).deckungsanteilwaerme(0) * 100
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).deckungsanteilwaerme(0) * 100
             .LowerLimit = 50
             .UpperLimit = 100
             .ValueText = Format((.Value), StringTable2.GetString(643485585))
@@ -968,10 +968,10 @@ Module ResultTable
             .Label = StringResources.LabelSavings(FormTextLoader.StepCounter)
             .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).ersparnis
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).ersparnis
             ' The lower limit is 5 % of the investment, scaled by the exchange rate. Example: an
             ' investment of 200000 at rate 1 requires savings of at least 10000.
-            .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0) * 0.05 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
+            .LowerLimit = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest(0) * 0.05 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
             .UpperLimit = 100000000 * CatalogLoader.Entries(CatalogLoader.SelectedIndex).Price
 
             .ValueText = Format((.Value), StringTable2.GetString(643530951))
@@ -993,12 +993,12 @@ Module ResultTable
             .Label = StringResources.LabelInvestment(FormTextLoader.StepCounter)
             .Detail = CatalogLoader.Entries(CatalogLoader.SelectedIndex).Name
 
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(0)
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest(0)
             ' Investment is accepted between half and double the cost CalculateInvestCost gives
             ' for the first module's thermal output. Example: a reference of 100000 accepts 50000
             ' to 200000.
-            .LowerLimit = PlantAnalysis.CalculateInvestCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung) * 0.5
-            .UpperLimit = PlantAnalysis.CalculateInvestCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung) * 2
+            .LowerLimit = PlantAnalysis.CalculateInvestCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung) * 0.5
+            .UpperLimit = PlantAnalysis.CalculateInvestCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung) * 2
 
             .ValueText = Format((.Value), StringTable2.GetString(643530951))
             .LowerText = Format((.LowerLimit), StringTable2.GetString(643530951))
@@ -1022,10 +1022,10 @@ Module ResultTable
             ' This is maintenance cost per operating hour: the total maintenance cost divided by
             ' the first module's operating hours. It is accepted between half and double the value
             ' CalculateMaintenanceCost gives for the same thermal output.
-            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kostensummeinstandgesamt / WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).betriebsstunden2(0)
+            .Value = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kostensummeinstandgesamt / WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).betriebsstunden2(0)
 
-            .LowerLimit = PlantAnalysis.CalculateMaintenanceCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung) * 0.5
-            .UpperLimit = PlantAnalysis.CalculateMaintenanceCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).einzelmodule(0).thleistung) * 2
+            .LowerLimit = PlantAnalysis.CalculateMaintenanceCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung) * 0.5
+            .UpperLimit = PlantAnalysis.CalculateMaintenanceCost(WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).einzelmodule(0).thleistung) * 2
 
             .ValueText = Format((.Value), StringTable2.GetString(643488123))
             .LowerText = Format((.LowerLimit), StringTable2.GetString(643488123))
@@ -1049,7 +1049,7 @@ Module ResultTable
 
             ' Only an exact sum of zero passes. Any nonzero uncovered heating or hot-water amount
             ' flags the row.
-            uncoveredSum = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).summeheizungungedeckt(0) + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).summewwungedeckt(0)
+            uncoveredSum = WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).summeheizungungedeckt(0) + WindowsApplication1.MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).summewwungedeckt(0)
 
             If uncoveredSum = 0 Then
                 .Value = 1

@@ -10,7 +10,7 @@ Partial Module BoilerPlantReport
         Dim interner_zinsfuss_neu As Double
         Dim ks As Double
 
-        ReDim MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+        ReDim MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(Utilities2.StatusCode)
 
 
         ' Rate i is the IRR over years 0 through i.
@@ -19,20 +19,20 @@ Partial Module BoilerPlantReport
             ReDim fcashf_pzi_pzi(i)
 
             ' Year 0 is the overall investment as an outflow.
-            fcashf_pzi_pzi(0) = CDbl(Format(-MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest_overall, formatString))
+            fcashf_pzi_pzi(0) = CDbl(Format(-MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest_overall, formatString))
 
 
             For k As Integer = 1 To i Step 1
 
                 If k = 1 Then
-                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds
+                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest(k) + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).waermespeicher(0).Volume + FormDataStore.Parameters(0).RunTimeSeconds
 
-                    fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fcashflow(k) + MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest_overall, formatString))
+                    fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fcashflow(k) + MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest_overall, formatString))
 
                 Else
-                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).kosteninvest(k)
+                    ks = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).kosteninvest(k)
 
-                    fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).fcashflow(k), formatString)) + ks
+                    fcashf_pzi_pzi(k) = CDbl(Format(MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).fcashflow(k), formatString)) + ks
                 End If
             Next
 
@@ -42,22 +42,22 @@ Partial Module BoilerPlantReport
             Else
                 ' Seeds the solver with last year's rate, since one added flow usually moves the
                 ' root only slightly.
-                interner_zinsfuss_neu = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(i - 1)
+                interner_zinsfuss_neu = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(i - 1)
             End If
 
             Try
                 interner_zinsfuss_neu = Financial.IRR(fcashf_pzi_pzi, interner_zinsfuss_neu)
-                MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(i) = interner_zinsfuss_neu
+                MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(i) = interner_zinsfuss_neu
             Catch
                 ' If IRR throws (no root found, or no sign change in the flows), the rates stored
                 ' so far are kept and this year's rate stays 0; the next year then seeds from 0.
-                ReDim Preserve MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+                ReDim Preserve MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(Utilities2.StatusCode)
             End Try
 
         Next
 
         ' Index 0 holds a copy of the final year's rate.
-        MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(0) = MWP_Anlagen.HeatPumps(PlantAnalysis._savedCount).interner_zinsfuss(Utilities2.StatusCode)
+        MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(0) = MWP_Anlagen.HeatPumps(PlantAnalysis.SelectedPlantIndex).interner_zinsfuss(Utilities2.StatusCode)
 
     End Sub
 

@@ -62,7 +62,7 @@ Public Class CalculationJobTests
         Assert.Contains("FillPlantListView", failure.StackTrace)
         ' Before that the plant was simulated in full, its economics worked out and its costs shown.
         Dim plant = MWP_Anlagen.HeatPumps(1)
-        Assert.Equal(1, PlantAnalysis._savedCount)
+        Assert.Equal(1, PlantAnalysis.SelectedPlantIndex)
         Assert.Equal(5, plant.einzelmodule(1).waermeerzeugungheizung(100, 1), 9)
         Dim electricity = 8760 * 5 / 3.5 * 0.2
         Assert.Equal(electricity, plant.kostensummestromfremd(0, 1), 1)
@@ -80,7 +80,7 @@ Public Class CalculationJobTests
     <Fact>
     Public Sub DetailButtonsStopAtTheReportModulesHiddenFontNames()
         CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5))
-        PlantAnalysis._savedCount = 1
+        PlantAnalysis.SelectedPlantIndex = 1
         Dim details = ApplicationHost.GetForms().DetailsForm
         Dim sections = ApplicationHost.GetForms().FBerichtAuswahl
         ' The report button: once its sections are confirmed, the PDF module's fonts are created
@@ -101,7 +101,7 @@ Public Class CalculationJobTests
         CalculationWorld.SetUp(CalculationWorld.Plant("WP 7", 7, 3.5))
         StringTable.LoadTextTables()
         PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
-        PlantAnalysis._savedCount = 1
+        PlantAnalysis.SelectedPlantIndex = 1
         ' As the details of an edited plant run it: its economics, then the financing of the
         ' entered loan: no own funds, 6 % interest over 12 months.
         BoilerPlantReport.CalculatePlantEconomics(1)
@@ -127,7 +127,7 @@ Public Class CalculationJobTests
         plant.einzelmodule(2) = plant.einzelmodule(1)
         CalculationWorld.SetUp(plant)
         PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
-        PlantAnalysis._savedCount = 1
+        PlantAnalysis.SelectedPlantIndex = 1
         BoilerPlantReport.CalculatePlantEconomics(1)
 
         ' The plant's year and whole-period heat are the 5 kW of every hour, counted once.
