@@ -211,10 +211,7 @@ Module CALDEFEN_Kessel
         If _Bearbeitung_anzeigen = True Then
             ReadBoilerForm()
             If Utilities2.IsLocked = True Then
-                If _ANl = 0 Then
-                    CurrentPortfolio.anzahlanlagen -= 1
-                    ReDim Preserve CurrentPortfolio.anlagen(CurrentPortfolio.anzahlanlagen)
-                End If
+                If _ANl = 0 Then RemovePlant(_ANa, False)
                 Exit Sub
             End If
             ' The form is read before the slot is cleared, so no fields of the old plant survive
