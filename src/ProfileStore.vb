@@ -761,6 +761,9 @@ NoTrefferSee:
         Dim prioritaetsrang As Integer
         Dim first_datakind As Integer
         Dim kennung As String
+        ' Name and description go into single-quoted SQL literals, so their quotes are doubled.
+        Dim quotedName As String = Replace(neuname, "'", "''")
+        Dim quotedText As String = Replace(bezeichnung, "'", "''")
 
         verbindungGebaeudeSpeichern.ConnectionString = Utilities2.TimeText
         Try
@@ -768,7 +771,7 @@ NoTrefferSee:
             verbindungGebaeudeSpeichern.Open()
 
             befehlGebaeudeSpeichern.Connection = verbindungGebaeudeSpeichern
-            befehlGebaeudeSpeichern.CommandText = StringTable2.GetString(643611679) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643497360) & CStr(0) & StringTable2.GetString(643497360) & Replace(neuname, "'", "''") & StringTable2.GetString(643612466) & Replace(bezeichnung, "'", "''") & StringTable2.GetString(643497360) & ProjectForm.Data.Author & StringTable2.GetString(643497360) & ProjectForm.Data.Company & StringTable2.GetString(643497360) & Replace(ProjectForm.Data.Location, "'", "''") & StringTable2.GetString(643612447) & Format(Now, StringTable2.GetString(643514202)) & StringTable2.GetString(643497360) & Format(Now, StringTable2.GetString(643612422)) & StringTable2.GetString(643497360) & FormDataStore.State.OwnerId & StringTable2.GetString(643510001)
+            befehlGebaeudeSpeichern.CommandText = StringTable2.GetString(643611679) & quotedName & StringTable2.GetString(643497360) & quotedName & StringTable2.GetString(643497360) & quotedName & StringTable2.GetString(643497360) & quotedName & StringTable2.GetString(643497360) & CStr(0) & StringTable2.GetString(643497360) & quotedName & StringTable2.GetString(643612466) & quotedText & StringTable2.GetString(643497360) & ProjectForm.Data.Author & StringTable2.GetString(643497360) & ProjectForm.Data.Company & StringTable2.GetString(643497360) & Replace(ProjectForm.Data.Location, "'", "''") & StringTable2.GetString(643612447) & Format(Now, StringTable2.GetString(643514202)) & StringTable2.GetString(643497360) & Format(Now, StringTable2.GetString(643612422)) & StringTable2.GetString(643497360) & FormDataStore.State.OwnerId & StringTable2.GetString(643510001)
             leserGebaeudeSpeichern = befehlGebaeudeSpeichern.ExecuteReader
             leserGebaeudeSpeichern.Close()
 
@@ -840,8 +843,8 @@ NoTrefferSee:
                     kennung & StringTable2.GetString(643512968) &
                     CStr(0) & StringTable2.GetString(643513695) &
                     CStr(0) & StringTable2.GetString(643612226) &
-                    Replace(neuname, "'", "''") & StringTable2.GetString(643612195) &
-                    Replace(bezeichnung, "'", "''") & StringTable2.GetString(643612393) &
+                    quotedName & StringTable2.GetString(643612195) &
+                    quotedText & StringTable2.GetString(643612393) &
                     Format(Now, StringTable2.GetString(643514202)) & StringTable2.GetString(643514181) &
                     prioritaetsrang & StringTable2.GetString(643514161) &
                     Format(Now, StringTable2.GetString(643514136)) & StringTable2.GetString(643514114) &
