@@ -146,7 +146,7 @@ Partial Class BRIRARIX_Hersteller
         Me.SixthLabel.Name = "SixthLabel"
         Me.SixthLabel.Size = New System.Drawing.Size(164, 13)
         Me.SixthLabel.TabIndex = 163
-        Me.SixthLabel.Text = "Land:"
+        Me.SixthLabel.Text = "Telefon:"
         Me.SixthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'SeventhLabel
@@ -155,7 +155,7 @@ Partial Class BRIRARIX_Hersteller
         Me.SeventhLabel.Name = "SeventhLabel"
         Me.SeventhLabel.Size = New System.Drawing.Size(164, 13)
         Me.SeventhLabel.TabIndex = 164
-        Me.SeventhLabel.Text = "Hauptkunde:"
+        Me.SeventhLabel.Text = "Internet:"
         Me.SeventhLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ThirdLabel
@@ -164,7 +164,7 @@ Partial Class BRIRARIX_Hersteller
         Me.ThirdLabel.Name = "ThirdLabel"
         Me.ThirdLabel.Size = New System.Drawing.Size(164, 13)
         Me.ThirdLabel.TabIndex = 160
-        Me.ThirdLabel.Text = "PLZ / Ort: "
+        Me.ThirdLabel.Text = "Name:"
         Me.ThirdLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'FourthLabel
@@ -182,7 +182,7 @@ Partial Class BRIRARIX_Hersteller
         Me.FifthLabel.Name = "FifthLabel"
         Me.FifthLabel.Size = New System.Drawing.Size(164, 13)
         Me.FifthLabel.TabIndex = 162
-        Me.FifthLabel.Text = "Anrede:"
+        Me.FifthLabel.Text = "PLZ / Ort:"
         Me.FifthLabel.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'ManufacturerComboBox
