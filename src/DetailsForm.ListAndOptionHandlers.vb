@@ -125,15 +125,17 @@ Partial Class DetailsForm
     Private Sub OnComboSelectionChanged(sender As Object, e As System.EventArgs) Handles SecondCombo.SelectedIndexChanged
         Dim selectedMonth, dayNumber As Byte
         Dim combo As System.Windows.Forms.ComboBox
+        ' A new month always resets the day list to its first entry below, so the chart is drawn
+        ' for the whole month (day 0), not for the old month's day.
         If FirstCombo.Items.Count > 0 And SecondCombo.Items.Count > 0 Then
             If SecondRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), 0, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If FirstRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, False, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), 0, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, False)
             End If
             If ThirdRadio.Checked Then
-                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), ThirdCombo.SelectedIndex, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
+                ChartRenderer.BuildHeatingStackChart(Not ApplicationHost.GetForms().Hauptform.ChkSimpleView.Checked, True, CByte(FirstCombo.SelectedIndex + 1), CByte(SecondCombo.SelectedIndex), 0, PlantAnalysis.SelectedPlantIndex, FirstCheck.Checked, SecondCheck.Checked, ThirdCheck.Checked, CheckBox01.Checked, ChartFive, True)
             End If
         End If
         ' The month combo's index is the month number, because index 0 is the entry for no single
