@@ -378,8 +378,9 @@ Module DetailsModule
                 cn.Open()
                 sc.Connection = cn
 
-                sc.CommandText = StringTable2.GetString(643480715) & .GetNameTextBox.Text & StringTable2.GetString(643481439) & .GetTextBox2.Text & StringTable2.GetString(643481418) & .GetTextBox5.Text &
-                    StringTable2.GetString(643481397) & .GetTextBox4.Text & StringTable2.GetString(643481381) & .GetPhoneTextBox.Text & StringTable2.GetString(643481366) & .GetTextBox8.Text &
+                ' The contact texts go into single-quoted SQL literals, so their quotes are doubled.
+                sc.CommandText = StringTable2.GetString(643480715) & Replace(.GetNameTextBox.Text, "'", "''") & StringTable2.GetString(643481439) & Replace(.GetTextBox2.Text, "'", "''") & StringTable2.GetString(643481418) & Replace(.GetTextBox5.Text, "'", "''") &
+                    StringTable2.GetString(643481397) & Replace(.GetTextBox4.Text, "'", "''") & StringTable2.GetString(643481381) & Replace(.GetPhoneTextBox.Text, "'", "''") & StringTable2.GetString(643481366) & Replace(.GetTextBox8.Text, "'", "''") &
                     StringTable2.GetString(643488483) & PlantRecordStore.CurrentId & StringTable2.GetString(643501819)
 
 
