@@ -376,7 +376,8 @@ Module MaintenanceSheet
         Try
             kon.Open()
             com.Connection = kon
-            com.CommandText = StringTable2.GetText(643492683) & gesamt.Name & StringTable2.GetText(643497360) &
+            ' Names, descriptions and remarks go into single-quoted SQL literals, so their quotes are doubled.
+            com.CommandText = StringTable2.GetText(643492683) & Replace(gesamt.Name, "'", "''") & StringTable2.GetText(643497360) &
                 gesamt.TypeIndex & StringTable2.GetText(643497360) &
                 Replace(gesamt.FirstMeasure, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                 Replace(gesamt.SecondMeasure, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
@@ -389,14 +390,14 @@ Module MaintenanceSheet
                 0 & StringTable2.GetText(643497360) &
                 gesamt.CategoryCode & StringTable2.GetText(643497360) &
                 Replace(gesamt.SharePercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
-                gesamt.Description & StringTable2.GetText(643497360) &
+                Replace(gesamt.Description, "'", "''") & StringTable2.GetText(643497360) &
                 CStr(gebuehr_2013) & StringTable2.GetText(643497360) &
                 CStr(zuschuss_2013) & StringTable2.GetText(643497360) &
-                gesamt.RemarkOne & StringTable2.GetText(643497360) &
-                gesamt.RemarkTwo & StringTable2.GetText(643497360) &
-                gesamt.RemarkThree & StringTable2.GetText(643497360) &
-                gesamt.RemarkFour & StringTable2.GetText(643497360) &
-                gesamt.RemarkFive & StringTable2.GetText(643497360) &
+                Replace(gesamt.RemarkOne, "'", "''") & StringTable2.GetText(643497360) &
+                Replace(gesamt.RemarkTwo, "'", "''") & StringTable2.GetText(643497360) &
+                Replace(gesamt.RemarkThree, "'", "''") & StringTable2.GetText(643497360) &
+                Replace(gesamt.RemarkFour, "'", "''") & StringTable2.GetText(643497360) &
+                Replace(gesamt.RemarkFive, "'", "''") & StringTable2.GetText(643497360) &
                 gesamt.GroupId & StringTable2.GetText(643497360) &
                 CStr(gebuehr_2015) & StringTable2.GetText(643497360) &
                 CStr(zuschuss_2015) & StringTable2.GetText(643497360) &
@@ -432,7 +433,7 @@ Module MaintenanceSheet
                         Replace(.SecondPercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
                         0 & StringTable2.GetText(643497360) &
                         Replace(.SharePercent, StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
-                        .Name & StringTable2.GetText(643497360) &
+                        Replace(.Name, "'", "''") & StringTable2.GetText(643497360) &
                         CByte(.FlagOne) & StringTable2.GetText(643497360) &
                         str_leistung(iniobjektnr) & StringTable2.GetText(643493286)
                     Dim stkmini = com.ExecuteReader : stkmini.Close()
@@ -441,7 +442,7 @@ Module MaintenanceSheet
                         If anl(iniobjektnr, 1, i).Kind > 0 Then
                             com.CommandText = StringTable2.GetText(643493274) & str_jjj & StringTable2.GetText(643497360) &
                                 Replace(anl(iniobjektnr, 1, i).kosten(0), StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
-                                anl(iniobjektnr, 1, i).bezeichnung & StringTable2.GetText(643497360) &
+                                Replace(anl(iniobjektnr, 1, i).bezeichnung, "'", "''") & StringTable2.GetText(643497360) &
                                 (iniobjektnr + 1) & StringTable2.GetText(643497360) &
                                 CByte(anl(iniobjektnr, 1, i).aktiviert) & StringTable2.GetText(643510001)
                             Dim anlminireader = com.ExecuteReader : anlminireader.Close()
@@ -450,7 +451,7 @@ Module MaintenanceSheet
                             com.CommandText = StringTable2.GetText(643492924) & str_jjj & StringTable2.GetText(643497360) &
                                 anl(iniobjektnr, 2, i).stunden & StringTable2.GetText(643497360) &
                                 Replace(anl(iniobjektnr, 2, i).kosten(0), StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
-                                anl(iniobjektnr, 2, i).bezeichnung & StringTable2.GetText(643497360) &
+                                Replace(anl(iniobjektnr, 2, i).bezeichnung, "'", "''") & StringTable2.GetText(643497360) &
                                 CByte(anl(iniobjektnr, 2, i).imvoraus) & StringTable2.GetText(643497360) &
                                 anl(iniobjektnr, 2, i).Kind & StringTable2.GetText(643497360) &
                                 anl(iniobjektnr, 2, i).ausfalldauer & StringTable2.GetText(643497360) &
@@ -462,7 +463,7 @@ Module MaintenanceSheet
                             com.CommandText = StringTable2.GetText(643493059) & str_jjj & StringTable2.GetText(643497360) &
                                 anl(iniobjektnr, 3, i).stunden & StringTable2.GetText(643497360) &
                                 Replace(anl(iniobjektnr, 3, i).kosten(0), StringTable2.GetText(643498903), StringTable2.GetText(643532695)) & StringTable2.GetText(643497360) &
-                                anl(iniobjektnr, 3, i).bezeichnung & StringTable2.GetText(643497360) &
+                                Replace(anl(iniobjektnr, 3, i).bezeichnung, "'", "''") & StringTable2.GetText(643497360) &
                                 CByte(anl(iniobjektnr, 3, i).imvoraus) & StringTable2.GetText(643497360) &
                                 anl(iniobjektnr, 3, i).Kind & StringTable2.GetText(643497360) &
                                 anl(iniobjektnr, 3, i).ausfalldauer & StringTable2.GetText(643497360) &
