@@ -207,6 +207,9 @@ Partial Module BoilerPlantReport
                     ku = ku + 1
                     .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).bh25bis0(jj), Chr(32)))
                     ku = ku + 1
+                    ' Only this layout has the sixth band row (SenaryLabels): the hours at zero load.
+                    .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).bh0(jj), Chr(32)))
+                    ku = ku + 1
                     .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).betriebsstunden(jj), Chr(32)))
                     ku = ku + 1
 
@@ -371,6 +374,8 @@ Partial Module BoilerPlantReport
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).bh50bis25(0), Chr(32)))
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).bh25bis0(0), Chr(32)))
+                ku = ku + 1
+                .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).bh0(0), Chr(32)))
                 ku = ku + 1
                 .Items(ku).SubItems.Add(Format(WindowsApplication1.MWP_Anlagen.HeatPumps(e).einzelmodule(0).betriebsstunden(0), Chr(32)))
                 ku = ku + 1

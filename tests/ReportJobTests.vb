@@ -1,0 +1,40 @@
+' The details' tables of a heat pump of two modules, as a double click on a result fills them, with
+' the project of CalculationWorld.
+Public Class ReportJobTests
+
+    ' A heat pump of two modules of 3 kW that share the demand of 5 kW.
+    Private Shared Sub SetUpTwoModules()
+        Dim plant = CalculationWorld.Plant("WP 3", 3, 2.5)
+        plant.anzahleinzelmodule = 2
+        ReDim Preserve plant.einzelmodule(2)
+        plant.einzelmodule(2) = plant.einzelmodule(1)
+        CalculationWorld.SetUp(plant)
+    End Sub
+
+    <Fact>
+    Public Sub YearlyTableOfTwoModulesGivesEveryRowItsCells()
+        SetUpTwoModules()
+        Dim form = ApplicationHost.GetForms().Hauptform
+        AnlagenView.FillAnlagenListView()
+        ManufacturerList.FillListView()
+        Assert.NotEqual(IntPtr.Zero, form.SelectionListView.Handle)
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, True, 1)
+        MWP_Anlagen.HeatPumps(1).bereitsberechnet = True
+        PlantAnalysis.RunCalculation(False, True)
+        form.SelectionListView.Items(0).Selected = True
+
+        ' The double click stops where the zero-row pass reads the blank hours format (see
+        ' CalculationJobTests); by then every labelled row has its year and total cell.
+        Assert.Throws(Of InvalidCastException)(
+            Sub() ModalAnswerer.Run(Sub() TestSupport.Raise(form.SelectionListView, "OnMouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 5, 5, 0))))
+        Dim table = ApplicationHost.GetForms().DetailsForm.ListViewThree
+        For Each row As ListViewItem In table.Items
+            If row.Text <> String.Empty Then Assert.Equal(table.Columns.Count, row.SubItems.Count)
+        Next
+        ' The last row holds the heat distribution's difference, old plant less new.
+        Dim last = table.Items(table.Items.Count - 1)
+        Dim difference = CALDEFEN_Anlagen.PreviousPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(0, 0) - CALDEFEN_Anlagen.CurrentPortfolio.EnergyFlows(E_Waermeerzeugung.v_Waermeverteilung).erzeugung(0, 0)
+        Assert.Equal(Format(difference, "General Number"), last.SubItems(table.Columns.Count - 1).Text)
+    End Sub
+
+End Class
