@@ -228,7 +228,9 @@ Partial Friend Module BoilerPlantReport
                 If Not .Items(i).Text = String.Empty Then
                     ' The cell text is converted back with CLng, so the format strings used for
                     ' the totals must produce text that CLng can parse.
-                    If CLng(.Items(i).SubItems(.Columns.Count - 1).Text) = 0 Then
+                    ' The fill loops give the rows of TextTable118 to TextTable120, TextTable363 and
+                    ' TextTable364 no cells; having no total, they are dropped too.
+                    If .Items(i).SubItems.Count < .Columns.Count OrElse CLng(.Items(i).SubItems(.Columns.Count - 1).Text) = 0 Then
                         .Items(i).Remove()
                     Else
                         i = i + 1

@@ -37,4 +37,24 @@ Public Class ReportJobTests
         Assert.Equal(Format(difference, "General Number"), last.SubItems(table.Columns.Count - 1).Text)
     End Sub
 
+    <Fact>
+    Public Sub ModuleTableOfTwoModulesIsBuilt()
+        SetUpTwoModules()
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
+        PlantAnalysis.SelectedPlantIndex = 1
+        BoilerPlantReport.CalculatePlantEconomics(1)
+
+        ' ShowPlantDetails fills the module table after the yearly table, which stops at its hidden
+        ' format. The table drops its rows of zero and the rows no value is written to, and keeps
+        ' each module's heat.
+        BoilerPlantReport.PopulateModuleDetailsView(1)
+        Dim table = ApplicationHost.GetForms().DetailsForm.ItemsListView
+        Dim heat = MWP_Anlagen.HeatPumps(1).einzelmodule(1).waermeerzeugunggesamt(0, 0)
+        Assert.True(heat > 0)
+        Assert.Contains(table.Items.Cast(Of ListViewItem)(), Function(row) row.SubItems.Count = table.Columns.Count AndAlso row.SubItems(table.Columns.Count - 1).Text = Format(heat, ""))
+        For Each row As ListViewItem In table.Items
+            If row.Text <> String.Empty Then Assert.Equal(table.Columns.Count, row.SubItems.Count)
+        Next
+    End Sub
+
 End Class
