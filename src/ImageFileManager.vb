@@ -50,6 +50,8 @@ Friend Module ImageFileManager
                     ' Each form gets its own Bitmap so the main picture shows both on the cover
                     ' form and on the report images form.
                     ApplicationHost.GetForms().CoverForm.pictureBox132.Image = New Bitmap(fileStream)
+                    ' The first Bitmap has read the stream; the second reads it again from its start.
+                    fileStream.Position = 0
                     ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail1.Image = New Bitmap(fileStream)
                     'Освобождаем память
                     fileStream.Close()
