@@ -96,6 +96,8 @@ Friend Module ImageFileManager
                 ' BaseDirectory ends with a backslash, so the path reads like
                 ' "C:\App\\Graphics\layer1.gp1"; Windows accepts the doubled separator.
                 ApplicationHost.GetForms().CoverForm.pictureBox132.Image = New Bitmap(fileStream)
+                ' The first Bitmap has read the stream; the second reads it again from its start.
+                fileStream.Position = 0
                 ApplicationHost.GetForms().FBerichtAuswahl.Thumbnail1.Image = New Bitmap(fileStream)
 
                 'Освобождаем память
