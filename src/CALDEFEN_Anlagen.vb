@@ -558,7 +558,10 @@ Module CALDEFEN_Anlagen
                                 Next
                             End If
                             If k + FormDataStore.SelectedYear - 1 = Year(.inbetriebnahme_datum) Then
-                                For j = 1 To 8760
+                                ' In the decommissioning year, hours at or past the threshold are
+                                ' switched off. Hours descend, so the first hour below it ends the
+                                ' loop, and the hours before it keep their baseline.
+                                For j = 8760 To 1 Step -1
                                     If j >= Utilities2.GetMonthFromEndHour(Month(.inbetriebnahme_datum) - 1) + .inbetriebnahme_datum.Day * 24 Then
                                         .aktiv(j, k) = False
                                     Else
