@@ -520,7 +520,7 @@ Module CALDEFEN_Anlagen
                                     ' from the month and day are switched off. Hours ascend, so
                                     ' the first hour at or past the threshold ends the loop, and
                                     ' the rest of the year keeps its baseline.
-                                    If j < Utilities2.GetMonthFromEndHour(Month(.inbetriebnahme_datum) - 1) + .inbetriebnahme_datum.Day * 24 Then
+                                    If j < Utilities2.GetMonthEndHour(Month(.inbetriebnahme_datum) - 1) + .inbetriebnahme_datum.Day * 24 Then
                                         .aktiv(j, k) = False
                                     Else
                                         Exit For
@@ -562,7 +562,7 @@ Module CALDEFEN_Anlagen
                                 ' switched off. Hours descend, so the first hour below it ends the
                                 ' loop, and the hours before it keep their baseline.
                                 For j = 8760 To 1 Step -1
-                                    If j >= Utilities2.GetMonthFromEndHour(Month(.inbetriebnahme_datum) - 1) + .inbetriebnahme_datum.Day * 24 Then
+                                    If j >= Utilities2.GetMonthEndHour(Month(.inbetriebnahme_datum) - 1) + .inbetriebnahme_datum.Day * 24 Then
                                         .aktiv(j, k) = False
                                     Else
                                         Exit For

@@ -81,4 +81,29 @@ Public Class CALDEFEN_AnlagenTests
             End Sub)
     End Sub
 
+    ' Two years from 1 January: a plant commissioned (kind 2) and one decommissioned (kind 5) on
+    ' 1 July of the first year; the second runs up to that day and not in the second year.
+    <Fact>
+    Public Sub CommissioningAndDecommissioningDatesCutTheOperatingHours()
+        CalculationWorld.SetUpYears(2, 1)
+        CALDEFEN_Anlagen.CurrentPortfolio = New CALDEFEN_Anlagen.gesamtanlagentyp With {.anzahlanlagen = 2}
+        ReDim CALDEFEN_Anlagen.CurrentPortfolio.anlagen(2)
+        CALDEFEN_Anlagen.CurrentPortfolio.anlagen(1).inbetriebnahme_art = 2
+        CALDEFEN_Anlagen.CurrentPortfolio.anlagen(2).inbetriebnahme_art = 5
+        For i = 1 To 2
+            CALDEFEN_Anlagen.CurrentPortfolio.anlagen(i).inbetriebnahme_datum = New Date(FormDataStore.SelectedYear, 7, 1)
+        Next
+
+        CALDEFEN_Anlagen.ComputeOperatingHours()
+
+        With CALDEFEN_Anlagen.CurrentPortfolio
+            Assert.False(.anlagen(1).aktiv(4000, 1))
+            Assert.True(.anlagen(1).aktiv(6000, 1))
+            Assert.True(.anlagen(1).aktiv(100, 2))
+            Assert.True(.anlagen(2).aktiv(4000, 1))
+            Assert.False(.anlagen(2).aktiv(6000, 1))
+            Assert.False(.anlagen(2).aktiv(100, 2))
+        End With
+    End Sub
+
 End Class
