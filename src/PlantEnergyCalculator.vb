@@ -539,6 +539,7 @@ naechstermesswert:
         Dim costNew As Double
         Dim costOld As Double
         Dim hourIndex As Long
+        Dim storeHourIndex As Long
         Dim moduleFrom As Integer
         Dim peakDemand As Double
         Dim hourCost As Double
@@ -709,18 +710,20 @@ naechstermesswert:
                         HeatPumps(e).puffersaldont(0, hourIndex) = 0
                         HeatPumps(e).puffersaldoww(0, hourIndex) = 0
                         For s = 1 To HeatPumps(e).anzahlwaermespeicher
-                            ' Each store starts the hour at the previous hour's temperature. The
+                            ' Each store starts the hour at the temperature of the last hour it was
+                            ' balanced in (index 0 holds the initial temperature). The
                             ' standby loss is computed from that temperature and taken out of the
                             ' layers before any delivery.
-                            HeatPumps(e).puffertempverlauf_heiz(s, hourIndex) = HeatPumps(e).puffertempverlauf_heiz(s, hourIndex - 1)
+                            HeatPumps(e).puffertempverlauf_heiz(s, hourIndex) = HeatPumps(e).puffertempverlauf_heiz(s, storeHourIndex)
                             standbyLoss = HeatStorageService.CalcTemperatureFactor(HeatPumps(e).waermespeicher(s).HeatLoss, HeatPumps(e).puffertempverlauf_heiz(s, hourIndex))
                             HeatPumps(e).summebereitschaftsverlusteheizung(s, yr) += standbyLoss
                             HeatStorageService.UpdateHeatStorageLayers(-standbyLoss, e, s, hourIndex, h)
-                            HeatPumps(e).puffertempverlauf_ww(s, hourIndex) = HeatPumps(e).puffertempverlauf_ww(s, hourIndex - 1)
+                            HeatPumps(e).puffertempverlauf_ww(s, hourIndex) = HeatPumps(e).puffertempverlauf_ww(s, storeHourIndex)
                             standbyLoss = HeatStorageService.CalcLinearTemperatureFactor(HeatPumps(e).waermespeicher(s).SetpointTemperature, HeatPumps(e).puffertempverlauf_ww(s, hourIndex))
                             HeatPumps(e).summebereitschaftsverlusteww(s, yr) += standbyLoss
                             HeatStorageService.UpdateHotWaterStorageLayers(-standbyLoss, e, s, hourIndex, h)
                         Next s
+                        storeHourIndex = hourIndex
                         .waermesaldoht(h, yr) = YearlyNormalizedValues(h, yr).wertheizunght
                         .waermesaldomt(h, yr) = YearlyNormalizedValues(h, yr).wertheizungmt
                         .waermesaldont(h, yr) = YearlyNormalizedValues(h, yr).wertheizungnt

@@ -328,4 +328,31 @@ Public Class PlantEnergyCalculatorTests
         End With
     End Sub
 
+    <Fact>
+    Public Sub StoreStartsTheMidYearStartAtItsInitialTemperature()
+        ' A heating store of 1000 l that loses 45 kWh a day at 65 °C, from 1 July (hour 4345) on;
+        ' nothing charges it, so it stays at its initial 20 °C and loses nothing.
+        SetUpPlant(2, 4345)
+        With FormDataStore.Parameters(0)
+            .StorageMode = 1
+            ReDim .ResultSeriesE(8760) : ReDim .ResultSeriesF(8760) : ReDim .ResultSeriesG(8760)
+            For h = 0 To 8760
+                .ResultSeriesE(h) = 44 : .ResultSeriesF(h) = 36 : .ResultSeriesG(h) = 28
+            Next
+        End With
+        With MWP_Anlagen.HeatPumps(1)
+            .anzahlwaermespeicher = 1
+            ReDim .waermespeicher(1)
+            .waermespeicher(1).Height = 1000
+            .waermespeicher(1).HeatLoss = 45
+        End With
+
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
+
+        With MWP_Anlagen.HeatPumps(1)
+            Assert.Equal(20, .puffertempverlauf_heiz(1, 4345), 9)
+            Assert.Equal(0, .summebereitschaftsverlusteheizung(1, 1), 9)
+        End With
+    End Sub
+
 End Class
