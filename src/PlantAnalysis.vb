@@ -840,8 +840,8 @@ Module PlantAnalysis
             reader = command.ExecuteReader()
             ' kosteninvest is cleared before any row is read. Index 0 holds the total over all
             ' years.
-            ReDim MWP_Anlagen.HeatPumps(CInt(plantIndex)).kosteninvest(MWP_Anlagen.HeatPumps(CInt(plantIndex)).anzahleinzelmodule + 1)
-            For m = 0 To MWP_Anlagen.HeatPumps(CInt(plantIndex)).anzahleinzelmodule + 1
+            ReDim MWP_Anlagen.HeatPumps(CInt(plantIndex)).kosteninvest(Utilities2.StatusCode)
+            For m = 0 To Utilities2.StatusCode
                 MWP_Anlagen.HeatPumps(CInt(plantIndex)).kosteninvest(m) = 0
             Next
 
