@@ -627,10 +627,10 @@ Module FormDataStore
                     StringTable2.chy(643508826) & Replace(Format(Parameters(0).StorageCapacity, StringTable2.chy(643512411)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                     StringTable2.chy(643508790) & Replace(Format(Parameters(0).StorageLossRate, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                     StringTable2.chy(643508754) & Replace(Format(Parameters(0).ZoneLoad, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                    StringTable2.chy(643508980) & Replace(Format(Parameters(0).ZoneLoad, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                    StringTable2.chy(643508958) & Replace(Format(Parameters(0).ZoneLoad, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                    StringTable2.chy(643508980) & Replace(Format(Parameters(0).ZoneLoss, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                    StringTable2.chy(643508958) & Replace(Format(Parameters(0).ZoneGain, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                     StringTable2.chy(643508928) & Replace(Format(Parameters(0).ZoneDemand, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
-                    StringTable2.chy(643508910) & Replace(Format(Parameters(0).ZoneLoad, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
+                    StringTable2.chy(643508910) & Replace(Format(Parameters(0).ZoneSupply, StringTable2.chy(643499655)), StringTable2.chy(643498903), StringTable2.chy(643532695), , , CompareMethod.Binary) &
                     StringTable2.chy(643508880) & Utilities2.NormalizeText(Parameters(0).ResultPath) &
                     StringTable2.chy(643509626) & CByte(Parameters(0).HasRangeA) &
                     StringTable2.chy(643509598) & CByte(Parameters(0).HasRangeB) &
