@@ -617,7 +617,7 @@ Module MaintenanceListModule
                 ' because Hide is only reached in the other branch.
                 HourItemCount -= 1
                 ReDim Preserve HourItems(HourItemCount)
-            Else
+            ElseIf Not abbruch Then
                 Select Case mode
                     Case 1
                         PopulateCostList()
