@@ -37,6 +37,8 @@ Friend Module DatabaseUpdater
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                     connection.Close()
+                    ' The connection is closed, so the later records are not read.
+                    Exit For
                 End Try
             End If
         Next
