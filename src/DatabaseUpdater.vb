@@ -139,6 +139,8 @@ Friend Module DatabaseUpdater
                         MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                     MessageBox.Show(ex.Message)
                     connection.Close()
+                    ' The connection is closed, so the later records are not written.
+                    Exit For
                 End Try
             End If
         Next

@@ -23,4 +23,14 @@ Public Class DatabaseUpdaterTests
         Assert.Equal(1, ModalAnswerer.Run(Sub() DatabaseUpdater.SyncRatesFromDatabase()))
     End Sub
 
+    ' A failed write releases the project with its two messages once; the later records are not
+    ' written over the closed connection.
+    <Fact>
+    Public Sub AFailedWriteIsShownOnceNotAgainForEachLaterRecord()
+        SetUp()
+        FormDataStore.State.IsValid = True
+        Assert.Equal(2, ModalAnswerer.Run(Sub() DatabaseUpdater.UpsertRecord(7)))
+        Assert.False(FormDataStore.State.IsValid)
+    End Sub
+
 End Class
