@@ -112,6 +112,8 @@ Module PriceTable
         Catch Ex As Exception
             MessageBox.Show(Ex.Message)
             Verb.Close()
+            ' As with a zero count, the later steps do not run on records that were not read.
+            Exit Sub
         End Try
 
         Verb.Close()

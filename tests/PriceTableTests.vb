@@ -32,4 +32,18 @@ Public Class PriceTableTests
         Assert.Equal(8 * 1.05, PriceTable.Records(1).Shares(1), 9)
     End Sub
 
+    ' A price database that cannot be opened is shown once, and the records stay as they were: no
+    ' details, schedules or ratios are built on records that were not read.
+    <Fact>
+    Public Sub AnUnreadablePriceDatabaseIsShownAndNothingIsBuiltOnIt()
+        StringTable.LoadTextTables()
+        FormTextLoader.StepCounter = 1
+        Utilities2.ServerAddress = "Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), "no such folder", "prices.db")
+        Utilities2.TimeText = NewDatabase()
+        PriceTable.RecordCount = 0
+        PriceTable.Records = Nothing
+        Assert.Equal(1, ModalAnswerer.Run(Sub() PriceTable.LoadRecords()))
+        Assert.Null(PriceTable.Records)
+    End Sub
+
 End Class
