@@ -171,6 +171,8 @@ Module PriceTable
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
                 Verb.Close()
+                ' The connection is closed, so the later sets are not read.
+                Exit For
             End Try
         Next
         Verb.Close()

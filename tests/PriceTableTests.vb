@@ -46,4 +46,16 @@ Public Class PriceTableTests
         Assert.Null(PriceTable.Records)
     End Sub
 
+    ' The project's price details are read per record (hidden SQL, so the first read fails): the
+    ' failure is shown once, not again for each later record over the closed connection.
+    <Fact>
+    Public Sub AFailedDetailReadIsShownOnceNotAgainForEachLaterRecord()
+        StringTable.LoadTextTables()
+        Utilities2.TimeText = NewDatabase()
+        FormDataStore.State.ActiveRunId = 7
+        PriceTable.RecordCount = 3
+        ReDim PriceTable.Records(3)
+        Assert.Equal(1, ModalAnswerer.Run(Sub() PriceTable.LoadRecordDetails()))
+    End Sub
+
 End Class
