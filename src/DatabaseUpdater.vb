@@ -37,6 +37,8 @@ Friend Module DatabaseUpdater
                 Catch ex As Exception
                     MessageBox.Show(ex.Message)
                     connection.Close()
+                    ' The connection is closed, so the later records are not read.
+                    Exit For
                 End Try
             End If
         Next
@@ -137,6 +139,8 @@ Friend Module DatabaseUpdater
                         MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform().Text)
                     MessageBox.Show(ex.Message)
                     connection.Close()
+                    ' The connection is closed, so the later records are not written.
+                    Exit For
                 End Try
             End If
         Next

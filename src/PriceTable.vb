@@ -112,6 +112,8 @@ Module PriceTable
         Catch Ex As Exception
             MessageBox.Show(Ex.Message)
             Verb.Close()
+            ' As with a zero count, the later steps do not run on records that were not read.
+            Exit Sub
         End Try
 
         Verb.Close()
@@ -169,6 +171,8 @@ Module PriceTable
             Catch Ex As Exception
                 MessageBox.Show(Ex.Message)
                 Verb.Close()
+                ' The connection is closed, so the later sets are not read.
+                Exit For
             End Try
         Next
         Verb.Close()

@@ -32,4 +32,30 @@ Public Class PriceTableTests
         Assert.Equal(8 * 1.05, PriceTable.Records(1).Shares(1), 9)
     End Sub
 
+    ' A price database that cannot be opened is shown once, and the records stay as they were: no
+    ' details, schedules or ratios are built on records that were not read.
+    <Fact>
+    Public Sub AnUnreadablePriceDatabaseIsShownAndNothingIsBuiltOnIt()
+        StringTable.LoadTextTables()
+        FormTextLoader.StepCounter = 1
+        Utilities2.ServerAddress = "Data Source=" & IO.Path.Combine(IO.Path.GetTempPath(), "no such folder", "prices.db")
+        Utilities2.TimeText = NewDatabase()
+        PriceTable.RecordCount = 0
+        PriceTable.Records = Nothing
+        Assert.Equal(1, ModalAnswerer.Run(Sub() PriceTable.LoadRecords()))
+        Assert.Null(PriceTable.Records)
+    End Sub
+
+    ' The project's price details are read per record (hidden SQL, so the first read fails): the
+    ' failure is shown once, not again for each later record over the closed connection.
+    <Fact>
+    Public Sub AFailedDetailReadIsShownOnceNotAgainForEachLaterRecord()
+        StringTable.LoadTextTables()
+        Utilities2.TimeText = NewDatabase()
+        FormDataStore.State.ActiveRunId = 7
+        PriceTable.RecordCount = 3
+        ReDim PriceTable.Records(3)
+        Assert.Equal(1, ModalAnswerer.Run(Sub() PriceTable.LoadRecordDetails()))
+    End Sub
+
 End Class
