@@ -765,6 +765,8 @@ Module FormDataStore
                 MsgBox(StringResources.dgm(FormTextLoader.StepCounter), MsgBoxStyle.Critical, ApplicationHost.GetForms().Hauptform.Text)
                 MessageBox.Show(ex.Message)
                 connection.Close()
+                ' The connection is closed, so the later records are not written.
+                Exit For
             End Try
         Next
         connection.Close()

@@ -19,4 +19,18 @@ Public Class FormDataStoreTests
         Assert.Equal(8760 - 23, FormDataStore.HourOffset)
     End Sub
 
+    ' Saving a plant's price records (hidden SQL, so the first statement fails) releases the
+    ' project with its two messages once; the later records are not written over the closed
+    ' connection.
+    <Fact>
+    Public Sub AFailedPriceRecordSaveIsShownOnce()
+        FormTextLoader.StepCounter = 1
+        Utilities2.TimeText = NewDatabase()
+        PriceTable.RecordCount = 3
+        ReDim PriceTable.Records(3)
+        FormDataStore.State.IsValid = True
+        Assert.Equal(2, ModalAnswerer.Run(Sub() FormDataStore.SaveResultRows(1)))
+        Assert.False(FormDataStore.State.IsValid)
+    End Sub
+
 End Class
