@@ -9,7 +9,8 @@ Public Class GridHandlerTests
         form.ManufacturerComboBox.SelectedIndex = 0
         Dim entries = {"Name:", "Kaelte GmbH", "Strasse:", "Hauptstr. 1", "PLZ / Ort:", "70173", "Land:", "Deutschland", "Telefon:", "0711 1234", "Internet:", "www.kaelte.de"}
         For i = 0 To UBound(entries) Step 2
-            Dim caption = form.Controls.OfType(Of Label)().Single(Function(l) l.Text = entries(i))
+            Dim captionText = entries(i)
+            Dim caption = form.Controls.OfType(Of Label)().Single(Function(l) l.Text = captionText)
             Dim row = caption.Top + caption.Height \ 2
             form.InputPanel.Controls.OfType(Of TextBox)().Where(Function(b) Math.Abs(form.InputPanel.Top + b.Top + b.Height \ 2 - row) < 5).OrderBy(Function(b) b.Left).First().Text = entries(i + 1)
         Next

@@ -30,6 +30,7 @@ Public Class MaintenanceListTests
         Assert.True(stillOpen)
         Assert.Equal(0, list.Items.Count)
         Assert.Equal(250, MaintenanceListModule.HourItems(1).kosten(0))
+        dialog.Dispose()
     End Sub
 
 End Class
