@@ -1,4 +1,4 @@
-Public Class GridHandlerTests
+Public Class ManufacturerDialogTests
 
     <Fact>
     Public Sub ManufacturerValuesLandInTheFieldsTheirCaptionsName()
