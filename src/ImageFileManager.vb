@@ -1,6 +1,7 @@
 ''' <summary>
 ''' Main picture is always stored as Graphics\layer1.gp1; the three extra slots keep the picked
-''' file's own name in DataFolder, and that name is held in FormDataStore.Parameters(0).
+''' file's own name (with a suffix if a different picture has it) in DataFolder, and that name is
+''' held in FormDataStore.Parameters(0).
 ''' </summary>
 Friend Module ImageFileManager
 
@@ -166,9 +167,9 @@ Friend Module ImageFileManager
 
             'Передаём переменной значение пути
             fpath = .FileName
-            ' Only the name is kept, so files with the same name from different folders map to one
-            ' stored file. The copy runs only when no file of that name exists, and an existing
-            ' one is kept as it is.
+            ' Only the name is kept, so the same picture picked again maps to its stored file. A
+            ' different picture under a stored name is stored under that name with a random suffix,
+            ' so an existing file is never replaced.
             spath = .SafeFileName
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
@@ -197,12 +198,13 @@ Friend Module ImageFileManager
                     'Выводим сообщение о том, что не удалось открыть файл
                     MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
-                    LoadSavedImage()
+                    ShowSlotOneImage()
                     'Прерываем выполнение
                     Return
                 End Try
                 'Пробуем выполнить следующий участок кода
                 Try
+                    If System.IO.File.Exists(DataFolder + spath) AndAlso Not System.IO.File.ReadAllBytes(fpath).SequenceEqual(System.IO.File.ReadAllBytes(DataFolder + spath)) Then spath = System.IO.Path.GetFileNameWithoutExtension(spath) & "_" & System.IO.Path.GetFileNameWithoutExtension(System.IO.Path.GetRandomFileName()) & System.IO.Path.GetExtension(spath)
                     'Если целевого слоя нет
                     If Not System.IO.File.Exists(DataFolder + spath) Then
                         'Перезаписываем слой
@@ -232,8 +234,8 @@ Friend Module ImageFileManager
         Try
             ' File.Delete does not throw when the file is already gone, so the slot is still
             ' cleared in that case. Deleting first means a failed delete leaves the name and the
-            ' picture in place.
-            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelA)
+            ' picture in place. A file another slot also names is kept for that slot.
+            If Not {FormDataStore.Parameters(0).LabelB, FormDataStore.Parameters(0).LabelC}.Contains(FormDataStore.Parameters(0).LabelA, StringComparer.OrdinalIgnoreCase) Then System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelA)
             ' Clearing the name makes ShowSlotOneImage treat the slot as empty on the next start.
             FormDataStore.Parameters(0).LabelA = String.Empty
 
@@ -300,8 +302,8 @@ Friend Module ImageFileManager
 
             'Передаём переменной значение пути
             fpath = .FileName
-            ' Two pictures with the same name share one stored file; an existing one is not
-            ' replaced, because the copy runs only when the name is absent.
+            ' The same picture under the same name shares one stored file; a different one gets a
+            ' random suffix to its name, so an existing file is never replaced.
             spath = .SafeFileName
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
@@ -330,12 +332,13 @@ Friend Module ImageFileManager
                     'Выводим сообщение о том, что не удалось открыть файл
                     MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
-                    LoadSavedImage()
+                    ShowSlotTwoImage()
                     'Прерываем выполнение
                     Return
                 End Try
                 'Пробуем выполнить следующий участок кода
                 Try
+                    If System.IO.File.Exists(DataFolder + spath) AndAlso Not System.IO.File.ReadAllBytes(fpath).SequenceEqual(System.IO.File.ReadAllBytes(DataFolder + spath)) Then spath = System.IO.Path.GetFileNameWithoutExtension(spath) & "_" & System.IO.Path.GetFileNameWithoutExtension(System.IO.Path.GetRandomFileName()) & System.IO.Path.GetExtension(spath)
                     'Если целевого слоя нет
                     If Not System.IO.File.Exists(DataFolder + spath) Then
                         'Перезаписываем слой
@@ -367,8 +370,8 @@ Friend Module ImageFileManager
         'Пробуем выполнить следующий участок кода
         Try
             ' A missing file does not throw here, so the slot is still cleared; a failed delete
-            ' leaves the name and the picture unchanged.
-            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelB)
+            ' leaves the name and the picture unchanged. A file another slot also names is kept.
+            If Not {FormDataStore.Parameters(0).LabelA, FormDataStore.Parameters(0).LabelC}.Contains(FormDataStore.Parameters(0).LabelB, StringComparer.OrdinalIgnoreCase) Then System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelB)
             FormDataStore.Parameters(0).LabelB = String.Empty
 
             ' Reached only after the delete and the name reset both succeed.
@@ -435,8 +438,8 @@ Friend Module ImageFileManager
 
             'Передаём переменной значение пути
             fpath = .FileName
-            ' Two pictures with the same name share one stored file; an existing one is not
-            ' replaced, because the copy runs only when the name is absent.
+            ' The same picture under the same name shares one stored file; a different one gets a
+            ' random suffix to its name, so an existing file is never replaced.
             spath = .SafeFileName
             'Если файл не выбран или при выборе нажата отмена
             If fpath = String.Empty Then
@@ -465,12 +468,13 @@ Friend Module ImageFileManager
                     'Выводим сообщение о том, что не удалось открыть файл
                     MsgBox(StringResources.FileOpenError(FormTextLoader.StepCounter), vbCritical, ApplicationHost.GetForms().Hauptform.Text)
                     'Загружаем прежний файл
-                    LoadSavedImage()
+                    ShowSlotThreeImage()
                     'Прерываем выполнение
                     Return
                 End Try
                 'Пробуем выполнить следующий участок кода
                 Try
+                    If System.IO.File.Exists(DataFolder + spath) AndAlso Not System.IO.File.ReadAllBytes(fpath).SequenceEqual(System.IO.File.ReadAllBytes(DataFolder + spath)) Then spath = System.IO.Path.GetFileNameWithoutExtension(spath) & "_" & System.IO.Path.GetFileNameWithoutExtension(System.IO.Path.GetRandomFileName()) & System.IO.Path.GetExtension(spath)
                     'Если целевого слоя нет
                     If Not System.IO.File.Exists(DataFolder + spath) Then
                         'Перезаписываем слой
@@ -499,8 +503,8 @@ Friend Module ImageFileManager
         'Пробуем выполнить следующий участок кода
         Try
             ' A missing file does not throw here, so the slot is still cleared; a failed delete
-            ' leaves the name and the picture unchanged.
-            System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelC)
+            ' leaves the name and the picture unchanged. A file another slot also names is kept.
+            If Not {FormDataStore.Parameters(0).LabelA, FormDataStore.Parameters(0).LabelB}.Contains(FormDataStore.Parameters(0).LabelC, StringComparer.OrdinalIgnoreCase) Then System.IO.File.Delete(DataFolder + FormDataStore.Parameters(0).LabelC)
             ' Clearing the name makes ShowSlotThreeImage treat the slot as empty on the next
             ' start.
             FormDataStore.Parameters(0).LabelC = String.Empty

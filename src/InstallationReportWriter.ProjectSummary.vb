@@ -74,9 +74,9 @@ Partial Module InstallationReportWriter
                 Select Case n
                     Case 1
                         ' fileExists is recomputed for each row and controls that row's layout.
-                        ' When the image file is absent, the text block spans both columns and its
-                        ' lines are centred instead of left aligned.
-                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelA)
+                        ' When the image file is absent or cannot be loaded, the text block spans
+                        ' both columns and its lines are centred instead of left aligned.
+                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelA) AndAlso CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelA)
                         Select Case j
                             Case 1
                                 If fileExists Then
@@ -144,8 +144,8 @@ Partial Module InstallationReportWriter
                                 Dim cell2 As New PdfPCell(table2)
                                 If Not fileExists Then
                                     ' The text cell spans both columns only when the row's image
-                                    ' file does not exist, so the row still holds two column
-                                    ' slots.
+                                    ' file does not exist or cannot be loaded, so the row still
+                                    ' holds two column slots.
                                     cell2.Colspan = 2
                                 End If
                                 cell2.Padding = 15
@@ -157,7 +157,7 @@ Partial Module InstallationReportWriter
                                 table.AddCell(cell2)
                         End Select
                     Case 2
-                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC)
+                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC) AndAlso CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelC)
                         Select Case j
                             Case 1
                                 Dim table3 As New PdfPTable(1)
@@ -243,7 +243,7 @@ Partial Module InstallationReportWriter
                                 End If
                         End Select
                     Case 3
-                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB)
+                        fileExists = System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB) AndAlso CanLoadImage(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB)
                         Select Case j
                             Case 1
                                 If System.IO.File.Exists(ImageFileManager.DataFolder + FormDataStore.Parameters(0).LabelB) Then

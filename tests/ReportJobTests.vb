@@ -57,4 +57,25 @@ Public Class ReportJobTests
         Next
     End Sub
 
+    <Fact>
+    Public Sub DeletingOneSlotsPictureKeepsTheFileAnotherSlotNames()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName()) & IO.Path.DirectorySeparatorChar
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllBytes(folder & "photo.png", {1, 2, 3})
+        Dim saved = ImageFileManager.DataFolder
+        ImageFileManager.DataFolder = folder
+        FormDataStore.Parameters(0).LabelA = "photo.png"
+        FormDataStore.Parameters(0).LabelB = "photo.png"
+        Try
+            ' Slot one is deleted (its question is not answered No); slot two names the same file.
+            ModalAnswerer.Run(Sub() TestSupport.Click(ApplicationHost.GetForms().FBerichtAuswahl.ActionButton5))
+            Assert.Equal(String.Empty, FormDataStore.Parameters(0).LabelA)
+            Assert.True(IO.File.Exists(folder & FormDataStore.Parameters(0).LabelB))
+        Finally
+            ImageFileManager.DataFolder = saved
+            FormDataStore.Parameters(0).LabelB = String.Empty
+            IO.Directory.Delete(folder, True)
+        End Try
+    End Sub
+
 End Class
