@@ -200,6 +200,7 @@ Module MaintenanceSheet
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 kon.Close()
+                Exit Sub
             End Try
             Dim iniobj_art As Integer = 0
             Try
@@ -226,6 +227,7 @@ Module MaintenanceSheet
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 kon.Close()
+                Exit Sub
             End Try
             iniobj_art = 0
             Try
@@ -255,6 +257,7 @@ Module MaintenanceSheet
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 kon.Close()
+                Exit Sub
             End Try
             iniobj_art = 0
             Try
@@ -284,6 +287,7 @@ Module MaintenanceSheet
             Catch ex As Exception
                 MessageBox.Show(ex.Message)
                 kon.Close()
+                Exit Sub
             End Try
         Next 'OBJEKTNR
 
@@ -419,6 +423,7 @@ Module MaintenanceSheet
         Catch ex As Exception
             MessageBox.Show(ex.Message)
             kon.Close()
+            Exit Sub
         End Try
 
         Try

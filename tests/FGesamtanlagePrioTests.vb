@@ -2,9 +2,9 @@ Public Class FGesamtanlagePrioTests
 
     ' Several entries selected in the main window's list open the priority dialog FGesamtanlagePrio
     ' with them in list order; up and down move the selected entry, which stays selected. Its
-    ' write button reads the entries and writes the combined one with hidden SQL: each of the 14
-    ' statements fails and shows its error. The routine then switches the list to its second mode,
-    ' whose reload is hidden SQL too (one more error), and reports the combined entry.
+    ' write button reads the entries with hidden SQL: the first read fails and shows its error, and
+    ' the routine stops there; no combined entry is written from empty data, the list is not
+    ' switched to its second mode and no combined entry is reported.
     <Fact>
     Public Sub EntriesAreReorderedAndTheStoreStopsAtItsHiddenSql()
         PlantDialogWorld.SetUp()
@@ -43,8 +43,8 @@ Public Class FGesamtanlagePrioTests
                 End Sub)
             shown = answerer.Count
         End Using
-        Assert.Equal(16, shown)
-        Assert.Equal(1, main.EntryComboBox.SelectedIndex)
+        Assert.Equal(1, shown)
+        Assert.Equal(-1, main.EntryComboBox.SelectedIndex)
     End Sub
 
 End Class
