@@ -101,10 +101,11 @@ Module MaintenanceListModule
                 HourItemCount = reader.GetInt32(0)
             End While
             reader.Close()
-            ' With a count of 0 the existing HourItems array is left as it was.
+            ' As in LoadCostItems, a count of 0 leaves an array with only slot 0.
             If HourItemCount > 0 Then
                 ReDim HourItems(HourItemCount)
             Else
+                ReDim HourItems(0)
                 connection.Close()
                 Exit Sub
             End If

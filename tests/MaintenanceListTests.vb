@@ -33,4 +33,33 @@ Public Class MaintenanceListTests
         dialog.Dispose()
     End Sub
 
+    ' Loading the heat pumps of a run: the first has one maintenance entry, the second none (a
+    ' stored count of 0). The second pump gets an empty hour list, and the list's total is 0, not
+    ' the first pump's entry again. The maintenance tables' names are hidden, so both lists read
+    ' the same tables.
+    <Fact>
+    Public Sub APumpWithoutMaintenanceEntriesDoesNotKeepThePreviousPumpsEntries()
+        PlantDialogWorld.SetUp()
+        FormDataStore.State.ActiveRunId = 7
+        Utilities2.ServerAddress = TestSupport.NewDatabase()
+        CALDEFEN_Anlagen.PlantKinds(13).hersteller_liste = {New CALDEFEN_Hersteller.herstellertyp, New CALDEFEN_Hersteller.herstellertyp With {.nummer = 1, .name = "Maker"}}
+        Utilities2.TimeText = TestSupport.NewDatabase(
+            "CREATE TABLE heizung_waermepumpe (id INTEGER PRIMARY KEY, name TEXT, art INTEGER, warmwasser BOOLEAN, ht BOOLEAN, atempmin REAL, atempmax REAL, itempmin REAL, itempmax REAL, heizstab REAL, modulierbar REAL, hersteller INTEGER, rechnungid INTEGER, leistungsregelung INTEGER, anzahlverdichter INTEGER, position INTEGER)",
+            "INSERT INTO heizung_waermepumpe VALUES (1, 'Pump 1', 1, 0, 0, -20, 35, 25, 55, 0, 0, 1, 7, 1, 1, 1)",
+            "INSERT INTO heizung_waermepumpe VALUES (2, 'Pump 2', 1, 0, 0, -20, 35, 25, 55, 0, 0, 1, 7, 1, 1, 2)",
+            "CREATE TABLE heizung_waermepumpe_messung_waermepumpe (nr INTEGER, rechnungid INTEGER, id INTEGER, aussentemp REAL, innentemp REAL, leistung REAL, cop REAL, was INTEGER)",
+            "CREATE TABLE [wartunggeneral_] (anl INTEGER, anz INTEGER)",
+            "INSERT INTO [wartunggeneral_] VALUES (1, 1)",
+            "INSERT INTO [wartunggeneral_] VALUES (2, 0)",
+            "CREATE TABLE [wartunggeneraldetail_] (nummer INTEGER, anl INTEGER, bezeichnung TEXT, kpos REAL, art INTEGER, stunden INTEGER, ausfalldauer INTEGER, imvoraus BOOLEAN, gueltigmodule INTEGER, aktiviert BOOLEAN, standort INTEGER)",
+            "INSERT INTO [wartunggeneraldetail_] VALUES (1, 1, 'Inspektion', 250, 3, 8760, 8, 0, 0, 1, 1)")
+        ' The part list is read first with hidden SQL, which fails and shows its error.
+        Assert.Equal(1, ModalAnswerer.Run(Sub() CALDEFEN_Waermepumpe.LoadPumpsFromDatabase()))
+        Assert.Equal(2, CALDEFEN_Waermepumpe.PumpCount)
+        Assert.Equal("Inspektion", CALDEFEN_Waermepumpe.PumpList(1).wartungdetail(1).bezeichnung)
+        Assert.Equal(0, CALDEFEN_Waermepumpe.PumpList(2).anzahlwartung)
+        Assert.Equal(0, UBound(CALDEFEN_Waermepumpe.PumpList(2).wartungdetail))
+        Assert.Equal(0, MaintenanceListModule.CalculateListTotal(2))
+    End Sub
+
 End Class
