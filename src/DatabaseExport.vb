@@ -127,7 +127,7 @@ Module DatabaseExport
                     strInsert = strInsert & StringTable2.chy(643501819)
                     Select Case dr.GetFieldType(i).Name
                         Case StringTable2.chy(643601220)
-                            strInsert = strInsert + dr.GetString(i)
+                            strInsert = strInsert + Replace(dr.GetString(i), "'", "''")
                         Case StringTable2.chy(643601211)
                             strInsert = strInsert + CType(dr.GetByte(i), String)
                         Case StringTable2.chy(643601196)
@@ -168,7 +168,7 @@ Module DatabaseExport
                     strInsert = strInsert & StringTable2.chy(643501819)
                     Select Case dr.GetFieldType(i).Name
                         Case StringTable2.chy(643601220)
-                            strInsert = strInsert + dr.GetString(i)
+                            strInsert = strInsert + Replace(dr.GetString(i), "'", "''")
                         Case StringTable2.chy(643601211)
                             strInsert = strInsert + CType(dr.GetByte(i), String)
                         Case StringTable2.chy(643601196)
@@ -210,7 +210,7 @@ Module DatabaseExport
                     strInsert = strInsert & StringTable2.chy(643501819)
                     Select Case dr.GetFieldType(i).Name
                         Case StringTable2.chy(643601220)
-                            strInsert = strInsert + dr.GetString(i)
+                            strInsert = strInsert + Replace(dr.GetString(i), "'", "''")
                         Case StringTable2.chy(643601211)
                             strInsert = strInsert + CType(dr.GetByte(i), String)
                         Case StringTable2.chy(643601196)
@@ -251,7 +251,7 @@ Module DatabaseExport
                     strInsert = strInsert & StringTable2.chy(643501819)
                     Select Case dr.GetFieldType(i).Name
                         Case StringTable2.chy(643601220)
-                            strInsert = strInsert + dr.GetString(i)
+                            strInsert = strInsert + Replace(dr.GetString(i), "'", "''")
                         Case StringTable2.chy(643601211)
                             strInsert = strInsert + CType(dr.GetByte(i), String)
                         Case StringTable2.chy(643601196)
