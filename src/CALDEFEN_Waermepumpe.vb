@@ -348,6 +348,11 @@ Module CALDEFEN_Waermepumpe
     Sub ComputeHeatingPerformance()
         Dim i As Integer
         With CurrentPump
+            ' A pump no longer holding its standard points has none of their values.
+            .thleistung = 0
+            .CoefficientOfPerformance = 0
+            .coleistung = 0
+            .CoolingEfficiency = 0
             For i = 1 To .wanzahlmess
                 If .wmess(i).innentemp = 35 And .wmess(i).aussentemp = 2 Then
                     CurrentPump.thleistung = .wmess(i).leistung

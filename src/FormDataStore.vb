@@ -272,9 +272,11 @@ Module FormDataStore
             Select Case Parameters(0).ScheduleMode   ' Brennwertbetrieb
                 Case 0
                     .RadioButton11().Checked = True
+                    .ScheduleMode1CheckBox().Checked = False
+                    .FirstRadioButton().Checked = False
                 Case 1
                     .ScheduleMode1CheckBox().Checked = True
-                    .FirstRadioButton().Checked = True
+                    .FirstRadioButton().Checked = False
                 Case 2
                     .FirstRadioButton().Checked = True
             End Select

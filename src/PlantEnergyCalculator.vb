@@ -288,10 +288,16 @@ nachber:
                 End With
             Next i
         End If
-        ' Store 0 holds the totals over all stores. Only Volume is cleared here; the other totals
-        ' add onto what store 0 already holds, which is zero right after the ReDim of StorageMode
-        ' 0 or 2.
+        ' Store 0 holds the totals over all stores. They are cleared here, as a kept store 0 still
+        ' holds the totals of the last run.
         HeatPumps(e).waermespeicher(0).Volume = 0
+        HeatPumps(e).waermespeicher(0).Diameter = 0
+        HeatPumps(e).waermespeicher(0).UpperLimit = 0
+        HeatPumps(e).waermespeicher(0).ReturnTemperature = 0
+        HeatPumps(e).waermespeicher(0).FlowTemperature = 0
+        HeatPumps(e).waermespeicher(0).SetpointTemperature = 0
+        HeatPumps(e).waermespeicher(0).HeatLoss = 0
+        HeatPumps(e).waermespeicher(0).ReserveCapacity = 0
         For i = 1 To HeatPumps(e).anzahlwaermespeicher
             With HeatPumps(e).waermespeicher(0)
                 .Volume += HeatPumps(e).waermespeicher(i).Volume

@@ -325,8 +325,8 @@ Module PriceTable
             .Columns(9).Width = -2
             .Columns(10).Width = 0
 
-            ' With no visible set the list is empty and this indexing throws.
-            .Items(0).Selected = True
+            ' With no visible set the list is empty and no row is selected.
+            If .Items.Count > 0 Then .Items(0).Selected = True
         End With
     End Sub
 

@@ -49,6 +49,9 @@ Module TariffZoneLoader
             End While
             dbReader.Close()
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
+            HighestZoneIndex = 0
+            ReDim TariffZones(0)
             dbConn.Close()
         End Try
         dbConn.Close()

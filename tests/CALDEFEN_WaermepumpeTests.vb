@@ -101,6 +101,23 @@ Public Class CALDEFEN_WaermepumpeTests
         Assert.Equal(0, CALDEFEN_Waermepumpe.CurrentPump.coleistung)
     End Sub
 
+    ' An edited pump keeps the power and COP it was saved with; once its 2 °C / 35 °C point is
+    ' removed, saving takes the 7 °C / 35 °C point, and without a cooling point it has no cooling.
+    <Fact>
+    Public Sub ARemovedStandardPointGivesWayToTheFallbackOnSaving()
+        CALDEFEN_Waermepumpe.CurrentPump = New CALDEFEN_Waermepumpe.wpeutyp With {
+            .thleistung = 7, .CoefficientOfPerformance = 3.8, .coleistung = 6, .CoolingEfficiency = 3,
+            .wanzahlmess = 2, .wmess = {Nothing, Point(7, 35, 9, 4.5), Point(2, 45, 8, 3)},
+            .CoolingMeasurementCount = 0, .kmess = {Nothing}}
+        CALDEFEN_Waermepumpe.ComputeHeatingPerformance()
+        With CALDEFEN_Waermepumpe.CurrentPump
+            Assert.Equal(9, .thleistung)
+            Assert.Equal(4.5, .CoefficientOfPerformance)
+            Assert.Equal(0, .coleistung)
+            Assert.Equal(0, .CoolingEfficiency)
+        End With
+    End Sub
+
     ' Slot 0 of the cost lists sums the active items: investments as they are, running costs per
     ' kind (1: per 5000 h, 2: per kW and 3500 h, 3: per 8760 h, 4: per 3500 h).
     <Fact>

@@ -33,4 +33,28 @@ Public Class FormDataStoreTests
         Assert.False(FormDataStore.State.IsValid)
     End Sub
 
+    ' A plant's schedule mode (0, 1 or 2) is shown on the main window when the plant is loaded and
+    ' read back from it when it is saved: each mode comes back as it was, also after a plant with
+    ' another mode was shown. The plant list's reload stops at its hidden SQL with a message.
+    <Fact>
+    Public Sub ScheduleModeComesBackAsItWasLoaded()
+        CalculationWorld.SetUp()
+        StringTable.LoadTextTables()
+        With FormDataStore.Parameters(0)
+            .BoilerLevel1 = 1 : .BoilerLevel3 = 1 : .BoilerLevel5 = 1
+            .ElectricityFactor = 1
+        End With
+        Utilities2.ServerAddress = NewDatabase()
+        ReDim CALDEFEN_Anlagen.PlantKinds(13)
+        CALDEFEN_Anlagen.PlantKinds(13).hersteller_liste = {New CALDEFEN_Hersteller.herstellertyp With {.name = "Maker"}}
+        ApplicationHost.GetForms().Hauptform.CheckBox5.Checked = True
+        For Each mode In {2, 0, 1, 0}
+            FormDataStore.Parameters(0).ScheduleMode = mode
+            ModalAnswerer.Run(Sub() FormDataStore.LoadFormFields())
+            FormDataStore.Parameters(0).ScheduleMode = -1
+            FormDataStore.ReadFormOptions()
+            Assert.Equal(mode, FormDataStore.Parameters(0).ScheduleMode)
+        Next
+    End Sub
+
 End Class

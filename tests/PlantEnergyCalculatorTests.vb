@@ -355,4 +355,30 @@ Public Class PlantEnergyCalculatorTests
         End With
     End Sub
 
+    ' With the plant's own stores kept (storage mode 1), store 0 holds the totals over them: a
+    ' second run of the same pump gives the same totals, not twice the limit and the loss.
+    <Fact>
+    Public Sub KeptStoresGiveTheSameTotalsOnEveryRun()
+        SetUpPlant(1, 1)
+        FormDataStore.Parameters(0).StorageMode = 1
+        With MWP_Anlagen.HeatPumps(1)
+            .anzahlwaermespeicher = 1
+            ReDim .waermespeicher(1)
+            .waermespeicher(1).Volume = 800
+            .waermespeicher(1).HeatLoss = 45
+            .waermespeicher(1).UpperLimit = 4
+            .waermespeicher(1).ReserveCapacity = 30
+        End With
+
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
+        PlantEnergyCalculator.SimulateAnnualBalance(1, True, False, 1)
+
+        With MWP_Anlagen.HeatPumps(1).waermespeicher(0)
+            Assert.Equal(800, .Volume)
+            Assert.Equal(45, .HeatLoss, 9)
+            Assert.Equal(4, .UpperLimit, 9)
+            Assert.Equal(30, .ReserveCapacity, 9)
+        End With
+    End Sub
+
 End Class

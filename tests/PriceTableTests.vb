@@ -58,4 +58,17 @@ Public Class PriceTableTests
         Assert.Equal(1, ModalAnswerer.Run(Sub() PriceTable.LoadRecordDetails()))
     End Sub
 
+    ' With every loaded set hidden the main list is rebuilt empty, with its columns.
+    <Fact>
+    Public Sub AListOfHiddenSetsIsBuiltEmpty()
+        PlantDialogWorld.SetUp()
+        For i = 1 To PriceTable.RecordCount
+            PriceTable.Records(i).IsVisible = False
+        Next
+        PriceTable.PopulateListView()
+        Dim list = ApplicationHost.GetForms().Hauptform.ListView1
+        Assert.Equal(11, list.Columns.Count)
+        Assert.Empty(list.Items)
+    End Sub
+
 End Class
