@@ -47,7 +47,7 @@ Public Class FormDataStoreTests
         Utilities2.ServerAddress = NewDatabase()
         ReDim CALDEFEN_Anlagen.PlantKinds(13)
         CALDEFEN_Anlagen.PlantKinds(13).hersteller_liste = {New CALDEFEN_Hersteller.herstellertyp With {.name = "Maker"}}
-        CALDEFEN_Waermepumpe.PumpCount = 0
+        CALDEFEN_Waermepumpe.PumpCount = 0 : CashflowLoader.RecordCount = 0
         ApplicationHost.GetForms().Hauptform.CheckBox5.Checked = True
         For Each mode In {2, 0, 1, 0}
             FormDataStore.Parameters(0).ScheduleMode = mode
