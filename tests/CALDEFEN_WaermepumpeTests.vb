@@ -80,7 +80,8 @@ Public Class CALDEFEN_WaermepumpeTests
     End Sub
 
     ' The list's power and COP columns come from the 2 °C / 35 °C point, else from 7 °C / 35 °C;
-    ' cooling power and EER from 35 °C / 18 °C.
+    ' cooling power and EER from 35 °C / 18 °C. An edited pump whose points were removed keeps
+    ' none of the values it was saved with.
     <Fact>
     Public Sub HeatingPowerIsTakenFromTheStandardPoints()
         CALDEFEN_Waermepumpe.CurrentPump = New CALDEFEN_Waermepumpe.wpeutyp With {
@@ -94,28 +95,13 @@ Public Class CALDEFEN_WaermepumpeTests
             Assert.Equal(3, .CoolingEfficiency)
         End With
         CALDEFEN_Waermepumpe.CurrentPump = New CALDEFEN_Waermepumpe.wpeutyp With {
+            .thleistung = 7, .CoefficientOfPerformance = 3.8, .coleistung = 6, .CoolingEfficiency = 3,
             .wanzahlmess = 2, .wmess = {Nothing, Point(2, 45, 8, 3), Point(7, 35, 9, 4.5)}, .kmess = {Nothing}}
         CALDEFEN_Waermepumpe.ComputeHeatingPerformance()
         Assert.Equal(9, CALDEFEN_Waermepumpe.CurrentPump.thleistung)
         Assert.Equal(4.5, CALDEFEN_Waermepumpe.CurrentPump.CoefficientOfPerformance)
         Assert.Equal(0, CALDEFEN_Waermepumpe.CurrentPump.coleistung)
-    End Sub
-
-    ' An edited pump keeps the power and COP it was saved with; once its 2 °C / 35 °C point is
-    ' removed, saving takes the 7 °C / 35 °C point, and without a cooling point it has no cooling.
-    <Fact>
-    Public Sub ARemovedStandardPointGivesWayToTheFallbackOnSaving()
-        CALDEFEN_Waermepumpe.CurrentPump = New CALDEFEN_Waermepumpe.wpeutyp With {
-            .thleistung = 7, .CoefficientOfPerformance = 3.8, .coleistung = 6, .CoolingEfficiency = 3,
-            .wanzahlmess = 2, .wmess = {Nothing, Point(7, 35, 9, 4.5), Point(2, 45, 8, 3)},
-            .CoolingMeasurementCount = 0, .kmess = {Nothing}}
-        CALDEFEN_Waermepumpe.ComputeHeatingPerformance()
-        With CALDEFEN_Waermepumpe.CurrentPump
-            Assert.Equal(9, .thleistung)
-            Assert.Equal(4.5, .CoefficientOfPerformance)
-            Assert.Equal(0, .coleistung)
-            Assert.Equal(0, .CoolingEfficiency)
-        End With
+        Assert.Equal(0, CALDEFEN_Waermepumpe.CurrentPump.CoolingEfficiency)
     End Sub
 
     ' Slot 0 of the cost lists sums the active items: investments as they are, running costs per
